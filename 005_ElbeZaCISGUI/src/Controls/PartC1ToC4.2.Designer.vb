@@ -1,0 +1,74 @@
+Namespace Controls
+Partial Class PartC1ToC4
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents ucaC3TaxDed_A_Amt As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC3_GrossEarnedIncome As CISAmountCtl.ucAmount
+    Private WithEvents uneC1_NetIncome_S As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneC1_NetIncome_Y As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ucaC2_Deductions_S As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC2_Deductions_Y As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC2_Income_S As CISAmountCtl.ucAmount
+    Friend WithEvents txtC2_Ded_Comments As System.Windows.Forms.TextBox
+    Friend WithEvents ucaC1_TotalIncomeTaxes_J As CISAmountCtl.ucAmount
+    Friend WithEvents chkC2_Other_Ded As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC2_SUI_Ded As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC2_FICA_Ded As System.Windows.Forms.CheckBox
+    Friend WithEvents ucaC1_TotalIncomeTaxes_S As CISAmountCtl.ucAmount
+    Friend WithEvents chkC2_State_Ded As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC2_Fed_Ded As System.Windows.Forms.CheckBox
+    Friend WithEvents ucaC2_Income_Y As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_UnEarnedIncome_S As CISAmountCtl.ucAmount
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ucaC1_UnEarnedIncome_J As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_TotalIncomeTaxes_Y As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_EarnedIncome_S As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_UnEarnedIncome_Y As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_EarnedIncome_J As CISAmountCtl.ucAmount
+    Friend WithEvents ucaC1_EarnedIncome_Y As CISAmountCtl.ucAmount
+    Friend WithEvents txtC2_Bonus_Comments As System.Windows.Forms.TextBox
+    Friend WithEvents chkC1_OtherTaxReturn As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC1_W2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkC1_StateTaxReturn As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSpouse As System.Windows.Forms.Label
+    Friend WithEvents grpPresentEarnedIncome As System.Windows.Forms.GroupBox
+    Friend WithEvents optC2_NotPaidToYou As System.Windows.Forms.RadioButton
+    Friend WithEvents optC2_NotIncluded As System.Windows.Forms.RadioButton
+    Friend WithEvents optC2_Included As System.Windows.Forms.RadioButton
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblYours As System.Windows.Forms.Label
+    Friend WithEvents lblJoint As System.Windows.Forms.Label
+    Friend WithEvents chkC1_FedTaxReturn As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents grpLastYearsIncome As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblGrossEarnedIncome As System.Windows.Forms.Label
+    Friend WithEvents lblPartC As System.Windows.Forms.Label
+    Friend WithEvents txtC3TaxDed_I_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txtC2_Net_Comments As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Private WithEvents uneC2_NetIncome_S As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneC2_NetIncome_Y As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents cboC3_NumDep As System.Windows.Forms.ComboBox
+    Friend WithEvents txtC3OtherDed_F_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents lblNotes As System.Windows.Forms.Label
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents txtC3TaxDed_I_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtC3TaxDed_H_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtC3TaxDed_G_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents btnIncomeCalc As System.Windows.Forms.Button
+    Friend WithEvents btnIncomeCalcYours As System.Windows.Forms.Button
+End Class
+End Namespace

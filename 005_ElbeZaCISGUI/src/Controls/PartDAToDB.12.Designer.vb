@@ -1,0 +1,70 @@
+Namespace Controls
+Partial Class PartDAToDB
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents uccDA_H_Other3_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other1_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other2_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other2_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other4_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other3_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other1_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_H_Other2_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other4_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Equipment_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other1_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_SvcContracts_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other4_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Equipment_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other1_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_SvcContracts_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other3_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Plumber_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Mobile_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other3_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Plumber_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Mobile_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other2_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_CableTV_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_IntenetChg_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other2_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Tel_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_CableTV_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_IntenetChg_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Tel_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other4_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other3_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Plumber_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Mobile_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other1_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Equipment_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other4_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other3_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_SvcContracts_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Plumber_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Mobile_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other1_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Equipment_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_SvcContracts_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other2_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_IntenetChg_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_CableTV_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Tel_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other2_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_IntenetChg_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_CableTV_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Tel_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other4_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other3_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Plumber_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Mobile_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Other1_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Equipment_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_SvcContracts_Child As CISCalcAmountCtl.ucCalcAmount
+End Class
+End Namespace

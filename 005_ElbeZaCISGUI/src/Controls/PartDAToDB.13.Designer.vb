@@ -1,0 +1,75 @@
+Namespace Controls
+Partial Class PartDAToDB
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents uccDA_TOrH_Other2_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_IntenetChg_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_CableTV_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDA_TOrH_Tel_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uneDA_Total_Child As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents uccDB_Other4_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Fuel_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other1_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoIns_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other4_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Fuel_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other1_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoIns_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other3_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Maint_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoPayment_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other3_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Maint_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoPayment_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other2_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Registration_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_CommExp_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other2_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Registration_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_CommExp_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents grpHE2 As System.Windows.Forms.GroupBox
+    Friend WithEvents uccDB_Other4_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Fuel_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other1_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoIns_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other4_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Fuel_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other1_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoIns_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other3_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Maint_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoPayment_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other3_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Maint_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoPayment_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other2_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Registration_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_CommExp_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other2_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Registration_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_CommExp_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other4_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Fuel_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other1_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoIns_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other3_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Maint_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_AutoPayment_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Other2_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_Registration_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDB_CommExp_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uneDB_Total_Child As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents uneDB_Total_F As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents uneDB_Total_M As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace Controls
+Partial Class PartDC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents uccDC_Dental_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Dental_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Medical_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Medical_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Psychiatric_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_MedIns_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Psychiatric_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_MedIns_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Psychiatric_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_MedIns_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_PrivateSchool_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Babysitting_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Sports_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_PrivateSchool_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_PrivateSchool_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Babysitting_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Babysitting_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Sports_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Sports_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Vacation_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ChildrenLessons_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Club_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Vacation_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Vacation_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ChildrenLessons_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ChildrenLessons_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Club_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Club_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_DayCare_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Camps_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_DayCare_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ParentEdu_M As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Camps_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_DayCare_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ParentEdu_Child As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Camps_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ParentEdu_F As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Alcohol_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_PrivateSchool_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Contributions_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Babysitting_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Sports_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Alcohol_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_PrivateSchool_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Contributions_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Babysitting_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Sports_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Entertainment_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Gifts_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Vacation_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ChildrenLessons_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Entertainment_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Club_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Gifts_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Vacation_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ChildrenLessons_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_NonChildDepPayments_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Club_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_DayCare_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_NewsPapers_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Camps_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_NonChildDepPayments_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ParentEdu_J As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_DayCare_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_NewsPapers_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Camps_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_ParentEdu_C As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccDC_Alcohol_M As CISCalcAmountCtl.ucCalcAmount
+End Class
+End Namespace

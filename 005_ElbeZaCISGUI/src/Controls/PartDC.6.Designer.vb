@@ -1,0 +1,70 @@
+Namespace Controls
+Partial Class PartDC
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents grpScheduleC As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDC_SchoolLunch_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Restaurants_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Club_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Babysitting_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Camps_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Sports_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Entertainment_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_DayCare_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Other_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Other2_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Other1_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_ProfessionalExp2_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_ProfessionalExp1_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents txtDC_Other4_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Other3_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txtDC_Other_Notes As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents grpCombinedTotal As System.Windows.Forms.GroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Private WithEvents uneNumChildren_J As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Private WithEvents uneNumChildren_C As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Private WithEvents uneSummaryNumChildren_C As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneSummaryNumChildren_J As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,1119 @@
+Namespace Controls
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ucPlaintiffInfo
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.txtWifeNotes = New System.Windows.Forms.TextBox()
+        Me.txtWifeEmail = New System.Windows.Forms.TextBox()
+        Me.mskWifeZip = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit()
+        Me.grpWifeEmployer1 = New System.Windows.Forms.GroupBox()
+        Me.cboCounty = New System.Windows.Forms.ComboBox()
+        Me.cboLocality = New System.Windows.Forms.ComboBox()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtWifeFax = New System.Windows.Forms.TextBox()
+        Me.txtWifePhone2 = New System.Windows.Forms.TextBox()
+        Me.txtWifeCellPhone = New System.Windows.Forms.TextBox()
+        Me.txtWifePhone1 = New System.Windows.Forms.TextBox()
+        Me.txtWifeState = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txtWifeCity = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.lbl60 = New System.Windows.Forms.Label()
+        Me.txtWifeAddress1 = New System.Windows.Forms.TextBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.txtWife_LastName = New System.Windows.Forms.TextBox()
+        Me.txtWife_MiddleName = New System.Windows.Forms.TextBox()
+        Me.txtWife_FirstName = New System.Windows.Forms.TextBox()
+        Me.grpEmployerInfo = New System.Windows.Forms.GroupBox()
+        Me.grpEmployer2Info = New System.Windows.Forms.GroupBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.mskEmployer2Zip = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit()
+        Me.txtEmployer2State = New System.Windows.Forms.TextBox()
+        Me.txtEmployer2Fax = New System.Windows.Forms.TextBox()
+        Me.txtEmployer2Phone1 = New System.Windows.Forms.TextBox()
+        Me.txtEmployer2City = New System.Windows.Forms.TextBox()
+        Me.txtEmployer2Name = New System.Windows.Forms.TextBox()
+        Me.txtEmployer2Address1 = New System.Windows.Forms.TextBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.grpEmployer1Info = New System.Windows.Forms.GroupBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.mskEmployer1Zip = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit()
+        Me.txtEmployer1State = New System.Windows.Forms.TextBox()
+        Me.txtEmployer1Fax = New System.Windows.Forms.TextBox()
+        Me.txtEmployer1Phone1 = New System.Windows.Forms.TextBox()
+        Me.txtEmployer1City = New System.Windows.Forms.TextBox()
+        Me.txtEmployer1Name = New System.Windows.Forms.TextBox()
+        Me.txtEmployer1Address1 = New System.Windows.Forms.TextBox()
+        Me.lblEmployer1Name = New System.Windows.Forms.Label()
+        Me.lblEmployer1Zip = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.lblEmployer1City = New System.Windows.Forms.Label()
+        Me.lblEmployer1State = New System.Windows.Forms.Label()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.cboMedienNameResumed = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.mskBirthZip = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit()
+        Me.txtBirthState = New System.Windows.Forms.TextBox()
+        Me.txtBirthCity = New System.Windows.Forms.TextBox()
+        Me.txtBirthAdd1 = New System.Windows.Forms.TextBox()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.mskSSN = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.dtWifeDob = New System.Windows.Forms.DateTimePicker()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.txtWifeMaidenName = New System.Windows.Forms.TextBox()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.grpWifeEmployer1.SuspendLayout()
+        Me.grpEmployerInfo.SuspendLayout()
+        Me.grpEmployer2Info.SuspendLayout()
+        Me.grpEmployer1Info.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'txtWifeNotes
+        '
+        Me.txtWifeNotes.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeNotes.Location = New System.Drawing.Point(13, 786)
+        Me.txtWifeNotes.Multiline = True
+        Me.txtWifeNotes.Name = "txtWifeNotes"
+        Me.txtWifeNotes.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtWifeNotes.Size = New System.Drawing.Size(761, 78)
+        Me.txtWifeNotes.TabIndex = 3
+        '
+        'txtWifeEmail
+        '
+        Me.txtWifeEmail.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeEmail.Location = New System.Drawing.Point(118, 192)
+        Me.txtWifeEmail.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeEmail.MaxLength = 33
+        Me.txtWifeEmail.Name = "txtWifeEmail"
+        Me.txtWifeEmail.Size = New System.Drawing.Size(257, 21)
+        Me.txtWifeEmail.TabIndex = 13
+        '
+        'mskWifeZip
+        '
+        Appearance1.FontData.BoldAsString = "False"
+        Me.mskWifeZip.Appearance = Appearance1
+        Me.mskWifeZip.DataMode = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+        Me.mskWifeZip.EditAs = CType(1, Infragistics.Win.UltraWinMaskedEdit.EditAsType)
+        Me.mskWifeZip.InputMask = "99999-9999"
+        Me.mskWifeZip.Location = New System.Drawing.Point(548, 75)
+        Me.mskWifeZip.Name = "mskWifeZip"
+        Me.mskWifeZip.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.mskWifeZip.Size = New System.Drawing.Size(87, 21)
+        Me.mskWifeZip.TabIndex = 6
+        Me.mskWifeZip.TabNavigation = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation)
+        Me.mskWifeZip.Text = "-"
+        '
+        'grpWifeEmployer1
+        '
+        Me.grpWifeEmployer1.Controls.Add(Me.cboCounty)
+        Me.grpWifeEmployer1.Controls.Add(Me.cboLocality)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label32)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label31)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeEmail)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label2)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeFax)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifePhone2)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeCellPhone)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifePhone1)
+        Me.grpWifeEmployer1.Controls.Add(Me.mskWifeZip)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeState)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label3)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label5)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeCity)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label4)
+        Me.grpWifeEmployer1.Controls.Add(Me.lbl60)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWifeAddress1)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label20)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label17)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label18)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label19)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label36)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label37)
+        Me.grpWifeEmployer1.Controls.Add(Me.Label38)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWife_LastName)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWife_MiddleName)
+        Me.grpWifeEmployer1.Controls.Add(Me.txtWife_FirstName)
+        Me.grpWifeEmployer1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpWifeEmployer1.Location = New System.Drawing.Point(2, -4)
+        Me.grpWifeEmployer1.Name = "grpWifeEmployer1"
+        Me.grpWifeEmployer1.Size = New System.Drawing.Size(777, 223)
+        Me.grpWifeEmployer1.TabIndex = 0
+        Me.grpWifeEmployer1.TabStop = False
+        '
+        'cboCounty
+        '
+        Me.cboCounty.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboCounty.FormattingEnabled = True
+        Me.cboCounty.Location = New System.Drawing.Point(298, 103)
+        Me.cboCounty.Name = "cboCounty"
+        Me.cboCounty.Size = New System.Drawing.Size(191, 23)
+        Me.cboCounty.TabIndex = 8
+        '
+        'cboLocality
+        '
+        Me.cboLocality.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboLocality.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboLocality.FormattingEnabled = True
+        Me.cboLocality.Location = New System.Drawing.Point(118, 103)
+        Me.cboLocality.Name = "cboLocality"
+        Me.cboLocality.Size = New System.Drawing.Size(120, 23)
+        Me.cboLocality.TabIndex = 7
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.Location = New System.Drawing.Point(60, 106)
+        Me.Label32.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(51, 15)
+        Me.Label32.TabIndex = 41
+        Me.Label32.Text = "Locality"
+        '
+        'Label31
+        '
+        Me.Label31.AutoSize = True
+        Me.Label31.Location = New System.Drawing.Point(245, 106)
+        Me.Label31.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(46, 15)
+        Me.Label31.TabIndex = 43
+        Me.Label31.Text = "County"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(73, 195)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(38, 15)
+        Me.Label2.TabIndex = 40
+        Me.Label2.Text = "Email"
+        '
+        'txtWifeFax
+        '
+        Me.txtWifeFax.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeFax.Location = New System.Drawing.Point(430, 162)
+        Me.txtWifeFax.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeFax.Name = "txtWifeFax"
+        Me.txtWifeFax.Size = New System.Drawing.Size(140, 21)
+        Me.txtWifeFax.TabIndex = 12
+        '
+        'txtWifePhone2
+        '
+        Me.txtWifePhone2.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifePhone2.Location = New System.Drawing.Point(430, 132)
+        Me.txtWifePhone2.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifePhone2.Name = "txtWifePhone2"
+        Me.txtWifePhone2.Size = New System.Drawing.Size(140, 21)
+        Me.txtWifePhone2.TabIndex = 10
+        '
+        'txtWifeCellPhone
+        '
+        Me.txtWifeCellPhone.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeCellPhone.Location = New System.Drawing.Point(118, 162)
+        Me.txtWifeCellPhone.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeCellPhone.Name = "txtWifeCellPhone"
+        Me.txtWifeCellPhone.Size = New System.Drawing.Size(140, 21)
+        Me.txtWifeCellPhone.TabIndex = 11
+        '
+        'txtWifePhone1
+        '
+        Me.txtWifePhone1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifePhone1.Location = New System.Drawing.Point(118, 132)
+        Me.txtWifePhone1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifePhone1.Name = "txtWifePhone1"
+        Me.txtWifePhone1.Size = New System.Drawing.Size(140, 21)
+        Me.txtWifePhone1.TabIndex = 9
+        '
+        'txtWifeState
+        '
+        Me.txtWifeState.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtWifeState.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeState.Location = New System.Drawing.Point(430, 75)
+        Me.txtWifeState.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeState.MaxLength = 2
+        Me.txtWifeState.Name = "txtWifeState"
+        Me.txtWifeState.Size = New System.Drawing.Size(40, 21)
+        Me.txtWifeState.TabIndex = 5
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(376, 135)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(50, 15)
+        Me.Label3.TabIndex = 38
+        Me.Label3.Text = "Phone2"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(399, 162)
+        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(27, 15)
+        Me.Label5.TabIndex = 38
+        Me.Label5.Text = "Fax"
+        '
+        'txtWifeCity
+        '
+        Me.txtWifeCity.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeCity.Location = New System.Drawing.Point(118, 75)
+        Me.txtWifeCity.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeCity.Name = "txtWifeCity"
+        Me.txtWifeCity.Size = New System.Drawing.Size(257, 21)
+        Me.txtWifeCity.TabIndex = 4
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(44, 165)
+        Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(67, 15)
+        Me.Label4.TabIndex = 38
+        Me.Label4.Text = "Cell Phone"
+        '
+        'lbl60
+        '
+        Me.lbl60.AutoSize = True
+        Me.lbl60.Location = New System.Drawing.Point(61, 135)
+        Me.lbl60.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lbl60.Name = "lbl60"
+        Me.lbl60.Size = New System.Drawing.Size(50, 15)
+        Me.lbl60.TabIndex = 38
+        Me.lbl60.Text = "Phone1"
+        '
+        'txtWifeAddress1
+        '
+        Me.txtWifeAddress1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeAddress1.Location = New System.Drawing.Point(118, 46)
+        Me.txtWifeAddress1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeAddress1.MaxLength = 33
+        Me.txtWifeAddress1.Name = "txtWifeAddress1"
+        Me.txtWifeAddress1.Size = New System.Drawing.Size(257, 21)
+        Me.txtWifeAddress1.TabIndex = 3
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(520, 78)
+        Me.Label20.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(24, 15)
+        Me.Label20.TabIndex = 38
+        Me.Label20.Text = "Zip"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(56, 49)
+        Me.Label17.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(55, 15)
+        Me.Label17.TabIndex = 32
+        Me.Label17.Text = "Address"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Location = New System.Drawing.Point(83, 78)
+        Me.Label18.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(28, 15)
+        Me.Label18.TabIndex = 34
+        Me.Label18.Text = "City"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Location = New System.Drawing.Point(389, 78)
+        Me.Label19.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(37, 15)
+        Me.Label19.TabIndex = 36
+        Me.Label19.Text = "State"
+        '
+        'Label36
+        '
+        Me.Label36.AutoSize = True
+        Me.Label36.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label36.Location = New System.Drawing.Point(512, 19)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(32, 15)
+        Me.Label36.TabIndex = 27
+        Me.Label36.Text = "Last"
+        '
+        'Label37
+        '
+        Me.Label37.AutoSize = True
+        Me.Label37.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label37.Location = New System.Drawing.Point(382, 19)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(44, 15)
+        Me.Label37.TabIndex = 26
+        Me.Label37.Text = "Middle"
+        '
+        'Label38
+        '
+        Me.Label38.AutoSize = True
+        Me.Label38.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label38.Location = New System.Drawing.Point(43, 19)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(68, 15)
+        Me.Label38.TabIndex = 25
+        Me.Label38.Text = "First Name"
+        '
+        'txtWife_LastName
+        '
+        Me.txtWife_LastName.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWife_LastName.Location = New System.Drawing.Point(548, 16)
+        Me.txtWife_LastName.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWife_LastName.MaxLength = 33
+        Me.txtWife_LastName.Name = "txtWife_LastName"
+        Me.txtWife_LastName.Size = New System.Drawing.Size(140, 21)
+        Me.txtWife_LastName.TabIndex = 2
+        '
+        'txtWife_MiddleName
+        '
+        Me.txtWife_MiddleName.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWife_MiddleName.Location = New System.Drawing.Point(430, 16)
+        Me.txtWife_MiddleName.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWife_MiddleName.MaxLength = 33
+        Me.txtWife_MiddleName.Name = "txtWife_MiddleName"
+        Me.txtWife_MiddleName.Size = New System.Drawing.Size(76, 21)
+        Me.txtWife_MiddleName.TabIndex = 1
+        '
+        'txtWife_FirstName
+        '
+        Me.txtWife_FirstName.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWife_FirstName.Location = New System.Drawing.Point(118, 16)
+        Me.txtWife_FirstName.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWife_FirstName.MaxLength = 33
+        Me.txtWife_FirstName.Name = "txtWife_FirstName"
+        Me.txtWife_FirstName.Size = New System.Drawing.Size(257, 21)
+        Me.txtWife_FirstName.TabIndex = 0
+        '
+        'grpEmployerInfo
+        '
+        Me.grpEmployerInfo.Controls.Add(Me.grpEmployer2Info)
+        Me.grpEmployerInfo.Controls.Add(Me.grpEmployer1Info)
+        Me.grpEmployerInfo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpEmployerInfo.Location = New System.Drawing.Point(3, 448)
+        Me.grpEmployerInfo.Name = "grpEmployerInfo"
+        Me.grpEmployerInfo.Size = New System.Drawing.Size(777, 317)
+        Me.grpEmployerInfo.TabIndex = 2
+        Me.grpEmployerInfo.TabStop = False
+        Me.grpEmployerInfo.Text = "Employment"
+        '
+        'grpEmployer2Info
+        '
+        Me.grpEmployer2Info.Controls.Add(Me.Label11)
+        Me.grpEmployer2Info.Controls.Add(Me.mskEmployer2Zip)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2State)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2Fax)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2Phone1)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2City)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2Name)
+        Me.grpEmployer2Info.Controls.Add(Me.txtEmployer2Address1)
+        Me.grpEmployer2Info.Controls.Add(Me.Label12)
+        Me.grpEmployer2Info.Controls.Add(Me.Label13)
+        Me.grpEmployer2Info.Controls.Add(Me.Label14)
+        Me.grpEmployer2Info.Controls.Add(Me.Label15)
+        Me.grpEmployer2Info.Controls.Add(Me.Label16)
+        Me.grpEmployer2Info.Controls.Add(Me.Label21)
+        Me.grpEmployer2Info.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpEmployer2Info.Location = New System.Drawing.Point(10, 167)
+        Me.grpEmployer2Info.Name = "grpEmployer2Info"
+        Me.grpEmployer2Info.Size = New System.Drawing.Size(761, 141)
+        Me.grpEmployer2Info.TabIndex = 1
+        Me.grpEmployer2Info.TabStop = False
+        Me.grpEmployer2Info.Text = "Employer2"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(41, 55)
+        Me.Label11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(55, 15)
+        Me.Label11.TabIndex = 175
+        Me.Label11.Text = "Address"
+        '
+        'mskEmployer2Zip
+        '
+        Appearance2.FontData.BoldAsString = "False"
+        Me.mskEmployer2Zip.Appearance = Appearance2
+        Me.mskEmployer2Zip.DataMode = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+        Me.mskEmployer2Zip.EditAs = CType(1, Infragistics.Win.UltraWinMaskedEdit.EditAsType)
+        Me.mskEmployer2Zip.InputMask = "99999-9999"
+        Me.mskEmployer2Zip.Location = New System.Drawing.Point(537, 82)
+        Me.mskEmployer2Zip.Name = "mskEmployer2Zip"
+        Me.mskEmployer2Zip.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.mskEmployer2Zip.Size = New System.Drawing.Size(87, 21)
+        Me.mskEmployer2Zip.TabIndex = 4
+        Me.mskEmployer2Zip.TabNavigation = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation)
+        Me.mskEmployer2Zip.Text = "-"
+        '
+        'txtEmployer2State
+        '
+        Me.txtEmployer2State.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtEmployer2State.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2State.Location = New System.Drawing.Point(419, 82)
+        Me.txtEmployer2State.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2State.MaxLength = 2
+        Me.txtEmployer2State.Name = "txtEmployer2State"
+        Me.txtEmployer2State.Size = New System.Drawing.Size(40, 21)
+        Me.txtEmployer2State.TabIndex = 3
+        '
+        'txtEmployer2Fax
+        '
+        Me.txtEmployer2Fax.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2Fax.Location = New System.Drawing.Point(419, 112)
+        Me.txtEmployer2Fax.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2Fax.Name = "txtEmployer2Fax"
+        Me.txtEmployer2Fax.Size = New System.Drawing.Size(140, 21)
+        Me.txtEmployer2Fax.TabIndex = 6
+        '
+        'txtEmployer2Phone1
+        '
+        Me.txtEmployer2Phone1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2Phone1.Location = New System.Drawing.Point(107, 112)
+        Me.txtEmployer2Phone1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2Phone1.Name = "txtEmployer2Phone1"
+        Me.txtEmployer2Phone1.Size = New System.Drawing.Size(140, 21)
+        Me.txtEmployer2Phone1.TabIndex = 5
+        '
+        'txtEmployer2City
+        '
+        Me.txtEmployer2City.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2City.Location = New System.Drawing.Point(107, 82)
+        Me.txtEmployer2City.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2City.Name = "txtEmployer2City"
+        Me.txtEmployer2City.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer2City.TabIndex = 2
+        '
+        'txtEmployer2Name
+        '
+        Me.txtEmployer2Name.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2Name.Location = New System.Drawing.Point(107, 21)
+        Me.txtEmployer2Name.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2Name.MaxLength = 30
+        Me.txtEmployer2Name.Name = "txtEmployer2Name"
+        Me.txtEmployer2Name.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer2Name.TabIndex = 0
+        '
+        'txtEmployer2Address1
+        '
+        Me.txtEmployer2Address1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer2Address1.Location = New System.Drawing.Point(107, 52)
+        Me.txtEmployer2Address1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer2Address1.MaxLength = 33
+        Me.txtEmployer2Address1.Name = "txtEmployer2Address1"
+        Me.txtEmployer2Address1.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer2Address1.TabIndex = 1
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(0, 24)
+        Me.Label12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(96, 15)
+        Me.Label12.TabIndex = 166
+        Me.Label12.Text = "Employer Name"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(509, 85)
+        Me.Label13.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(24, 15)
+        Me.Label13.TabIndex = 173
+        Me.Label13.Text = "Zip"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(384, 115)
+        Me.Label14.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(27, 15)
+        Me.Label14.TabIndex = 169
+        Me.Label14.Text = "Fax"
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(53, 115)
+        Me.Label15.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(43, 15)
+        Me.Label15.TabIndex = 169
+        Me.Label15.Text = "Phone"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(68, 85)
+        Me.Label16.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(28, 15)
+        Me.Label16.TabIndex = 169
+        Me.Label16.Text = "City"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Location = New System.Drawing.Point(378, 85)
+        Me.Label21.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(37, 15)
+        Me.Label21.TabIndex = 171
+        Me.Label21.Text = "State"
+        '
+        'grpEmployer1Info
+        '
+        Me.grpEmployer1Info.Controls.Add(Me.Label6)
+        Me.grpEmployer1Info.Controls.Add(Me.mskEmployer1Zip)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1State)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1Fax)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1Phone1)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1City)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1Name)
+        Me.grpEmployer1Info.Controls.Add(Me.txtEmployer1Address1)
+        Me.grpEmployer1Info.Controls.Add(Me.lblEmployer1Name)
+        Me.grpEmployer1Info.Controls.Add(Me.lblEmployer1Zip)
+        Me.grpEmployer1Info.Controls.Add(Me.Label9)
+        Me.grpEmployer1Info.Controls.Add(Me.Label8)
+        Me.grpEmployer1Info.Controls.Add(Me.lblEmployer1City)
+        Me.grpEmployer1Info.Controls.Add(Me.lblEmployer1State)
+        Me.grpEmployer1Info.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpEmployer1Info.Location = New System.Drawing.Point(12, 17)
+        Me.grpEmployer1Info.Name = "grpEmployer1Info"
+        Me.grpEmployer1Info.Size = New System.Drawing.Size(759, 143)
+        Me.grpEmployer1Info.TabIndex = 0
+        Me.grpEmployer1Info.TabStop = False
+        Me.grpEmployer1Info.Text = "Employer1"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(43, 55)
+        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(55, 15)
+        Me.Label6.TabIndex = 175
+        Me.Label6.Text = "Address"
+        '
+        'mskEmployer1Zip
+        '
+        Appearance3.FontData.BoldAsString = "False"
+        Me.mskEmployer1Zip.Appearance = Appearance3
+        Me.mskEmployer1Zip.DataMode = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+        Me.mskEmployer1Zip.EditAs = CType(1, Infragistics.Win.UltraWinMaskedEdit.EditAsType)
+        Me.mskEmployer1Zip.InputMask = "99999-9999"
+        Me.mskEmployer1Zip.Location = New System.Drawing.Point(535, 80)
+        Me.mskEmployer1Zip.Name = "mskEmployer1Zip"
+        Me.mskEmployer1Zip.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.mskEmployer1Zip.Size = New System.Drawing.Size(87, 21)
+        Me.mskEmployer1Zip.TabIndex = 4
+        Me.mskEmployer1Zip.TabNavigation = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation)
+        Me.mskEmployer1Zip.Text = "-"
+        '
+        'txtEmployer1State
+        '
+        Me.txtEmployer1State.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtEmployer1State.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1State.Location = New System.Drawing.Point(417, 80)
+        Me.txtEmployer1State.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1State.MaxLength = 2
+        Me.txtEmployer1State.Name = "txtEmployer1State"
+        Me.txtEmployer1State.Size = New System.Drawing.Size(40, 21)
+        Me.txtEmployer1State.TabIndex = 3
+        '
+        'txtEmployer1Fax
+        '
+        Me.txtEmployer1Fax.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1Fax.Location = New System.Drawing.Point(417, 111)
+        Me.txtEmployer1Fax.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1Fax.Name = "txtEmployer1Fax"
+        Me.txtEmployer1Fax.Size = New System.Drawing.Size(140, 21)
+        Me.txtEmployer1Fax.TabIndex = 6
+        '
+        'txtEmployer1Phone1
+        '
+        Me.txtEmployer1Phone1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1Phone1.Location = New System.Drawing.Point(105, 110)
+        Me.txtEmployer1Phone1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1Phone1.Name = "txtEmployer1Phone1"
+        Me.txtEmployer1Phone1.Size = New System.Drawing.Size(140, 21)
+        Me.txtEmployer1Phone1.TabIndex = 5
+        '
+        'txtEmployer1City
+        '
+        Me.txtEmployer1City.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1City.Location = New System.Drawing.Point(105, 81)
+        Me.txtEmployer1City.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1City.Name = "txtEmployer1City"
+        Me.txtEmployer1City.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer1City.TabIndex = 2
+        '
+        'txtEmployer1Name
+        '
+        Me.txtEmployer1Name.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1Name.Location = New System.Drawing.Point(105, 21)
+        Me.txtEmployer1Name.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1Name.MaxLength = 30
+        Me.txtEmployer1Name.Name = "txtEmployer1Name"
+        Me.txtEmployer1Name.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer1Name.TabIndex = 0
+        '
+        'txtEmployer1Address1
+        '
+        Me.txtEmployer1Address1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtEmployer1Address1.Location = New System.Drawing.Point(105, 52)
+        Me.txtEmployer1Address1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtEmployer1Address1.MaxLength = 33
+        Me.txtEmployer1Address1.Name = "txtEmployer1Address1"
+        Me.txtEmployer1Address1.Size = New System.Drawing.Size(257, 21)
+        Me.txtEmployer1Address1.TabIndex = 1
+        '
+        'lblEmployer1Name
+        '
+        Me.lblEmployer1Name.AutoSize = True
+        Me.lblEmployer1Name.Location = New System.Drawing.Point(2, 27)
+        Me.lblEmployer1Name.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblEmployer1Name.Name = "lblEmployer1Name"
+        Me.lblEmployer1Name.Size = New System.Drawing.Size(96, 15)
+        Me.lblEmployer1Name.TabIndex = 166
+        Me.lblEmployer1Name.Text = "Employer Name"
+        '
+        'lblEmployer1Zip
+        '
+        Me.lblEmployer1Zip.AutoSize = True
+        Me.lblEmployer1Zip.Location = New System.Drawing.Point(507, 83)
+        Me.lblEmployer1Zip.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblEmployer1Zip.Name = "lblEmployer1Zip"
+        Me.lblEmployer1Zip.Size = New System.Drawing.Size(24, 15)
+        Me.lblEmployer1Zip.TabIndex = 173
+        Me.lblEmployer1Zip.Text = "Zip"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(379, 114)
+        Me.Label9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(27, 15)
+        Me.Label9.TabIndex = 169
+        Me.Label9.Text = "Fax"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(54, 111)
+        Me.Label8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(43, 15)
+        Me.Label8.TabIndex = 169
+        Me.Label8.Text = "Phone"
+        '
+        'lblEmployer1City
+        '
+        Me.lblEmployer1City.AutoSize = True
+        Me.lblEmployer1City.Location = New System.Drawing.Point(70, 83)
+        Me.lblEmployer1City.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblEmployer1City.Name = "lblEmployer1City"
+        Me.lblEmployer1City.Size = New System.Drawing.Size(28, 15)
+        Me.lblEmployer1City.TabIndex = 169
+        Me.lblEmployer1City.Text = "City"
+        '
+        'lblEmployer1State
+        '
+        Me.lblEmployer1State.AutoSize = True
+        Me.lblEmployer1State.Location = New System.Drawing.Point(376, 84)
+        Me.lblEmployer1State.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblEmployer1State.Name = "lblEmployer1State"
+        Me.lblEmployer1State.Size = New System.Drawing.Size(37, 15)
+        Me.lblEmployer1State.TabIndex = 171
+        Me.lblEmployer1State.Text = "State"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.cboMedienNameResumed)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.GroupBox2)
+        Me.GroupBox1.Controls.Add(Me.mskSSN)
+        Me.GroupBox1.Controls.Add(Me.Label26)
+        Me.GroupBox1.Controls.Add(Me.dtWifeDob)
+        Me.GroupBox1.Controls.Add(Me.Label22)
+        Me.GroupBox1.Controls.Add(Me.txtWifeMaidenName)
+        Me.GroupBox1.Controls.Add(Me.Label24)
+        Me.GroupBox1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(0, 222)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(780, 216)
+        Me.GroupBox1.TabIndex = 1
+        Me.GroupBox1.TabStop = False
+        '
+        'cboMedienNameResumed
+        '
+        Me.cboMedienNameResumed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboMedienNameResumed.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboMedienNameResumed.FormattingEnabled = True
+        Me.cboMedienNameResumed.Location = New System.Drawing.Point(164, 98)
+        Me.cboMedienNameResumed.Name = "cboMedienNameResumed"
+        Me.cboMedienNameResumed.Size = New System.Drawing.Size(68, 23)
+        Me.cboMedienNameResumed.TabIndex = 3
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(9, 101)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(148, 15)
+        Me.Label1.TabIndex = 178
+        Me.Label1.Text = "Maiden Name Resumed?"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Label27)
+        Me.GroupBox2.Controls.Add(Me.mskBirthZip)
+        Me.GroupBox2.Controls.Add(Me.txtBirthState)
+        Me.GroupBox2.Controls.Add(Me.txtBirthCity)
+        Me.GroupBox2.Controls.Add(Me.txtBirthAdd1)
+        Me.GroupBox2.Controls.Add(Me.Label28)
+        Me.GroupBox2.Controls.Add(Me.Label29)
+        Me.GroupBox2.Controls.Add(Me.Label30)
+        Me.GroupBox2.Location = New System.Drawing.Point(12, 129)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(756, 79)
+        Me.GroupBox2.TabIndex = 4
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Birth Place"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Location = New System.Drawing.Point(46, 24)
+        Me.Label27.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(55, 15)
+        Me.Label27.TabIndex = 12
+        Me.Label27.Text = "Address"
+        '
+        'mskBirthZip
+        '
+        Appearance4.FontData.BoldAsString = "False"
+        Me.mskBirthZip.Appearance = Appearance4
+        Me.mskBirthZip.DataMode = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+        Me.mskBirthZip.EditAs = CType(1, Infragistics.Win.UltraWinMaskedEdit.EditAsType)
+        Me.mskBirthZip.InputMask = "99999-9999"
+        Me.mskBirthZip.Location = New System.Drawing.Point(538, 48)
+        Me.mskBirthZip.Name = "mskBirthZip"
+        Me.mskBirthZip.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.mskBirthZip.Size = New System.Drawing.Size(87, 21)
+        Me.mskBirthZip.TabIndex = 3
+        Me.mskBirthZip.TabNavigation = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation)
+        Me.mskBirthZip.Text = "-"
+        '
+        'txtBirthState
+        '
+        Me.txtBirthState.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtBirthState.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBirthState.Location = New System.Drawing.Point(420, 48)
+        Me.txtBirthState.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtBirthState.MaxLength = 2
+        Me.txtBirthState.Name = "txtBirthState"
+        Me.txtBirthState.Size = New System.Drawing.Size(40, 21)
+        Me.txtBirthState.TabIndex = 2
+        '
+        'txtBirthCity
+        '
+        Me.txtBirthCity.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBirthCity.Location = New System.Drawing.Point(108, 49)
+        Me.txtBirthCity.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtBirthCity.Name = "txtBirthCity"
+        Me.txtBirthCity.Size = New System.Drawing.Size(257, 21)
+        Me.txtBirthCity.TabIndex = 1
+        '
+        'txtBirthAdd1
+        '
+        Me.txtBirthAdd1.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBirthAdd1.Location = New System.Drawing.Point(108, 21)
+        Me.txtBirthAdd1.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtBirthAdd1.MaxLength = 33
+        Me.txtBirthAdd1.Name = "txtBirthAdd1"
+        Me.txtBirthAdd1.Size = New System.Drawing.Size(257, 21)
+        Me.txtBirthAdd1.TabIndex = 0
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Location = New System.Drawing.Point(510, 51)
+        Me.Label28.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(24, 15)
+        Me.Label28.TabIndex = 20
+        Me.Label28.Text = "Zip"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Location = New System.Drawing.Point(73, 51)
+        Me.Label29.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(28, 15)
+        Me.Label29.TabIndex = 16
+        Me.Label29.Text = "City"
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.Location = New System.Drawing.Point(379, 52)
+        Me.Label30.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(37, 15)
+        Me.Label30.TabIndex = 18
+        Me.Label30.Text = "State"
+        '
+        'mskSSN
+        '
+        Appearance5.FontData.BoldAsString = "False"
+        Me.mskSSN.Appearance = Appearance5
+        Me.mskSSN.DataMode = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+        Me.mskSSN.EditAs = CType(1, Infragistics.Win.UltraWinMaskedEdit.EditAsType)
+        Me.mskSSN.InputMask = "999-99-9999"
+        Me.mskSSN.Location = New System.Drawing.Point(120, 44)
+        Me.mskSSN.Name = "mskSSN"
+        Me.mskSSN.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        Me.mskSSN.Size = New System.Drawing.Size(97, 21)
+        Me.mskSSN.TabIndex = 1
+        Me.mskSSN.TabNavigation = CType(0, Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation)
+        Me.mskSSN.Text = "-"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Location = New System.Drawing.Point(80, 47)
+        Me.Label26.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(31, 15)
+        Me.Label26.TabIndex = 177
+        Me.Label26.Text = "SSN"
+        '
+        'dtWifeDob
+        '
+        Me.dtWifeDob.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtWifeDob.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtWifeDob.Location = New System.Drawing.Point(120, 17)
+        Me.dtWifeDob.Name = "dtWifeDob"
+        Me.dtWifeDob.ShowCheckBox = True
+        Me.dtWifeDob.Size = New System.Drawing.Size(113, 21)
+        Me.dtWifeDob.TabIndex = 0
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(27, 73)
+        Me.Label22.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(84, 15)
+        Me.Label22.TabIndex = 175
+        Me.Label22.Text = "Maiden Name"
+        '
+        'txtWifeMaidenName
+        '
+        Me.txtWifeMaidenName.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtWifeMaidenName.Location = New System.Drawing.Point(120, 70)
+        Me.txtWifeMaidenName.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtWifeMaidenName.MaxLength = 30
+        Me.txtWifeMaidenName.Name = "txtWifeMaidenName"
+        Me.txtWifeMaidenName.Size = New System.Drawing.Size(257, 21)
+        Me.txtWifeMaidenName.TabIndex = 2
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Location = New System.Drawing.Point(32, 20)
+        Me.Label24.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(79, 15)
+        Me.Label24.TabIndex = 166
+        Me.Label24.Text = "Date Of Birth"
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label25.Location = New System.Drawing.Point(10, 768)
+        Me.Label25.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(279, 15)
+        Me.Label25.TabIndex = 81
+        Me.Label25.Text = "Notes (for internal use only - will not be printed) :"
+        Me.Label25.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'ucPlaintiffInfo
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.Color.Transparent
+        Me.Controls.Add(Me.Label25)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.grpEmployerInfo)
+        Me.Controls.Add(Me.grpWifeEmployer1)
+        Me.Controls.Add(Me.txtWifeNotes)
+        Me.Name = "ucWifeInfo"
+        Me.Size = New System.Drawing.Size(780, 870)
+        Me.grpWifeEmployer1.ResumeLayout(False)
+        Me.grpWifeEmployer1.PerformLayout()
+        Me.grpEmployerInfo.ResumeLayout(False)
+        Me.grpEmployer2Info.ResumeLayout(False)
+        Me.grpEmployer2Info.PerformLayout()
+        Me.grpEmployer1Info.ResumeLayout(False)
+        Me.grpEmployer1Info.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtWifeNotes As System.Windows.Forms.TextBox
+    Friend WithEvents txtWifeEmail As System.Windows.Forms.TextBox
+    Friend WithEvents mskWifeZip As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents grpWifeEmployer1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtWifeState As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtWifeCity As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lbl60 As System.Windows.Forms.Label
+    Friend WithEvents txtWifeAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtWife_LastName As System.Windows.Forms.TextBox
+    Friend WithEvents txtWife_MiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtWife_FirstName As System.Windows.Forms.TextBox
+    Friend WithEvents grpEmployerInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents grpEmployer1Info As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents mskEmployer1Zip As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents txtEmployer1State As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer1City As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer1Name As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer1Address1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmployer1Name As System.Windows.Forms.Label
+    Friend WithEvents lblEmployer1Zip As System.Windows.Forms.Label
+    Friend WithEvents lblEmployer1City As System.Windows.Forms.Label
+    Friend WithEvents lblEmployer1State As System.Windows.Forms.Label
+    Friend WithEvents txtEmployer1Fax As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer1Phone1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents grpEmployer2Info As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents mskEmployer2Zip As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents txtEmployer2State As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer2Fax As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer2Phone1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer2City As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer2Name As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer2Address1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtWifeMaidenName As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents dtWifeDob As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtWifePhone2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWifePhone1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWifeFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtWifeCellPhone As System.Windows.Forms.TextBox
+    Friend WithEvents cboLocality As System.Windows.Forms.ComboBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents mskSSN As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents mskBirthZip As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents txtBirthState As System.Windows.Forms.TextBox
+    Friend WithEvents txtBirthCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtBirthAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents cboCounty As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMedienNameResumed As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+
+End Class
+End Namespace

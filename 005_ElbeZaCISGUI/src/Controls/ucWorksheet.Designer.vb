@@ -1,0 +1,106 @@
+Namespace Controls
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ucWorksheet
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.tabCaseInfo_ = New System.Windows.Forms.TabPage
+        Me.tabIncome_ = New System.Windows.Forms.TabPage
+        Me.tabSole_ = New System.Windows.Forms.TabPage
+        Me.tabCtlWorkSheet_ = New System.Windows.Forms.TabControl
+        Me.tabShared_ = New System.Windows.Forms.TabPage
+        Me.tabCtlWorkSheet_.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'tabCaseInfo_
+        '
+        Me.tabCaseInfo_.Location = New System.Drawing.Point(4, 22)
+        Me.tabCaseInfo_.Name = "tabCaseInfo_"
+        Me.tabCaseInfo_.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabCaseInfo_.Size = New System.Drawing.Size(806, 594)
+        Me.tabCaseInfo_.TabIndex = 0
+        Me.tabCaseInfo_.Text = "Case Info"
+        Me.tabCaseInfo_.UseVisualStyleBackColor = True
+        '
+        'tabIncome_
+        '
+        Me.tabIncome_.Location = New System.Drawing.Point(4, 22)
+        Me.tabIncome_.Name = "tabIncome_"
+        Me.tabIncome_.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabIncome_.Size = New System.Drawing.Size(806, 594)
+        Me.tabIncome_.TabIndex = 1
+        Me.tabIncome_.Text = "Income"
+        Me.tabIncome_.UseVisualStyleBackColor = True
+        '
+        'tabSole_
+        '
+        Me.tabSole_.Location = New System.Drawing.Point(4, 22)
+        Me.tabSole_.Name = "tabSole_"
+        Me.tabSole_.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabSole_.Size = New System.Drawing.Size(806, 594)
+        Me.tabSole_.TabIndex = 2
+        Me.tabSole_.Text = "Sole"
+        Me.tabSole_.UseVisualStyleBackColor = True
+        '
+        'tabCtlWorkSheet_
+        '
+        Me.tabCtlWorkSheet_.Controls.Add(Me.tabCaseInfo_)
+        Me.tabCtlWorkSheet_.Controls.Add(Me.tabIncome_)
+        Me.tabCtlWorkSheet_.Controls.Add(Me.tabSole_)
+        Me.tabCtlWorkSheet_.Controls.Add(Me.tabShared_)
+        Me.tabCtlWorkSheet_.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabCtlWorkSheet_.Location = New System.Drawing.Point(0, 0)
+        Me.tabCtlWorkSheet_.Name = "tabCtlWorkSheet_"
+        Me.tabCtlWorkSheet_.SelectedIndex = 0
+        Me.tabCtlWorkSheet_.Size = New System.Drawing.Size(814, 620)
+        Me.tabCtlWorkSheet_.TabIndex = 2
+        Me.tabCtlWorkSheet_.TabStop = False
+        '
+        'tabShared_
+        '
+        Me.tabShared_.Location = New System.Drawing.Point(4, 22)
+        Me.tabShared_.Name = "tabShared_"
+        Me.tabShared_.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabShared_.Size = New System.Drawing.Size(806, 594)
+        Me.tabShared_.TabIndex = 3
+        Me.tabShared_.Text = "Shared"
+        Me.tabShared_.UseVisualStyleBackColor = True
+        '
+        'ucWorksheet
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.Controls.Add(Me.tabCtlWorkSheet_)
+        Me.Name = "ucWorksheet"
+        Me.Size = New System.Drawing.Size(814, 620)
+        Me.tabCtlWorkSheet_.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents tabCaseInfo_ As System.Windows.Forms.TabPage
+    Friend WithEvents tabIncome_ As System.Windows.Forms.TabPage
+    Friend WithEvents tabSole_ As System.Windows.Forms.TabPage
+    Friend WithEvents tabCtlWorkSheet_ As System.Windows.Forms.TabControl
+    Friend WithEvents tabShared_ As System.Windows.Forms.TabPage
+
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Forms
+Partial Class frmODD
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents pnlN14_N18 As System.Windows.Forms.Panel
+    Private WithEvents uneChildSupportObligations_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbl20 As System.Windows.Forms.Label
+    Friend WithEvents pnlN3_N5 As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Private WithEvents uneNetIncome_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNetIncome_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNetIncome_OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNonTaxableIncome_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNonTaxableIncome_OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNetTaxableIncome_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneNetTaxableIncome_OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtNonTaxableIncome_Desc As System.Windows.Forms.TextBox
+    Friend WithEvents btnN4 As System.Windows.Forms.Button
+    Friend WithEvents lbl5 As System.Windows.Forms.Label
+    Friend WithEvents lbl3 As System.Windows.Forms.Label
+    Friend WithEvents lbl4 As System.Windows.Forms.Label
+    Friend WithEvents pnlN2 As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Private WithEvents uneAdjGrossTaxableInc_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneAdjGrossTaxableInc_OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents uccMandatoryUnionDues_OP As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccPriorChildSupportOrders_OP As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents uccIncometaxWithheld_OP As CISCalcAmountCtl.ucCalcAmount
+    Friend WithEvents lbl2 As System.Windows.Forms.Label
+    Friend WithEvents lbl2c As System.Windows.Forms.Label
+    Friend WithEvents lbl2b As System.Windows.Forms.Label
+    Friend WithEvents lbl2a As System.Windows.Forms.Label
+    Friend WithEvents pnlN6_N7 As System.Windows.Forms.Panel
+    Private WithEvents uneBasicChildSupport_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents unePerShareOfIncome_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbl6 As System.Windows.Forms.Label
+    Friend WithEvents lbl7 As System.Windows.Forms.Label
+    Friend WithEvents pnlN13Notes As System.Windows.Forms.Panel
+    Private WithEvents uneParShareOfObligation_ORP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbl14 As System.Windows.Forms.Label
+    Private WithEvents uneParShareOfObligation_OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents pnlN8_N13 As System.Windows.Forms.Panel
+    Private WithEvents uneGovnBenefits_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneCourtApprovedExp_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneUnreimbursedHealthExp_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneChildShareInsPremium_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneWorkRelatedChildCare_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Private WithEvents uneTotalChildSupport_Comb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents btnChildCare As System.Windows.Forms.Button
+    Friend WithEvents lbl13 As System.Windows.Forms.Label
+    Friend WithEvents lbl12 As System.Windows.Forms.Label
+    Friend WithEvents lbl11 As System.Windows.Forms.Label
+    Friend WithEvents lbl10 As System.Windows.Forms.Label
+    Friend WithEvents lbl9 As System.Windows.Forms.Label
+    Friend WithEvents lbl8 As System.Windows.Forms.Label
+    Friend WithEvents pnlHeading As System.Windows.Forms.Panel
+    Friend WithEvents lblCombinedHeading As System.Windows.Forms.Label
+    Friend WithEvents lnlNonCustodial As System.Windows.Forms.Label
+    Friend WithEvents lblCustodial As System.Windows.Forms.Label
+    Friend WithEvents lblCustodialSep As System.Windows.Forms.Label
+    Friend WithEvents lblNonCustodialSep As System.Windows.Forms.Label
+    Friend WithEvents lblCombinedSep As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblAllAmountsMustbeWeekly As System.Windows.Forms.Label
+    Friend WithEvents pnlN1 As System.Windows.Forms.Panel
+    Friend WithEvents chkCalc_ORP As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCalc_OP As System.Windows.Forms.CheckBox
+End Class
+End Namespace

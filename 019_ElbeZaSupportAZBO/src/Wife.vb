@@ -1,0 +1,14 @@
+Public Class Wife
+    Inherits Party
+
+    Friend Sub New(ByVal Manager As BO.CaseManager, ByVal WorksheetBO As Worksheet)
+        MyBase.New(Manager, WorksheetBO)
+    End Sub
+
+    Friend Overrides Sub OnNumOverNightChanged()
+        ' Husband gets the remainder, e.g. total 365, wife 100 gives 265.
+        Me.WorksheetBO_.Husband.NumOfOverNights = Me.WorksheetBO_.BasicInfo.NumOfOverNights_Total - MyBase.NumOfOverNights
+    End Sub
+
+
+End Class

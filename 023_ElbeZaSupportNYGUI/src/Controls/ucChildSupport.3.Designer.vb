@@ -1,0 +1,83 @@
+Namespace Controls
+Partial Class ucChildSupport
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Private WithEvents uneCombCSAmt As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Private WithEvents uneNCP_CS_UptoCombIncomeLimit_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents lblFatherCNCStatus_ As System.Windows.Forms.Label
+    Friend WithEvents lblMotherCNCStatus_ As System.Windows.Forms.Label
+    Friend WithEvents lblCSPctUsed_ As System.Windows.Forms.Label
+    Friend WithEvents lblNumOfChildren_ As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents ucePerShareOfIncome_NCP As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents lblNonCustodialLine_ As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents lblExcessIncome_ As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Private WithEvents uneNCP_CS_Share_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents chkCalcNCP_CS_OverCombIncomeLimitlag_ As System.Windows.Forms.CheckBox
+    Private WithEvents uneNCP_CS_OverCombIncomeLimit_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Private WithEvents uneChildCareExp_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents chkSeekingWork As System.Windows.Forms.CheckBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents chkElementaryEdu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkWorking As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHigherEdu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSecondaryEdu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVocationalTraining As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Private WithEvents uneChildCareShare_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Private WithEvents uneHealthCareShare_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Private WithEvents uneHealthCareExp_ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+
+End Class
+End Namespace

@@ -1,0 +1,9 @@
+''' <summary>
+''' Adds no members; all behaviour comes from OtherFeeBase.
+''' </summary>
+Public Class Other1204Fee : Inherits OtherFeeBase
+    Friend Sub New(ByVal Parent As StateCharges)
+        MyBase.New(Parent)
+    End Sub
+
+End Class

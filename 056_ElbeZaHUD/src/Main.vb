@@ -1,0 +1,54 @@
+Option Strict On
+Option Explicit On
+
+Module Main
+
+    Friend Const EncryptDecryptKey As String = "YOUR_ENCRYPT_DECRYPT_KEY"
+
+    ''' <summary>
+    ''' Builds one row per submission type. Description is the enum member name, for example
+    ''' NotSubmitted.
+    ''' </summary>
+    Friend Function GetSubmitTypeList() As DataTable
+
+        GetSubmitTypeList = New DataTable
+
+        Dim dr As DataRow
+
+        With GetSubmitTypeList
+
+            ' ID is Int16, so every submission type value must fit in that range.
+            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("Description", Type.GetType("System.String"))
+
+            dr = .NewRow
+            dr("ID") = Constants.Seller1099SubmitionType.NotSubmitted
+            dr("Description") = Constants.Seller1099SubmitionType.NotSubmitted.ToString
+            .Rows.Add(dr)
+
+            dr = .NewRow
+            dr("ID") = Constants.Seller1099SubmitionType.Submitted
+            dr("Description") = Constants.Seller1099SubmitionType.Submitted.ToString
+            .Rows.Add(dr)
+
+            dr = .NewRow
+            dr("ID") = Constants.Seller1099SubmitionType.WillNotProduce
+            dr("Description") = Constants.Seller1099SubmitionType.WillNotProduce.ToString
+            .Rows.Add(dr)
+
+        End With
+
+    End Function
+
+    Friend Sub SaveFile()
+
+        Dim p As Plugin = Registrar.Instance.GetPlugin("ElbeZa.HUD.Application")
+        Dim i As New Item("Validate1099s", "Validate1099s")
+        i.Tag = "Validate1099s"
+        p.SendMessage("SaveFile", i)
+
+        Cursor.Current = Cursors.Default
+
+    End Sub
+
+End Module

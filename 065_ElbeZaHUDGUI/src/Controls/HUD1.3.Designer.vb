@@ -1,0 +1,80 @@
+Namespace Controls
+Partial Class HUD1
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents chk208Net As System.Windows.Forms.CheckBox
+    Friend WithEvents chk207Net As System.Windows.Forms.CheckBox
+    Friend WithEvents grp700 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents lblSettlementCharges As System.Windows.Forms.Label
+    Friend WithEvents numBrokerageRate As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chk700Calculate As System.Windows.Forms.CheckBox
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents chk701Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents txt701Payor As System.Windows.Forms.TextBox
+    Friend WithEvents chk702Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents txt702Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents txt703Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents chk704Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt704Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt704Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents hj As System.Windows.Forms.GroupBox
+    Friend WithEvents chk810Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt810Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt810Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents chk809Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt809Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt809Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents chk808Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt808Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt808Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents chk806Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt806Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents chk805Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt805Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents chk804Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt804Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents chk811Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt811Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt811Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents btn800More As System.Windows.Forms.Button
+    Friend WithEvents grp900 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents num901Rate As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents chk901Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk901Net As System.Windows.Forms.CheckBox
+    Friend WithEvents chk903Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt903Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents num903months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents chk902Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt902Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents num902Months As System.Windows.Forms.NumericUpDown
+
+End Class
+End Namespace

@@ -1,0 +1,75 @@
+Namespace Controls
+Partial Class HUD1
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents chk905Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt905Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt905Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents chk904Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt904Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt904Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents grp1000 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents num1005Months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents txt1005Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents num1003Months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents num1002Months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+    Friend WithEvents chk1001Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents btn900More As System.Windows.Forms.Button
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents num1004Months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents num1006Months As System.Windows.Forms.NumericUpDown
+    Friend WithEvents grp1200 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label200 As System.Windows.Forms.Label
+    Friend WithEvents chk1205Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents chk1202Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1201Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents chk1206Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1206Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents chk1203Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1203Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label215 As System.Windows.Forms.Label
+    Friend WithEvents Label236 As System.Windows.Forms.Label
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+    Friend WithEvents Label204 As System.Windows.Forms.Label
+    Friend WithEvents Label238 As System.Windows.Forms.Label
+    Friend WithEvents chk1204Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents Label239 As System.Windows.Forms.Label
+    Friend WithEvents grp1300 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn1300More As System.Windows.Forms.Button
+    Friend WithEvents chk1308Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1308Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt1308Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label214 As System.Windows.Forms.Label
+    Friend WithEvents chk1305Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1305Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt1305Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents Label243 As System.Windows.Forms.Label
+    Friend WithEvents chk1304Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1304Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt1304Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents chk1303Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1303Payor As System.Windows.Forms.TextBox
+    Friend WithEvents txt1303Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label208 As System.Windows.Forms.Label
+    Friend WithEvents chk1302Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1302Payor As System.Windows.Forms.TextBox
+    Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+End Class
+End Namespace

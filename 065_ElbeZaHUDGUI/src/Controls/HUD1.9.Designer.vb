@@ -1,0 +1,73 @@
+Namespace Controls
+Partial Class HUD1
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents chk1102Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1104Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1110Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1111Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1109Include As System.Windows.Forms.CheckBox
+    Friend WithEvents uce1201Amt_B As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents chk1201Net As System.Windows.Forms.CheckBox
+    Friend WithEvents Label198 As System.Windows.Forms.Label
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents uce1206Amt As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label222 As System.Windows.Forms.Label
+    Friend WithEvents chk1207Net As System.Windows.Forms.CheckBox
+    Friend WithEvents txt1207Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label221 As System.Windows.Forms.Label
+    Friend WithEvents uce1207Amt As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents cboJurisdiction As System.Windows.Forms.ComboBox
+    Friend WithEvents btnStateCharges As System.Windows.Forms.Button
+    Friend WithEvents Label223 As System.Windows.Forms.Label
+    Friend WithEvents txt1302Desc As System.Windows.Forms.TextBox
+    Friend WithEvents chk1302Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1303Include As System.Windows.Forms.CheckBox
+    Friend WithEvents chk803Calculate As System.Windows.Forms.CheckBox
+    Friend WithEvents Label237 As System.Windows.Forms.Label
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents uce1400Amt_S As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents txt106Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt510Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt511Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt512Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt212Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt211Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt210Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt406Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt408Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt407Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt107Desc As System.Windows.Forms.TextBox
+    Friend WithEvents txt108Desc As System.Windows.Forms.TextBox
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents txtLenderName2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents txtCreatedBy As System.Windows.Forms.TextBox
+    Friend WithEvents txtSellerTIN As System.Windows.Forms.TextBox
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents mskSettleAgentPhone As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents dtpFundingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label244 As System.Windows.Forms.Label
+    Friend WithEvents Label212 As System.Windows.Forms.Label
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents Label196 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label250 As System.Windows.Forms.Label
+    Friend WithEvents Label249 As System.Windows.Forms.Label
+    Friend WithEvents Label248 As System.Windows.Forms.Label
+    Friend WithEvents Label247 As System.Windows.Forms.Label
+    Friend WithEvents Label246 As System.Windows.Forms.Label
+    Friend WithEvents Label245 As System.Windows.Forms.Label
+    Friend WithEvents uce512Amt As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+End Class
+End Namespace

@@ -1,0 +1,13 @@
+Public Class AddressTypeView
+    Inherits DataView
+    Dim table As DataTable
+
+    Public Sub New(ByVal server As ElbeZa.Data.IDataServer, ByVal ViewName As String)
+        MyBase.New(server, ViewName)
+        Dim query As String
+        query = "Select * from AddressType"
+        MyBase.Init(query)
+        table = MyBase.DataTable
+    End Sub
+
+End Class

@@ -1,0 +1,16 @@
+''' <summary>
+''' Lists every MarkupTitle row, all columns, unfiltered and unordered.
+''' </summary>
+Public Class MarkupTitleView
+    Inherits DataView
+    Dim table As DataTable
+
+    Public Sub New(ByVal server As ElbeZa.Data.IDataServer, ByVal ViewName As String)
+        MyBase.New(server, ViewName)
+        Dim query As String
+        query = "Select * from MarkupTitle"
+        MyBase.Init(query)
+        table = MyBase.DataTable
+    End Sub
+
+End Class
