@@ -1,0 +1,72 @@
+// Stand-in for the Infragistics WinForms controls v6.2: Infragistics.Win.Misc (UltraLabel, UltraButton,
+// UltraGroupBox) on the Windows Forms Label, Button and GroupBox.
+using System;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.Misc
+{
+    public enum GroupBoxViewStyle { Default, Office2003, Office2007, VisualStudio2005 }
+
+    public class UltraLabel : Label
+    {
+        private Appearance appearance_;
+
+        public Appearance Appearance
+        {
+            get { return appearance_ ?? (appearance_ = new Appearance()); }
+            set
+            {
+                appearance_ = value;
+                if (value == null) return;
+                value.ApplyTo(this);
+                TextAlign = Appearance.Align(value.TextHAlign, value.TextVAlign, TextAlign);
+                if (value.TextTrimming == TextTrimming.EllipsisCharacter || value.TextTrimming == TextTrimming.EllipsisWord) AutoEllipsis = true;
+            }
+        }
+    }
+
+    public class UltraButton : Button
+    {
+        private Appearance appearance_;
+
+        public Appearance Appearance
+        {
+            get { return appearance_ ?? (appearance_ = new Appearance()); }
+            set { appearance_ = value; if (value != null) { value.ApplyTo(this); Image = value.GetImage(null); } }
+        }
+    }
+
+    /// <summary>A group box whose HeaderAppearance sets the caption's look.</summary>
+    public class UltraGroupBox : GroupBox
+    {
+        private Appearance headerAppearance_;
+
+        public GroupBoxViewStyle ViewStyle { get; set; }
+
+        public Appearance HeaderAppearance
+        {
+            get { return headerAppearance_ ?? (headerAppearance_ = new Appearance()); }
+            set { headerAppearance_ = value; Invalidate(); }
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            if (headerAppearance_ == null) { base.OnPaint(e); return; }
+            // The frame as the GroupBox draws it, then the caption in the header's font and colour.
+            string text = Text;
+            Font font = headerAppearance_.FontData.ToFont(Font);
+            Color fore = headerAppearance_.ForeColor.IsEmpty ? ForeColor : headerAppearance_.ForeColor;
+            Size size = TextRenderer.MeasureText(e.Graphics, text, font);
+            int top = size.Height / 2;
+            ControlPaint.DrawBorder3D(e.Graphics, new Rectangle(0, top, Width, Height - top), Border3DStyle.Etched);
+            if (text.Length > 0)
+            {
+                Rectangle caption = new Rectangle(6, 0, size.Width + 2, size.Height);
+                using (SolidBrush back = new SolidBrush(headerAppearance_.BackColor.IsEmpty ? BackColor : headerAppearance_.BackColor))
+                    e.Graphics.FillRectangle(back, caption);
+                TextRenderer.DrawText(e.Graphics, text, font, caption, Enabled ? fore : SystemColors.GrayText);
+            }
+        }
+    }
+}

@@ -1,0 +1,88 @@
+// Stand-in for the Infragistics WinForms controls v6.2: UltraMaskedEdit, a masked text box (on the Windows Forms
+// MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share.
+using System;
+using System.Text;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinMaskedEdit
+{
+    public enum MaskMode { Raw, IncludeLiterals, IncludePromptChars, IncludeBoth, IncludeLiteralsWithPadding }
+    public enum EditAsType { UseSpecifiedMask, String, Text, PlainText, Integer, Number, Currency, PhoneNumber, FormattedText, NumericText }
+    public enum MaskedEditTabNavigation { NextControl, NextSection }
+
+    public class UltraMaskedEdit : MaskedTextBox
+    {
+        private string inputMask_ = "";
+        private MaskMode dataMode_ = MaskMode.Raw;
+        private Appearance appearance_;
+
+        public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; }
+
+        public EditAsType EditAs { get; set; }
+        public MaskedEditTabNavigation TabNavigation { get; set; }
+        public MaskMode DisplayMode { get; set; }
+
+        /// <summary>The mask in the control's own syntax (9 # n digits, A a letters or digits, &amp; C any character).</summary>
+        public string InputMask
+        {
+            get { return inputMask_; }
+            set { inputMask_ = value ?? ""; string t = Text; Mask = ToMask(inputMask_); Text = t; }
+        }
+
+        /// <summary>What Text (and so a binding) holds: the bare entries, or with literals and/or prompt characters.</summary>
+        public MaskMode DataMode
+        {
+            get { return dataMode_; }
+            set { dataMode_ = value; TextMaskFormat = ToFormat(value); }
+        }
+
+        public Appearance Appearance
+        {
+            get { return appearance_ ?? (appearance_ = new Appearance()); }
+            set { appearance_ = value; if (value != null) value.ApplyTo(this); }
+        }
+
+        /// <summary>The text in the given form, whatever the DataMode.</summary>
+        public string GetText(MaskMode mode)
+        {
+            MaskFormat keep = TextMaskFormat;
+            TextMaskFormat = ToFormat(mode);
+            string text = Text;
+            TextMaskFormat = keep;
+            return text;
+        }
+
+        protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }
+
+        static MaskFormat ToFormat(MaskMode mode)
+        {
+            switch (mode)
+            {
+                case MaskMode.IncludeLiterals:
+                case MaskMode.IncludeLiteralsWithPadding: return MaskFormat.IncludeLiterals;
+                case MaskMode.IncludePromptChars: return MaskFormat.IncludePrompt;
+                case MaskMode.IncludeBoth: return MaskFormat.IncludePromptAndLiterals;
+                default: return MaskFormat.ExcludePromptAndLiterals;
+            }
+        }
+
+        static string ToMask(string inputMask)
+        {
+            string m = inputMask.Replace("{LOC}", "");
+            StringBuilder sb = new StringBuilder();
+            foreach (char c in m)
+            {
+                switch (c)
+                {
+                    case '9': case '#': case 'n': sb.Append('9'); break;
+                    case 'A': case 'a': sb.Append('a'); break;
+                    case '&': case 'C': sb.Append('C'); break;
+                    case '>': case '<': sb.Append(c); break;
+                    case '0': case 'L': case '?': case '\\': case '$': sb.Append('\\').Append(c); break;
+                    default: sb.Append(c); break;
+                }
+            }
+            return sb.ToString();
+        }
+    }
+}
