@@ -350,6 +350,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
                 button.FlatAppearance.BorderSize = 0;
                 button.AutoCheck = false;
                 button.Checked = item.Checked;
+                button.BackColor = item.Checked ? SystemColors.GradientInactiveCaption : BackColor;
                 button.Text = item.Text;
                 button.Image = item.Settings.AppearancesSmall.Appearance.GetImage(null);
                 button.ImageAlign = ContentAlignment.MiddleLeft;

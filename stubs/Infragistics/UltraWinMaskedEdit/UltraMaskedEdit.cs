@@ -45,11 +45,18 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
-            MaskFormat keep = TextMaskFormat;
-            TextMaskFormat = ToFormat(mode);
-            string text = Text;
-            TextMaskFormat = keep;
-            return text;
+            System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
+            if (provider == null || Mask.Length == 0) return base.Text;
+            bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
+            bool literals = mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars;
+            return provider.ToString(prompt, literals);
+        }
+
+        /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way).</summary>
+        public override string Text
+        {
+            get { return GetText(dataMode_); }
+            set { base.Text = value; }
         }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }

@@ -60,6 +60,14 @@ namespace Infragistics.Win
         public HAlign TextHAlign { get; set; }
         public VAlign TextVAlign { get; set; }
         public TextTrimming TextTrimming { get; set; }
+        public ImageBackgroundStyle ImageBackgroundStyle { get; set; }
+        public Alpha ThemedElementAlpha { get; set; }
+
+        public string TextHAlignAsString
+        {
+            get { return TextHAlign.ToString(); }
+            set { TextHAlign = (HAlign)Enum.Parse(typeof(HAlign), value, true); }
+        }
         /// <summary>An Image, or an index/key into the owner's image list.</summary>
         public object Image { get; set; }
 

@@ -11,5 +11,6 @@ namespace Infragistics.Win
     public enum UIElementButtonStyle { Default, Button, Button3D, Office2000Button }
     public enum ScaleImage { Default, Never, OnlyWhenNeeded, On, Always }
     public enum ShowInkButton { Default, Never, Always }
+    public enum ImageBackgroundStyle { Default, Centered, Stretched, Tiled }
     public enum Alpha { Default, UseAlphaLevel, Opaque, Transparent }
 }
