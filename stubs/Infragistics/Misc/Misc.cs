@@ -6,7 +6,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.Misc
 {
-    public enum GroupBoxViewStyle { Default, Office2003, Office2007, VisualStudio2005 }
+    public enum GroupBoxViewStyle { Default, Office2003, Office2007, VisualStudio2005, Janus }
 
     public class UltraLabel : Label
     {
@@ -38,11 +38,13 @@ namespace Infragistics.Win.Misc
     }
 
     /// <summary>A group box whose HeaderAppearance sets the caption's look.</summary>
-    public class UltraGroupBox : GroupBox
+    public class UltraGroupBox : GroupBox, System.ComponentModel.ISupportInitialize
     {
         private Appearance headerAppearance_;
 
         public GroupBoxViewStyle ViewStyle { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
 
         public Appearance HeaderAppearance
         {

@@ -10,7 +10,7 @@ using Infragistics.Win.UltraWinMaskedEdit;
 namespace Infragistics.Win.UltraWinEditors
 {
     /// <summary>What the text editors share: Appearance, the edit-mode events and the tab settings.</summary>
-    public abstract class TextEditorControlBase : TextBox
+    public abstract class TextEditorControlBase : TextBox, ISupportInitialize
     {
         private Appearance appearance_;
 
@@ -37,7 +37,8 @@ namespace Infragistics.Win.UltraWinEditors
             if (appearance_.TextHAlign != HAlign.Default) TextAlign = Appearance.Align(appearance_.TextHAlign);
         }
 
-        public bool IsInEditMode { get { return Focused; } }
+        public void BeginInit() { }
+        public void EndInit() { }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); ApplyAppearance(); }
 

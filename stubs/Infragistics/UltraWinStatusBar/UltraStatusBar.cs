@@ -144,6 +144,7 @@ namespace Infragistics.Win.UltraWinStatusBar
         public bool PanelsVisible { get; set; }
         public ResizeStyle ResizeStyle { get; set; }
         public ScaleImage ScaleImages { get; set; }
+        public bool ShowToolTips { get { return ShowItemToolTips; } set { ShowItemToolTips = value; } }
         public new DefaultableBoolean SizeGripVisible { get { return base.SizingGrip ? DefaultableBoolean.True : DefaultableBoolean.False; } set { base.SizingGrip = value == DefaultableBoolean.True; } }
         public bool UseMnemonic { get; set; }
         public bool WrapText { get; set; }

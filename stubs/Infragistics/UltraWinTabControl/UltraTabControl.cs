@@ -46,6 +46,13 @@ namespace Infragistics.Win.UltraWinTabControl
         public Appearance Appearance { get { return appearance_ ?? (appearance_ = new Appearance()); } set { appearance_ = value; } }
         public int Index { get { return Owner == null ? -1 : Owner.Tabs.IndexOf(this); } }
 
+        /// <summary>Whether this is its control's selected tab; setting True selects it.</summary>
+        public bool Selected
+        {
+            get { return Owner != null && Owner.SelectedTab == this; }
+            set { if (Owner != null && value) Owner.SelectedTab = this; }
+        }
+
         public string Text
         {
             get { return text_; }
