@@ -205,7 +205,11 @@ namespace Infragistics.Win.UltraWinEditors
 
     public class UltraNumericEditor : NumericEditorBase
     {
+        private Appearance buttonAppearance_;
+
         public UltraNumericEditor() { Nullable = false; ValueCore = 0; }
+        /// <summary>The look of the spin buttons, which this editor does not show.</summary>
+        public Appearance ButtonAppearance { get { return buttonAppearance_ ?? (buttonAppearance_ = new Appearance()); } set { buttonAppearance_ = value; } }
         public object Value { get { return ValueCore; } set { ValueCore = value; } }
     }
 
