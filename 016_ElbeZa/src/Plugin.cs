@@ -102,6 +102,7 @@ namespace ElbeZa
 		public string ImageId
 		{
 			get { return imageId_; }
+			internal set { imageId_ = value; }
 		}
 
 		public int VisibleIndex
@@ -213,6 +214,14 @@ namespace ElbeZa
 		public virtual int associate()
 		{
 			return 0;
+		}
+
+		/// <summary>
+		/// The child with that ID, or null.
+		/// </summary>
+		public Plugin GetChildByID(string id)
+		{
+			return Childs.Find(delegate(Plugin child) { return child.ID == id; });
 		}
 
 		#endregion

@@ -1,7 +1,6 @@
 using ElbeZa;
 using ElbeZa.HUD.DB;
 using System.Windows.Forms;
-using ElbeZa.Shell;
 
 namespace ElbeZa.Plugins
 {

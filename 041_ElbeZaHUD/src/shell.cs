@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using System.Drawing;
 
 
-namespace ElbeZa.HUD
+namespace ElbeZa
 {
 	public class Shell
 	{
@@ -213,6 +213,11 @@ namespace ElbeZa.HUD
 		{
 			main_.Text = HeaderText;
 		}
+
+		public void SetTitle(string title)
+		{
+			main_.Text = title;
+		}
 	}
 
 	#region Container Form
@@ -247,7 +252,6 @@ namespace ElbeZa.HUD
 			this.AutoScaleBaseSize = new System.Drawing.Size(5, 13);
 			this.BackColor = System.Drawing.SystemColors.Desktop;
 			this.ClientSize = new System.Drawing.Size(1014, 736);
-			this.Icon = ((System.Drawing.Icon)(resources.GetObject("$this.Icon")));
 			this.Name = "Container";
 			this.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
 			this.Text = "Easy HUD";
