@@ -12,5 +12,15 @@ namespace ElbeZa.CDF
 		{
 		}
 	
+		protected Infragistics.Win.UltraWinStatusBar.UltraStatusBar statusbar_;
+
+		public abstract void SetStatusBarText(string sText);
+
+		/// <summary>
+		/// Only the status bars that offer updates show one; the others ignore it.
+		/// </summary>
+		public virtual void ShowAvailableUpdate(bool YesNo, string UpdatePath)
+		{
+		}
 	}
 }

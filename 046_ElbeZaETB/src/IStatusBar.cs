@@ -3,8 +3,18 @@ using ElbeZa;
 
 namespace ElbeZa.ETB {
     /// <summary>
-    /// Empty abstract base; marks status-bar extensions as a distinct plug-in kind.
+    /// Abstract base; marks status-bar extensions as a distinct plug-in kind.
     /// </summary>
     public abstract class IStatusBar : Plugin {
+        protected Infragistics.Win.UltraWinStatusBar.UltraStatusBar statusbar_;
+
+        public abstract void SetStatusBarText(string sText);
+
+        /// <summary>
+        /// Only the status bars that offer updates show one; the others ignore it.
+        /// </summary>
+        public virtual void ShowAvailableUpdate(bool YesNo, string UpdatePath)
+        {
+        }
     }
 }

@@ -13,5 +13,15 @@ namespace ElbeZa.CIS
 		protected IStatusBar ()
 		{
 		}
+		protected Infragistics.Win.UltraWinStatusBar.UltraStatusBar statusbar_;
+
+		public abstract void SetStatusBarText(string sText);
+
+		/// <summary>
+		/// Only the status bars that offer updates show one; the others ignore it.
+		/// </summary>
+		public virtual void ShowAvailableUpdate(bool YesNo, string UpdatePath)
+		{
+		}
 	}
 }

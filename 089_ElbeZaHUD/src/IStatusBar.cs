@@ -6,5 +6,15 @@ namespace ElbeZa.HUD
     public abstract class IStatusBar : Plugin
     {
         
+        protected Infragistics.Win.UltraWinStatusBar.UltraStatusBar statusbar_;
+
+        public abstract void SetStatusBarText(string sText);
+
+        /// <summary>
+        /// Only the status bars that offer updates show one; the others ignore it.
+        /// </summary>
+        public virtual void ShowAvailableUpdate(bool YesNo, string UpdatePath)
+        {
+        }
     }// end of class IStatusBar
 }// end of namespace ElbeZa.HUD
