@@ -19,7 +19,7 @@ Public Class Security
 
                     xmlDoc.Load(strFileName)
 
-                    Dim keyBytes As Byte() = Convert.FromBase64String(KeyValue)
+                    Dim keyBytes As Byte() = KeyBytesOf(KeyValue)
                     triple.Key = keyBytes
 
                     Dim eXml As New EncryptedXml(xmlDoc)
@@ -43,6 +43,18 @@ Public Class Security
         End If
 
         Return result
+    End Function
+
+    ''' <summary>
+    ''' The Base64 TripleDES key, or else the MD5 hash of the key text, the same for writing and reading.
+    ''' </summary>
+    Private Function KeyBytesOf(ByVal KeyValue As String) As Byte()
+        Try
+            Dim keyBytes As Byte() = Convert.FromBase64String(KeyValue)
+            If New TripleDESCryptoServiceProvider().ValidKeySize(keyBytes.Length * 8) Then Return keyBytes
+        Catch ex As FormatException
+        End Try
+        Return New MD5CryptoServiceProvider().ComputeHash(Encoding.UTF8.GetBytes(KeyValue))
     End Function
 
     Public Function isFileSecure(ByVal strFileName As String) As Boolean
@@ -78,7 +90,7 @@ Public Class Security
         Dim triple As New System.Security.Cryptography.TripleDESCryptoServiceProvider()
         If KeyValue.Length > 0 Then
 
-            Dim keyBytes As Byte() = Convert.FromBase64String(KeyValue)
+            Dim keyBytes As Byte() = KeyBytesOf(KeyValue)
             triple.Key = keyBytes
 
             Dim xmlDoc As New System.Xml.XmlDocument()
@@ -163,7 +175,7 @@ Public Class Security
             Dim keyArray As Byte()
             Dim toEncryptArray As Byte() = UTF8Encoding.UTF8.GetBytes(toEncrypt)
 
-            If useHashing Then
+            If useHashing OrElse Not New TripleDESCryptoServiceProvider().ValidKeySize(UTF8Encoding.UTF8.GetBytes(KeyValue).Length * 8) Then
 
                 ' If hashing use get hashcode regards to your key
                 Dim hashmd5 As New MD5CryptoServiceProvider()
@@ -209,7 +221,7 @@ Public Class Security
             key = KeyValue
             'Put the encrypted string into Byte array
             Dim toEncryptArray As Byte() = Convert.FromBase64String(cipherString)
-            If useHashing Then
+            If useHashing OrElse Not New TripleDESCryptoServiceProvider().ValidKeySize(UTF8Encoding.UTF8.GetBytes(KeyValue).Length * 8) Then
                 'If hashing was used get the hash code with regards to your key
                 Dim hashmd5 As New MD5CryptoServiceProvider()
                 'release any resources held by the MD5CryptoServiceProvider()
