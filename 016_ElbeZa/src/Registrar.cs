@@ -52,10 +52,10 @@ namespace ElbeZa
 			string list = ConfigurationManager.AppSettings["PluginList"];
 			if (string.IsNullOrEmpty(list))
 			{
-				list = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Assembly.GetEntryAssembly().GetName().Name + ".plugins.xml");
+				list = Assembly.GetEntryAssembly().GetName().Name + ".plugins.xml";
 			}
 			XmlDocument doc = new XmlDocument();
-			doc.Load(list);
+			doc.Load(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, list));
 			List<Plugin> all = new List<Plugin>();
 			foreach (XmlElement node in doc.SelectNodes("/plugins/plugin"))
 			{

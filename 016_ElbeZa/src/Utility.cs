@@ -1,3 +1,4 @@
+using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Threading;
@@ -8,7 +9,7 @@ namespace ElbeZa
 	public class Utility
 	{
 		#region Fields
-		private static readonly Dictionary<string, Mutex> held_ = new Dictionary<string, Mutex>();
+		private static readonly Dictionary<string, IDisposable> held_ = new Dictionary<string, IDisposable>();
 		#endregion
 
 		/// <summary>
@@ -22,6 +23,19 @@ namespace ElbeZa
 			if (createdNew)
 			{
 				held_[name] = mutex;
+				// Mono keeps a named mutex inside one process; a locked file refuses the other
+				// processes as well.
+				FileStream lockFile = new FileStream(Path.Combine(Path.GetTempPath(), name + ".lock"), FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite);
+				try
+				{
+					lockFile.Lock(0, 1);
+					held_[name + ".lock"] = lockFile;
+				}
+				catch (IOException)
+				{
+					lockFile.Dispose();
+					createdNew = false;
+				}
 			}
 			return createdNew;
 		}
