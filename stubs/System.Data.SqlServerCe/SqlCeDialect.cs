@@ -24,26 +24,45 @@ namespace System.Data.SqlServerCe
             registered_ = true;
         }
 
-        /// <summary>The statement text as SQLite takes it.</summary>
+        /// <summary>The text, one statement or several separated by ";", as SQLite takes it.</summary>
         internal static string ToSqlite(string sql)
         {
-            var code = new StringBuilder();
-            // Each piece outside quotes and brackets is rewritten; quoted pieces are copied as they are.
-            foreach (Match m in Regex.Matches(sql, @"'(?:[^']|'')*'?|\[[^\]]*\]?|""[^""]*""?|[^'\[""]+"))
-                code.Append(m.Value[0] == '\'' || m.Value[0] == '[' || m.Value[0] == '"' ? m.Value : Rewrite(m.Value));
-            var s = code.ToString();
-            var top = Regex.Match(s, @"^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s*\(?\s*(\d+)\s*\)?\s", RegexOptions.IgnoreCase);
-            if (top.Success)
-                s = top.Groups[1].Value + s.Substring(top.Length).TrimEnd().TrimEnd(';') + " LIMIT " + top.Groups[2].Value;
-            if (Regex.IsMatch(s, @"^\s*(CREATE|ALTER)\s+TABLE\b", RegexOptions.IgnoreCase))
-                s = Regex.Replace(s, @"\b(n?varchar|n?char|ntext|uniqueidentifier)\b(\s*\(\s*\d+\s*\))?", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase);
-            return s;
+            var result = new StringBuilder();
+            var statement = new StringBuilder();
+            // Quoted pieces are copied as they are, "--" comments left out; code is cut into statements at ";".
+            foreach (Match m in Regex.Matches(sql, @"--[^\r\n]*|'(?:[^']|'')*'?|\[[^\]]*\]?|""[^""]*""?|;|[^'\[""; -]+|[\s-]"))
+            {
+                if (m.Value.StartsWith("--"))
+                    continue;
+                if (m.Value == ";")
+                {
+                    result.Append(Statement(statement.ToString())).Append(';');
+                    statement.Clear();
+                }
+                else
+                    statement.Append(m.Value[0] == '\'' || m.Value[0] == '[' || m.Value[0] == '"' ? "\u0001" + m.Value + "\u0002" : m.Value);
+            }
+            return result.Append(Statement(statement.ToString())).ToString();
         }
 
-        private static string Rewrite(string code)
+        private static string Statement(string s)
+        {
+            // Quoted pieces stand between \u0001 and \u0002 here; the rewriting only touches what is outside them.
+            bool ddl = Regex.IsMatch(s, @"^\s*(CREATE|ALTER)\s+TABLE\b", RegexOptions.IgnoreCase);
+            s = Regex.Replace(s, @"\u0001[^\u0002]*\u0002|[^\u0001]+", m => m.Value[0] == '\u0001' ? m.Value : Rewrite(m.Value, ddl));
+            var top = Regex.Match(s, @"^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s*\(?\s*(\d+)\s*\)?\s", RegexOptions.IgnoreCase);
+            if (top.Success)
+                s = top.Groups[1].Value + s.Substring(top.Length).TrimEnd() + " LIMIT " + top.Groups[2].Value;
+            return s.Replace("\u0001", "").Replace("\u0002", "");
+        }
+
+        private static string Rewrite(string code, bool ddl)
         {
             // "= 1ORDER BY", "1And": a number written against a keyword gets its space.
             code = Regex.Replace(code, @"(?<![\w.@$#])(\d+(?:\.\d+)?)(?=[A-Za-z_])", "$1 ");
+            // Text and uniqueidentifier columns compare without regard to case, as in SQL Server Compact.
+            if (ddl)
+                code = Regex.Replace(code, @"\b(n?varchar|n?char|ntext|uniqueidentifier)\b(\s*\(\s*\d+\s*\))?", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase);
             // CONVERT(nvarchar(10), x): the type becomes a text argument of the CONVERT function below.
             return Regex.Replace(code, @"\bCONVERT\s*\(\s*(\w+(?:\s*\(\s*\d+\s*(?:,\s*\d+\s*)?\))?)\s*,", "CONVERT('$1',", RegexOptions.IgnoreCase);
         }

@@ -1,0 +1,77 @@
+-- The case database EasyHUDData.ehd (SQL Server Compact): the build makes bin/EasyHUDData.ehd from it, and
+-- SqlCeServer.createDatabase copies that file into the folder the user chose.
+CREATE TABLE CaseType (
+    CaseTypeID int NOT NULL PRIMARY KEY,
+    Description nvarchar(50) NOT NULL
+);
+INSERT INTO CaseType (CaseTypeID, Description) VALUES (1, 'Purchase');
+INSERT INTO CaseType (CaseTypeID, Description) VALUES (2, 'Refinance');
+
+CREATE TABLE State (
+    StateID nchar(2) NOT NULL PRIMARY KEY,
+    Description nvarchar(50) NOT NULL
+);
+INSERT INTO State (StateID, Description) VALUES
+    ('AL', 'Alabama'), ('AK', 'Alaska'), ('AZ', 'Arizona'), ('AR', 'Arkansas'), ('CA', 'California'),
+    ('CO', 'Colorado'), ('CT', 'Connecticut'), ('DE', 'Delaware'), ('DC', 'District of Columbia'),
+    ('FL', 'Florida'), ('GA', 'Georgia'), ('HI', 'Hawaii'), ('ID', 'Idaho'), ('IL', 'Illinois'),
+    ('IN', 'Indiana'), ('IA', 'Iowa'), ('KS', 'Kansas'), ('KY', 'Kentucky'), ('LA', 'Louisiana'),
+    ('ME', 'Maine'), ('MD', 'Maryland'), ('MA', 'Massachusetts'), ('MI', 'Michigan'), ('MN', 'Minnesota'),
+    ('MS', 'Mississippi'), ('MO', 'Missouri'), ('MT', 'Montana'), ('NE', 'Nebraska'), ('NV', 'Nevada'),
+    ('NH', 'New Hampshire'), ('NJ', 'New Jersey'), ('NM', 'New Mexico'), ('NY', 'New York'),
+    ('NC', 'North Carolina'), ('ND', 'North Dakota'), ('OH', 'Ohio'), ('OK', 'Oklahoma'), ('OR', 'Oregon'),
+    ('PA', 'Pennsylvania'), ('RI', 'Rhode Island'), ('SC', 'South Carolina'), ('SD', 'South Dakota'),
+    ('TN', 'Tennessee'), ('TX', 'Texas'), ('UT', 'Utah'), ('VT', 'Vermont'), ('VA', 'Virginia'),
+    ('WA', 'Washington'), ('WV', 'West Virginia'), ('WI', 'Wisconsin'), ('WY', 'Wyoming');
+
+CREATE TABLE Category (
+    CategoryID uniqueidentifier NOT NULL PRIMARY KEY,
+    Description nvarchar(100) NOT NULL
+);
+
+CREATE TABLE Contact (
+    ContactID uniqueidentifier NOT NULL PRIMARY KEY,
+    CategoryID uniqueidentifier NOT NULL,
+    InactiveFlag bit NOT NULL DEFAULT 0,
+    ContactName nvarchar(100),
+    CompanyName nvarchar(100),
+    Email nvarchar(100),
+    Phone nvarchar(20),
+    Fax nvarchar(20),
+    Cell nvarchar(20),
+    Address1 nvarchar(100),
+    Address2 nvarchar(100),
+    City nvarchar(50),
+    StateID nchar(2),
+    Zip nvarchar(10),
+    TaxID nvarchar(20),
+    Notes ntext,
+    CONSTRAINT Contacts_Category FOREIGN KEY (CategoryID) REFERENCES Category (CategoryID)
+);
+
+CREATE TABLE CaseLog (
+    CaseLogID uniqueidentifier NOT NULL PRIMARY KEY,
+    CaseTypeID int NOT NULL,
+    InactiveFlag bit NOT NULL DEFAULT 0,
+    FilePath nvarchar(260),
+    BuyerName1 nvarchar(100),
+    BuyerName2 nvarchar(100),
+    SellerName1 nvarchar(100),
+    SellerName2 nvarchar(100),
+    CreatedBy nvarchar(50),
+    CaseNum nvarchar(50),
+    SettlementDate datetime,
+    PropAddress1 nvarchar(100),
+    PropAddress2 nvarchar(100),
+    PropCity nvarchar(50),
+    PropState nchar(2),
+    PropZip nvarchar(10),
+    LedgerFlag bit NOT NULL DEFAULT 0,
+    DualHUDFlag bit NOT NULL DEFAULT 0,
+    S1099Flag bit NOT NULL DEFAULT 0,
+    insUser nvarchar(50),
+    insDate datetime,
+    updUser nvarchar(50),
+    updDate datetime,
+    CONSTRAINT CaseType_CaseLog FOREIGN KEY (CaseTypeID) REFERENCES CaseType (CaseTypeID)
+);
