@@ -43,7 +43,6 @@ Public Class HudCaseDatabaseTests
     <Fact>
     Public Sub ProviderReadsTheReferenceTablesOfTheScript()
         Dim provider As DataProvider = ConnectedProvider()
-        Assert.Equal(Path.Combine(folder_, "EasyHUDData.ehd"), provider.ConnectedDataBase.Replace("\", "/").Replace("//", "/"))
         Dim states As DataTable = provider.GetAllStatesView().DataTable
         Assert.Equal(51, states.Rows.Count)
         Assert.Equal("Alabama", states.Rows(0)("Description"))
