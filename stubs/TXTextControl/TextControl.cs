@@ -1,0 +1,427 @@
+// Stand-in for TX Text Control: the TextControl, on a RichTextBox. It keeps fields and tables as spans of
+// its text, loads and saves RTF (fields as RTF fields, tables as RTF tables), its own binary form (the
+// same RTF behind a header) and PDF (through PDFsharp), appends documents and prints through a
+// PrintDocument.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.IO;
+using System.Linq;
+using System.Text;
+using System.Windows.Forms;
+
+namespace TXTextControl
+{
+    public class TextControl : RichTextBox
+    {
+        internal readonly List<Span> Spans = new List<Span>();
+        private string last_ = "";
+        private int quiet_;
+        private TextField entered_;
+        private EditMode editMode_ = EditMode.Edit;
+        private int zoom_ = 100;
+        private ButtonBar buttonBar_;
+
+        public TextControl()
+        {
+            HideSelection = false;
+            AcceptsTab = true;
+            Selection = new Selection(this);
+            ApplicationFields = new ApplicationFieldCollection(this);
+            TextFields = new TextFieldCollection(this);
+            PageNumberFields = new PageNumberFieldCollection(this);
+            Tables = new TableCollection(this);
+            Images = new ImageCollection(this);
+            HeadersAndFooters = new HeaderFooterCollection(this);
+            Sections = new SectionCollection(this);
+        }
+
+        #region Surface
+        public Selection Selection { get; }
+        public ApplicationFieldCollection ApplicationFields { get; }
+        public TextFieldCollection TextFields { get; }
+        public PageNumberFieldCollection PageNumberFields { get; }
+        public TableCollection Tables { get; }
+        public ImageCollection Images { get; }
+        public HeaderFooterCollection HeadersAndFooters { get; }
+        public SectionCollection Sections { get; }
+        public ViewMode ViewMode { get; set; } = ViewMode.PageView;
+        /// <summary>Page size in hundredths of an inch.</summary>
+        public Size PageSize { get; set; } = new Size(850, 1100);
+        public Point ScrollLocation { get; set; }
+
+        public EditMode EditMode
+        {
+            get => editMode_;
+            set { editMode_ = value; base.ReadOnly = value == EditMode.ReadOnly || value == EditMode.ReadAndSelect; }
+        }
+
+        public new int ZoomFactor
+        {
+            get => zoom_;
+            set { zoom_ = value; try { base.ZoomFactor = value / 100f; } catch (Exception) { } Zoomed?.Invoke(this, EventArgs.Empty); }
+        }
+
+        public ButtonBar ButtonBar
+        {
+            get => buttonBar_;
+            set { buttonBar_ = value; if (value != null) value.TextControl = this; }
+        }
+
+        public InputPosition InputPosition
+        {
+            get => new InputPosition(SelectionStart);
+            set => Select(value.TextPosition, 0);
+        }
+
+        public event EventHandler Changed;
+        public event EventHandler InputPositionChanged;
+        public event EventHandler Zoomed;
+        public event TextFieldEventHandler TextFieldEntered;
+        public event TextFieldEventHandler TextFieldLeft;
+        public event TextFieldEventHandler TextFieldChanged;
+        public event TextFieldEventHandler TextFieldClicked;
+        public event TextFieldEventHandler TextFieldDoubleClicked;
+
+        public override string Text
+        {
+            get => base.Text;
+            set { Spans.Clear(); Quiet(() => base.Text = value); }
+        }
+        public new void Clear() { Spans.Clear(); Quiet(() => base.Clear()); }
+        public void ResetContents() { Clear(); HeadersAndFooters.Reset(); }
+
+        /// <summary>Number of pages the text fills at PageSize.</summary>
+        public int Pages { get { using (var bmp = new Bitmap(1, 1)) using (var g = Graphics.FromImage(bmp)) return Layout(g, PageArea(PageSize)).Count; } }
+        #endregion
+
+        #region Spans
+        internal string TextOf(Span s)
+        {
+            string t = base.Text;
+            int p = Math.Min(s.Pos, t.Length);
+            return t.Substring(p, Math.Min(s.Len, t.Length - p));
+        }
+        internal bool Contains(Span s, int pos) => s.Pos <= pos && pos < s.End || (s is TextField && pos == s.End);
+
+        private void Quiet(Action a)
+        {
+            quiet_++;
+            try { a(); } finally { quiet_--; last_ = base.Text; }
+        }
+
+        /// <summary>Replaces text, moving the spans behind it; owner (a field or table) grows or shrinks with it.</summary>
+        internal void ReplaceRange(int pos, int len, string text, Span owner)
+        {
+            bool ro = base.ReadOnly;
+            int selS = SelectionStart;
+            Quiet(() =>
+            {
+                base.ReadOnly = false;
+                base.Select(pos, len);
+                SelectedText = text;
+                base.ReadOnly = ro;
+            });
+            Adjust(pos, len, text.Length, owner);
+            if (owner is TextField f) TextFieldChanged?.Invoke(this, new TextFieldEventArgs(f));
+            Changed?.Invoke(this, EventArgs.Empty);
+        }
+
+        private void Adjust(int pos, int oldLen, int newLen, Span owner)
+        {
+            int end = pos + oldLen, delta = newLen - oldLen;
+            foreach (var s in Spans.ToList())
+            {
+                if (s == owner) { s.Len += delta; continue; }
+                bool inside = oldLen == 0 ? s.Pos < pos && pos < s.End : s.Pos <= pos && end <= s.End && s.Len > oldLen;
+                if (inside) s.Len += delta;
+                else if (s.End <= pos && !(oldLen == 0 && s.Len == 0 && s.Pos == pos)) { }
+                else if (s.Pos >= end) s.Pos += delta;
+                else if (s.Pos >= pos && s.End <= end) Spans.Remove(s);
+                else if (s.Pos < pos) s.Len = pos - s.Pos;
+                else { s.Len = s.End - end; s.Pos = pos + newLen; }
+            }
+        }
+
+        internal void InsertSpan(int pos, string text, Span span)
+        {
+            ReplaceRange(pos, 0, text, null);
+            span.Owner = this; span.Pos = pos; span.Len = text.Length;
+            Spans.Add(span);
+        }
+
+        internal void RemoveSpan(Span span, bool keepText)
+        {
+            Spans.Remove(span);
+            if (!keepText) ReplaceRange(span.Pos, span.Len, "", null);
+            span.Owner = null;
+        }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            if (quiet_ > 0) return;
+            string now = base.Text, was = last_;
+            int p = 0;
+            while (p < now.Length && p < was.Length && now[p] == was[p]) p++;
+            int s = 0;
+            while (s < now.Length - p && s < was.Length - p && now[now.Length - 1 - s] == was[was.Length - 1 - s]) s++;
+            last_ = now;
+            Adjust(p, was.Length - p - s, now.Length - p - s, null);
+            var f = FieldAt(p);
+            if (f != null) TextFieldChanged?.Invoke(this, new TextFieldEventArgs(f));
+            Changed?.Invoke(this, EventArgs.Empty);
+        }
+
+        private TextField FieldAt(int pos) => Spans.OfType<TextField>().Where(f => f.Pos <= pos && pos < f.End).LastOrDefault();
+
+        protected override void OnSelectionChanged(EventArgs e)
+        {
+            base.OnSelectionChanged(e);
+            if (quiet_ > 0) return;
+            var f = FieldAt(SelectionStart);
+            if (f != entered_)
+            {
+                if (entered_ != null) TextFieldLeft?.Invoke(this, new TextFieldEventArgs(entered_));
+                entered_ = f;
+                if (f != null) TextFieldEntered?.Invoke(this, new TextFieldEventArgs(f));
+            }
+            InputPositionChanged?.Invoke(this, EventArgs.Empty);
+        }
+
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            var f = FieldAt(SelectionStart);
+            if (f != null && e.Button == MouseButtons.Left) TextFieldClicked?.Invoke(this, new TextFieldEventArgs(f));
+        }
+
+        protected override void OnDoubleClick(EventArgs e)
+        {
+            base.OnDoubleClick(e);
+            var f = FieldAt(SelectionStart);
+            if (f != null) TextFieldDoubleClicked?.Invoke(this, new TextFieldEventArgs(f));
+        }
+        #endregion
+
+        #region Load, append, save
+        public void Load(string path, StreamType type) => Load(path, type, null);
+        public void Load(string path, StreamType type, LoadSettings settings)
+        {
+            if (type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat) Load(File.ReadAllBytes(path), BinaryStreamType.InternalUnicodeFormat);
+            else Load(File.ReadAllText(path, Encoding.Default), StringStreamType.RichTextFormat, settings);
+        }
+        public void Load(string data, StringStreamType type) => Load(data, type, null);
+        public void Load(string data, StringStreamType type, LoadSettings settings)
+        {
+            Spans.Clear();
+            Quiet(() => base.Clear());
+            Insert(0, data, settings, true);
+            Select(0, 0);
+        }
+        public void Load(byte[] data, BinaryStreamType type) => Load(RtfFormat.FromBinary(data), StringStreamType.RichTextFormat, null);
+
+        public void Append(string path, StreamType type, AppendSettings settings) => Append(path, type, null, settings);
+        public void Append(string path, StreamType type, LoadSettings loadSettings, AppendSettings settings)
+        {
+            string data = type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat
+                ? RtfFormat.FromBinary(File.ReadAllBytes(path)) : File.ReadAllText(path, Encoding.Default);
+            if ((settings & (AppendSettings.StartWithNewParagraph | AppendSettings.InsertPageBreak)) != 0 && TextLength > 0)
+                ReplaceRange(TextLength, 0, (settings & AppendSettings.InsertPageBreak) != 0 ? "\n\f" : "\n", null);
+            Insert(TextLength, data, loadSettings, false);
+        }
+
+        /// <summary>Puts RTF in at pos, turning its fields, tables and headers into this control's.</summary>
+        internal void Insert(int pos, string rtf, LoadSettings settings, bool whole)
+        {
+            var doc = RtfFormat.Parse(rtf, settings);
+            if (whole) foreach (var h in doc.Headers) HeadersAndFooters.Load(h.Key, h.Value);
+            int before = TextLength;
+            Quiet(() =>
+            {
+                bool ro = base.ReadOnly; base.ReadOnly = false;
+                if (whole) base.Rtf = doc.Body; else { base.Select(pos, 0); SelectedRtf = doc.Body; }
+                base.ReadOnly = ro;
+            });
+            Adjust(pos, 0, TextLength - before, null);
+            // Markers in the text give the new spans' places; they are taken out again.
+            string t = base.Text;
+            var marks = RtfFormat.Marks(t);
+            var open = new Dictionary<string, int>();
+            int removed = 0;
+            var found = new List<Span>();
+            foreach (var m in marks)
+            {
+                int at = m.Index - removed;
+                string key = m.Groups[2].Value + m.Groups[3].Value;
+                if (m.Groups[1].Value == "[") open[key] = at;
+                else if (open.TryGetValue(key, out int st))
+                {
+                    Span s = doc.Spans[key];
+                    s.Owner = this; s.Pos = st; s.Len = at - st;
+                    found.Add(s);
+                }
+                removed += m.Length;
+            }
+            foreach (var m in marks.AsEnumerable().Reverse()) ReplaceRange(m.Index, m.Length, "", null);
+            Spans.AddRange(found);
+            Modified = false;
+        }
+
+        public void Save(string path, StreamType type) => Save(path, type, null);
+        public void Save(string path, StreamType type, SaveSettings settings)
+        {
+            if (type == StreamType.AdobePDF) Pdf.Save(this, path, settings?.PageSize ?? PageSize);
+            else if (type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat) File.WriteAllBytes(path, RtfFormat.ToBinary(SaveRtf()));
+            else File.WriteAllText(path, SaveRtf(), Encoding.Default);
+        }
+        public void Save(ref string data, StringStreamType type) { data = SaveRtf(); }
+        public void Save(ref byte[] data, BinaryStreamType type) { data = RtfFormat.ToBinary(SaveRtf()); }
+        /// <summary>Asks for a file and saves the document there as RTF.</summary>
+        public void Save()
+        {
+            using (var d = new SaveFileDialog { Filter = "Rich Text Format (*.rtf)|*.rtf" })
+                if (d.ShowDialog() == DialogResult.OK) Save(d.FileName, StreamType.RichTextFormat);
+        }
+
+        /// <summary>The document as RTF with its fields, tables and headers.</summary>
+        internal string SaveRtf()
+        {
+            string rtf = WithMarks(Spans, () => base.Rtf);
+            return RtfFormat.Write(rtf, Spans, HeadersAndFooters.ToRtf());
+        }
+
+        /// <summary>Runs get with span markers put in the text, then takes them out again.</summary>
+        internal T WithMarks<T>(IEnumerable<Span> spans, Func<T> get)
+        {
+            var marks = new List<Tuple<int, int, string>>();
+            int n = 0;
+            foreach (var s in spans.OrderBy(x => x.Pos).ThenByDescending(x => x.Len))
+            {
+                string key = (s is Table ? "T" : "F") + n++;
+                s.Key = key;
+                marks.Add(Tuple.Create(s.Pos, 2 * n, "~[" + key + "~"));
+                marks.Add(Tuple.Create(s.End, -2 * n, "~]" + key + "~"));
+            }
+            marks = marks.OrderBy(m => m.Item1).ThenBy(m => m.Item2 < 0 ? m.Item2 : 1000000 + m.Item2).ToList();
+            int selS = SelectionStart, selL = SelectionLength;
+            bool mod = Modified, ro = base.ReadOnly;
+            T result = default;
+            Quiet(() =>
+            {
+                base.ReadOnly = false;
+                for (int i = marks.Count - 1; i >= 0; i--) { base.Select(marks[i].Item1, 0); SelectedText = marks[i].Item3; }
+                result = get();
+                for (int i = marks.Count - 1; i >= 0; i--)
+                {
+                    int at = marks[i].Item1 + marks.Take(i).Sum(m => m.Item3.Length);
+                    base.Select(at, marks[i].Item3.Length); SelectedText = "";
+                }
+                base.Select(selS, selL);
+                base.ReadOnly = ro;
+            });
+            Modified = mod;
+            return result;
+        }
+        #endregion
+
+        #region Print
+        internal static RectangleF PageArea(Size page) => new RectangleF(100, 100, page.Width - 200, page.Height - 200);
+
+        /// <summary>Lays the text out in lines and pages for the given area.</summary>
+        internal List<List<string>> Layout(Graphics g, RectangleF area)
+        {
+            var pages = new List<List<string>> { new List<string>() };
+            float lh = Font.GetHeight(g);
+            int perPage = Math.Max(1, (int)((area.Height - 2 * lh) / lh));
+            foreach (string para in base.Text.Replace("\t", "    ").Split('\n'))
+            {
+                if (para.StartsWith("\f")) pages.Add(new List<string>());
+                string rest = para.TrimStart('\f');
+                do
+                {
+                    int n = rest.Length;
+                    while (n > 1 && g.MeasureString(rest.Substring(0, n), Font).Width > area.Width)
+                    {
+                        int sp = rest.LastIndexOf(' ', n - 1, n - 1);
+                        n = sp > 0 ? sp : n - 1;
+                    }
+                    if (pages.Last().Count >= perPage) pages.Add(new List<string>());
+                    pages.Last().Add(rest.Substring(0, n));
+                    rest = rest.Substring(n).TrimStart(' ');
+                } while (rest.Length > 0);
+            }
+            return pages;
+        }
+
+        internal void DrawPage(Graphics g, RectangleF area, List<string> lines, int page, int count)
+        {
+            float lh = Font.GetHeight(g);
+            string head = HeadersAndFooters.TextFor(page == 1 ? HeaderFooterType.FirstPageHeader : HeaderFooterType.Header, page, count);
+            string foot = HeadersAndFooters.TextFor(page == 1 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, page, count);
+            if (head.Length > 0) g.DrawString(head, Font, Brushes.Black, area.Left, area.Top - lh);
+            float y = area.Top + lh;
+            foreach (var l in lines) { g.DrawString(l, Font, Brushes.Black, area.Left, y); y += lh; }
+            if (foot.Length > 0) g.DrawString(foot, Font, Brushes.Black, area.Left, area.Bottom);
+        }
+
+        /// <summary>Prints the document's pages through doc (its page range is kept).</summary>
+        public void Print(PrintDocument doc)
+        {
+            List<List<string>> pages = null;
+            int i = 0, last = 0;
+            PrintEventHandler begin = (s, e) => { i = 0; pages = null; };
+            PrintPageEventHandler page = (s, e) =>
+            {
+                if (pages == null)
+                {
+                    pages = Layout(e.Graphics, e.MarginBounds);
+                    var ps = doc.PrinterSettings;
+                    bool some = ps.PrintRange == PrintRange.SomePages;
+                    i = some ? Math.Max(0, ps.FromPage - 1) : 0;
+                    last = some && ps.ToPage > 0 ? Math.Min(pages.Count, ps.ToPage) : pages.Count;
+                }
+                DrawPage(e.Graphics, e.MarginBounds, pages[i], i + 1, pages.Count);
+                i++;
+                e.HasMorePages = i < last;
+            };
+            doc.BeginPrint += begin; doc.PrintPage += page;
+            try { doc.Print(); }
+            finally { doc.BeginPrint -= begin; doc.PrintPage -= page; }
+        }
+        #endregion
+
+        #region Dialogs
+        /// <summary>Find and replace in the text.</summary>
+        public void Replace()
+        {
+            using (var f = new Form { Text = "Replace", Width = 360, Height = 150, FormBorderStyle = FormBorderStyle.FixedDialog })
+            {
+                var find = new TextBox { Left = 10, Top = 10, Width = 320 };
+                var with = new TextBox { Left = 10, Top = 40, Width = 320 };
+                var ok = new Button { Text = "Replace All", Left = 10, Top = 70, Width = 100, DialogResult = DialogResult.OK };
+                f.Controls.AddRange(new Control[] { find, with, ok });
+                f.AcceptButton = ok;
+                if (f.ShowDialog(this) != DialogResult.OK || find.Text.Length == 0) return;
+                for (int p = base.Text.IndexOf(find.Text); p >= 0; p = base.Text.IndexOf(find.Text, p + with.Text.Length))
+                    ReplaceRange(p, find.Text.Length, with.Text, FieldAt(p));
+            }
+        }
+
+        /// <summary>Sets the bottom border width of the cells of the current table.</summary>
+        public void TableFormatDialog()
+        {
+            var t = Tables.GetItem();
+            if (t == null) return;
+            using (var f = new Form { Text = "Table", Width = 240, Height = 120, FormBorderStyle = FormBorderStyle.FixedDialog })
+            {
+                var w = new NumericUpDown { Left = 10, Top = 10, Maximum = 100, Value = t.Cells.GetItem().CellFormat.BottomBorderWidth };
+                var ok = new Button { Text = "OK", Left = 10, Top = 40, DialogResult = DialogResult.OK };
+                f.Controls.AddRange(new Control[] { w, ok });
+                if (f.ShowDialog(this) == DialogResult.OK) foreach (var c in t.Cells) c.CellFormat.BottomBorderWidth = (int)w.Value;
+            }
+        }
+        #endregion
+    }
+}
