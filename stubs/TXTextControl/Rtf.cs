@@ -108,6 +108,7 @@ namespace TXTextControl
                 string inst = Group(g, "{\\*\\fldinst") ?? "";
                 string rslt = Group(g, "{\\fldrslt");
                 string content = rslt == null ? "" : Inner(rslt, "{\\fldrslt");
+                if (content.StartsWith(" ")) content = content.Substring(1);
                 var words = Tokens(Plain(inst.Length > 0 ? Inner(inst, "{\\*\\fldinst") : ""));
                 string type = words.Count > 0 ? words[0] : "";
                 string repl = "{" + content + "}";

@@ -122,6 +122,8 @@ namespace TXTextControl
                 base.Select(pos, len);
                 SelectedText = text;
                 base.ReadOnly = ro;
+                // The input position stays where it was in the text around the change.
+                base.Select(selS >= pos + len ? selS + text.Length - len : Math.Min(selS, pos + text.Length), 0);
             });
             Adjust(pos, len, text.Length, owner);
             if (owner is TextField f) TextFieldChanged?.Invoke(this, new TextFieldEventArgs(f));
@@ -176,9 +178,17 @@ namespace TXTextControl
 
         private TextField FieldAt(int pos) => Spans.OfType<TextField>().Where(f => f.Pos <= pos && pos < f.End).LastOrDefault();
 
-        protected override void OnSelectionChanged(EventArgs e)
+        /// <summary>Selects text and reports the new input position.</summary>
+        public new void Select(int start, int length)
         {
-            base.OnSelectionChanged(e);
+            base.Select(start, length);
+            PositionChanged();
+        }
+        protected override void OnSelectionChanged(EventArgs e) { base.OnSelectionChanged(e); PositionChanged(); }
+        protected override void OnKeyUp(KeyEventArgs e) { base.OnKeyUp(e); PositionChanged(); }
+
+        private void PositionChanged()
+        {
             if (quiet_ > 0) return;
             var f = FieldAt(SelectionStart);
             if (f != entered_)
@@ -193,6 +203,7 @@ namespace TXTextControl
         protected override void OnMouseUp(MouseEventArgs e)
         {
             base.OnMouseUp(e);
+            PositionChanged();
             var f = FieldAt(SelectionStart);
             if (f != null && e.Button == MouseButtons.Left) TextFieldClicked?.Invoke(this, new TextFieldEventArgs(f));
         }
@@ -289,6 +300,8 @@ namespace TXTextControl
         internal string SaveRtf()
         {
             string rtf = WithMarks(Spans, () => base.Rtf);
+            // The RichTextBox ends the last line with one \par more than it reads back.
+            rtf = System.Text.RegularExpressions.Regex.Replace(rtf, @"\\par\s*\}\s*$", "}");
             return RtfFormat.Write(rtf, Spans, HeadersAndFooters.ToRtf());
         }
 
