@@ -217,8 +217,10 @@ namespace TXTextControl
             owner_.Select(at, 0);
             return true;
         }
+        /// <summary>Removes the table at the input position, or the one with the given ID, with its text.</summary>
         public bool Remove() => Remove(GetItem());
-        public bool Remove(Table table)
+        public bool Remove(int id) => Remove(GetItem(id));
+        private bool Remove(Table table)
         {
             if (table == null) return false;
             owner_.RemoveSpan(table, false);
