@@ -96,7 +96,8 @@ namespace TXTextControl
                 var type = m.Groups[1].Value == "header"
                     ? (m.Groups[2].Value == "f" ? HeaderFooterType.FirstPageHeader : HeaderFooterType.Header)
                     : (m.Groups[2].Value == "f" ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer);
-                doc.Headers[type] = "{\\rtf1" + tables + rtf.Substring(m.Index + m.Length, end - m.Index - m.Length - 1) + "}";
+                string body = rtf.Substring(m.Index + m.Length, end - m.Index - m.Length - 1);
+                doc.Headers[type] = "{\\rtf1" + tables + (body.StartsWith(" ") ? body.Substring(1) : body) + "}";
                 rtf = rtf.Remove(m.Index, end - m.Index);
             }
             int n = 0;

@@ -302,6 +302,8 @@ namespace TXTextControl
             string rtf = WithMarks(Spans, () => base.Rtf);
             // The RichTextBox ends the last line with one \par more than it reads back.
             rtf = System.Text.RegularExpressions.Regex.Replace(rtf, @"\\par\s*\}\s*$", "}");
+            // It also writes a character above 255 as \' and its full hex code; RTF wants \uN?.
+            rtf = System.Text.RegularExpressions.Regex.Replace(rtf, @"\\'([0-7][0-9a-fA-F][0-9a-fA-F]{1,2})", m => "\\u" + (short)Convert.ToInt32(m.Groups[1].Value, 16) + "?");
             return RtfFormat.Write(rtf, Spans, HeadersAndFooters.ToRtf());
         }
 
@@ -314,10 +316,11 @@ namespace TXTextControl
             {
                 string key = (s is Table ? "T" : "F") + n++;
                 s.Key = key;
-                marks.Add(Tuple.Create(s.Pos, 2 * n, "~[" + key + "~"));
-                marks.Add(Tuple.Create(s.End, -2 * n, "~]" + key + "~"));
+                // At one place: ends (inner first), then empty spans (start, end), then starts (outer first).
+                marks.Add(Tuple.Create(s.Pos, (s.Len == 0 ? 500000 : 1000000) + 2 * n, "~[" + key + "~"));
+                marks.Add(Tuple.Create(s.End, s.Len == 0 ? 500001 + 2 * n : -2 * n, "~]" + key + "~"));
             }
-            marks = marks.OrderBy(m => m.Item1).ThenBy(m => m.Item2 < 0 ? m.Item2 : 1000000 + m.Item2).ToList();
+            marks = marks.OrderBy(m => m.Item1).ThenBy(m => m.Item2).ToList();
             int selS = SelectionStart, selL = SelectionLength;
             bool mod = Modified, ro = base.ReadOnly;
             T result = default;
