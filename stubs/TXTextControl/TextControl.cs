@@ -26,6 +26,7 @@ namespace TXTextControl
         public TextControl()
         {
             HideSelection = false;
+            BackColor = SystemColors.Window; // stays white when EditMode makes it read-only
             AcceptsTab = true;
             Selection = new Selection(this);
             ApplicationFields = new ApplicationFieldCollection(this);
