@@ -27,6 +27,10 @@ Public Class clsMain
         Demo = 0
         Educational = 1
         Full = 2
+        ''' <summary>The names the callers use for the same three states.</summary>
+        Demo_License = Demo : ModDemo = Demo : DemoMode = Demo : ExpiredTrial = Demo : hsNotLicensed = Demo : hdsDemo = Demo
+        NotLicensed = Demo : NotInstalled = Demo : Disabled = Demo : UNCERTIFIED = Demo : LOCK_DEMO = Demo
+        HUDIsInstalled = Full : Registered = Full : ModFull = Full : LICENSED = Full
     End Enum
    
     Private msCreator As String
@@ -136,6 +140,8 @@ Public Class clsMain
         Export
         REDocs
         LastPractice = 11
+        HUDCoreModule = GE : Hud = GE : Ref = HUDRef : HUD_Ledger = Ledger : eLedger = Ledger
+        mod1099 = s1099 : _1099S = s1099 : HUD_Trust = Export : eExpToTrust = Export
     End Enum
     ''' <summary>
     ''' Returns Demo on any failed check. For annual keys it also sets LicExpiredOrExpiring and

@@ -1,7 +1,7 @@
 Imports CISKey.busDeclare
 
 
-Module busDeclare
+Public Module busDeclare
     Public Const cDEFAULT_NUM_USER As Integer = 1
     Public Const C_KEY_LENGTH As Integer = 16
     Public Const cTERM_NETWORK As String = "1"

@@ -44,6 +44,9 @@ Public Class clsMain
         ''' LastPractice has the same value as FamilyDocs.
         ''' </summary>
         LastPractice = 6
+        CaseManager = CIS
+        TimeWorksheet = WorksheetMagic
+        CISModule_SP = FSImport
     End Enum
 
     Public Event OnUpdatePathFound(ByVal Message As String, ByVal Path As String)
@@ -466,8 +469,8 @@ Public Class clsMain
         Return strCode
     End Function
 
-    Friend Sub GetCISSetupCodeInfo(ByRef ProdID As String, ByRef Owner As String, _
-                             ByRef Serialnum As String, ByRef KeyValue As String)
+    Friend Sub GetCISSetupCodeInfo(ByRef ProdID As String, Optional ByRef Owner As String = "", _
+                             Optional ByRef Serialnum As String = "", Optional ByRef KeyValue As String = "")
         Call GetCISSetupCodeInfo(ProdID, Owner, Serialnum, KeyValue, "")
     End Sub
 

@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://valdalor-usa.info/ProductUpdate/ProductUpdate.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/ProductUpdate/ProductUpdate.asmx")>  _
         Public ReadOnly Property CISKey_wsProductUpdate_ProductUpdate() As String
             Get
                 Return CType(Me("CISKey_wsProductUpdate_ProductUpdate"),String)
@@ -57,7 +57,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://valdalor-usa.info/ProductCodeActivation/ActivateCode.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/ProductCodeActivation/ActivateCode.asmx")>  _
         Public ReadOnly Property CISKey_wsPCA_ActivateCode() As String
             Get
                 Return CType(Me("CISKey_wsPCA_ActivateCode"),String)
