@@ -147,7 +147,7 @@ Public Class clsMain
     ''' Returns Demo on any failed check. For annual keys it also sets LicExpiredOrExpiring and
     ''' saves today's date as the new stored check date.
     ''' </summary>
-    Public Function GetModuleStatus(ByVal HudModule As enumHudModule, ByRef DisplayText As String, ByRef ErrMsg As String, ByRef LicExpiredOrExpiring As Boolean) As HUDModStatus
+    Public Function GetModuleStatus(ByVal HudModule As enumHudModule, ByRef DisplayText As String, ByRef ErrMsg As String, Optional ByRef LicExpiredOrExpiring As Boolean = False) As HUDModStatus
         Dim LicenseExpirationDate As String
         Dim DiffDay As Long
         Dim BinHex As ESKeyLib.clsBinHexConverter
