@@ -12,11 +12,15 @@ Public Class VendorServicesFixture
     Public Shared ReadOnly LicFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "ValdaLor")
 
     Public Sub New()
-        listener_ = VendorServices.VendorServer.Start(8573, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VendorServices.versions.xml"))
+        Try
+            listener_ = VendorServices.VendorServer.Start(8573, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VendorServices.versions.xml"))
+        Catch ex As System.ComponentModel.Win32Exception
+            ' The replacement is already running on this machine (started by hand); the tests use it.
+        End Try
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        listener_.Stop()
+        If listener_ IsNot Nothing Then listener_.Stop()
     End Sub
 
     ''' <summary>Writes a licence file in the layout clsMain reads, or removes it when Xml is Nothing.</summary>
