@@ -14,14 +14,14 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://services.example/ProductUpdate/ProductUpdate.asmx"), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl)> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/ProductUpdate/ProductUpdate.asmx"), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl)> _
         Public ReadOnly Property ETB_wsProductUpdate_ProductUpdate() As String
             Get
                 Return CType(Me("ETB_wsProductUpdate_ProductUpdate"), String)
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://services.example/ProductCodeActivation/ActivateCode.asmx"), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl)> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/ProductCodeActivation/ActivateCode.asmx"), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl)> _
         Public ReadOnly Property EasyETB_wsPCA_ActivateCode() As String
             Get
                 Return CType(Me("EasyETB_wsPCA_ActivateCode"), String)

@@ -46,7 +46,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.settlementservices.example/HUD1099s/_1099s.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/HUD1099s/_1099s.asmx")>  _
         Public ReadOnly Property ElbeZa_HUD_BO_WebSvcHUD1099s__1099s() As String
             Get
                 Return CType(Me("ElbeZa_HUD_BO_WebSvcHUD1099s__1099s"),String)
@@ -56,7 +56,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.settlementservices.example/ReleaseTrack/RT.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/ReleaseTrack/RT.asmx")>  _
         Public ReadOnly Property ElbeZa_HUD_BO_WebSrvcRelTrack_RT() As String
             Get
                 Return CType(Me("ElbeZa_HUD_BO_WebSrvcRelTrack_RT"),String)

@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://www.filing-service.example/HUD1099s/_1099s.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8573/HUD1099s/_1099s.asmx")>  _
         Public ReadOnly Property ElbeZa_1099s_BO_WebSvcHUD1099s__1099s() As String
             Get
                 Return CType(Me("ElbeZa_1099s_BO_WebSvcHUD1099s__1099s"),String)
