@@ -213,7 +213,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
         private readonly UltraExplorerBarGroupSettings groupSettings_ = new UltraExplorerBarGroupSettings();
         private bool building_;
 
-        public UltraExplorerBar() { Groups = new UltraExplorerBarGroupsCollection(this); AutoScroll = true; BackColor = SystemColors.Window; }
+        public UltraExplorerBar() { Groups = new UltraExplorerBarGroupsCollection(this); BackColor = SystemColors.Window; }
 
         public event ItemClickEventHandler ItemClick;
         public event ItemCheckStateChangedEventHandler ItemCheckStateChanged;

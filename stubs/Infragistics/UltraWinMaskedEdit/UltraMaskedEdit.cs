@@ -15,8 +15,9 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private string inputMask_ = "";
         private MaskMode dataMode_ = MaskMode.Raw;
         private Appearance appearance_;
+        private readonly bool ready_;
 
-        public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; }
+        public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
         public EditAsType EditAs { get; set; }
         public MaskedEditTabNavigation TabNavigation { get; set; }
@@ -45,8 +46,9 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
+            if (!ready_ || Mask.Length == 0) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
-            if (provider == null || Mask.Length == 0) return base.Text;
+            if (provider == null) return base.Text;
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
             bool literals = mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars;
             return provider.ToString(prompt, literals);
