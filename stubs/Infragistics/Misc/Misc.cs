@@ -10,31 +10,10 @@ namespace Infragistics.Win.Misc
 
     public class UltraLabel : Label
     {
-        private Appearance appearance_;
-
-        public Appearance Appearance
-        {
-            get { return appearance_ ?? (appearance_ = new Appearance()); }
-            set
-            {
-                appearance_ = value;
-                if (value == null) return;
-                value.ApplyTo(this);
-                TextAlign = Appearance.Align(value.TextHAlign, value.TextVAlign, TextAlign);
-                if (value.TextTrimming == TextTrimming.EllipsisCharacter || value.TextTrimming == TextTrimming.EllipsisWord) AutoEllipsis = true;
-            }
-        }
     }
 
     public class UltraButton : Button
     {
-        private Appearance appearance_;
-
-        public Appearance Appearance
-        {
-            get { return appearance_ ?? (appearance_ = new Appearance()); }
-            set { appearance_ = value; if (value != null) { value.ApplyTo(this); Image = value.GetImage(null); } }
-        }
     }
 
     /// <summary>A group box whose HeaderAppearance sets the caption's look.</summary>

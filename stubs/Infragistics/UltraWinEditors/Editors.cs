@@ -53,7 +53,7 @@ namespace Infragistics.Win.UltraWinEditors
         {
             base.OnValidating(e);
             if (e.Cancel) return;
-            BeforeExitEditModeEventArgs be = new BeforeExitEditModeEventArgs(false, true);
+            BeforeExitEditModeEventArgs be = new BeforeExitEditModeEventArgs();
             if (BeforeExitEditMode != null) BeforeExitEditMode(this, be);
             e.Cancel = be.Cancel;
         }

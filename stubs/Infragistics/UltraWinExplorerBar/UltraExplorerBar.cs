@@ -110,7 +110,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
         }
 
         public UltraExplorerBarItem Add(string key, string text) { UltraExplorerBarItem i = new UltraExplorerBarItem(key); i.Text = text; Add(i); return i; }
-        public UltraExplorerBarItem Add(string key) { return Add(key, key); }
         public new UltraExplorerBarItem Add(UltraExplorerBarItem item) { base.Add(item); return item; }
 
         protected override void InsertItem(int index, UltraExplorerBarItem item) { item.Group = group_; base.InsertItem(index, item); Refresh(); }
@@ -127,7 +126,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
         private readonly UltraExplorerBarGroupSettings settings_ = new UltraExplorerBarGroupSettings();
 
         public UltraExplorerBarGroup() { Items = new UltraExplorerBarItemsCollection(this); }
-        public UltraExplorerBarGroup(string key) : this() { Key = key; }
 
         internal UltraExplorerBar ExplorerBar { get; set; }
         public UltraExplorerBarItemsCollection Items { get; private set; }
@@ -135,7 +133,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public string Text { get { return text_; } set { text_ = value ?? ""; Refresh(); } }
         public bool Visible { get { return visible_; } set { visible_ = value; Refresh(); } }
         public bool Expanded { get { return expanded_; } set { expanded_ = value; Refresh(); } }
-        public int Index { get { return ExplorerBar == null ? -1 : ExplorerBar.Groups.IndexOf(this); } }
         public UltraExplorerBarContainerControl Container { get { return container_; } set { container_ = value; Refresh(); } }
 
         public bool Selected
@@ -175,7 +172,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
         /// <summary>A new group with this text (and no key).</summary>
         public UltraExplorerBarGroup Add(string text) { UltraExplorerBarGroup g = new UltraExplorerBarGroup(); g.Text = text; Add(g); return g; }
-        public UltraExplorerBarGroup Add(string key, string text) { UltraExplorerBarGroup g = new UltraExplorerBarGroup(key); g.Text = text; Add(g); return g; }
         public new UltraExplorerBarGroup Add(UltraExplorerBarGroup group) { base.Add(group); return group; }
 
         protected override void InsertItem(int index, UltraExplorerBarGroup item) { item.ExplorerBar = bar_; base.InsertItem(index, item); bar_.Rebuild(); }
@@ -201,7 +197,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public UltraExplorerBarGroup Group { get; private set; }
     }
 
-    public delegate void ItemClickEventHandler(object sender, ItemEventArgs e);
     public delegate void ItemCheckStateChangedEventHandler(object sender, ItemEventArgs e);
     public delegate void ActiveGroupChangedEventHandler(object sender, GroupEventArgs e);
     public delegate void ActiveGroupChangingEventHandler(object sender, CancelableGroupEventArgs e);
@@ -215,7 +210,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
         public UltraExplorerBar() { Groups = new UltraExplorerBarGroupsCollection(this); BackColor = SystemColors.Window; }
 
-        public event ItemClickEventHandler ItemClick;
         public event ItemCheckStateChangedEventHandler ItemCheckStateChanged;
         public event ActiveGroupChangedEventHandler ActiveGroupChanged;
         public event ActiveGroupChangingEventHandler ActiveGroupChanging;
@@ -271,7 +265,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
                 case ItemStyle.OptionButton: item.Checked = true; break;
                 case ItemStyle.ToggleButton: item.Checked = !item.Checked; break;
             }
-            if (ItemClick != null) ItemClick(this, new ItemEventArgs(item));
         }
 
         /// <summary>Lays the groups out again: a header button each, then its items or its container.</summary>

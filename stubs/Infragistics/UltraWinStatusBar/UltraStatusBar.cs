@@ -94,16 +94,6 @@ namespace Infragistics.Win.UltraWinStatusBar
         private readonly UltraStatusBar bar_;
         internal UltraStatusPanelsCollection(UltraStatusBar bar) { bar_ = bar; }
 
-        public UltraStatusPanel this[string key]
-        {
-            get
-            {
-                foreach (UltraStatusPanel p in this) if (string.Equals(p.Key, key, StringComparison.OrdinalIgnoreCase)) return p;
-                throw new ArgumentException("Key not found: " + key);
-            }
-        }
-
-        public UltraStatusPanel Add(string key) { UltraStatusPanel p = new UltraStatusPanel(); p.Key = key; Add(p); return p; }
         public new UltraStatusPanel Add(UltraStatusPanel panel) { base.Add(panel); return panel; }
 
         protected override void InsertItem(int index, UltraStatusPanel item) { base.InsertItem(index, item); bar_.ShowPanels(); }

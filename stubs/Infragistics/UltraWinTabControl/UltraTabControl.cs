@@ -36,15 +36,11 @@ namespace Infragistics.Win.UltraWinTabControl
         private bool visible_ = true;
         private Appearance appearance_;
 
-        public UltraTab() { }
-        public UltraTab(string key, string text) { Key = key; Text = text; }
-
         internal UltraTabControl Owner { get; set; }
         public string Key { get; set; }
         public object Tag { get; set; }
         public DefaultableBoolean AllowMoving { get; set; }
         public Appearance Appearance { get { return appearance_ ?? (appearance_ = new Appearance()); } set { appearance_ = value; } }
-        public int Index { get { return Owner == null ? -1 : Owner.Tabs.IndexOf(this); } }
 
         /// <summary>Whether this is its control's selected tab; setting True selects it.</summary>
         public bool Selected
@@ -103,7 +99,6 @@ namespace Infragistics.Win.UltraWinTabControl
             return false;
         }
 
-        public UltraTab Add(string key, string text) { UltraTab t = new UltraTab(key, text); Add(t); return t; }
         public void AddRange(UltraTab[] tabs) { foreach (UltraTab t in tabs) Add(t); }
 
         protected override void InsertItem(int index, UltraTab item) { base.InsertItem(index, item); item.Owner = owner_; owner_.LayoutTabs(); }

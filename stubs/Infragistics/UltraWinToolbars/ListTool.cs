@@ -12,7 +12,6 @@ namespace Infragistics.Win.UltraWinToolbars
         public ListToolItem(string key, string text) { Key = key; Text = text; }
         public string Key { get; private set; }
         public string Text { get; set; }
-        public object Tag { get; set; }
         public override string ToString() { return Text; }
     }
 

@@ -9,8 +9,6 @@ namespace Infragistics.Win
     public class FontData
     {
         public DefaultableBoolean Bold { get; set; }
-        public DefaultableBoolean Italic { get; set; }
-        public DefaultableBoolean Underline { get; set; }
         public string Name { get; set; }
         public float SizeInPoints { get; set; }
 
@@ -24,12 +22,8 @@ namespace Infragistics.Win
         internal Font ToFont(Font baseFont)
         {
             if (baseFont == null) baseFont = Control.DefaultFont;
-            if (string.IsNullOrEmpty(Name) && SizeInPoints <= 0 && Bold == DefaultableBoolean.Default
-                && Italic == DefaultableBoolean.Default && Underline == DefaultableBoolean.Default) return baseFont;
-            FontStyle style = baseFont.Style;
-            style = Flag(style, FontStyle.Bold, Bold);
-            style = Flag(style, FontStyle.Italic, Italic);
-            style = Flag(style, FontStyle.Underline, Underline);
+            if (string.IsNullOrEmpty(Name) && SizeInPoints <= 0 && Bold == DefaultableBoolean.Default) return baseFont;
+            FontStyle style = Flag(baseFont.Style, FontStyle.Bold, Bold);
             return new Font(string.IsNullOrEmpty(Name) ? baseFont.FontFamily.Name : Name,
                 SizeInPoints > 0 ? SizeInPoints : baseFont.SizeInPoints, style, GraphicsUnit.Point);
         }
@@ -45,9 +39,7 @@ namespace Infragistics.Win
     public class Appearance
     {
         public Appearance() { FontData = new FontData(); }
-        public Appearance(string key) : this() { Key = key; }
 
-        public string Key { get; set; }
         public Color BackColor { get; set; }
         public Color BackColor2 { get; set; }
         public Color BackColorDisabled { get; set; }
@@ -104,12 +96,5 @@ namespace Infragistics.Win
         {
             return h == HAlign.Right ? HorizontalAlignment.Right : h == HAlign.Center ? HorizontalAlignment.Center : HorizontalAlignment.Left;
         }
-    }
-
-    public class AppearancesCollection : System.Collections.ObjectModel.KeyedCollection<string, Appearance>
-    {
-        public new Appearance Add(Appearance appearance) { base.Add(appearance); return appearance; }
-        public Appearance Add(string key) { return Add(new Appearance(key)); }
-        protected override string GetKeyForItem(Appearance item) { return item.Key ?? ""; }
     }
 }

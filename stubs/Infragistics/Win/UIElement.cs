@@ -15,13 +15,10 @@ namespace Infragistics.Win
 
     public class UIElement
     {
-        private readonly List<UIElement> childElements_ = new List<UIElement>();
-
-        public UIElement(UIElement parent) { Parent = parent; if (parent != null) parent.childElements_.Add(this); }
+        public UIElement(UIElement parent) { Parent = parent; }
 
         public UIElement Parent { get; private set; }
         public Rectangle Rect { get; set; }
-        public List<UIElement> ChildElements { get { return childElements_; } }
         /// <summary>The object this element draws (a row, a cell, a summary value ...).</summary>
         public object Context { get; protected set; }
 
@@ -32,17 +29,12 @@ namespace Infragistics.Win
                 if (e.Context != null && type.IsInstanceOfType(e.Context)) return e.Context;
             return null;
         }
-
-        public object GetContext(Type type) { return GetContext(type, false); }
     }
 
     public delegate void BeforeExitEditModeEventHandler(object sender, BeforeExitEditModeEventArgs e);
 
     public class BeforeExitEditModeEventArgs : CancelEventArgs
     {
-        public BeforeExitEditModeEventArgs(bool forceExit, bool applyChanges) { ForceExit = forceExit; ApplyChanges = applyChanges; }
-        public bool ForceExit { get; private set; }
-        public bool ApplyChanges { get; set; }
     }
 
     /// <summary>What a grid column edits its cells with.</summary>

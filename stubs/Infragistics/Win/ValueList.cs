@@ -13,8 +13,6 @@ namespace Infragistics.Win
 
     public class ValueListItem
     {
-        public ValueListItem() { }
-        public ValueListItem(object dataValue) : this(dataValue, null) { }
         public ValueListItem(object dataValue, string displayText) { DataValue = dataValue; displayText_ = displayText; }
 
         private string displayText_;
@@ -29,7 +27,6 @@ namespace Infragistics.Win
 
     public class ValueListItemsCollection : System.Collections.ObjectModel.Collection<ValueListItem>
     {
-        public ValueListItem Add(object dataValue) { return Add(new ValueListItem(dataValue)); }
         public ValueListItem Add(object dataValue, string displayText) { return Add(new ValueListItem(dataValue, displayText)); }
         public new ValueListItem Add(ValueListItem item) { base.Add(item); return item; }
     }
