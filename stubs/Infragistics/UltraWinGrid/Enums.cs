@@ -10,7 +10,7 @@ namespace Infragistics.Win.UltraWinGrid
     public enum CellClickAction { Default, Edit, RowSelect, CellSelect, EditAndSelectText }
     public enum CellDisplayStyle { Default, FullEditorDisplay, FormattedText, PlainText }
     public enum ColumnAutoSizeMode { Default, None, VisibleRows, AllRowsInBand, SiblingRowsOnly }
-    public enum ColumnStyle { Default, Edit, EditButton, CheckBox, DropDown, DropDownList, DropDownValidate, Button, DropDownCalendar, Date, DateTime, Double, DoubleNonNegative, Currency, Integer, IntegerNonNegative }
+    public enum ColumnStyle { Default, Edit, EditButton, CheckBox, DropDown, DropDownList, DropDownValidate, Button, DropDownCalendar, Date, DateTime, Double, DoubleNonNegative, Currency, CurrencyNonNegative, Integer, IntegerNonNegative, FormattedLinkLabel }
     public enum HeaderClickAction { Default, Select, SortSingle, SortMulti, ExternalSortSingle, ExternalSortMulti }
     public enum RefreshRow { RefreshDisplay, FireInitializeRow, ReloadData }
     public enum RowConnectorStyle { Default, None, Dotted, Dashed, Solid, Inset, Raised }

@@ -18,6 +18,9 @@ namespace Infragistics.Win.UltraWinGrid
         public AutoFitStyle AutoFitStyle { get; set; }
         public TabNavigation TabNavigation { get; set; }
         public ViewStyle ViewStyle { get; set; } = ViewStyle.MultiBand;
+        public System.Windows.Forms.ScrollBars Scrollbars { get; set; } = System.Windows.Forms.ScrollBars.Both;
+        public RowConnectorStyle RowConnectorStyle { get; set; }
+        public int MaxRowScrollRegions { get; set; }
     }
 
     public class UltraGridOverride
@@ -43,6 +46,13 @@ namespace Infragistics.Win.UltraWinGrid
         public SummaryDisplayAreas SummaryDisplayArea { get; set; }
         public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
         public DefaultableBoolean WrapHeaderText { get; set; }
+        public ShowExpansionIndicator ExpansionIndicator { get; set; }
+        public int RowSelectorWidth { get; set; }
+        public RowSelectorNumberStyle RowSelectorNumberStyle { get; set; }
+        public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
+        public Appearance SummaryFooterAppearance { get; } = new Appearance();
+        public Appearance SummaryFooterCaptionAppearance { get; } = new Appearance();
+        public Appearance SummaryValueAppearance { get; } = new Appearance();
     }
 
     public class BandsCollection : IEnumerable
@@ -70,7 +80,7 @@ namespace Infragistics.Win.UltraWinGrid
             Summaries = new SummarySettingsCollection(this);
         }
         public UltraGridLayout Layout { get; private set; }
-        public string Key { get; private set; }
+        public string Key { get; internal set; }
         public int Index { get { return Layout.Bands.list_.IndexOf(this); } }
         public UltraGridBand ParentBand { get; private set; }
         public ColumnsCollection Columns { get; private set; }
@@ -79,6 +89,18 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridOverride Override { get; } = new UltraGridOverride();
         public bool Hidden { get; set; }
         public bool ColHeadersVisible { get; set; } = true;
+        public bool UseRowLayout { get; set; }
+        public GroupsCollection Groups { get; } = new GroupsCollection();
+        /// <summary>The columns the rows are sorted by (those with an ascending or descending indicator).</summary>
+        public ColumnsCollection SortedColumns
+        {
+            get
+            {
+                var sorted = new ColumnsCollection(this);
+                sorted.list_.AddRange(Columns.list_.FindAll(c => c.SortIndicator == SortIndicator.Ascending || c.SortIndicator == SortIndicator.Descending));
+                return sorted;
+            }
+        }
     }
 
     public class ColumnsCollection : IEnumerable
@@ -91,6 +113,18 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn this[string key] { get { return Find(key) ?? throw new ArgumentException("Key not found: " + key, "key"); } }
         internal UltraGridColumn Find(string key) { return list_.Find(c => string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)); }
         public bool Exists(string key) { return Find(key) != null; }
+        public UltraGridBand Band { get { return band_; } }
+        public object[] All { get { return list_.ToArray(); } }
+        public void Remove(string key) { var c = Find(key); if (c != null) Remove(c); }
+        public void Remove(UltraGridColumn column) { list_.Remove(column); band_.Layout.grid_?.LayoutChanged(); }
+        /// <summary>An unbound column at the given index: its cells hold their own values.</summary>
+        public UltraGridColumn Insert(int index, string key)
+        {
+            var c = new UltraGridColumn(band_, key, null);
+            list_.Insert(Math.Min(index, list_.Count), c);
+            band_.Layout.grid_?.LayoutChanged();
+            return c;
+        }
         /// <summary>An unbound column: its cells hold their own values.</summary>
         public UltraGridColumn Add(string key) { return Add(key, key); }
         public UltraGridColumn Add(string key, string caption)
@@ -118,7 +152,21 @@ namespace Infragistics.Win.UltraWinGrid
         public int Index { get { return Band.Columns.list_.IndexOf(this); } }
         public ColumnHeader Header { get; private set; }
         public bool IsBound { get { return property_ != null; } }
-        public Type DataType { get { return property_ != null ? property_.PropertyType : typeof(object); } }
+        Type dataType_ = typeof(object);
+        public Type DataType { get { return property_ != null ? property_.PropertyType : dataType_; } set { dataType_ = value ?? typeof(object); } }
+        public bool TabStop { get; set; } = true;
+        public bool AutoEdit { get; set; } = true;
+        public string NullText { get; set; }
+        public object MaxValue { get; set; }
+        public object MinValue { get; set; }
+        public UltraGridGroup Group { get; set; }
+        public Appearance CellButtonAppearance { get; } = new Appearance();
+        FormattedLinkLabel.FormattedLinkEditor linkEditor_;
+        /// <summary>The editor of the column's cells: a link editor for FormattedLinkLabel columns.</summary>
+        public EmbeddableEditorBase Editor
+        {
+            get { return Style == ColumnStyle.FormattedLinkLabel ? (linkEditor_ ?? (linkEditor_ = new FormattedLinkLabel.FormattedLinkEditor())) : null; }
+        }
         bool hidden_;
         public bool Hidden { get { return hidden_; } set { hidden_ = value; Band.Layout.grid_?.LayoutChanged(); } }
         int width_ = 100;
@@ -148,7 +196,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Text of a value as a cell of this column shows it: the value list's display text, else Format.</summary>
         internal string FormatValue(object value)
         {
-            if (value == null || value is DBNull) return "";
+            if (value == null || value is DBNull) return NullText ?? "";
             string text = ValueListText(ValueList, value);
             if (text != null) return text;
             if (!string.IsNullOrEmpty(Format) && value is IFormattable f) return f.ToString(Format, null);
@@ -175,5 +223,32 @@ namespace Infragistics.Win.UltraWinGrid
         public int VisiblePosition { get { return visiblePosition_; } set { visiblePosition_ = value; Column.Band.Layout.grid_?.LayoutChanged(); } }
         public Appearance Appearance { get; } = new Appearance();
         public string ToolTipText { get; set; }
+    }
+}
+
+namespace Infragistics.Win.UltraWinGrid
+{
+    public class GroupsCollection : IEnumerable
+    {
+        readonly List<UltraGridGroup> list_ = new List<UltraGridGroup>();
+        public int Count { get { return list_.Count; } }
+        public UltraGridGroup this[int index] { get { return list_[index]; } }
+        public UltraGridGroup this[string key] { get { return list_.Find(g => string.Equals(g.Key, key, StringComparison.OrdinalIgnoreCase)) ?? throw new ArgumentException("Key not found: " + key); } }
+        public UltraGridGroup Add(string key) { var g = new UltraGridGroup(key); list_.Add(g); return g; }
+        public IEnumerator GetEnumerator() { return list_.GetEnumerator(); }
+    }
+
+    /// <summary>A caption over a set of columns (the columns name it in Group).</summary>
+    public class UltraGridGroup
+    {
+        internal UltraGridGroup(string key) { Key = key; Header = new GroupHeader(); }
+        public string Key { get; private set; }
+        public GroupHeader Header { get; private set; }
+    }
+
+    public class GroupHeader
+    {
+        public string Caption { get; set; }
+        public Appearance Appearance { get; } = new Appearance();
     }
 }
