@@ -43,7 +43,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         public void Refresh(RefreshRow action)
         {
-            if (action == RefreshRow.ReloadData) Sync();
+            if (action == RefreshRow.ReloadData) Sync(true);
             else if (action == RefreshRow.FireInitializeRow) foreach (var r in list_.ToArray()) Grid?.FireInitializeRow(r, true);
             Grid?.DataChanged();
         }
@@ -59,9 +59,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && e.NewIndex < list_.Count
                 && ReferenceEquals(list_[e.NewIndex].ListObject, source_[e.NewIndex]))
             {
-                var row = list_[e.NewIndex];
-                row.SyncChildren();
-                Grid?.FireInitializeRow(row, true);
+                Grid?.FireInitializeRow(list_[e.NewIndex], true);
             }
             else if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted
                      || e.ListChangedType == ListChangedType.PropertyDescriptorChanged)
@@ -69,30 +67,42 @@ namespace Infragistics.Win.UltraWinGrid
                 if (Grid != null) Grid.BeginInvokeRebind();
                 return;
             }
-            else Sync();
+            else Sync(e.ListChangedType == ListChangedType.Reset);
             Grid?.DataChanged();
         }
 
         /// <summary>Brings the rows in line with the list: rows of items still there stay (with their settings).</summary>
-        internal void Sync()
+        internal void Sync(bool deep = false)
         {
             var old = new Dictionary<object, UltraGridRow>(new RefComparer());
-            foreach (var r in list_) if (r.ListObject != null && !old.ContainsKey(r.ListObject)) old[r.ListObject] = r;
+            foreach (var r in list_) if (r.ListObject != null && !old.ContainsKey(Identity(r.ListObject))) old[Identity(r.ListObject)] = r;
             var fresh = new List<UltraGridRow>();
             var added = new List<UltraGridRow>();
             if (source_ != null)
                 foreach (object item in source_)
                 {
                     UltraGridRow row;
-                    if (item != null && old.TryGetValue(item, out row)) old.Remove(item);
+                    if (item != null && old.TryGetValue(Identity(item), out row)) { old.Remove(Identity(item)); row.ListObject = item; }
                     else { row = new UltraGridRow(this, item); added.Add(row); }
                     fresh.Add(row);
                 }
             foreach (var gone in old.Values) gone.DetachChildren();
             list_.Clear();
             list_.AddRange(fresh);
-            foreach (var r in fresh) r.SyncChildren();
+            foreach (var r in fresh) if (deep || added.Contains(r)) r.SyncChildren();
             foreach (var r in added) Grid?.FireInitializeRow(r, false);
+        }
+
+        /// <summary>What a row stands for: a DataRowView's DataRow (views hand out new DataRowViews), else the item.</summary>
+        static object Identity(object item) { return item is System.Data.DataRowView drv ? drv.Row : item; }
+
+        /// <summary>Points the collection at another list of the same rows (a relation yields a new view each time).</summary>
+        internal void Rebase(IList source)
+        {
+            if (source_ is IBindingList old) old.ListChanged -= Source_ListChanged;
+            source_ = source;
+            if (source_ is IBindingList bl) bl.ListChanged += Source_ListChanged;
+            Sync();
         }
 
         sealed class RefComparer : IEqualityComparer<object>
@@ -117,7 +127,7 @@ namespace Infragistics.Win.UltraWinGrid
         public RowsCollection ParentCollection { get; private set; }
         public UltraGridBand Band { get { return ParentCollection.Band; } }
         public UltraGridRow ParentRow { get { return ParentCollection.ParentRow; } }
-        public object ListObject { get; private set; }
+        public object ListObject { get; internal set; }
         public int Index { get { return ParentCollection.list_.IndexOf(this); } }
         public CellsCollection Cells { get; private set; }
         public object Tag { get; set; }
@@ -186,9 +196,8 @@ namespace Infragistics.Win.UltraWinGrid
                 IList list = null;
                 try { list = band.childProperty_.GetValue(ListObject) as IList; } catch (Exception) { }
                 var existing = childRows_.Find(c => c.Band == band);
-                if (existing != null && ReferenceEquals(existing.source_, list)) { existing.Sync(); continue; }
-                if (existing != null) { existing.Detach(); childRows_.Remove(existing); }
-                childRows_.Add(new RowsCollection(band, this, list));
+                if (existing != null) existing.Rebase(list);
+                else childRows_.Add(new RowsCollection(band, this, list));
             }
         }
 
