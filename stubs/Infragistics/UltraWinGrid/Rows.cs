@@ -309,10 +309,14 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 var grid = Row.Band.Layout.grid_;
                 if (grid != null && IsInEditMode && grid.EditingControl != null) return grid.EditingControl.Text;
-                object v = Value;
-                string text = UltraGridColumn.ValueListText(ValueList, v);
-                return text ?? Column.FormatValue(v);
+                return ValueText;
             }
+        }
+
+        /// <summary>The stored value as text: its value list's display text, else formatted by the column.</summary>
+        internal string ValueText
+        {
+            get { object v = Value; return UltraGridColumn.ValueListText(ValueList, v) ?? Column.FormatValue(v); }
         }
 
         public bool IsActiveCell { get { return Row.Band.Layout.grid_?.ActiveCell == this; } }
