@@ -30,7 +30,8 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean AllowUpdate { get; set; }
         public AllowColSizing AllowColSizing { get; set; }
         public Appearance CellAppearance { get; } = new Appearance();
-        public Appearance HeaderAppearance { get; } = new Appearance();
+        public Appearance HeaderAppearance { get; set; } = new Appearance();
+        public HeaderStyle HeaderStyle { get; set; }
         public Appearance RowAppearance { get; } = new Appearance();
         public Appearance RowAlternateAppearance { get; private set; } = new Appearance();
         public void ResetRowAlternateAppearance() { RowAlternateAppearance = new Appearance(); }
