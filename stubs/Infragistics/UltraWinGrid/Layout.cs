@@ -136,7 +136,22 @@ namespace Infragistics.Win.UltraWinGrid
             band_.Layout.grid_?.LayoutChanged();
             return c;
         }
-        public IEnumerator GetEnumerator() { return list_.GetEnumerator(); }
+        public ColumnEnumerator GetEnumerator() { return new ColumnEnumerator(list_.ToArray()); }
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+    }
+
+    /// <summary>Walks a snapshot of a band's columns (Current is typed, so With .Current binds early).</summary>
+    public class ColumnEnumerator : IEnumerator
+    {
+        readonly UltraGridColumn[] columns_;
+        int index_ = -1;
+        internal ColumnEnumerator(UltraGridColumn[] columns) { columns_ = columns; }
+        public UltraGridColumn Current { get { return columns_[index_]; } }
+        object IEnumerator.Current { get { return Current; } }
+        public bool MoveNext() { return ++index_ < columns_.Length; }
+        public void Reset() { index_ = -1; }
+        /// <summary>Lets For Each walk the enumerator itself.</summary>
+        public ColumnEnumerator GetEnumerator() { return this; }
     }
 
     public class UltraGridColumn
