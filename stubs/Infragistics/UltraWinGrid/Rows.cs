@@ -89,8 +89,12 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var gone in old.Values) gone.DetachChildren();
             list_.Clear();
             list_.AddRange(fresh);
-            foreach (var r in fresh) if (deep || added.Contains(r)) r.SyncChildren();
-            foreach (var r in added) Grid?.FireInitializeRow(r, false);
+            foreach (var r in fresh)
+            {
+                bool isNew = added.Contains(r);
+                if (isNew) Grid?.FireInitializeRow(r, false);
+                if (deep || isNew) r.SyncChildren();
+            }
         }
 
         /// <summary>What a row stands for: a DataRowView's DataRow (views hand out new DataRowViews), else the item.</summary>
