@@ -13,4 +13,5 @@ namespace Infragistics.Win
     public enum ShowInkButton { Default, Never, Always }
     public enum ImageBackgroundStyle { Default, Centered, Stretched, Tiled }
     public enum Alpha { Default, UseAlphaLevel, Opaque, Transparent }
+    public enum HeaderStyle { Default, Standard, Windows, XPThemed }
 }
