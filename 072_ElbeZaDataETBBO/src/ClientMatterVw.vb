@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports System.Data
 Imports ElbeZa.ETB.Common
-Imports ElbeZa.Data.IDataServer
 
 
 ''' <summary>

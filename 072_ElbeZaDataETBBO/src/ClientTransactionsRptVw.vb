@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Report rows for invoices and bank transactions in one table. Within a client and date, invoices

@@ -2,7 +2,6 @@ Option Strict On
 Option Explicit On 
 
 Imports System.Data
-Imports ElbeZa.Data.IDataServer
 ''' <summary>
 ''' Lists bank transactions with matter, type and status descriptions, either for one client and
 ''' bank or for all clients.

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Builds a DataSet of clients plus per-client aggregate tables, linked by DataRelations, and adds

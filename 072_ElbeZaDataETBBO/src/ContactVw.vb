@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Lists contacts of every type together with their type description.

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 Imports Microsoft.VisualBasic.CompilerServices
 'This class represents a view of data from the DB
 Public Class DataView

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Data for printing a deposit slip for one transaction. DepositCnt is always 1 per row.

@@ -2,7 +2,6 @@ Option Explicit On
 
 Imports System.Data
 Imports ElbeZa.Data.ETB.Helper
-Imports ElbeZa.Data.IDataServer
 
 Public Class DepositSlipsView
 

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 Imports System.Data
 
 Public Class ETBFirmsVw

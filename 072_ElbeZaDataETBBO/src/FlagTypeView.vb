@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 Public Class FlagTypeView
     Inherits DataView

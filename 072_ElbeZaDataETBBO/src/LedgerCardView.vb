@@ -2,7 +2,6 @@ Option Explicit On
 
 Imports System.Data
 Imports ElbeZa.Data.ETB.Helper
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' One row per matter (ledger card), with its client, bank, attorney, business phone and

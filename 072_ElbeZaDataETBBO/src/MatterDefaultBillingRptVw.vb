@@ -1,7 +1,6 @@
 Imports System.Data
 
 Imports ElbeZa.Data.ETB.Helper
-Imports ElbeZa.Data.IDataServer
 Imports ElbeZa.Common
 
 ''' <summary>

@@ -1,5 +1,4 @@
 Imports System.Data.SqlServerCe
-Imports ElbeZa.Data.IDataServer
 Imports ElbeZa.Data.ETB.Helper
 
 

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Lists matters with their client's UI name. UnPaidAmount and UnBilledAmount are the constant 0.0

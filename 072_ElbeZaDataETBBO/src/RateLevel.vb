@@ -1,11 +1,10 @@
-Imports ElbeZa.Data.IDataServer
 Public Class RateLevel
     Inherits BaseObject
     Private WithEvents table As DataTable
     Public Overrides Function IsDataValid() As Boolean
         Return True
     End Function
-    Public Sub New(ByVal server As IDataServer.IDataServer, ByVal user As DataTable)
+    Public Sub New(ByVal server As IDataServer, ByVal user As DataTable)
         MyBase.New(server, "RateLevel", user)
         Dim strSQL As New QueryMaker("RateLevel")
         MyBase.Init(strSQL.ToString())
@@ -15,7 +14,7 @@ Public Class RateLevel
     End Sub
     Private Sub table_TableNewRow(ByVal sender As Object, ByVal e As System.Data.DataTableNewRowEventArgs) Handles table.TableNewRow
         With e.Row
-            .Item("RateLevelID") = System.Guid.NewGuid()
+            .Item("RateLevelID") = Val(e.Row.Table.Compute("Max(RateLevelID)", "").ToString) + 1
             .Item("RateSourceID") = 1
             .Item("LevelID") = 1
         End With

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 Public Class RateTypeView
     Inherits DataView

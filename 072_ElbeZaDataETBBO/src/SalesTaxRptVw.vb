@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 Imports ElbeZa.Data.ETB.Helper
 
 ''' <summary>

@@ -6,7 +6,7 @@ Public Class StatusView
 
     Private table As System.Data.DataTable
 
-    Public Sub New(ByVal server As Data.IDataServer.IDataServer)
+    Public Sub New(ByVal server As ElbeZa.Data.IDataServer)
         MyBase.New(server, "Status")
         Dim query As String = "Select * from Status"
         Init(query)
@@ -18,7 +18,7 @@ Public Class StatusView
     ''' With WithAllOption, an extra row with StatusID 0, code "A" and description "All" is
     ''' appended after Fill. That row exists only in memory.
     ''' </summary>
-    Public Sub New(ByVal server As Data.IDataServer.IDataServer, ByVal WithAllOption As Boolean)
+    Public Sub New(ByVal server As ElbeZa.Data.IDataServer, ByVal WithAllOption As Boolean)
         MyBase.New(server, "Status")
         Dim query As String = "Select * from Status"
         Init(query)
@@ -39,7 +39,7 @@ Public Class StatusView
     ''' <summary>
     ''' Loads the single status with this ID. The table is empty if none matches.
     ''' </summary>
-    Public Sub New(ByVal server As Data.IDataServer.IDataServer, ByVal StatusID As Integer)
+    Public Sub New(ByVal server As ElbeZa.Data.IDataServer, ByVal StatusID As Integer)
         MyBase.New(server, "Status")
         Dim query As String = "Select * from Status where StatusID = " & StatusID
         Init(query)

@@ -1,4 +1,3 @@
-Imports ElbeZa.Data.IDataServer
 
 ''' <summary>
 ''' Lists timekeepers with their unbilled card totals, ordered by name.

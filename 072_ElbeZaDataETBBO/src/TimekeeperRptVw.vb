@@ -1,6 +1,5 @@
 Imports System.Data
 Imports System.Data.SqlClient
-Imports ElbeZa.Data.IDataServer
 Imports ElbeZa.ETB.Common
 Imports ElbeZa.EncryptDecrypt.EncryptDecrypt
 Imports ElbeZa.Data.Helpers

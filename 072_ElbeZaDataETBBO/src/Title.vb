@@ -1,5 +1,4 @@
 Imports ElbeZa.Data.ETB.Helper
-Imports ElbeZa.Data.IDataServer
 Imports System.Data.SqlServerCe
 
 Public Class Title
