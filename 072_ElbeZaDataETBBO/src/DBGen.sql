@@ -1,6 +1,6 @@
 -- ETB firm database at version 300: the schema the upgrade steps (DefaultSettings.UpgradeTo301..310)
 -- expect to find, and the plainest reference data. Constants.DBScriptName names this script.
-CREATE TABLE DatabaseVersion (Version int NOT NULL);
+CREATE TABLE DatabaseVersion (Version int NOT NULL, CONSTRAINT XPKDatabaseVersion PRIMARY KEY (Version));
 INSERT INTO DatabaseVersion(Version) VALUES(300);
 CREATE TABLE DbList (DbListID uniqueidentifier NOT NULL, FirmName nvarchar(60) NULL, Location nvarchar(260) NULL, DataProvider int NOT NULL DEFAULT 1, LastAccessed datetime NULL, CONSTRAINT XPKDbList PRIMARY KEY (DbListID));
 CREATE TABLE Firm (FirmID uniqueidentifier NOT NULL, FirmName nvarchar(60) NOT NULL, Phone nvarchar(14) NULL, Fax nvarchar(14) NULL, CONSTRAINT XPKFirm PRIMARY KEY (FirmID));

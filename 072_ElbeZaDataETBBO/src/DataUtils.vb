@@ -36,8 +36,14 @@ Public Class DataUtils
         Return value.Replace("'", "''")
     End Function
 
+    ''' <summary>
+    ''' Stores version in the one DatabaseVersion row.
+    ''' </summary>
     Public Shared Sub UpdateDBVersion(ByVal server As IDataServer, ByVal version As Integer)
-        server.ExecuteDMLQuery("Update DatabaseVersion Set Version = @Version", New Object() {version})
+        Dim ds As New DataSet("DatabaseVersion"), sql As String = New QueryMaker("DatabaseVersion").ToString
+        server.FillDataSet(sql, ds, True)
+        ds.Tables(0).Rows(0)("Version") = version
+        server.UpdateData(sql, ds)
     End Sub
 
     ''' <summary>
@@ -55,7 +61,9 @@ Public Class DataUtils
     End Function
 
     Private Shared Function ClientFieldName(ByVal server As IDataServer, ByVal key As DefaultSettings.DefaultOptions) As String
-        Dim dt As DataTable = server.ExecuteQuery("Select KeyValue from DefaultSettings Where KeyID = @KeyID", New Object() {key.ToString}).Tables(0)
+        Dim q As New QueryMaker("DefaultSettings")
+        q.AddParameter("KeyID", key.ToString)
+        Dim dt As DataTable = server.ExecuteQuery(q.ToString).Tables(0)
         If dt.Rows.Count = 0 OrElse dt.Rows(0)("KeyValue").ToString.Trim = "1" Then Return "c.ClientName"
         Return "c.DisplayName"
     End Function
@@ -64,7 +72,10 @@ Public Class DataUtils
     ''' The timekeeper's rate flagged as default, 0 when there is none.
     ''' </summary>
     Public Shared Function GetTimeKeeperDefaultRate(ByVal server As IDataServer, ByVal TimeKeeperID As Guid) As Double
-        Dim dt As DataTable = server.ExecuteQuery("Select Rate from TimeKeeperRate Where TimeKeeperID = @TimeKeeperID And DefaultRateFlag = 1", New Object() {TimeKeeperID}).Tables(0)
+        Dim q As New QueryMaker("TimeKeeperRate")
+        q.AddParameter("TimeKeeperID", TimeKeeperID)
+        q.AddParameter("DefaultRateFlag", True)
+        Dim dt As DataTable = server.ExecuteQuery(q.ToString).Tables(0)
         If dt.Rows.Count = 0 OrElse dt.Rows(0).IsNull("Rate") Then Return 0
         Return CDbl(dt.Rows(0)("Rate"))
     End Function
