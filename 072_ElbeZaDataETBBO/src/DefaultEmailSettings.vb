@@ -262,7 +262,7 @@ Public Class DefaultEmailSettings
                     ' with the number 1, so only text that converts to 1 turns it on. Any other
                     ' value leaves it False, including non-numeric text, whose conversion throws
                     ' into the Catch below.
-                    Key.SetValue("Authenticate", 0, Microsoft.Win32.RegistryValueKind.String)
+                    Key.SetValue("Authenticate", "0", Microsoft.Win32.RegistryValueKind.String)
                 Else
                     If RetVal.ToString.Trim = 1 Then
                         Authenticate = True
@@ -393,9 +393,9 @@ Public Class DefaultEmailSettings
             Try
                 ' Written as the text "1" or "0" to match what LoadEmailInfo reads back.
                 If Authenticate = True Then
-                    Key.SetValue("Authenticate", 1, Microsoft.Win32.RegistryValueKind.String)
+                    Key.SetValue("Authenticate", "1", Microsoft.Win32.RegistryValueKind.String)
                 Else
-                    Key.SetValue("Authenticate", 0, Microsoft.Win32.RegistryValueKind.String)
+                    Key.SetValue("Authenticate", "0", Microsoft.Win32.RegistryValueKind.String)
 
                 End If
             Catch ex As Exception
