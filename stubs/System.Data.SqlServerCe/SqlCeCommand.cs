@@ -12,12 +12,12 @@ namespace System.Data.SqlServerCe
         public SqlCeCommand(string commandText, SqlCeConnection connection)
         {
             connection_ = connection;
-            inner_ = new SqliteCommand(SqlCeDialect.ToSqlite(commandText), connection.Inner);
+            inner_ = new SqliteCommand(SqlCeDialect.ToSqlite(commandText, connection.Inner), connection.Inner);
         }
 
         public int ExecuteNonQuery()
         {
-            try { return inner_.ExecuteNonQuery(); }
+            try { return SqlCeDialect.AlterTable(connection_.Inner, inner_.CommandText) ? 0 : inner_.ExecuteNonQuery(); }
             catch (SqliteException ex) { throw SqlCeException.From(ex, connection_, inner_.CommandText); }
         }
 

@@ -13,7 +13,7 @@ namespace System.Data.SqlServerCe
         public SqlCeDataAdapter(string selectCommandText, SqlCeConnection connection)
         {
             connection_ = connection;
-            Inner = new SqliteDataAdapter(new SqliteCommand(SqlCeDialect.ToSqlite(selectCommandText), connection.Inner));
+            Inner = new SqliteDataAdapter(new SqliteCommand(SqlCeDialect.ToSqlite(selectCommandText, connection.Inner), connection.Inner));
         }
 
         public MissingSchemaAction MissingSchemaAction
@@ -24,7 +24,11 @@ namespace System.Data.SqlServerCe
 
         public int Fill(DataSet dataSet, string srcTable)
         {
-            try { return Inner.Fill(dataSet, srcTable); }
+            try
+            {
+                SqlCeDialect.InformationSchema(connection_.Inner, Inner.SelectCommand.CommandText);
+                return Inner.Fill(dataSet, srcTable);
+            }
             catch (SqliteException ex) { throw SqlCeException.From(ex, connection_, Inner.SelectCommand.CommandText); }
         }
 
