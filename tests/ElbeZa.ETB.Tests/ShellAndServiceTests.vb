@@ -9,7 +9,7 @@ Public Class ShellAndServiceTests
 
     Public Sub New()
         Try
-            listener_ = VendorServices.VendorServer.Start(8573, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VendorServices.versions.xml"))
+            listener_ = VendorServices.VendorServer.Start(8573, IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ShellAndServiceTests).Assembly.Location), "VendorServices.versions.xml"))
         Catch ex As System.Net.HttpListenerException
             ' Already running on this machine; the tests use it.
         End Try
