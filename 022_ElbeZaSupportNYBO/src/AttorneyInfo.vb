@@ -110,7 +110,7 @@ Public Class AttorneyInfo
             Manager_.MarkDirty = Value
         End Set
     End Property
-    Friend Overloads Overrides ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
+    Default Friend Overloads Overrides ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
         Get
             Dim Result As String = Nothing
             Select Case FieldName

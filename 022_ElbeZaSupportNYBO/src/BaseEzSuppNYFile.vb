@@ -1853,6 +1853,9 @@ Public MustInherit Class BaseEzSuppNYFile
             If Not String.IsNullOrEmpty(node.Attributes.GetNamedItem("DistribAmt_H").Value) Then
                 row("DistribAmt_H") = node.Attributes.GetNamedItem("DistribAmt_H").Value
             End If
+            If Not String.IsNullOrEmpty(node.Attributes.GetNamedItem("DistribAmt_W").Value) Then
+                row("DistribAmt_W") = node.Attributes.GetNamedItem("DistribAmt_W").Value
+            End If
             If Not String.IsNullOrEmpty(node.Attributes.GetNamedItem("DistribDebtMthlyAmt_H").Value) Then
                 row("DistribDebtMthlyAmt_H") = node.Attributes.GetNamedItem("DistribDebtMthlyAmt_H").Value
             End If
@@ -2047,7 +2050,7 @@ Public MustInherit Class BaseEzSuppNYFile
 
         Dim tempSC As New ElbeZa.StringCompression(System.Text.Encoding.UTF8)
         With tempSC
-            .Passphrase = "<passphrase>"
+            .Passphrase = Documents.PassPhraseKey
             .Compressed = CompressedStr
             ReturnVal = .UnCompressed
         End With

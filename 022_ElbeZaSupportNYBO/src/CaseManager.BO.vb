@@ -153,7 +153,7 @@ Public Class MiscTextFlds
     ''' Looks up a value by form tag, "Fld1" to "Fld10". The match is case-sensitive under the
     ''' default binary compare, so "fld1" is not found.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
         Get
             'Get the form field using the field tag name... 
             Dim Value As String = Nothing

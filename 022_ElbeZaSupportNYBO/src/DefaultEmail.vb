@@ -209,7 +209,7 @@ Public Class DefaultEmail
                     regEmail.SetValue("Pwd", Password, Microsoft.Win32.RegistryValueKind.String)
                 Else
                     If Not String.IsNullOrEmpty(CStr(r)) Then
-                        r = ElbeZa.EncryptDecrypt.Decrypt(r.ToString(), "", False)
+                        r = ElbeZa.EncryptDecrypt.Decrypt(r.ToString(), "YOUR_ENCRYPTION_KEY", False)
                         Password = r.ToString()
                     End If
                 End If

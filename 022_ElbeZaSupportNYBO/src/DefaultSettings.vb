@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports ElbeZa.Data.IDataServer
+Imports ElbeZa.Data
 Imports ElbeZa.EncryptDecrypt
 Imports ElbeZa.EncryptDecrypt.Utility
 Imports ElbeZa.FileSecurity

@@ -841,7 +841,7 @@ Public Class GrossIncome
     ''' Maps a form field tag to the text printed for it. The result starts as Nothing. Any tag
     ''' not listed, or any case that leaves the result Nothing, ends in the exception below.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
         Get
             GetFieldData = Nothing
             Select Case FieldName

@@ -52,7 +52,7 @@ Public Class OtherParty
     ''' SubObjName1 is not used here. Tags not handled here fall to GetBaseFieldData, which
     ''' returns Nothing for unknown tags, so the throw below covers both levels.
     ''' </summary>
-    Friend Overloads Overrides ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
+    Default Friend Overloads Overrides ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
         Get
             'Get the form field using the field tag name... 
             Dim Value As String = Nothing
@@ -162,7 +162,7 @@ Public MustInherit Class PartyBase
     Private Sub AddressBO__DataChanged() Handles AddressBO_.DataChanged
         MarkDirty = True
     End Sub
-    MustOverride Friend ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
+    Default MustOverride Friend ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal FieldName As String) As String
     MustOverride Protected WriteOnly Property MarkDirty() As Boolean
 
     ''' <summary>

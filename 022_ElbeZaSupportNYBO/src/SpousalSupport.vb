@@ -285,7 +285,7 @@ Public Class SpousalSupport
     '   Arguments:	 Sub object names and the field tag requested
     '   Returns:     A string which is the value contained by the requested 
     '                field, to be printed or displayed
-    Friend Overloads ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal SubObjName2 As String, ByVal FieldName As String) As String
+    Default Friend Overloads ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal SubObjName2 As String, ByVal FieldName As String) As String
         Get
 
             ' Nothing marks an unmatched tag. The low-income tags return "" instead, so they never

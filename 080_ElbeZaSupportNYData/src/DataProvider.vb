@@ -122,10 +122,10 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 #End Region
 #Region "DbVersion"
     ''' <summary>
-    ''' Not part of IDataProvider. Unlike the document queries it uses Server_ directly, so DbServer
-    ''' must be assigned before calling.
+    ''' Unlike the document queries it uses Server_ directly, so DbServer must be assigned before
+    ''' calling.
     ''' </summary>
-    Public Function GetDbVersion() As Integer
+    Public Function GetDbVersion() As Integer Implements IDataProvider.GetDbVersion
         Dim dt As DataTable
         Dim sql As String = "select Version From DatabaseVersion"
 
