@@ -32,7 +32,7 @@ Public Class Email
 		Try
 
 			Cursor.Current = Cursors.WaitCursor
-			Dim Mailer As New MailSender.MailSender
+			Dim Mailer As New MailSender
 			Dim doc As New DefaultSettings
 
 			With Mailer
