@@ -1,5 +1,5 @@
 Imports ElbeZa.SupportNY.BO
-Imports ElbeZa.SupportNY.Data.IDataProvider
+Imports ElbeZa.SupportNY.Data
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinMaskedEdit
 Imports Infragistics.Win.UltraWinGrid

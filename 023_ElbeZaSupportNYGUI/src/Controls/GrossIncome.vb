@@ -1,7 +1,7 @@
 Option Strict On
 
 Imports ElbeZa.SupportNY.BO
-Imports ElbeZa.SupportNY.Data.IDataProvider
+Imports ElbeZa.SupportNY.Data
 
 Namespace Controls
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -400,7 +400,7 @@ Namespace Controls
                 .Header.VisiblePosition = 3
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Hidden = False
-                .Style = ColumnStyle.DropDownList
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
                 .ButtonDisplayStyle = ButtonDisplayStyle.OnMouseEnter
                 .ValueList = GetTitleList()
                 .CellClickAction = CellClickAction.RowSelect
@@ -437,7 +437,7 @@ Namespace Controls
                 .Header.VisiblePosition = 5
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Hidden = False
-                .Style = ColumnStyle.DropDownList
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
                 .ButtonDisplayStyle = ButtonDisplayStyle.OnMouseEnter
                 .ValueList = GetStatusList()
                 .CellClickAction = CellClickAction.RowSelect
@@ -462,7 +462,7 @@ Namespace Controls
 
             With childColumn.Add(ColEndNote)
                 .Header.Caption = ""
-                .Style = ColumnStyle.Button
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
                 .ButtonDisplayStyle = ButtonDisplayStyle.OnMouseEnter
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Width = 20
@@ -570,13 +570,13 @@ Namespace Controls
         Private Sub AddEditEndNote(Name As String, btn As Button)
             Try
                 Dim strEndNoteName As String
-                Dim frmEndNote_ As General.frmEndNote
+                Dim frmEndNote_ As frmEndNote
                 Try
                     ' The button name maps to the end-note key by turning "_" into ".". For
                     ' example, "E_TotalAssets_EN" becomes "E.TotalAssets.EN".
                     ' RefreshButtonImage(Button) must use the same mapping.
                     strEndNoteName = Name.Replace("_", ".")
-                    frmEndNote_ = New General.frmEndNote
+                    frmEndNote_ = New frmEndNote
                     With frmEndNote_
                         .init(strEndNoteName)
                         If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -593,9 +593,9 @@ Namespace Controls
         Private Sub AddEditEndNote(ByVal RecID As Guid,
             cell As UltraGridCell)
             Try
-                Dim frmEndNote_ As General.frmEndNote
+                Dim frmEndNote_ As frmEndNote
                 Try
-                    frmEndNote_ = New General.frmEndNote
+                    frmEndNote_ = New frmEndNote
                     With frmEndNote_
                         .init(RecID.ToString)
                         If .ShowDialog() = Windows.Forms.DialogResult.OK Then

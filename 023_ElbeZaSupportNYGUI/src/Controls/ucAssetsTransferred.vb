@@ -2,7 +2,7 @@
 
 Imports ElbeZa.SupportNY.BO
 Imports ElbeZa.SupportNY.Common
-Imports ElbeZa.SupportNY.Data.IDataProvider
+Imports ElbeZa.SupportNY.Data
 
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid

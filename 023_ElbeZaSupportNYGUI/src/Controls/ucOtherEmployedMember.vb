@@ -187,7 +187,7 @@ Public Class ucOtherEmployedMember
             With .Insert(0, ColDelete)
                 .Header.Caption = " "
                 .Header.VisiblePosition = 0
-                .Style = ColumnStyle.Button
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 .CellButtonAppearance.Image = Registrar.Instance.GetImage("imgRemoveSmall")
                 .Width = 20
@@ -211,7 +211,7 @@ Public Class ucOtherEmployedMember
             With .Add(ColEndNote)
                 .Header.Caption = ""
                 .Header.VisiblePosition = 2
-                .Style = ColumnStyle.Button
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Width = 20

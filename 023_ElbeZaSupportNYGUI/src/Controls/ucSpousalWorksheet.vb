@@ -47,6 +47,9 @@ Public Class ucSpousalWorksheet
 
         ' TabName is matched against a page's Name, such as "tabIncome_", not against its caption
         ' text.
+        ' A WorksheetsSection key from the navigation names its page.
+        Dim Pages() As String = {"tabCaseInfo_", "tabIncome_", "tabDeductions_", "tabChildrenWksheet_", "tabSpousalWksheet_", "tabChildrenWksheet_"}
+        If [Enum].IsDefined(GetType(WorksheetsSection), TabName) Then TabName = Pages(CInt([Enum].Parse(GetType(WorksheetsSection), TabName)))
         Me.tabCtlWorkSheet_.SelectedTab = Me.tabCtlWorkSheet_.TabPages.Item(TabName)
 
     End Sub
@@ -129,7 +132,7 @@ Public Class ucSpousalWorksheet
 
         Select Case e.TabPage.Name
 
-            Case WorksheetsSection.ChildSupport.ToString()
+            Case tabChildrenWksheet_.Name
 
                 ChildSupCtrl_.MapRadioOptionControls()
 

@@ -1,7 +1,7 @@
 #Region "Imports"
 
 Imports ElbeZa.SupportNY.BO
-Imports ElbeZa.SupportNY.Data.IDataProvider
+Imports ElbeZa.SupportNY.Data
 Imports System.Windows.Forms
 Imports ElbeZa.SupportNY.CalcAmountCtl
 Imports System.Drawing

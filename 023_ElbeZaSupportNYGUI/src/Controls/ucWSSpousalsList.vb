@@ -162,11 +162,11 @@ Public Class ucWsSpousalsList
 
     End Sub
 
-    Public Sub MoveToTab(ByVal TabName As String)
+    Public Sub MoveToTab(ByVal TabName As String) Implements IWorksheetControl.SelectTab
         SelectedWorkSheet().SelectTab(TabName)
     End Sub
 
-    Public Sub ChangeTab(ByVal MoveTo As Common.ChangeTabTo)
+    Public Sub ChangeTab(ByVal MoveTo As Common.ChangeTabTo) Implements IWorksheetControl.ChangeTab
         SelectedWorkSheet().ChangeTab(MoveTo)
     End Sub
 
