@@ -605,7 +605,7 @@ Public Class FinancesExpense
     ''' </summary>
     Default Public ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal SubObjName2 As String, ByVal FieldName As String) As String
         Get
-            If SubObjName1 = "Total" Then Return Manager_.PrintBO.GetPrintAmount(TotalExpensesAmt_)
+            If SubObjName1 = "Total" OrElse SubObjName1 = "" Then Return Manager_.PrintBO.GetPrintAmount(TotalExpensesAmt_)
             If SubObjName1 = "OtherExp" Then Return OtherExp_(SubObjName2, FieldName)
             Dim Group As Object = CallByName(Me, SubObjName1, CallType.Get)
             If SubObjName2.Contains("Vehicle") Then Group = CallByName(Group, SubObjName2, CallType.Get) : SubObjName2 = FieldName : FieldName = "Amount"
