@@ -43,6 +43,9 @@ namespace Infragistics.Win.UltraWinGrid
         public SummaryDisplayAreas SummaryDisplayArea { get; set; }
         public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
         public DefaultableBoolean WrapHeaderText { get; set; }
+        public Appearance SummaryFooterAppearance { get; } = new Appearance();
+        public Appearance SummaryFooterCaptionAppearance { get; } = new Appearance();
+        public Appearance SummaryValueAppearance { get; } = new Appearance();
     }
 
     public class BandsCollection : IEnumerable
@@ -79,6 +82,8 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridOverride Override { get; } = new UltraGridOverride();
         public bool Hidden { get; set; }
         public bool ColHeadersVisible { get; set; } = true;
+        /// <summary>The columns the rows are sorted by (those with a sort indicator).</summary>
+        public List<UltraGridColumn> SortedColumns { get { return Columns.list_.FindAll(c => c.SortIndicator == SortIndicator.Ascending || c.SortIndicator == SortIndicator.Descending); } }
     }
 
     public class ColumnsCollection : IEnumerable
@@ -93,15 +98,24 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Exists(string key) { return Find(key) != null; }
         /// <summary>An unbound column: its cells hold their own values.</summary>
         public UltraGridColumn Add(string key) { return Add(key, key); }
-        public UltraGridColumn Add(string key, string caption)
+        public UltraGridColumn Add(string key, string caption) { return Insert(list_.Count, key, caption); }
+        public UltraGridColumn Insert(int index, string key) { return Insert(index, key, key); }
+        UltraGridColumn Insert(int index, string key, string caption)
         {
             var c = new UltraGridColumn(band_, key, null);
             c.Header.Caption = caption;
-            list_.Add(c);
+            list_.Insert(index, c);
             band_.Layout.grid_?.LayoutChanged();
             return c;
         }
-        public IEnumerator GetEnumerator() { return list_.GetEnumerator(); }
+        /// <summary>Removes an unbound column.</summary>
+        public void Remove(string key)
+        {
+            list_.Remove(this[key]);
+            band_.Layout.grid_?.LayoutChanged();
+        }
+        public ColumnEnumerator GetEnumerator() { return new ColumnEnumerator(list_); }
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
     }
 
     public class UltraGridColumn
@@ -144,6 +158,8 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean CellMultiLine { get; set; }
         public DefaultableBoolean AllowRowSummaries { get; set; }
         public object Tag { get; set; }
+        public bool TabStop { get; set; } = true;
+        public Appearance CellButtonAppearance { get; } = new Appearance();
 
         /// <summary>Text of a value as a cell of this column shows it: the value list's display text, else Format.</summary>
         internal string FormatValue(object value)
@@ -163,6 +179,17 @@ namespace Infragistics.Win.UltraWinGrid
                         return item.DisplayText;
             return null;
         }
+    }
+
+    public class ColumnEnumerator : IEnumerator
+    {
+        readonly List<UltraGridColumn> list_;
+        int index_ = -1;
+        internal ColumnEnumerator(List<UltraGridColumn> list) { list_ = new List<UltraGridColumn>(list); }
+        public UltraGridColumn Current { get { return list_[index_]; } }
+        object IEnumerator.Current { get { return Current; } }
+        public bool MoveNext() { return ++index_ < list_.Count; }
+        public void Reset() { index_ = -1; }
     }
 
     public class ColumnHeader

@@ -233,6 +233,7 @@ namespace Infragistics.Win.UltraWinGrid
         public bool Hidden { get { return hidden_; } set { hidden_ = value; Row.Band.Layout.grid_?.DataChanged(); } }
         public object Tag { get; set; }
         public Appearance Appearance { get; } = new Appearance();
+        public Appearance ButtonAppearance { get; } = new Appearance();
         object valueList_;
         public object ValueList { get { return valueList_ ?? Column.ValueList; } set { valueList_ = value; Row.Band.Layout.grid_?.DataChanged(); } }
         ColumnStyle style_;

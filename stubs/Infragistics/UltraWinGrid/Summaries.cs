@@ -30,6 +30,11 @@ namespace Infragistics.Win.UltraWinGrid
             return Add(null, type, null, sourceColumn, SummaryPosition.UseSummaryPositionColumn, sourceColumn);
         }
 
+        public SummarySettings Add(string key, SummaryType type, UltraGridColumn sourceColumn, SummaryPosition position)
+        {
+            return Add(key, type, null, sourceColumn, position, sourceColumn);
+        }
+
         public SummarySettings Add(string key, SummaryType type, ICustomSummaryCalculator calculator, UltraGridColumn sourceColumn,
                                    SummaryPosition position, UltraGridColumn positionColumn)
         {
