@@ -201,9 +201,9 @@ Partial Public Class Application
             End If
 
             ' An empty attorney name is taken as first run. The settings form is forced open
-            ' on the Admin tab in save-only mode.
+            ' on the Email Setup tab in save-only mode.
             If moDataProvider_.CaseManager.DefaultSettingsBO.AttName.Trim.Length = 0 Then
-                ShowFirmSettings(True, DefSettingsTabs.Admin)
+                ShowFirmSettings(True, DefSettingsTabs.tbEmail)
             End If
 
             ' The previous and next menu entries are requested only after the menus above
@@ -353,7 +353,7 @@ Partial Public Class Application
                          ByVal messageArgs As Item)
         'handle messagees..
         If messageId = "ShowDefaultSettings" Then
-            ShowFirmSettings(False, DefSettingsTabs.Attorney)
+            ShowFirmSettings(False, DefSettingsTabs.tbConfig)
         ElseIf messageId = "UpdWarningClickeRd" Then
             Dim bCancel As Boolean = False
             AskForSaveChanges(bCancel)
@@ -488,7 +488,7 @@ Partial Public Class Application
                     Cursor.Current = Cursors.Default
                 End Try
             Case FirmSettings
-                ShowFirmSettings(False, DefSettingsTabs.Admin)
+                ShowFirmSettings(False, DefSettingsTabs.tbConfig)
             Case mnuAbout
                 Try
                     With New ElbeZa.SupportNY.About
@@ -532,7 +532,7 @@ Partial Public Class Application
                     ' If the form is not in the startup folder, nothing happens and no message
                     ' is shown.
                     If System.IO.File.Exists(sFileName_) Then
-                        Dim objEmail As New Email.Email(sFileName_, moDataProvider_.CaseManager, Email.Email.EmailDocType.SupportNYLite)
+                        Dim objEmail As New Email.Email(sFileName_, moDataProvider_.CaseManager, Email.Email.EmailDocType.Lite)
                         objEmail.ShowDialog()
                     End If
                 Catch ex As Exception
@@ -1035,7 +1035,7 @@ Partial Public Class Application
 
         aPlugin = Registrar.Instance.GetPlugin("ElbeZa.SupportNY.Explorer")
         If Not aPlugin Is Nothing Then
-            aPlugin.RefreshPlugin()
+            aPlugin.RefreshPlugin(Nothing)
         End If
     End Sub
 

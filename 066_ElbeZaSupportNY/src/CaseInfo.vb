@@ -72,8 +72,8 @@ Public Overrides Function StartPlugin(ByVal data As Object) As Integer
 		
 		InitControls()
 		RefreshMainGrpItems()
-		Dim FirstItemKey As String = CaseInfoSection.CaseInfoGeneral.ToString
-		' This relies on the data holding a row whose CaseInfoNavDTID equals the CaseInfoGeneral
+		Dim FirstItemKey As String = CaseInfoSection.CaseInfo.ToString
+		' This relies on the data holding a row whose CaseInfoNavDTID equals the CaseInfo
 		' name, because item keys come from that column.
 		ExpBarNav_.Groups(NavGrp.Main.ToString).Items(FirstItemKey).Checked = True
 	Else

@@ -73,6 +73,12 @@ Public Class clsMain
         Return ""
     End Function
 
+    ''' <summary>The path of an update the service marks as required; only a licensed install asks.</summary>
+    Public Function GetHardUpdatePath() As String
+        If Not IsPracticeValid(EZSupNYModules.SupportNY) Then Return ""
+        Return New Net.WebClient().DownloadString(My.Settings.EzSupportNYKey_wsProductUpdate_ProductUpdate & "/GetHardUpdate?app=SupportNY").Trim
+    End Function
+
     Friend Sub GetSetupCodeInfo(ByRef ProdID As String, ByRef Owner As String, ByRef Serial As String, ByRef Key As String)
         Using rk As RegistryKey = Registry.CurrentUser.OpenSubKey(SetupKeyName, False)
             If rk Is Nothing Then Return
