@@ -180,7 +180,7 @@ Partial Public Class Application
             sBar_ = CType(Registrar.Instance.GetPlugin("ElbeZa.SupportNY.StatusBar"), IStatusBar)
 
             ' get our data
-            Data.DataManager.Instance()
+            SupportNY.Data.DataManager.Instance()
             moDataProvider_ = CType(Registrar.Instance.GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), Data.IDataProvider)
 
             ' This needs moDataProvider_ for IsAppActive and sBar_ for the status text, so it

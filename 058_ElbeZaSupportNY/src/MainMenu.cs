@@ -79,10 +79,21 @@ namespace ElbeZa.SupportNY
 		/// <summary>The menu entry or toolbar button with this key, or null.</summary>
 		private ToolStripItem Find(string key)
 		{
-			ToolStripItem[] found = menuStrip_.Items.Find(key, true);
-			if (found.Length > 0) return found[0];
-			found = toolStrip_.Items.Find(key, false);
-			return found.Length > 0 ? found[0] : null;
+			List<ToolStripItem> found = FindAll(menuStrip_.Items, key);
+			return found.Count > 0 ? found[0] : toolStrip_.Items[key];
+		}
+
+		/// <summary>The menu entries with this key, at any depth.</summary>
+		private static List<ToolStripItem> FindAll(ToolStripItemCollection items, string key)
+		{
+			List<ToolStripItem> found = new List<ToolStripItem>();
+			foreach (ToolStripItem item in items)
+			{
+				if (string.Equals(item.Name, key, StringComparison.OrdinalIgnoreCase)) found.Add(item);
+				ToolStripDropDownItem menu = item as ToolStripDropDownItem;
+				if (menu != null) found.AddRange(FindAll(menu.DropDownItems, key));
+			}
+			return found;
 		}
 
 		private ToolStripMenuItem FindMenu(string key)
@@ -236,11 +247,11 @@ namespace ElbeZa.SupportNY
 
 		private void Visible(string key, bool value, bool enabled)
 		{
-			foreach (ToolStripItem item in menuStrip_.Items.Find(key, true))
+			foreach (ToolStripItem item in FindAll(menuStrip_.Items, key))
 			{
 				if (enabled) item.Enabled = value; else item.Visible = value;
 			}
-			foreach (ToolStripItem item in toolStrip_.Items.Find(key, false))
+			foreach (ToolStripItem item in FindAll(toolStrip_.Items, key))
 			{
 				if (enabled) item.Enabled = value; else item.Visible = value;
 			}
