@@ -100,7 +100,6 @@ Public Class SpousalWS
       Me.AgreedAmount_ = New SupportNYNumericAmount(Manager)
 
       Me.NumOfChildren_ = New SupportNYNumericAmount(Manager)
-      Me.NumOfChildren_.Amount = 0
 
       ' Both parties must exist before SetPayeePayor runs, because it reads their NetIncome.
       Me.PlaintiffBO_ = New Plaintiff(Manager, Me)
@@ -112,6 +111,8 @@ Public Class SpousalWS
       Me.BasicInfo_ = New BasicInfo(Manager, Me)
          Me.ChildSupportBO_ = New ChildSupport(Me.Manager_, Me)
       Me.SpousalSupportBO_ = New SpousalSupport(Me.Manager_, Me)
+      ' Set once the child support exists, since a change outside loading recalculates it.
+      Me.NumOfChildren_.Amount = 0
 
       Me.WarningBO_ = New SpousalWarningData(Manager, Me)
 
