@@ -140,7 +140,7 @@ Public MustInherit Class BaseEzSuppNYFile
         If cisNode IsNot Nothing Then
             ' The cis element must carry ezsupportstate with the value "NY"; a missing
             ' attribute or any other state is rejected with the same exception.
-            StateNode = cisNode.Attributes.Item("ezsupportstate")
+            StateNode = cisNode.Attributes.GetNamedItem("ezsupportstate")
             If StateNode Is Nothing Then
                 Throw New System.Exception("Invalid EZSupport File.")
             Else
