@@ -146,10 +146,14 @@ Public Module Common
         Wife = 2
     End Enum
 
+    ''' <summary>
+    ''' The attorney's own party: GeneralInfo sets Plaintiff when it is the husband and Defendent
+    ''' when it is the wife, and the SupportNYlite import reads Husband.
+    ''' </summary>
     Public Enum AttorneyParty
         Plaintiff = 1
+        Husband = 1
         Defendent = 2
-        Husband = 3
     End Enum
 
     Public Enum BasisVenue
