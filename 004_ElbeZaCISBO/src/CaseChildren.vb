@@ -1,4 +1,4 @@
-Imports ElbeZa.CIS.BO.Common
+Imports ElbeZa.CIS.Common
 
 ''' <summary>
 ''' This class holds the children of one case in a single table. Children of this relationship

@@ -260,9 +260,9 @@ Public MustInherit Class CaseInfoParty
                         Case "Locality"
                             strValue = RetLocality(Locality)
                         Case "VBirthAddress"
-                            strValue = BirthAddressBO_.Display(Common.AddressCombinedType.Vertical)
+                            strValue = BirthAddressBO_(Common.AddressCombinedType.Vertical)
                         Case "HBirthAddress"
-                            strValue = BirthAddressBO_.Display(Common.AddressCombinedType.Horizontal)
+                            strValue = BirthAddressBO_(Common.AddressCombinedType.Horizontal)
                         Case "BirthState"
                             strValue = BirthAddressBO_.State
                         Case Else

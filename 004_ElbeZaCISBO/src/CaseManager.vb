@@ -785,7 +785,7 @@ Public Class CaseManager
            End With
 	End Sub
 
-       Private Sub CreateAssetsLiabilitiesItems(ByVal NodeType As AssetLiability)
+       Friend Sub CreateAssetsLiabilitiesItems(ByVal NodeType As AssetLiability)
            Dim sNodeName As String = ""
            Dim config As DataTable = Nothing
            Dim sNotes As String = ""

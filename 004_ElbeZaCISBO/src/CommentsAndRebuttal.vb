@@ -283,11 +283,11 @@ Public Class CommentsAndRebuttal
                 Case CSOWas
                     ' The stored Integer is read as the enum. Each checkbox field gets "True" or
                     ' "False", and any other flag value leaves both "False".
-                    Dim CSO_Flag As BO.Common.ChildSupportOrderFlagType = ChildSupportOrderFlag
-                    Data = (CSO_Flag = BO.Common.ChildSupportOrderFlagType.IsPrinted).ToString()
+                    Dim CSO_Flag As Common.ChildSupportOrderFlagType = ChildSupportOrderFlag
+                    Data = (CSO_Flag = Common.ChildSupportOrderFlagType.IsPrinted).ToString()
                 Case CSOWasNot
-                    Dim CSO_Flag As BO.Common.ChildSupportOrderFlagType = ChildSupportOrderFlag
-                    Data = (CSO_Flag = BO.Common.ChildSupportOrderFlagType.IsNotPrinted).ToString()
+                    Dim CSO_Flag As Common.ChildSupportOrderFlagType = ChildSupportOrderFlag
+                    Data = (CSO_Flag = Common.ChildSupportOrderFlagType.IsNotPrinted).ToString()
             End Select
             Return Data
         End Get

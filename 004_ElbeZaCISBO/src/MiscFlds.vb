@@ -1293,10 +1293,10 @@ Public MustInherit Class PartyBase
 
                 Case "FullAddress", _
                     "VAddress"
-                    Return Address.Item(Common.AddressCombinedType.NamePlusVAddress)
+                    Return Address(Common.AddressCombinedType.NamePlusVAddress)
 
                 Case "HAddress"
-                    Return Address.Item(Common.AddressCombinedType.NamePlusHAddress)
+                    Return Address(Common.AddressCombinedType.NamePlusHAddress)
 
                 Case "address1", "Address"
                     Return Address.Address1
@@ -1367,7 +1367,7 @@ Public MustInherit Class PartyBase
             End If
 
             ''Appends the address.
-            Dim adrss As String = Address.Item(CombinedType)
+            Dim adrss As String = Address(CombinedType)
             ' The Trim calls only decide whether a part counts as present and where separators
             ' go. The parts themselves are appended untrimmed. With name "N" and address text
             ' "A", the H type gives "N, A" and the V type gives "N", CR LF, "A". With a blank
@@ -1564,7 +1564,7 @@ Public Class PartyInfo
                     ' The same "FullAddress" tag means different layouts in different classes.
                     ' Here it uses the H combination, while PartyBase maps "FullAddress" to
                     ' the V combination.
-                    GetFieldData = Address.Item(Common.AddressCombinedType.NamePlusHAddress)
+                    GetFieldData = Address(Common.AddressCombinedType.NamePlusHAddress)
             End Select
 
             ' Name_ starts as "", so a known tag normally returns text. Only a tag matching no

@@ -241,7 +241,7 @@ Public Class PartC1
         End With
     End Sub
 
-    Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
         Get
             Dim Result As String = Nothing
             ' An empty sub-object name selects this object's own fields.

@@ -278,7 +278,7 @@ Public Class PartC2
     ''' the other names hand the request to the matching amount pair. An unknown tag or
     ''' SubObjName leaves the result Nothing and throws.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
         Get
             Dim s As String = Nothing
             Select Case SubObjName

@@ -314,7 +314,7 @@ Public Class PartC3
     ''' MinValue. Money figures print as whole dollars with thousands separators, so 4300
     ''' becomes "$4,300". An unknown tag or SubObjName1 throws.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal SubObjName2 As String, ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal SubObjName1 As String, ByVal SubObjName2 As String, ByVal FieldName As String) As String
         Get
             Dim s As String = Nothing
             Select Case SubObjName1

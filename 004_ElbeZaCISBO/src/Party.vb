@@ -1,6 +1,6 @@
 Imports System.Xml
 Imports System.Windows.Forms
-Imports ElbeZa.CIS.BO.Common
+Imports ElbeZa.CIS.Common
 
 ''' <summary>
 ''' This is one parent's worksheet data. Subclasses supply the combined-income and cost figures
@@ -57,7 +57,7 @@ Public MustInherit Class Party
 	Private WithEvents AGIAdjustment_ As AGIAdjustments
 	Private WithEvents AlimonyRecd_ As CISCalcAmount
 
-	Private MaritalFilingStatus_ As Integer = BO.Common.MaritalFilingType.Single
+	Private MaritalFilingStatus_ As Integer = Common.MaritalFilingType.Single
 	Private TaxMethod_ As Integer
 	Private AutoCalcAllowence_ As Boolean = True
 
@@ -185,13 +185,13 @@ Public MustInherit Class Party
 					' the method is switched. Other is never changed. The field is set
 					' directly, so TaxMethodChanged is not raised for this switch.
 					Select Case MaritalFilingStatus_
-						Case BO.Common.MaritalFilingType.Single
-							If TaxMethod = BO.Common.TaxMethodType.CirE Then
-								TaxMethod_ = BO.Common.TaxMethodType.IXH
+						Case Common.MaritalFilingType.Single
+							If TaxMethod = Common.TaxMethodType.CirE Then
+								TaxMethod_ = Common.TaxMethodType.IXH
 							End If
-						Case BO.Common.MaritalFilingType.MarriedJointly, BO.Common.MaritalFilingType.MarriedSeparately
-							If TaxMethod = BO.Common.TaxMethodType.IXH Then
-								TaxMethod_ = BO.Common.TaxMethodType.CirE
+						Case Common.MaritalFilingType.MarriedJointly, Common.MaritalFilingType.MarriedSeparately
+							If TaxMethod = Common.TaxMethodType.IXH Then
+								TaxMethod_ = Common.TaxMethodType.CirE
 							End If
 					End Select
 
@@ -407,21 +407,21 @@ Public MustInherit Class Party
 	End Sub
 
 	Friend Sub CalculateFedStateLocalTaxWH()
-		Dim TMethod As BO.Common.TaxMethodType = BO.Common.TaxMethodType.CirE
+		Dim TMethod As Common.TaxMethodType = Common.TaxMethodType.CirE
 
-		TMethod = CType(TaxMethod, BO.Common.TaxMethodType)
+		TMethod = CType(TaxMethod, Common.TaxMethodType)
 		' Only IXH and CirE compute the withheld amount. Under Other, the entered amount is
 		' left as it is.
 		Select Case TMethod
-			Case BO.Common.TaxMethodType.IXH
+			Case Common.TaxMethodType.IXH
 				Dim Amt As Integer = 0
 				Amt = GetIXHTaxWH()
 				AGIAdjustment_.UpdateIncometaxWithheld(Amt)
-			Case BO.Common.TaxMethodType.CirE
+			Case Common.TaxMethodType.CirE
 				Dim Amt As Integer = 0
 				Amt = GetCirETaxWH()
 				AGIAdjustment_.UpdateIncometaxWithheld(Amt)
-			Case BO.Common.TaxMethodType.Other
+			Case Common.TaxMethodType.Other
 			Case Else
 		End Select
 
@@ -582,11 +582,11 @@ Public MustInherit Class Party
 			' CirE.
 			Select Case .MaritalFilingStatus
 
-				Case BO.Common.MaritalFilingType.MarriedJointly
+				Case Common.MaritalFilingType.MarriedJointly
 					TotalAllow += 1
 
-				Case BO.Common.MaritalFilingType.MarriedSeparately
-					If .TaxMethod = BO.Common.TaxMethodType.CirE Then
+				Case Common.MaritalFilingType.MarriedSeparately
+					If .TaxMethod = Common.TaxMethodType.CirE Then
 						TotalAllow += 1
 					End If
 
@@ -600,7 +600,7 @@ Public MustInherit Class Party
 		' Adjust for the number of children and income.
 
 		Select Case MaritalFilingStatus
-			Case BO.Common.MaritalFilingType.MarriedJointly
+			Case Common.MaritalFilingType.MarriedJointly
 
 				' Below the lower threshold, each child counts twice, less 1 when there are 3
 				' or more children. Between the thresholds, each child counts once, plus 1 at
@@ -662,16 +662,16 @@ Public MustInherit Class Party
 		With Me
 			Select Case .MaritalFilingStatus
 
-				Case BO.Common.MaritalFilingType.MarriedJointly
+				Case Common.MaritalFilingType.MarriedJointly
 					TotalAllow = 2
 
-				Case BO.Common.MaritalFilingType.Single
+				Case Common.MaritalFilingType.Single
 					TotalAllow = 1
 
-				Case BO.Common.MaritalFilingType.MarriedSeparately
+				Case Common.MaritalFilingType.MarriedSeparately
 					TotalAllow = 1
 
-					If .TaxMethod = BO.Common.TaxMethodType.CirE Then
+					If .TaxMethod = Common.TaxMethodType.CirE Then
 						TotalAllow = 2
 					End If
 			End Select
@@ -843,7 +843,7 @@ Public MustInherit Class Party
 			Dim RetStr As String = Nothing
 			' This local shadows the TaxMethod property, which is why the property is read
 			' through Me.
-			Dim TaxMethod As BO.Common.TaxMethodType
+			Dim TaxMethod As Common.TaxMethodType
 
 			Select Case FieldName
 				'A) Income
@@ -906,18 +906,18 @@ Public MustInherit Class Party
 
 					'C) Other Information
 				Case Marital
-					RetStr = Manager_.PrintBO.GetMaritalFilingDesc(CType(MaritalFilingStatus, BO.Common.MaritalFilingType))
+					RetStr = Manager_.PrintBO.GetMaritalFilingDesc(CType(MaritalFilingStatus, Common.MaritalFilingType))
 				Case Tax_IXH
-					TaxMethod = CType(Me.TaxMethod, BO.Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = BO.Common.TaxMethodType.IXH)
+					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
+					RetStr = CBool(TaxMethod = Common.TaxMethodType.IXH)
 				Case Tax_CirE
-					TaxMethod = CType(Me.TaxMethod, BO.Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = BO.Common.TaxMethodType.CirE)
+					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
+					RetStr = CBool(TaxMethod = Common.TaxMethodType.CirE)
 				Case Tax_Other
-					TaxMethod = CType(Me.TaxMethod, BO.Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = BO.Common.TaxMethodType.Other)
+					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
+					RetStr = CBool(TaxMethod = Common.TaxMethodType.Other)
 				Case "TaxMethod"
-					RetStr = Manager_.PrintBO.GetTaxMethodDesc(CType(Me.TaxMethod, BO.Common.TaxMethodType))
+					RetStr = Manager_.PrintBO.GetTaxMethodDesc(CType(Me.TaxMethod, Common.TaxMethodType))
 				Case SelfEmpTaxHalf_Year
 					RetStr = ZeroAmountToBlank(CDbl(YearlyHalfSelfEmploymentTax))
 
@@ -938,8 +938,8 @@ Public MustInherit Class Party
 				' This field is blank unless the method is IXH.
 				Case "ComTaxIXH"
 					RetStr = ""
-					TaxMethod = CType(Me.TaxMethod, BO.Common.TaxMethodType)
-					If TaxMethod = BO.Common.TaxMethodType.IXH Then
+					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
+					If TaxMethod = Common.TaxMethodType.IXH Then
 						RetStr = AGIAdjustment.IncometaxWithheld.GetPrintAmount
 					End If
 
@@ -955,10 +955,10 @@ Public MustInherit Class Party
 	''' </summary>
 	Private Function GetCirEPrintValue(ByVal PType As PrintTaxType) As String
 		Dim RetVal As String = ""
-		Dim TaxMethod As BO.Common.TaxMethodType
+		Dim TaxMethod As Common.TaxMethodType
 
-		TaxMethod = CType(Me.TaxMethod, BO.Common.TaxMethodType)
-		If TaxMethod = BO.Common.TaxMethodType.CirE Then
+		TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
+		If TaxMethod = Common.TaxMethodType.CirE Then
 			Select Case PType
 				Case PrintTaxType.FICA
 					RetVal = ZeroAmountToBlank(GetCirEFICATax())

@@ -1656,7 +1656,7 @@ Public Class Print
                         ' "wspb" is the only worksheet tag that uses both sub-object names, so
                         ' it needs the four-piece form "wspb.X.Y.Field". With three pieces,
                         ' SubObjName2 reaches Item as "".
-                        ReturnValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet().Item(SubObjName1, SubObjName2, FieldName)
+                        ReturnValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet().GetFieldData(SubObjName1, FieldName)
 
                     Case WifeInfo
                         ' The wife's data follows the party role. When PlaintiffIs is

@@ -471,7 +471,7 @@ Public Class Share
         End With
     End Sub
 
-    Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
         Get
             ' An unknown field name returns Nothing.
             Dim Field_Data As String = Nothing

@@ -215,7 +215,7 @@ Public Class Sole
     End Sub
 
 
-    Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
         Get
             Dim Field_Data As String = Nothing
             With Me

@@ -1,7 +1,7 @@
 #Region " TaxReturn "
 Imports System.IO
 Imports CIS200
-Imports ElbeZa.Data.IDataServer
+Imports ElbeZa.Data
 
 ''' <summary>
 ''' Nine deduction lines, A to I, with a summed total, field lookup for display and XML saving.

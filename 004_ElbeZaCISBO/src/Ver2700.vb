@@ -1,4 +1,4 @@
-Imports ElbeZa.CIS.BO.Common
+Imports ElbeZa.CIS.Common
 
 ''' <summary>
 ''' Reads case files stored in layout 2700. Loaders defined here replace the base versions for
@@ -451,7 +451,7 @@ Public Class Ver2700
                     ' Converting text to the enum goes through its numeric value, so GroupID
                     ' must be numeric text. The conversion does not check that the number is a
                     ' defined member.
-                    id = CType(node.Attributes.GetNamedItem("GroupID").Value, BO.Common.AssetGroup)
+                    id = CType(node.Attributes.GetNamedItem("GroupID").Value, Common.AssetGroup)
 
                     View = .GetDataView(id)
                     ' The row is added under the group given by GroupID, then its columns are
@@ -484,7 +484,7 @@ Public Class Ver2700
                 For i As Long = CLng(0) To CLng(ChildNodeCount - 1)
 
                     node = LiabilityNode.ChildNodes(CInt(i))
-                    id = CType(node.Attributes.GetNamedItem("GroupID").Value, BO.Common.AssetGroup)
+                    id = CType(node.Attributes.GetNamedItem("GroupID").Value, Common.AssetGroup)
 
                     View = .GetDataView(id)
                     Row = .AddNew(id)

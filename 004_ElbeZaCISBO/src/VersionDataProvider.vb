@@ -202,7 +202,7 @@ Public Class VersionDataProvider
     End Function
 
 
-    Friend Function GetCirETax(ByVal Income As Integer, ByVal MaritalStaus As BO.Common.MaritalFilingType, ByVal FedFlag As Boolean) As Integer
+    Friend Function GetCirETax(ByVal Income As Integer, ByVal MaritalStaus As Common.MaritalFilingType, ByVal FedFlag As Boolean) As Integer
         Dim FedTax As Double = 0.0
         Dim CirETaxCriteria As String = ""
         Dim CirETaxDV As DataView = Nothing
@@ -217,10 +217,10 @@ Public Class VersionDataProvider
             CirETaxCriteria = CirETaxCriteria & " AND (FEDFlag = " & False & ") "
         End If
 
-        If MaritalStaus = BO.Common.MaritalFilingType.IsMarriedJointly Then
+        If MaritalStaus = Common.MaritalFilingType.IsMarriedJointly Then
             CirETaxCriteria = CirETaxCriteria & " AND WithHoldStatusID = " & MaritalStaus
         Else
-            CirETaxCriteria = CirETaxCriteria & " AND WithHoldStatusID = " & BO.Common.MaritalFilingType.IsSingle
+            CirETaxCriteria = CirETaxCriteria & " AND WithHoldStatusID = " & Common.MaritalFilingType.IsSingle
         End If
 
 

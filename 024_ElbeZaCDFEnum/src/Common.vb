@@ -71,6 +71,8 @@ Public Class CDFEnum
     Public Enum DistributionType
         Amount = 1
         Percent = 2
+        PadOwingToSpouse = 3
+        PerOfNetAmt = 4
     End Enum
 
     Public Enum PartyType
@@ -227,6 +229,8 @@ Public Class CDFEnum
         v3000 = 3000 '2004/4/1, CDF version 3.0
         'define latest export version here
         CurrentExportVersion = 3000
+        Ver200 = v2200
+        Ver300 = v3000
     End Enum
 
     Public Enum ImportExport
@@ -373,6 +377,14 @@ Public Class CDFEnum
         EffectuatingDistributionTypeID
         HusbandEffectDistribAmt
         WifeEffectDistribAmt
+        AssetGroupID
+        OwnerID
+        OriginalValue
+        EvaluationDate
+        DistributionType
+        DistributionPercent
+        EquitableDistribuionAmt
+        ReconciliationType
     End Enum
 #End Region
 

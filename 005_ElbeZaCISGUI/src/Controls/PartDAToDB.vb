@@ -1,7 +1,7 @@
 Imports ElbeZa.CIS.GUI.Common
 Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.BO.Common
+Imports ElbeZa.CIS.Common
 
 Namespace Controls
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
