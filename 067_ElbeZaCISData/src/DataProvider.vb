@@ -1,5 +1,5 @@
 Imports ElbeZa.CIS.Common
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.BO
 
 ''' <summary>
@@ -678,7 +678,7 @@ Public Class DataProvider
     ' Gets a list of CISAttachements Nav Data
     '------------------------------------------------------------------------------------------------
     Function GetCISAttachmentsNavData() As DataTable Implements IDataProvider.GetCISAttachmentsNavData
-        ' IDs are the CISAttachmentsSection names "Section1" to "Section5", in display order.
+        ' IDs are the CISAttachmentsSection names that the attachments plugin looks up, in display order.
         Dim dt As DataTable = New DataTable("CisAttachmentsNavDT")
         Dim dr As DataRow
 
@@ -688,28 +688,28 @@ Public Class DataProvider
         End With
 
         dr = dt.NewRow
-        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Section1.ToString
+        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Litigant.ToString
         dr.Item("Description") = "Confidential Litigant Sheet"
         dt.Rows.Add(dr)
 
         dr = dt.NewRow
-        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Section2.ToString
+        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Insurance.ToString
         dr.Item("Description") = "Insurance Certification"
         dt.Rows.Add(dr)
 
         dr = dt.NewRow
-        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Section3.ToString
+        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.PriorAction.ToString
         dr.Item("Description") = "Prior/Pending Family Actions"
         dt.Rows.Add(dr)
 
         dr = dt.NewRow
-        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Section4.ToString
+        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.EmpBenefits.ToString
         dr.Item("Description") = "Employment Benefit Summary"
         dt.Rows.Add(dr)
 
 
         dr = dt.NewRow
-        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Section5.ToString
+        dr.Item("CisAttachmentsNavDTID") = CISAttachmentsSection.Commisions.ToString
         dr.Item("Description") = "Commissions/Bonuses Not Included"
         dt.Rows.Add(dr)
 
