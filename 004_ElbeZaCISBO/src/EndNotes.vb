@@ -31,7 +31,7 @@ Public Class EndNotes
         End Set
     End Property
 
-    Friend ReadOnly Property DataTable() As System.Data.DataTable
+    Public ReadOnly Property DataTable() As System.Data.DataTable
         Get
             Return table_
         End Get

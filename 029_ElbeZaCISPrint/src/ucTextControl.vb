@@ -597,10 +597,10 @@ Partial Public Class ucTextControl
                     End If
 
 
-                    .GetItem(StartRowNum, 1).Text = Manager_.PartA.Children.GetFieldData(dv(I), "FullName")
-                    .GetItem(StartRowNum, 2).Text = Manager_.PartA.Children.GetFieldData(dv(I), "Address")
-                    .GetItem(StartRowNum, 3).Text = Manager_.PartA.Children.GetFieldData(dv(I), "DOB")
-                    .GetItem(StartRowNum, 4).Text = Manager_.PartA.Children.GetFieldData(dv(I), "ResideWith")
+                    .GetItem(StartRowNum, 1).Text = Manager_.PartA.Children(dv(I), "FullName")
+                    .GetItem(StartRowNum, 2).Text = Manager_.PartA.Children(dv(I), "Address")
+                    .GetItem(StartRowNum, 3).Text = Manager_.PartA.Children(dv(I), "DOB")
+                    .GetItem(StartRowNum, 4).Text = Manager_.PartA.Children(dv(I), "ResideWith")
 
                     rowAdded = True
 
@@ -1158,12 +1158,12 @@ Partial Public Class ucTextControl
                     If (FirstTime) Then
                         ChildTable.Rows.Add(TXTextControl.TableAddPosition.After, 1)
                     End If
-                    .GetItem(lastRecordRowNum, 1).Text = Manager_.PartA.Children.GetFieldData(dv(I), "LastFirstAndMidName").ToString()
-                    .GetItem(lastRecordRowNum, 2).Text = Manager_.PartA.Children.GetFieldData(dv(I), "DOB")
-                    .GetItem(lastRecordRowNum, 3).Text = Manager_.PartA.Children.GetFieldData(dv(I), "Race")
-                    .GetItem(lastRecordRowNum, 4).Text = Manager_.PartA.Children.GetFieldData(dv(I), "Sex")
-                    .GetItem(lastRecordRowNum, 5).Text = Manager_.PartA.Children.GetFieldData(dv(I), "SSN")
-                    .GetItem(lastRecordRowNum, 6).Text = Manager_.PartA.Children.GetFieldData(dv(I), "PlaceOfBirth")
+                    .GetItem(lastRecordRowNum, 1).Text = Manager_.PartA.Children(dv(I), "LastFirstAndMidName").ToString()
+                    .GetItem(lastRecordRowNum, 2).Text = Manager_.PartA.Children(dv(I), "DOB")
+                    .GetItem(lastRecordRowNum, 3).Text = Manager_.PartA.Children(dv(I), "Race")
+                    .GetItem(lastRecordRowNum, 4).Text = Manager_.PartA.Children(dv(I), "Sex")
+                    .GetItem(lastRecordRowNum, 5).Text = Manager_.PartA.Children(dv(I), "SSN")
+                    .GetItem(lastRecordRowNum, 6).Text = Manager_.PartA.Children(dv(I), "PlaceOfBirth")
                     If (lastRecordRowNum > lastneeded) Then
                         FirstTime = True
                     End If

@@ -338,13 +338,18 @@ Public Module Common
         Liabilities
     End Enum
 
-    ''' <summary>The attachment sheets; the names are the navigator keys.</summary>
+    ''' <summary>The attachment sheets: the first five are the navigator keys, the others the print sections.</summary>
     Public Enum CISAttachmentsSection
         Litigant = 1
         Insurance = 2
         PriorAction = 3
         EmpBenefits = 4
         Commisions = 5
+        ConfLitigantSheet = 6
+        InsuranceCertification = 7
+        PriorFamilyActions = 8
+        EmploymentBenefitsSummary = 9
+        CommissionBonusSummary = 10
     End Enum
 
     Public Enum WorksheetsSection
@@ -623,6 +628,11 @@ Public Module Common
     Public Enum PPStatus
         Add = 1
         Edit = 2
+    End Enum
+
+    ''' <summary>The other templates (letters) stored in a case; the code names none.</summary>
+    Public Enum OtherTemplateID
+        None = 0
     End Enum
 
     Public Enum WarningType
@@ -924,6 +934,42 @@ Public Module Common
         End Select
         Return ALOldPartyType.None
     End Function
+    ''' <summary>Asks the user where to save a PDF or RTF file; "" when cancelled. The extension is added when missing.</summary>
+    Public Function GetFileName(ByVal FileType As ExternalFileType, Optional ByVal InitialDirectoryPath As String = "") As String
+        Dim FileExt As String = If(FileType = ExternalFileType.PDF, "pdf", "rtf")
+        Using sf As New SaveFileDialog
+            sf.Filter = If(FileType = ExternalFileType.PDF, "PDF Files (*.pdf)|*.pdf", "Rich Text format (*.rtf)|*.rtf")
+            sf.DefaultExt = FileExt
+            sf.OverwritePrompt = True
+            If InitialDirectoryPath.Trim.Length > 0 Then sf.InitialDirectory = InitialDirectoryPath
+            If sf.ShowDialog <> DialogResult.OK Then Return ""
+            If sf.FileName.EndsWith("." & FileExt, StringComparison.CurrentCultureIgnoreCase) Then Return sf.FileName
+            Return sf.FileName & "." & FileExt
+        End Using
+    End Function
+
+    ''' <summary>The template file of an other template, in the program's Templates folder.</summary>
+    Public Function GetTemplateFullName(ByVal TemplateID As OtherTemplateID) As String
+        Return Application.StartupPath & "\Templates\" & GetTemplateNameWithoutExtension(TemplateID) & ".rtf"
+    End Function
+
+    Public Function GetTemplateNameWithoutExtension(ByVal TemplateID As OtherTemplateID) As String
+        Return TemplateID.ToString
+    End Function
+
+    ''' <summary>The user's own spelling dictionary, beside the CIS data folder.</summary>
+    Public Function GetUserDictionaryFileName() As String
+        Dim Folder As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "ValdaLor\CIS")
+        MakeSureFolderExists(Folder)
+        Return Folder & "\UserDictionary.dic"
+    End Function
+
+    ''' <summary>Asks the CIS Application plugin to show Tools > Default Settings.</summary>
+    Public Sub ShowDefaultSettings()
+        Dim Msg As New ElbeZa.Item("ShowDefaultSettings", "ShowDefaultSettings")
+        Msg.Tag = "ShowDefaultSettings"
+        ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Application").SendMessage("ShowDefaultSettings", Msg)
+    End Sub
 #End Region
 
 End Module

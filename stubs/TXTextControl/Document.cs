@@ -50,6 +50,8 @@ namespace TXTextControl
             if (tx_.SelectionLength > 0) tx_.ReplaceRange(p, tx_.SelectionLength, "", null);
             tx_.Insert(p, data, null, false);
         }
+        public void Save(ref byte[] data, BinaryStreamType type) { string rtf = null; Save(ref rtf, StringStreamType.RichTextFormat); data = RtfFormat.ToBinary(rtf); }
+        public void Load(byte[] data, BinaryStreamType type) => Load(RtfFormat.FromBinary(data), StringStreamType.RichTextFormat);
     }
 
     public class Section
