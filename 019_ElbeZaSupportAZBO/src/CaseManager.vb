@@ -1,6 +1,6 @@
 Option Explicit On 
 
-Imports ElbeZa.Data.IDataServer
+Imports ElbeZa.Data
 Imports ElbeZa.FileSecurity
 Imports System.Xml
 Imports System.IO

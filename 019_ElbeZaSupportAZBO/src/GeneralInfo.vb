@@ -910,7 +910,7 @@ Public Class GeneralInfo
                         Case "MarriageZip"
                             ' The zip is formatted for print here, while the MarriageZip property
                             ' keeps the value as entered.
-                            ReturnValue = GetFormattedZip(MarriageZip)
+                            ReturnValue = (New Address).GetFormattedZip(MarriageZip)
                         Case "MarriageCounty"
                             ReturnValue = MarriageCounty
                         Case "MarriageState"

@@ -785,7 +785,7 @@ Public Class MiscExpenses
     ' Conatins field definitions as to the fields that we can deal of in this 
     ' class.  IF you wish to add a new field, define it here so that the UI 
     ' element can retrieve it.
-    Friend ReadOnly Property GetFieldData( _
+    Default Friend ReadOnly Property GetFieldData( _
            ByVal SubObjName As String, _
            ByVal FieldName As String) As String
         Get

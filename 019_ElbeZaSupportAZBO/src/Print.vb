@@ -858,63 +858,63 @@ Public Class Print
             With Manager_
                 Select Case ObjectName
                     Case Is = CIS
-                        objValue = Manager_.Item(FieldName)
+                        objValue = Manager_.GetFieldData(FieldName)
 
                     Case Is = Print.CourtInfo
-                        objValue = .CourtInfoBO.Item(SubObjName1, FieldName)
+                        objValue = .CourtInfoBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.WifeInfo
-                        objValue = .WifeInfoBO.Item(SubObjName1, FieldName)
+                        objValue = .WifeInfoBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.HusbandInfo
-                        objValue = .HusbandInfoBO.Item(SubObjName1, FieldName)
+                        objValue = .HusbandInfoBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.YourFirm
-                        objValue = .AttorneyInfoBO.Item(SubObjName1, FieldName)
+                        objValue = .AttorneyInfoBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.OtherAtt
-                        objValue = .OtherAttorneyBO.Item(SubObjName1, FieldName)
+                        objValue = .OtherAttorneyBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.CaseChildren
-                        objValue = .ChildrenBO.Item(SubObjName1, FieldName)
+                        objValue = .ChildrenBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.WSBasicInfo
                         ' Every worksheet tag reads the default worksheet; other worksheets in the
                         ' list cannot be reached by a tag.
-                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.BasicInfo.Item(FieldName)
+                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.BasicInfo.GetFieldData(FieldName)
 
                     Case Is = Print.ChildSupWS
-                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.WSCommon.Item(SubObjName1, SubObjName2, FieldName)
+                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.WSCommon.GetFieldData(SubObjName1, SubObjName2, FieldName)
 
                     Case Is = Print.DefaultWS
-                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.Item(FieldName)
+                        objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.GetFieldData(FieldName)
 
                     Case Is = Print.GenInfo
-                        objValue = .GeneralInfoBO.Item(SubObjName1, FieldName)
+                        objValue = .GeneralInfoBO.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.DefWS_Party
                         objValue = .ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.GetPartyData(SubObjName1, SubObjName2, FieldName)
 
                     Case Is = Print.FinBasicInfo
-                        objValue = .FinancesGeneralInfo.Item(SubObjName1, FieldName)
+                        objValue = .FinancesGeneralInfo.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.FinEmpInfo
-                        objValue = .FinancesEmployment.Item(SubObjName1, FieldName)
+                        objValue = .FinancesEmployment.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.FinIncomeInfo
-                        objValue = .FinancesIncome.Item(SubObjName1, SubObjName2, FieldName)
+                        objValue = .FinancesIncome.GetFieldData(SubObjName1, SubObjName2, FieldName)
 
                     Case Is = Print.FinChildExp
-                        objValue = .FinancesChildrensExpense.Item(SubObjName1, FieldName)
+                        objValue = .FinancesChildrensExpense.GetFieldData(SubObjName1, FieldName)
                     Case Is = Print.FinExp
-                        objValue = .FinancesExpense.Item(SubObjName1, SubObjName2, FieldName)
+                        objValue = .FinancesExpense.GetFieldData(SubObjName1, SubObjName2, FieldName)
                     Case Is = Print.AssetDebt
-                        objValue = .AssetDebt.Item(FieldName)
+                        objValue = .AssetDebt.GetFieldData(FieldName)
 
                     Case Is = Print.DebtInfo
                         ' SubObjName1 selects the debt entry, so a debt tag needs three tokens:
                         ' "DebtInfo.<key>.<field>".
-                        objValue = .AssetDebt.Debts(SubObjName1).Item(FieldName)
+                        objValue = .AssetDebt.Debts(.AssetDebt.Debts.GetDataView()(CInt(SubObjName1)), FieldName)
 
                     Case Is = Print.Timer
                         ' Only "Timer.Total" yields a value; any other Timer field leaves objValue
@@ -925,26 +925,26 @@ Public Class Print
                         End If
 
                     Case Is = Print.Misc1
-                        objValue = .MiscParty1.Item(SubObjName1, FieldName)
+                        objValue = .MiscParty1.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.Misc2
-                        objValue = .MiscParty2.Item(SubObjName1, FieldName)
+                        objValue = .MiscParty2.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.Misc3
-                        objValue = .MiscParty3.Item(SubObjName1, FieldName)
+                        objValue = .MiscParty3.GetFieldData(SubObjName1, FieldName)
 
                     Case Is = Print.MiscText
-                        objValue = .MiscTexts.Item(FieldName)
+                        objValue = .MiscTexts.GetFieldData(FieldName)
 
                     Case Is = Print.MiscNum
-                        objValue = .MiscNumbers.Item(FieldName)
+                        objValue = .MiscNumbers.GetFieldData(FieldName)
 
                     Case Is = Print.MiscDate
-                        objValue = .MiscDates.Item(FieldName)
+                        objValue = .MiscDates.GetFieldData(FieldName)
                     Case Is = Print.SupOrd
-                        objValue = .SupportOrderBO.Item(SubObjName1, SubObjName2, FieldName)
+                        objValue = .SupportOrderBO.GetFieldData(SubObjName1, SubObjName2, FieldName)
                     Case Is = Print.SupOrdModif
-                        objValue = .SupportModificationBO.Item(SubObjName1, SubObjName2, FieldName)
+                        objValue = .SupportModificationBO.GetFieldData(SubObjName1, SubObjName2, FieldName)
                 End Select
             End With
 

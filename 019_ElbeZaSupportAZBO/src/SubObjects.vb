@@ -622,7 +622,7 @@ Public Class AutomobileExpenses : Implements INotifyPropertyChanged
     ''' <summary>
     ''' Returns print text for one field tag. An unknown tag throws.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal SubObjName As String, ByVal FieldName As String) As String
         Get
             Dim RetVal As String = Nothing
             Select Case FieldName

@@ -2,7 +2,7 @@ Imports System.Data
 Imports Microsoft.VisualBasic
 
 Imports ElbeZa
-Imports ElbeZa.Data.IDataServer
+Imports ElbeZa.Data
 Imports ElbeZa.SupportAZ.Common
 ''' <summary>
 ''' Builds the warning rows for one worksheet. The rows are rebuilt from the worksheet's current
