@@ -58,7 +58,7 @@ Public Class DataProvider
     ''' This class only stores the flag and never sets or reads it itself, so it changes only
     ''' when callers assign it.
     ''' </summary>
-    Public Property UserChangedData() As Boolean
+    Public Property UserChangedData() As Boolean Implements IDataProvider.UserChangedData
         Get
             Return mbUserChangedData
         End Get
@@ -70,7 +70,7 @@ Public Class DataProvider
     ''' <summary>
     ''' This class only stores the flag. Callers decide when it is set and what it means.
     ''' </summary>
-    Public Property IsAppActive() As Boolean
+    Public Property IsAppActive() As Boolean Implements IDataProvider.IsAppActive
         Get
             Return mbAppActive
         End Get
@@ -83,7 +83,7 @@ Public Class DataProvider
     ''' Returns Nothing until DbServer has been assigned, because the case manager is only
     ''' created in that setter.
     ''' </summary>
-    Public Function CaseManager() As CaseManager
+    Public Function CaseManager() As CaseManager Implements IDataProvider.CaseManager
         Return CaseManagerBO_
     End Function
 
@@ -701,7 +701,7 @@ Public Class DataProvider
     ''' Years are listed newest first. The captions are literal text and do not follow the
     ''' CalYearType member, so adding a year means adding both the enum member and a row here.
     ''' </summary>
-    Public Function GetCalYearList() As DataTable
+    Public Function GetCalYearList() As DataTable Implements IDataProvider.GetCalYearList
         Dim retDT As DataTable = New DataTable
         With retDT
             .Columns.Add("YearID", Type.GetType("System.Int16"))
@@ -932,7 +932,7 @@ Public Class DataProvider
     ''' This list has no -1 blank row and stops at 6, so a value of -1 or above 6 has no
     ''' matching row when bound.
     ''' </summary>
-    Function GetNumOfODDChildrenList() As DataTable
+    Function GetNumOfODDChildrenList() As DataTable Implements IDataProvider.GetNumOfODDChildrenList
         Dim retDT As DataTable = New DataTable
         With retDT
             .Columns.Add("ChildID", Type.GetType("System.Int16"))
@@ -1016,7 +1016,7 @@ Public Class DataProvider
     ''' Rows are added as None, Estimated, Unknown, TBD, so this is the display order whatever
     ''' the ALStatusType values are.
     ''' </summary>
-    Public Function GetStatusList() As DataTable
+    Public Function GetStatusList() As DataTable Implements IDataProvider.GetStatusList
         '*** StatusID, Description
         '*** 0, -
         '*** 1, Estimated
@@ -1048,7 +1048,7 @@ Public Class DataProvider
 
         Return retDT
     End Function
-    Public Function GetDistributionOptionList() As DataTable
+    Public Function GetDistributionOptionList() As DataTable Implements IDataProvider.GetDistributionOptionList
         '*** DistributionOptionID, Description
         '*** 1, Amount
         '*** 2, Percent
@@ -1147,7 +1147,7 @@ Public Class DataProvider
     End Function
 
     '*** Template documet doc section
-    Public Function GetDocFieldGroupList() As DataTable
+    Public Function GetDocFieldGroupList() As DataTable Implements IDataProvider.GetDocFieldGroupList
         ' The rows come back sorted by SortID, so callers can show them in the order they
         ' arrive.
         Dim sql As String = "Select * from FldGroup ORDER BY SortID"
@@ -1162,7 +1162,7 @@ Public Class DataProvider
     End Function
 
     '*** Template documet doc section
-    Public Function GetDocFieldList(ByVal FldGroupID As Guid) As DataTable
+    Public Function GetDocFieldList(ByVal FldGroupID As Guid) As DataTable Implements IDataProvider.GetDocFieldList
         ' Guid.ToString() gives the 36-character form with hyphens, and that text is quoted in
         ' the query. The field rows come back sorted by SortID.
         Dim sql As String = "Select * from TemplateFld WHERE FldGroupID = '" & FldGroupID.ToString() & "' ORDER BY SortID"

@@ -1,0 +1,37 @@
+Imports ElbeZa.Data
+Imports Application = System.Windows.Forms.Application
+
+''' <summary>
+''' Starts the EzSupport-AZ database engine once and hands it to the data provider plugin, which then
+''' creates the case.
+''' </summary>
+Public Class DataManager
+#Region "Constants"
+    ''' <summary>
+    ''' Looked up in the application's startup folder, not the working directory.
+    ''' </summary>
+    Private Const DB_NAME As String = "SupportAZ.cid"
+    Private Const DB_PWD As String = "YOUR_DB_PASSWORD"
+#End Region
+
+#Region "Singleton Members"
+    Private Shared _this As DataManager
+#End Region
+
+#Region "Singleton Constructor"
+    Public Shared Function Instance() As DataManager
+        If _this Is Nothing Then
+            _this = New DataManager
+
+            Dim dbServer As IDataServer = New SqlCeServer
+            Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.SupportAZ.Data.DataProvider"), IDataProvider)
+
+            ' Only a zero result hands the engine over to the provider.
+            If dbServer.startServer(Application.StartupPath, DB_NAME, DB_PWD, False) = 0 Then
+                dataProvider.DbServer = dbServer
+            End If
+        End If
+        Return _this
+    End Function
+#End Region
+End Class
