@@ -33,5 +33,7 @@ End Interface
 Public Interface iGfePrint
     Function GetDataView(ByVal Tolerance As Integer) As System.Data.DataView
     Function IsRowOkToPrint(ByVal row As System.Data.DataRowView) As Boolean
+    ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
+    ReadOnly Property GetFieldDataToPrint(ByVal RowView As DataRowView, ByVal ColName As String) As String
 End Interface
 #End Region

@@ -6,7 +6,7 @@ Public MustInherit Class BaseMore
     Protected ParentBO_ As Purchase
 
     Protected WithEvents MoreDT_ As DataTable
-    Private MyView_ As DataView
+    Private MyView_ As System.Data.DataView
 
     Protected MustOverride Sub RaiseNeedRefresh()
     Protected MustOverride Sub OnParentLastRowUpdate(ByVal MoreRecID As Guid)
@@ -93,7 +93,7 @@ Public MustInherit Class BaseMore
         End Get
     End Property
 
-    Public ReadOnly Property DataView() As DataView
+    Public ReadOnly Property DataView() As System.Data.DataView
         Get
             Return MyView_
         End Get
@@ -237,7 +237,7 @@ Public MustInherit Class BaseMore
         ' Deleted rows are skipped. For example, buyer amounts of 10.00 and 5.50 give a total of
         ' 15.50.
         For Each row In MoreDT_.Rows
-            If row.RowState <> Data.DataRowState.Deleted Then
+            If row.RowState <> System.Data.DataRowState.Deleted Then
                 BorrowerTot += row.Item("AmountB")
                 SellerTot += row.Item("AmountS")
             End If

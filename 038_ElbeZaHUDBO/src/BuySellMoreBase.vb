@@ -5,7 +5,7 @@ Public MustInherit Class BuySellMoreBase
 #Region "  Declarations  "
     Protected ParentBO_ As Purchase
     Protected WithEvents MoreBSDT_ As DataTable
-    Private MyView_ As DataView
+    Private MyView_ As System.Data.DataView
     Protected MustOverride ReadOnly Property GetMyTag() As String
 #End Region
 
@@ -16,7 +16,7 @@ Public MustInherit Class BuySellMoreBase
         End Get
     End Property
 
-    Public ReadOnly Property DataView() As DataView
+    Public ReadOnly Property DataView() As System.Data.DataView
         Get
             Return MyView_
         End Get

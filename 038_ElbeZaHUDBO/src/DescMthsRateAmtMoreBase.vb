@@ -5,7 +5,7 @@ Public MustInherit Class DescMthsRateAmtMoreBase
 #Region "  Declarations  "
     Protected ParentBO_ As Purchase
     Protected WithEvents MoreDT_ As DataTable
-    Private MyView_ As DataView
+    Private MyView_ As System.Data.DataView
 
     Protected MustOverride Sub RaiseNeedRefresh()
     Public MustOverride Sub LoadParentLastRow()
@@ -20,7 +20,7 @@ Public MustInherit Class DescMthsRateAmtMoreBase
         End Get
     End Property
 
-    Public ReadOnly Property DataView() As DataView
+    Public ReadOnly Property DataView() As System.Data.DataView
         Get
             Return MyView_
         End Get

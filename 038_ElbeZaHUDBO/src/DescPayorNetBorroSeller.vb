@@ -127,7 +127,7 @@ Public Class DescPayorNetBorroSeller
         End Set
     End Property
 
-    Friend Overridable ReadOnly Property GetFieldData(ByVal FieldName As String, ByVal LoadType As DataType) As String
+    Default Friend Overridable ReadOnly Property GetFieldData(ByVal FieldName As String, ByVal LoadType As DataType) As String
         Get
             Dim rvalue As String = Nothing
 

@@ -221,7 +221,7 @@ Public Class Documents
         Get
             Dim FldData As String = ""
             Try
-                FldData = ParentBO_.PrintBO.Item(FieldName)
+                FldData = ParentBO_.PrintBO(FieldName)
 
                 ' The default is used only when the field is blank and the default is not. The
                 ' format below is then applied to the default too.

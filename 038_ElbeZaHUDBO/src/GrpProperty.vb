@@ -178,7 +178,7 @@ Public Class grpProperty
        ''' Returns the display text for a line and field tag. Only line "L0" is known here. A tag
        ''' that matches no case leaves Value as Nothing and throws below.
        ''' </summary>
-       Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
+       Default Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
            Get
                Dim Value As String = Nothing
                Dim T As Constants.AddressCombinedType

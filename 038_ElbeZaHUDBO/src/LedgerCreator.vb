@@ -552,7 +552,7 @@ Public MustInherit Class LedgerCreator
         Dim Payor As String = ""
         Dim Description As String = ""
         Dim Amount As Double = 0.0
-        Dim DataView As DataView
+        Dim DataView As System.Data.DataView
         DataView = ParentBO_.GroupLenderItems.GetDataView
         Dim lastIndex As Integer = DataView.Count
         If lastIndex > 0 Then
@@ -578,7 +578,7 @@ Public MustInherit Class LedgerCreator
     ''' Posts the free-form extra rows of a block. A null AmountB or AmountS counts as 0, and a
     ''' null NetFlag means not netted. Included discards the borrower amount.
     ''' </summary>
-    Protected Sub ProcessMoreData(ByVal DV As DataView, Optional ByVal Included As Boolean = False)
+    Protected Sub ProcessMoreData(ByVal DV As System.Data.DataView, Optional ByVal Included As Boolean = False)
         Dim BorrowerAmt As Double = 0.0, SellerAmt As Double = 0.0
         Dim Net As Boolean
         Dim NewRow As DataRow = Nothing

@@ -102,11 +102,11 @@ Public Class LenderItems
         End If
     End Sub
 
-    Public Function GetDataView() As DataView
-        Dim dv As DataView
+    Public Function GetDataView() As System.Data.DataView
+        Dim dv As System.Data.DataView
         Dim rowFilter As String = ""
 
-        dv = New DataView(DataTable)
+        dv = New System.Data.DataView(DataTable)
         Return dv
     End Function
 

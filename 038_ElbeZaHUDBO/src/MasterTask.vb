@@ -14,7 +14,7 @@ Public Class MasterTask
     Public Sub New(ByVal server As ElbeZa.Data.IDataServer, ByVal CaseType As Constants.CaseType)
         MyBase.New(server, "MasterTaskList")
         Dim Sql As String = "SELECT * FROM MasterTaskList " & _
-                            "WHERE CaseTypeID = " & CaseType & "ORDER BY SortID"
+                            "WHERE CaseTypeID = " & CaseType & " ORDER BY SortID"
         Init(Sql)
         table = Me.DataTable
         Load()

@@ -114,7 +114,7 @@ Public Class MiscItems
     End Function
 
     Public Function GroupTotal(ByVal GrpNum As GroupID, ByVal LineFor As ItemPartyID) As Double
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
         Dim i As Integer
         GroupTotal = 0
         dv = GetDataView(GrpNum, LineFor)
@@ -184,11 +184,11 @@ Public Class MiscItems
         End If
     End Sub
 
-    Public Function GetDataView(ByVal GrpNum As GroupID, ByVal LineFor As ItemPartyID) As DataView
+    Public Function GetDataView(ByVal GrpNum As GroupID, ByVal LineFor As ItemPartyID) As System.Data.DataView
         Dim sFilter As String = ""
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
 
-        dv = New DataView(DataTable)
+        dv = New System.Data.DataView(DataTable)
 
         ' The filter matches both the group number and the party, using their integer values.
         sFilter = colGrpLineNum & " = " & CInt(GrpNum)

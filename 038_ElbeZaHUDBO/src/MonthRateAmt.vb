@@ -98,7 +98,7 @@ Public Class MonthRateAmt
         End Set
     End Property
 
-    Friend Overridable ReadOnly Property GetFieldData(ByVal FieldName As String) As String
+    Default Friend Overridable ReadOnly Property GetFieldData(ByVal FieldName As String) As String
         Get
             Dim rvalue As String = Nothing
 

@@ -9,7 +9,7 @@ Public MustInherit Class DescAmountMoreBase
     ''' WithEvents is needed so MoreDT__TableNewRow can fill defaults and the key on every NewRow.
     ''' </summary>
     Protected WithEvents MoreDT_ As DataTable
-    Private MyView_ As DataView
+    Private MyView_ As System.Data.DataView
 
     Protected MustOverride Sub RaiseNeedRefresh()
     Public MustOverride Sub LoadParentLastRow()
@@ -75,7 +75,7 @@ Public MustInherit Class DescAmountMoreBase
         End Get
 
     End Property
-    Public ReadOnly Property DataView() As DataView
+    Public ReadOnly Property DataView() As System.Data.DataView
         Get
             Return MyView_
         End Get

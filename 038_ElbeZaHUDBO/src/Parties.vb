@@ -790,9 +790,9 @@ Public Class grpLinkedDocs
     ''' The view is unsorted and sits over the live table, so edits made through it raise the
     ''' table's events.
     ''' </summary>
-    Public Function GetDataView() As DataView
+    Public Function GetDataView() As System.Data.DataView
         Dim Sort As String = ""
-        GetDataView = New DataView(DataTable)
+        GetDataView = New System.Data.DataView(DataTable)
     End Function
 
 

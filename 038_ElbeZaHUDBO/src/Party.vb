@@ -116,7 +116,7 @@ Public Class OtherParty
     ''' Only line "L0" is known. Any other LineName, or a field that no case fills and that
     ''' GetFldData returns as Nothing, raises an exception naming LineName.FieldName.
     ''' </summary>
-    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Common.Constants.DataType) As String
+    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim Value As String = Nothing
 
@@ -160,7 +160,7 @@ Public Class OtherParty
     ''' The file type is always taken from the parent Purchase, so every party reports the same
     ''' type as the loaded file.
     ''' </summary>
-    Protected Overrides ReadOnly Property GetLoadedFileType() As ElbeZa.HUD.Common.Constants.FileType
+    Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType
         Get
             Return ParentBO_.LoadedFileType
         End Get
@@ -193,7 +193,7 @@ Public Class Realtor
     End Sub
 
 #Region "Public Routines"
-    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Common.Constants.DataType) As String
+    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim Value As String = Nothing
 
@@ -348,7 +348,7 @@ Public Class Survey
     ''' Only line "L0" is known. An unknown tag, or a Nothing result from GetFldData, raises an
     ''' exception.
     ''' </summary>
-    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Common.Constants.DataType) As String
+    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim Value As String = Nothing
 
@@ -385,7 +385,7 @@ Public Class Survey
 #End Region
 
 #Region "Protected Properties"
-    Protected Overrides ReadOnly Property GetLoadedFileType() As ElbeZa.HUD.Common.Constants.FileType
+    Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType
         Get
             Return ParentBO_.LoadedFileType
         End Get
@@ -759,7 +759,7 @@ Public Class Title
     ''' Only line "L0" is known. Amounts print blank at zero, and dates print blank when the
     ''' matching Exists property is False.
     ''' </summary>
-    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Common.Constants.DataType) As String
+    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim Value As String = Nothing
 
@@ -833,7 +833,7 @@ Public Class Title
 #End Region
 
 #Region "Protected Properties"
-    Protected Overrides ReadOnly Property GetLoadedFileType() As ElbeZa.HUD.Common.Constants.FileType
+    Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType
         Get
             Return ParentBO_.LoadedFileType
         End Get

@@ -76,7 +76,7 @@ Public Class grpLoanTerm
     ''' shown children throw on an unknown field, so a Nothing result here means the child name
     ''' matched no case.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal ChildObjectName As String, ByVal FieldName As String, ByVal LoadType As DataType) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal ChildObjectName As String, ByVal FieldName As String, ByVal LoadType As DataType) As String
         Get
             Dim rvalue As String = Nothing
             Select Case ChildObjectName

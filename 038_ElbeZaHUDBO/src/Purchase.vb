@@ -883,7 +883,7 @@ Public Class Purchase
             ' DateDiff counts days from SettlementDate to FundingDate. For example, funding
             ' two days after settlement gives 2, so the funding date wins. A tie or an earlier
             ' funding date returns the settlement date.
-            If DateDiff(DateInterval.Day, .SettlementDate, .FundingDate) > 0 Then
+            If DateDiff(DateInterval.Day, CDate(.SettlementDate), CDate(.FundingDate)) > 0 Then
                 Return .FundingDate
             Else
                 Return .SettlementDate
@@ -1204,8 +1204,8 @@ Public Class Purchase
 
         Firm_ = New grpFirm(Me)
 
-        Realtor1_ = New Realtor(Me)
-        Realtor2_ = New Realtor(Me)
+        Realtor1_ = New Realtor(Me, grp700_.Line1)
+        Realtor2_ = New Realtor(Me, grp700_.Line2)
         Title_ = New Title(Me)
         RecordingOffice_ = New Office(Me)
         TaxOffice_ = New Office(Me)
@@ -1216,7 +1216,7 @@ Public Class Purchase
         MiscTextFlds_ = New MiscTextFlds(Me)
         MiscNumFlds_ = New MiscNumberFlds(Me)
         MiscDateFlds_ = New MiscDateFlds(Me)
-        TaxPro_ = New TaxProration(Me)
+        TaxPro_ = New TaxProration()
 
         StateChg_ = New StateCharges(Me)
 

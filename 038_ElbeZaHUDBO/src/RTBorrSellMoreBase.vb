@@ -8,13 +8,13 @@ Protected ParentBO_ As Purchase
 
 #Region " Properties "
     Protected WithEvents MoreBSDT_ As DataTable
-    Private MyView_ As DataView
+    Private MyView_ As System.Data.DataView
     Friend ReadOnly Property DataTable() As DataTable
         Get
             Return MoreBSDT_
         End Get
     End Property
-    Public ReadOnly Property DataView() As DataView
+    Public ReadOnly Property DataView() As System.Data.DataView
         Get
             Return MyView_
         End Get

@@ -379,7 +379,7 @@ Public Class ReleaseOrderInfo
             ' Goes through the OrderType property, so it is ignored once a confirmation ID
             ' exists, except while loading. Other transaction types leave the order type
             ' unchanged.
-            If .GroupB.TransactionType = Constants.TransactionType.Refinance Then
+            If .GroupB.TransactionType = Constants.CaseTransType.Refinance Then
                 OrderType = Constants.RTOrderType.TitleInsurance
             End If
 

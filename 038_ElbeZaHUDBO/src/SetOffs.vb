@@ -138,7 +138,7 @@ Public Class SetOffs
     ''' </summary>
     Public Function GroupTotal(ByVal PairValue As CombGrpID) As Double
         Dim Total As Double = 0
-        Dim ItemsDV As DataView = Nothing
+        Dim ItemsDV As System.Data.DataView = Nothing
         Dim GrpAmt1 As Double = 0
         Dim GrpAmt2 As Double = 0
 
@@ -165,7 +165,7 @@ Public Class SetOffs
         Return Total
     End Function
 
-    Private Function GroupAmount(ByVal ItemsDV As DataView) As Double
+    Private Function GroupAmount(ByVal ItemsDV As System.Data.DataView) As Double
         Dim GrpAmt As Double = 0
         ' The view leaves out deleted rows; a null amount gives an empty string and is skipped.
         For ndx As Integer = 0 To ItemsDV.Count - 1
@@ -240,7 +240,7 @@ Public Class SetOffs
     ''' Rows whose responsible and paying parties are both in the pair, including a party paying its
     ''' own line.
     ''' </summary>
-    Public Function GetDataView(ByVal PairValue As CombGrpID) As DataView
+    Public Function GetDataView(ByVal PairValue As CombGrpID) As System.Data.DataView
 
         Dim fltr As String = ""
         Dim Resp1 As PartyID = PartyID.None
@@ -259,14 +259,14 @@ Public Class SetOffs
         End Select
 
         fltr = "ResponsiblePartyID in (" & CInt(Resp1) & ", " & CInt(Resp2) & ") AND PayPartyID in (" & CInt(Resp1) & ", " & CInt(Resp2) & ")"
-        Dim dv = New DataView(DataTable)
+        Dim dv = New System.Data.DataView(DataTable)
         dv.RowFilter = fltr
         Return dv
     End Function
 
-    Private Function GetDataView(ByVal Responsible As PartyID, ByVal Payor As PartyID) As DataView
+    Private Function GetDataView(ByVal Responsible As PartyID, ByVal Payor As PartyID) As System.Data.DataView
         Dim fltr As String = ""
-        Dim dv = New DataView(DataTable)
+        Dim dv = New System.Data.DataView(DataTable)
         fltr = "ResponsiblePartyID = " & CInt(Responsible) & " AND PayPartyID = " & CInt(Payor)
         dv.RowFilter = fltr
         Return dv

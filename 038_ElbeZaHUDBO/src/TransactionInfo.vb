@@ -628,6 +628,29 @@ Public Class Address
         End Get
     End Property
 
+    Public ReadOnly Property AddressCombined(ByVal CombinedType As Constants.AddressCombinedType) As String
+        Get
+            Return getFullAddress(CombinedType)
+        End Get
+    End Property
+
+    Public ReadOnly Property GetAddressCombinedForCD(ByVal CombinedType As Constants.AddressCombinedType) As String
+        Get
+            Return getFullAddress(CombinedType)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' NoWraping and OneLine give the address on one line; TwoLines puts the city, state and zip
+    ''' on a second line.
+    ''' </summary>
+    Public ReadOnly Property GetAddress(ByVal Wraping As Constants.TextWraping) As String
+        Get
+            If Wraping = Constants.TextWraping.TwoLines Then Return getFullAddress(Constants.AddressCombinedType.Address1CommaAddress2)
+            Return getFullAddress(Constants.AddressCombinedType.Flat)
+        End Get
+    End Property
+
     ''' <summary>
     ''' Unknown field names throw. The fields start as empty strings, so a known name returns ""
     ''' rather than Nothing.

@@ -475,9 +475,9 @@ Public Class grp100
                                 Case "PayTo"
                                     ' PayTo gives the stored description, so the two field names
                                     ' return different text.
-                                    ReturnValue = .Item("Desc")
+                                    ReturnValue = .GetFieldData("Desc")
                                 Case Else
-                                    ReturnValue = .Item(FieldName)
+                                    ReturnValue = .GetFieldData(FieldName)
                             End Select
                         End With
                     Case "L7"
@@ -486,9 +486,9 @@ Public Class grp100
                                 Case "Desc"
                                     ReturnValue = .GetDatesString
                                 Case "PayTo"
-                                    ReturnValue = .Item("Desc")
+                                    ReturnValue = .GetFieldData("Desc")
                                 Case Else
-                                    ReturnValue = .Item(FieldName)
+                                    ReturnValue = .GetFieldData(FieldName)
                             End Select
                         End With
 
@@ -498,9 +498,9 @@ Public Class grp100
                                 Case "Desc"
                                     ReturnValue = .GetDatesString
                                 Case "PayTo"
-                                    ReturnValue = .Item("Desc")
+                                    ReturnValue = .GetFieldData("Desc")
                                 Case Else
-                                    ReturnValue = .Item(FieldName)
+                                    ReturnValue = .GetFieldData(FieldName)
                             End Select
                         End With
                     Case "L9"
@@ -593,15 +593,15 @@ Public Class grp100
 
         End If
 
-        Line4.AppendSummaryProrationItems(dt, )
-        Line5.AppendSummaryProrationItems(dt, )
-        Line6.AppendSummaryProrationItems(dt, "City/Town Taxes")
-        Line7.AppendSummaryProrationItems(dt, "County Taxes")
-        Line8.AppendSummaryProrationItems(dt, "Assessment Taxes")
-        Line9.AppendSummaryProrationItems(dt, )
-        Line10.AppendSummaryProrationItems(dt, )
-        Line11.AppendSummaryProrationItems(dt, )
-        Line12.AppendSummaryProrationItems(dt, )
+        Line4.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
+        Line5.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
+        Line6.AppendSummaryProrationItems(dt, "City/Town Taxes", Constants.SummaryItemType.BuyerCharge)
+        Line7.AppendSummaryProrationItems(dt, "County Taxes", Constants.SummaryItemType.BuyerCharge)
+        Line8.AppendSummaryProrationItems(dt, "Assessment Taxes", Constants.SummaryItemType.BuyerCharge)
+        Line9.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
+        Line10.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
+        Line11.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
+        Line12.AppendSummaryProrationItems(dt, Constants.SummaryItemType.BuyerCharge)
     End Sub
 
 End Class

@@ -420,7 +420,7 @@ Public Class grp1300
     ''' Returns display text for a line and field code. A pair that is not matched leaves
     ''' ReturnValue as Nothing and throws. An empty string is a valid result and is returned.
     ''' </summary>
-    Friend ReadOnly Property GetFieldData(ByVal LineName As String, _
+    Default Friend ReadOnly Property GetFieldData(ByVal LineName As String, _
                                           ByVal FieldName As String, _
                                           ByVal LoadType As Constants.DataType) As String
 
@@ -532,17 +532,17 @@ Public Class grp1300
     End Sub
 
     Public Sub AppendSummaryProrationItems(ByRef dt As DataTable)
-        Line2.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
-        Line3.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
-        Line4.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
-        Line5.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
-        Line6.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
-        Line7.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line2.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line3.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line4.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line5.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line6.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
+        Line7.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
         If grp1300More_.DataTable.Rows.Count > 0 Then
             grp1300More_.AppendMoreSummaryItems(dt, Constants.SummaryItemType.OtherItemsPaidBySeller)
         Else
             'No more lines, so send the 1308 fee
-            Line8.AppendSummaryProrationItems(dt, , Constants.SummaryItemType.OtherItemsPaidBySeller)
+            Line8.AppendSummaryProrationItems(dt, "", Constants.SummaryItemType.OtherItemsPaidBySeller)
         End If
     End Sub
 End Class

@@ -270,7 +270,7 @@ Public Class grp1400
         RaiseEvent UserNeedRefresh()
     End Sub
 
-    Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim myString As String = Nothing
 

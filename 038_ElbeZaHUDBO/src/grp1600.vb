@@ -66,7 +66,7 @@ Public Class grp1600
     Friend Sub OnSettlementChargesChange()
         If Not ParentBO_.Manager.LoadingData Then RaiseEvent UserNeedRefresh()
     End Sub
-    Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
+    Default Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim GetFieldData_ As String = Nothing
             Select Case LineName

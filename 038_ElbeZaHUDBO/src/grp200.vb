@@ -758,7 +758,7 @@ Public Class grp200
     ''' display text for a cell.
     ''' </summary>
     Default Friend Overloads ReadOnly Property GetFieldData(ByVal LineName As String, _
-         ByVal FieldName As String, ByVal LoadType As BO.Constants.DataType) As String
+         ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim FieldData As String = Nothing
 
@@ -828,8 +828,8 @@ Public Class grp200
                                 ' range text and the stored description is shown in the
                                 ' "PayTo" column.
                                 Case "Desc" : FieldData = .GetDatesString()
-                                Case "PayTo" : FieldData = .Item("Desc")
-                                Case Else : FieldData = .Item(FieldName)
+                                Case "PayTo" : FieldData = .GetFieldData("Desc")
+                                Case Else : FieldData = .GetFieldData(FieldName)
                             End Select
                         End With
 
@@ -837,8 +837,8 @@ Public Class grp200
                         With Line11()
                             Select Case FieldName
                                 Case "Desc" : FieldData = .GetDatesString()
-                                Case "PayTo" : FieldData = .Item("Desc")
-                                Case Else : FieldData = .Item(FieldName)
+                                Case "PayTo" : FieldData = .GetFieldData("Desc")
+                                Case Else : FieldData = .GetFieldData(FieldName)
                             End Select
                         End With
 
@@ -846,8 +846,8 @@ Public Class grp200
                         With Line12()
                             Select Case FieldName
                                 Case "Desc" : FieldData = .GetDatesString()
-                                Case "PayTo" : FieldData = .Item("Desc")
-                                Case Else : FieldData = .Item(FieldName)
+                                Case "PayTo" : FieldData = .GetFieldData("Desc")
+                                Case Else : FieldData = .GetFieldData(FieldName)
                             End Select
                         End With
 
@@ -884,7 +884,7 @@ Public Class grp200
 
                             ' In a closing cost quote the section total is always left blank,
                             ' even when it is not zero.
-                            If LoadType = BO.Constants.DataType.CLOSING_COST_QUOTE Then
+                            If LoadType = Constants.DataType.CLOSING_COST_QUOTE Then
                                 FieldData = ""
                             End If
                         End If
@@ -1072,30 +1072,30 @@ Public Class grp200
         End If
 
 
-        Line4.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
+        Line4.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
 
-        Line5.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
+        Line5.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
 
-        Line6.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line7.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line8.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
+        Line6.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line7.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line8.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
 
         If grp200More_.DataTable.Rows.Count > 0 Then
             Append200MoreSummaryItems(dt)
         Else
-            Line9.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
+            Line9.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
         End If
 
-        Line10.AppendSummaryProrationItems(dt, "City/Town Taxes", BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line11.AppendSummaryProrationItems(dt, "County Taxes", BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line12.AppendSummaryProrationItems(dt, "Assessment Taxes", BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line13.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line14.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line15.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line16.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line17.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line18.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
-        Line19.AppendSummaryProrationItems(dt, BO.Constants.SummaryItemType.PRORATION_ITEM)
+        Line10.AppendSummaryProrationItems(dt, "City/Town Taxes", Constants.SummaryItemType.PRORATION_ITEM)
+        Line11.AppendSummaryProrationItems(dt, "County Taxes", Constants.SummaryItemType.PRORATION_ITEM)
+        Line12.AppendSummaryProrationItems(dt, "Assessment Taxes", Constants.SummaryItemType.PRORATION_ITEM)
+        Line13.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line14.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line15.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line16.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line17.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line18.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
+        Line19.AppendSummaryProrationItems(dt, Constants.SummaryItemType.PRORATION_ITEM)
 
     End Sub
 

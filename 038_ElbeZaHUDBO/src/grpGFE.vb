@@ -337,10 +337,10 @@ Public Class grpGFE
 #End Region
 #Region "DataView"
 
-    Public Function GetDataView(ByVal Tolerance As Integer) As DataView Implements iGfePrint.GetDataView
+    Public Function GetDataView(ByVal Tolerance As Integer) As System.Data.DataView Implements iGfePrint.GetDataView
         Dim filter As String = ""
         Dim sort As String = "SortID"
-        Dim dv As DataView = New DataView(DataTable)
+        Dim dv As System.Data.DataView = New System.Data.DataView(DataTable)
         With dv
             Select Case Tolerance
                 Case -1 'All
@@ -368,7 +368,7 @@ Public Class grpGFE
 
 #Region "Print Methods"
 
-    Public ReadOnly Property GetFieldDataToPrint(ByVal RowView As DataRowView, ByVal ColName As String) As String
+    Public ReadOnly Property GetFieldDataToPrint(ByVal RowView As DataRowView, ByVal ColName As String) As String Implements iGfePrint.GetFieldDataToPrint
         Get
             Dim ColData As String = Nothing
             Dim tag As String
@@ -860,10 +860,10 @@ Public Class grpGFE
     ''' match.
     ''' </summary>
     Private Function GetDataRow(ByVal RowTage As FixedRowTag) As DataRowView
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
         Dim filter As String = ""
 
-        dv = New DataView(DataDT_)
+        dv = New System.Data.DataView(DataDT_)
         filter = ColRowTag & " = '" & RowTage.ToString & "'"
         dv.RowFilter = filter
         If dv.Count > 0 Then Return dv(0)
@@ -871,21 +871,21 @@ Public Class grpGFE
     End Function
 
     Private Function GetDataRow(ByVal RowID As Guid) As DataRowView
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
         Dim filter As String = ""
 
-        dv = New DataView(DataDT_)
+        dv = New System.Data.DataView(DataDT_)
         filter = ColLineID & " = '" & RowID.ToString & "'"
         dv.RowFilter = filter
         If dv.Count > 0 Then Return dv(0)
         Return Nothing
     End Function
 
-    Private Function GetGroupDataView(ByVal GrpTag As GroupTag) As DataView
+    Private Function GetGroupDataView(ByVal GrpTag As GroupTag) As System.Data.DataView
         Dim filter As String = ""
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
 
-        dv = New DataView(DataTable)
+        dv = New System.Data.DataView(DataTable)
         filter = ColGrpTag & " = '" & GrpTag.ToString & "'"
         dv.RowFilter = filter
         Return dv
@@ -909,7 +909,7 @@ Public Class grpGFE
     End Sub
 
     Friend Sub RefreshGroupData(ByVal GrpTag As GroupTag, ByVal Grp As BaseMore)
-        Dim dv As DataView = Nothing
+        Dim dv As System.Data.DataView = Nothing
         Dim GrpDR As DataRow
         Dim tmpDR As DataRow
         Dim GrpLineNum As Integer
@@ -1181,7 +1181,7 @@ Public Class grpGFE
     Public ReadOnly Property TenToleranceTotal(ByVal FieldName As String) As Double
         Get
             Dim Total As Double = 0
-            Dim DV As DataView
+            Dim DV As System.Data.DataView
 
             ' This uses the ten-percent view, so TenGFE3Percent and TenGFE6Percent rows count
             ' toward the totals as well.
@@ -1396,7 +1396,7 @@ Public Class grpGFE
     End Property
 
     Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, _
-                            ByVal LoadType As Constants.DataType) As String
+                            ByVal LoadType As Constants.DataType) As String Implements iGfePrint.GetFieldData
         Get
             Dim FldData As String = Nothing
             Dim Total10Scr As Double

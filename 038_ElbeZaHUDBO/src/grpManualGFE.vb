@@ -20,7 +20,7 @@ Public Class grpManualGFE
     Private WithEvents table_ As DataTable
     Private mbNewRec As Boolean = False
     Private Deleting As Boolean
-    Private GfeHudNegPrintOption_ As Integer = enumGFEHUDNegPrintOptions.NoPrint
+    Private GfeHudNegPrintOption_ As Integer = Constants.GfeHudNegativeDiffPrintOption.NoPrint
 
     Public Enum ManualGfeTolType
         ZeroPctTol = 1
@@ -107,9 +107,9 @@ Public Class grpManualGFE
             MarkDirty = True
         End If
     End Sub
-    Public Function GetDataView(ByVal Tolerance As Integer) As DataView Implements iGfePrint.GetDataView
+    Public Function GetDataView(ByVal Tolerance As Integer) As System.Data.DataView Implements iGfePrint.GetDataView
         Dim RowFilterStr As String = ""
-        Dim View As New DataView(DataTable)
+        Dim View As New System.Data.DataView(DataTable)
         ' Shows only the lines of one tolerance type, e.g. "ToleranceID = 2" for the ten-percent
         ' lines.
         RowFilterStr = "ToleranceID = " & Tolerance
@@ -119,7 +119,7 @@ Public Class grpManualGFE
         Return View
     End Function
 
-    Public ReadOnly Property GetFieldDataToPrint(ByVal RowView As DataRowView, ByVal ColName As String) As String
+    Public ReadOnly Property GetFieldDataToPrint(ByVal RowView As DataRowView, ByVal ColName As String) As String Implements iGfePrint.GetFieldDataToPrint
         Get
             Dim Value As String = Nothing
             Select Case ColName
@@ -218,7 +218,7 @@ Public Class grpManualGFE
     Public ReadOnly Property TenToleranceTotal(ByVal FieldName As String) As Double
         Get
             Dim Total As Double = 0
-            Dim DataView As DataView = GetDataView(ManualGfeTolType.TenPctTol)
+            Dim DataView As System.Data.DataView = GetDataView(ManualGfeTolType.TenPctTol)
             For I As Integer = 0 To DataView.Count - 1
                 ' Null amounts give empty text and are skipped.
                 If DataView.Item(I)(FieldName).ToString.Trim.Length > 0 Then
@@ -328,7 +328,7 @@ Public Class grpManualGFE
     End Property
 
 
-    Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
+    Friend ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String Implements iGfePrint.GetFieldData
         Get
             Dim Value As String = Nothing
             Dim dGFETotal As Double
@@ -360,11 +360,11 @@ Public Class grpManualGFE
                                     ' depending on the option. With any other option value the
                                     ' parenthesised text is kept.
                                     Select Case GfeHudNegPrintOption_
-                                        Case enumGFEHUDNegPrintOptions.NoPrint
+                                        Case Constants.GfeHudNegativeDiffPrintOption.NoPrint
                                             Value = ""
-                                        Case enumGFEHUDNegPrintOptions.PrintAsZero
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsZero
                                             Value = "0.00"
-                                        Case enumGFEHUDNegPrintOptions.PrintAsNegative
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsNegative
                                             Value = Format(dDiff, "#,##0.00")
                                     End Select
                                 End If
@@ -378,11 +378,11 @@ Public Class grpManualGFE
                                     Value = "or " & Value
                                 Else
                                     Select Case GfeHudNegPrintOption_
-                                        Case enumGFEHUDNegPrintOptions.NoPrint
+                                        Case Constants.GfeHudNegativeDiffPrintOption.NoPrint
                                             Value = ""
-                                        Case enumGFEHUDNegPrintOptions.PrintAsZero
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsZero
                                             Value = "or 0.00%"
-                                        Case enumGFEHUDNegPrintOptions.PrintAsNegative
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsNegative
                                             Value = "or " & Value
                                     End Select
                                 End If

@@ -1,5 +1,4 @@
 Imports ElbeZa.HUD.Common
-Imports ElbeZa.Data.IDataServer
 '********************************************** BIZ OBJECT *********************************************
 '**** Name		grpSettlementAgent
 '**** Purpose	Settlement Agent Attributes
@@ -177,7 +176,7 @@ Partial Public Class grpSettlementAgent
     'EX. The Borrower in the Purchase file is not the same as the Seller
     'Return the data here if specified to do so, else let the base class handle it
     'END Overide-------------------------------------------------------------
-    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As ElbeZa.HUD.Common.Constants.DataType) As String
+    Default Friend Overrides ReadOnly Property GetFieldData(ByVal LineName As String, ByVal FieldName As String, ByVal LoadType As Constants.DataType) As String
         Get
             Dim sRet As String = Nothing
             Dim objDefaultSettings As DefaultSettings

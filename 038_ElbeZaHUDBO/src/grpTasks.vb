@@ -1,7 +1,6 @@
 Option Explicit On 
 
 Imports ElbeZa.HUD.Common
-Imports ElbeZa.Data.IDataServer
 
 '********************************************** BIZ OBJECT *********************************************
 '**** Name		grpTasks
@@ -152,11 +151,11 @@ Public Class grpTasks
         End If
 	End Sub
 
-    Public Function GetDataView() As DataView
+    Public Function GetDataView() As System.Data.DataView
         Dim sFilter As String = ""
-        Dim dv As DataView
+        Dim dv As System.Data.DataView
 
-        dv = New DataView(DataTable)
+        dv = New System.Data.DataView(DataTable)
 
         Return dv
 

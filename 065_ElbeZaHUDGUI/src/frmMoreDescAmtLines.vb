@@ -173,7 +173,7 @@ Public Class frmMoreDescAmtLines
                 Exit Sub
         End Select
 
-        NetFlag = (ParentBO_.LoadedFileType = ElbeZa.HUD.BO.Constants.FileType.REO)
+        NetFlag = (ParentBO_.LoadedFileType = ElbeZa.HUD.Constants.FileType.REO)
         Dim fDetail As New frmMoreDescAmtLineDetail(LineBO, ShowNet)
         MaxLength = GetMaxLength()
 

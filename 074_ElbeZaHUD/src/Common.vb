@@ -520,6 +520,8 @@ Public Class Common
             End If
 
             Dim ReturnVal As String = ""
+            If CombinedType = Constants.AddressCombinedType.Street Then Return FullAdd1
+            If CombinedType = Constants.AddressCombinedType.CityStateZip Then Return CityStateZip
 
             If CityStateZip.Trim.Length > 0 And FullAdd1.Trim.Length > 0 Then
                 Select Case CombinedType
@@ -731,6 +733,8 @@ Public Class Common
                             Seperator = " and "
                         Case Common.NameSeperator.Entered
                             Seperator = vbCrLf
+                        Case Common.NameSeperator.Slash
+                            Seperator = " / "
                     End Select
 
                     AllNames += Seperator
@@ -747,6 +751,12 @@ Public Class Common
         Comma = 1
         [And] = 2
         Entered = 3
+        Slash = 4
+        NewLine = Entered       'names the BO files use
+        CR = Entered
+        Returns = Entered
+        Horizontal = Comma
+        SlashN = Slash
     End Enum
 
     Private Shared Function GetUserHUDFolderName() As String

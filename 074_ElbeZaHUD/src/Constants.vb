@@ -11,6 +11,8 @@ Public Class Constants
 	Public Enum PrintCheckType
 		ChkChkChk = 1			'Check Check Check
 		ChkStubStub = 2			'Check stub stub
+		Blank = 3				'Blank check sheet (registry default)
+		BlankWithPlacedEndoresment = 4
 	End Enum
 
 	''' <summary>
@@ -24,16 +26,35 @@ Public Class Constants
 		SellerCredit = 3		'Seller's Transaction
 		BothCharge = 4			'Summary of New Loan
 		BothCredit = 5			'Loan Amount
+		BuyerAndSellerCharge = BothCharge	'names the BO files use
+		BuyerAndSellerCredit = BothCredit
+		Buyer = BuyerCharge
+		BuyerChanges = BuyerCharge
+		SellerChanges = SellerCharge
+		B5 = BuyerCharge
+		BorrowerPOC = BuyerCharge
+		Escrow = BuyerCharge
+		StandardItem = BothCharge
+		Normal = BothCharge
+		PRORATION_ITEM = BothCharge
+		SellerPaidItem = SellerCredit
+		OtherItemsPaidBySeller = SellerCharge
 	End Enum
 	Public Enum Seller1099SubmitionType	'Used in Form1099
 		Orignal = 0
 		Void = 1
 		Corrected = 2
+		CorrectedSubmission = Corrected
 	End Enum
 	Public Enum TaxIdType		'TaxID Types
 		None = 0
 		SSN = 1
 		EIN = 2
+		FIN = EIN
+		Undefined = None
+		Unknown = None
+		Unspecified = None
+		nTin = None
 	End Enum
 
 	Public Enum DataType	'Used to specify the type of HUD Data Set used in reports
@@ -43,6 +64,28 @@ Public Class Constants
 		NoTotal = 4					'Same as All with out the grand totals at the end
 		BuyerSummarySheet = 5		'Use in 1200s where Grand Total has to be between Borrower
 		SellerSummarySheet = 6		'and Seller column
+		Original = All			'names the BO files use for the same loads
+		Textual = All
+		Borrower = SellerOnly
+		ToLeft = SellerOnly
+		SellerData = SellerOnly
+		Empty = SellerOnly
+		Amt = SellerOnly
+		AmountType = SellerOnly
+		Seller = BuyerOnly
+		ToRight = BuyerOnly
+		BorrowerData = BuyerOnly
+		BitType = BuyerOnly
+		NoTotals = NoTotal
+		W2FixedWidth = NoTotal
+		TextValue = NoTotal
+		ToStringFormat = NoTotal
+		Stream = NoTotal
+		CLOSING_COST_QUOTE = NoTotal
+		Bk = NoTotal
+		BlankForm = 7				'every field blank
+		ClearAllData = BlankForm
+		UnderWriter = BlankForm
 	End Enum
 
 	''' <summary>
@@ -53,6 +96,16 @@ Public Class Constants
 	Public Enum FileType 'Type of Open File PurchaseType=1 RefinanceType =2
 		Purchase = 1
 		Refinance = 2
+		Refi = Refinance
+		HUDCase = Purchase
+		HUD_1 = Purchase
+		HUD_1A = Refinance
+		GFE = 3
+		SellerStatement = 4
+		A_Settlement = 5
+		e2010_GFE = 6
+		e2020_GFE = 7
+		PDF = 8
 	End Enum
 
 
@@ -88,6 +141,9 @@ Public Class Constants
 		PrintAsIs = 1
 		DonotPrint = 2
 		PrintZero = 3
+		PrintAsNegative = PrintAsIs
+		NoPrint = DonotPrint
+		PrintAsZero = PrintZero
 	End Enum
 
 	''' <summary>
@@ -97,6 +153,9 @@ Public Class Constants
 		FileInfo = 1                    'Print file caption only
 		PayeeAddress = 2                'Print payee name and address only
 		None = 3
+		Default_Yes = FileInfo
+		Default_No = PayeeAddress
+		Ask = None
 	End Enum
 
 	Public Enum DefSettingsTabs
@@ -131,6 +190,14 @@ Public Class Constants
 		Male_Female		'Male / Female
 		He_She			'He / She
 		him_her			'him / her
+		Title			'format names the templates carry (compared by name)
+		Sentence
+		Date1
+		Date2
+		Date3
+		Money1
+		Money2
+		Percent
 	End Enum
 
 
@@ -142,12 +209,15 @@ Public Class Constants
 	Public Enum RTOrderType
 		Purchase = 1
 		Refinance = 2
+		LienRelease = Refinance
+		TitleInsurance = Purchase
 	End Enum
 
 	Public Enum REDocsStates
 		None = 0
 		NJ = 1
 		NY = 2
+		AK = None
 	End Enum
 
 	Public Enum DirtyControls
@@ -202,12 +272,16 @@ Public Class Constants
 		ConvUnins = 3
 		VA = 4
 		ConvIns = 5
+		Uninsured = ConvUnins
+		Insured = ConvIns
 	End Enum
 
 	Public Enum LenderFundTransferType
 		None = 0
 		Check = 1
 		Wire = 2
+		TrustAcctCheck = Check
+		WireTransfer = Wire
 	End Enum
 
 	Public Enum MortgageType
@@ -227,6 +301,8 @@ Public Class Constants
 		CivilUnion = 3
 		Unmarried = 4
 		Widow = 5
+		Unspecified = None
+		nMaritalStatus = None
 	End Enum
 	Public Enum PropUseType
 		Family1 = 1
@@ -240,6 +316,10 @@ Public Class Constants
 		Monthly = 2
 		Quarterly = 3
 		Semi_Annual = 4
+		CalendarYear = Annual
+		CalendarMonth = Monthly
+		Quarter = Quarterly
+		HalfYear = Semi_Annual
 	End Enum
 
 	''' <summary>
@@ -258,6 +338,8 @@ Public Class Constants
 		None = 1
 		Buyer = 2
 		Seller = 3
+		BOTH = None
+		BORROWER = Buyer
 	End Enum
 
 
@@ -292,17 +374,62 @@ Public Class Constants
 	Public Enum TransType
 		Deposit = 1
 		Payment = 2
+		BuyerCredit = Deposit
+		BuyerDebit = Payment
+		Withdraw = Payment
 	End Enum
 
 	Public Enum AddressCombinedType
 		None = 0
 		Add1Add2 = 1
 		All = 2
+		FullAddress = None		'names the BO files use: one part a line
+		Normal = None
+		MultiLine = None
+		NoCombine = None
+		nMailingAddress = None
+		nLenderAddress = None
+		StReCountrySTZip = None
+		Address1CommaAddress2 = Add1Add2	'street on one line, city, state, zip on the next
+		AddAdd1ToAdd2 = Add1Add2
+		AddAdd2ToAdd1 = Add1Add2
+		Flat = All			'all on one line
+		OneLine = All
+		Address1CommaCitySateZip = All
+		StreetCityZip = All
+		Street = 3			'street lines only
+		OnlyAdd = Street
+		NoCityCountyZip = Street
+		CityStateZip = 4		'city, state, zip only
+		CSZ_NoCounty = CityStateZip
 	End Enum
 
 	Public Enum RefDisclosureOption
 		Option1 = 1
 		Option2 = 2
+		StandardEmployer = Option1
+		Ref1A = Option2
+	End Enum
+
+	Public Enum TextWraping		'how an address is wrapped
+		NoWraping = 0
+		OneLine = 1
+		TwoLines = 2
+	End Enum
+
+	Public Enum BooleanDBValues	'read back with CBool
+		[False] = 0
+		[True] = 1
+	End Enum
+
+	Public Enum PropertyExchangeOption
+		IsNotPropertyExchange = 0
+		IsPropertyExchange = 1
+	End Enum
+
+	Public Enum ForeignAddressOption
+		IsDomesticAddress = 0
+		IsForeignAddress = 1
 	End Enum
 
 	Public Enum TaxProExp
@@ -1286,6 +1413,7 @@ Public Class Constants
 		ForReview = 3
 		Final = 4
 		Amended = 5
+		Pending = Preliminary
 	End Enum
 
 	''' <summary>
@@ -1297,6 +1425,7 @@ Public Class Constants
 		Sale = 1
 		Purchase = 2
 		Refinance = 3
+		NONE = 0
 	End Enum
 
 	Public Enum CaseType
@@ -1309,5 +1438,7 @@ Public Class Constants
 		Low = 1
 		Mid = 2
 		High = 3
+		Normal = Low
+		Medium = Mid
 	End Enum
 End Class

@@ -6,6 +6,7 @@ Namespace WebSrvcRelTrack
     Public Enum ReturnTypeID
         Success = 0
         HardError = 1
+        SoftError = 2
     End Enum
 
     <Global.System.SerializableAttribute(), _
