@@ -269,6 +269,7 @@ namespace ElbeZa.CIS
         {
             throw new Exception("The method or operation is not implemented.");
         }
+        public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex) { throw new Exception("The method or operation is not implemented."); }
 
         public bool AddToolbarItem(string key, string displayText, string imageid)
         {

@@ -20,6 +20,7 @@ namespace ElbeZa
 		bool AddSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, Shortcut shortcut, bool HideItem);
 		bool AddSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, Shortcut shortcut, bool HideItem, bool FirstGroupItem);
 		bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId);
+		bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex);
 		bool AddToolbarItem(string key, string displayText, string imageid);
 		bool AddToolbarItem(string key, string displayText, string imageid, Shortcut shortcut, string toolTipText);
 		bool AddToolbarItem(string parentKey, string key, string displayText, string imageid);
