@@ -149,7 +149,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     End Function
 
     Public Function GetCheckTypeList() As DataTable Implements IDataProvider.GetCheckTypeList
-        Return NewList("CheckTypeID", GetType(String), Constants.PrintCheckType.Blank.ToString, "Blank check", Constants.PrintCheckType.BlankWithPlacedEndoresment.ToString, "Blank check with placed endorsement", Constants.PrintCheckType.ChkChkChk.ToString, "Check, check, check", Constants.PrintCheckType.ChkStubStub.ToString, "Check, stub, stub")
+        Return NewList("CheckTypeID", GetType(String), Constants.PrintCheckType.ChkChkChk.ToString, "Check, check, check (three a sheet)", Constants.PrintCheckType.ChkStubStub.ToString, "Check, stub, stub (one a sheet)")
     End Function
 
     Public Function GetCheckAddInfoList() As DataTable Implements IDataProvider.GetCheckAddInfoList

@@ -11,8 +11,12 @@ Public Class Constants
 	Public Enum PrintCheckType
 		ChkChkChk = 1			'Check Check Check
 		ChkStubStub = 2			'Check stub stub
-		Blank = 3				'Blank check sheet (registry default)
-		BlankWithPlacedEndoresment = 4
+		None = 0				'names the settings and check printing use
+		Blank = ChkStubStub
+		BlankWithPlacedEndoresment = ChkChkChk
+		Checks3PerSheet = ChkChkChk
+		Continuous = ChkChkChk
+		CheckSheetSingle = ChkStubStub
 	End Enum
 
 	''' <summary>
@@ -153,9 +157,11 @@ Public Class Constants
 		FileInfo = 1                    'Print file caption only
 		PayeeAddress = 2                'Print payee name and address only
 		None = 3
-		Default_Yes = FileInfo
-		Default_No = PayeeAddress
-		Ask = None
+		Default_Yes = PayeeAddress	'names the settings and check printing use
+		Default_No = None
+		Ask = FileInfo
+		NamesAndAddresses = PayeeAddress
+		NoInfo = None
 	End Enum
 
 	Public Enum DefSettingsTabs
