@@ -4,6 +4,7 @@ Imports ElbeZa.HUD.Print.TxHelper
 Imports ElbeZa.HUD.DataProvider
 
 Imports TXTextControl
+Imports DataView = System.Data.DataView
 
 Module Main
 

@@ -6,6 +6,7 @@ Imports TXTextControl
 Imports ElbeZa.HUD.BO
 Imports ElbeZa.HUD.BO.PrintBase
 Imports ElbeZa.Plugin
+Imports DataView = System.Data.DataView
 
 Partial Public Class frmTextControl
 

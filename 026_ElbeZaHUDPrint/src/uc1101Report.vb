@@ -1,5 +1,6 @@
 Imports ElbeZa.HUD.BO
 Imports HUDKey.clsMain
+Imports DataView = System.Data.DataView
 
 ''' <summary>
 ''' Itemization report: fills the template fields, removes table rows with no amount, and watermarks

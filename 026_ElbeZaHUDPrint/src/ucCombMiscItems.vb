@@ -6,6 +6,7 @@ Imports ElbeZa.HUD.Print.Main
 Imports ElbeZa.HUD.BO.MiscItems
 
 Imports HUDKey.clsMain
+Imports DataView = System.Data.DataView
 
 #End Region
 

@@ -1,6 +1,7 @@
 Imports TXTextControl
 Imports ElbeZa.HUD.BO
 Imports ElbeZa.HUD.Data
+Imports DataView = System.Data.DataView
 
 ''' <summary>
 ''' Preview control that fills the GFE-HUD worksheet template from the purchase. While LicStatus_ is
@@ -224,9 +225,9 @@ Public Class ucHudGfe
         ' call.
         Select Case Tol
             Case grpGFE.ToleranceType.TenPct, grpGFE.ToleranceType.Transfer, grpGFE.ToleranceType.NoTolerance
-                sFilter = "TID = " & ToleranceType.NoLimit
+                sFilter = "TID = " & grpGFE.ToleranceType.NoLimit
             Case grpGFE.ToleranceType.NotSet, grpGFE.ToleranceType.ZeroPct, grpGFE.ToleranceType.NoCtrl
-                sFilter = "TID = " & ToleranceType.Control1
+                sFilter = "TID = " & grpGFE.ToleranceType.Control1
             Case Else
                 sFilter = "TID = " & CType(Tol, Integer)
         End Select

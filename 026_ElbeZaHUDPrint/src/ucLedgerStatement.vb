@@ -1,5 +1,6 @@
 Imports TXTextControl
 Imports ElbeZa.HUD.BO
+Imports DataView = System.Data.DataView
 
 
 ''' <summary>

@@ -1,5 +1,6 @@
 Imports TXTextControl
 Imports TXTextControl.Table
+Imports DataView = System.Data.DataView
 
 ''' <summary>
 ''' Panel for one group of miscellaneous items for one party. It shows the group's header

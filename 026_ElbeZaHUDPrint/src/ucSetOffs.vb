@@ -1,5 +1,6 @@
 Imports TXTextControl
 Imports TXTextControl.Table
+Imports DataView = System.Data.DataView
 
 ''' <summary>
 ''' Panel for the set-offs of a purchase. It loads SetOffs.rtf, fills its fields and one table

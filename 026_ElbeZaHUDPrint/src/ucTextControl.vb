@@ -6,6 +6,7 @@ Imports ElbeZa.HUD.BO.PrintBase
 Imports ElbeZa.HUD.BO.Utilities.Constants
 Imports ElbeZa.HUD.Data
 Imports ElbeZa.HUD.Common
+Imports DataView = System.Data.DataView
 #End Region
 
 Public Class ucTextControl

@@ -23,6 +23,7 @@ Public Class MiscItems
     Public Enum ItemPartyID
         Buyer = 1
         Seller = 2
+        Borrower = Buyer
     End Enum
 
     Public Enum GroupID
@@ -35,6 +36,21 @@ Public Class MiscItems
         L1107 = 1107
         L1108 = 1108
         L1109 = 1109
+        ' names the screens and reports use
+        Misc = L801
+        MiscTwo = L802
+        rbkprice = L802
+        OCLine1 = L1100oc
+        OCLine3 = L1102
+        OCLine4 = L1103
+        OCLine5 = L1104
+        OCLine8 = L1107
+        NewHomeWarranty1 = L1108
+        NewHomeWarranty2 = L1109
+        Group1100 = L1100oc
+        Group1102 = L1102
+        Group1104 = L1104
+        Group1109 = L1109
     End Enum
 
 #Region " - Private vars. - "

@@ -296,11 +296,24 @@ Public MustInherit Class PrintBase
         BuyerSellerSummarySheet
         ReleaseLiens
         None
+        ' names the print screens use
+        FNM = LenderWorksheet
+        Form1099SLT = n1099AndCert
+        SellerExempt = SellerExemption
+        SummaryBuyer = BuyerSummarySheet
+        SummarySeller = SellerSummarySheet
+        SummaryBuyerSeller = BuyerSellerSummarySheet
+        TaskListRpt = TaskList
+        CaseLogTaskListRpt = CaselogTaskList
+        CaseLogRpt = CaseLog
+        LinkedDocsRpt = LinkedDocs
+        ReleaseTrackRpt = ReleaseLiens
     End Enum
 
     Public Enum PaperType
         Legal = 1
         Letter = 2
+        USLetter = Letter
     End Enum
 
     ''' <summary>

@@ -49,6 +49,15 @@ Public Class grpGFE
         TenGFE6Percent = 5
         NoTolGFE6 = 6
         NoTolGFE11 = 7
+        ' names the print screens use
+        NotSet = None
+        ZeroPct = ZeroPercent
+        ZeroTolerance = ZeroPercent
+        Control1 = ZeroPercent
+        TenPct = TenPercent
+        Transfer = TenGFE3Percent
+        NoCtrl = NoTolGFE6
+        NoLimit = NoTolerance
     End Enum
 
     Public Enum GfeTolCategoryType

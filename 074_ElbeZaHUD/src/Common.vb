@@ -14,6 +14,8 @@ Public Class Common
     Public Enum ExternalFileType
         PDF = 1
         RTF = 2
+        PDFFile = PDF       'names the print screens use
+        RTFFile = RTF
     End Enum
 
     Public Shared Function Get1099sStateList(Optional ByVal BlankValue As Boolean = False) As DataTable

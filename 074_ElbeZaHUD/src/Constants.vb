@@ -90,6 +90,11 @@ Public Class Constants
 		BlankForm = 7				'every field blank
 		ClearAllData = BlankForm
 		UnderWriter = BlankForm
+		Actual = All			'names the print screens use
+		BorrowerCopy = All
+		SellerCopy = SellerOnly
+		LendorCopy = BuyerOnly
+		StateLocalEstimateCopy = NoTotal
 	End Enum
 
 	''' <summary>
@@ -210,6 +215,8 @@ Public Class Constants
 	Public Enum RTTemplateID
 		Invoice = 0
 		Payoff = 1
+		RT_INVOICE_TEMPLATEfile = Invoice
+		RT_PAYOFF_TEMPLATEfile = Payoff
 	End Enum
 
 	Public Enum RTOrderType
@@ -408,6 +415,7 @@ Public Class Constants
 		NoCityCountyZip = Street
 		CityStateZip = 4		'city, state, zip only
 		CSZ_NoCounty = CityStateZip
+		Address1_2City_State_Zip = All
 	End Enum
 
 	Public Enum RefDisclosureOption
@@ -1420,6 +1428,10 @@ Public Class Constants
 		Final = 4
 		Amended = 5
 		Pending = Preliminary
+		Official = Final		'names the print preview uses
+		WorkingCopy = Draft
+		Complete = Preliminary
+		Locked = Amended
 	End Enum
 
 	''' <summary>
