@@ -274,7 +274,7 @@ MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button
 
                 .Header.Caption = " "
                 .Header.VisiblePosition = 0
-                .Style = ColumnStyle.Button
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 .CellButtonAppearance.Image = Registrar.Instance().GetImage("imgDelete")
                 .Width = 15

@@ -76,6 +76,8 @@ namespace TXTextControl
             public Section Current => s_;
             object IEnumerator.Current => Current;
             public void Reset() { i_ = -1; }
+            /// <summary>Lets For Each walk the enumerator itself, as the callers write it.</summary>
+            public IEnumerator GetEnumerator() => this;
         }
     }
 
@@ -152,6 +154,8 @@ namespace TXTextControl
             public HeaderFooter Current => items_[i_];
             object IEnumerator.Current => Current;
             public void Reset() { i_ = -1; }
+            /// <summary>Lets For Each walk the enumerator itself, as the callers write it.</summary>
+            public IEnumerator GetEnumerator() => this;
         }
     }
 

@@ -112,6 +112,8 @@ namespace TXTextControl
             public TextField Current => items_[i_];
             object IEnumerator.Current => Current;
             public void Reset() { i_ = -1; }
+            /// <summary>Lets For Each walk the enumerator itself, as the callers write it.</summary>
+            public IEnumerator GetEnumerator() => this;
         }
     }
 
