@@ -159,8 +159,8 @@ Module Main
         Dim Result As String = ""
         Dim SplitChar() As Char = New Char() {Main.ChkFldFormatValSeparator}
         ' A blank or noformat format falls back to YesNo. The format names are compared with case.
-        If FieldFormat.Trim.Length = 0 Or FieldFormat = Constants.FieldFormat.noformat.ToString Then
-            FieldFormat = Constants.FieldFormat.YesNo.ToString
+        If FieldFormat.Trim.Length = 0 Or FieldFormat = Constants.FieldFormat.None.ToString Then
+            FieldFormat = Constants.FieldFormat.Yes_No.ToString
         End If
         ' The format is split on "_" with empty parts dropped, so "Yes_No" gives "Yes" first and
         ' "No" second. A format with no "_" gives the whole string first and "" second.
@@ -178,11 +178,11 @@ Module Main
         End If
         '' Get the code for a Checkbox if Check/Uncheck is selected
         '' as a field type in the popup toolbar 
-        If FieldFormat = Constants.FieldFormat.Check.ToString Then
+        If FieldFormat = Constants.FieldFormat.Chk_Unchk.ToString Then
             Dim vl As String = Boolean.FalseString
             If Result.ToLower = "chk" Then vl = Boolean.TrueString
             Result = Common.GetCheckBoxCharacter(vl)
-        ElseIf FieldFormat = Constants.FieldFormat.Uncheck.ToString Then
+        ElseIf FieldFormat = Constants.FieldFormat.Unchk_Chk.ToString Then
             Dim vl As String = Boolean.TrueString
             If Result.ToLower = "unchk" Then vl = Boolean.FalseString
             Result = Common.GetCheckBoxCharacter(vl)
@@ -201,7 +201,7 @@ Module Main
         Dim Result As Boolean = False
         ' Blank, whitespace-only, noformat, Check and Uncheck formats can be toggled by a click.
         ' Word formats such as YesNo cannot. Every term is evaluated, and a Nothing format throws.
-        Result = FieldFormat.Trim.Length = 0 Or FieldFormat = Constants.FieldFormat.Check.ToString Or FieldFormat = Constants.FieldFormat.Uncheck.ToString Or FieldFormat = Constants.FieldFormat.noformat.ToString
+        Result = FieldFormat.Trim.Length = 0 Or FieldFormat = Constants.FieldFormat.Chk_Unchk.ToString Or FieldFormat = Constants.FieldFormat.Unchk_Chk.ToString Or FieldFormat = Constants.FieldFormat.None.ToString
         Return Result
     End Function
 
@@ -220,17 +220,17 @@ Module Main
         Dim Row As DataRow = dt.NewRow
         ' The first row of each list is noformat with an empty description, so the list offers a
         ' blank choice meaning no formatting.
-        Row(Main.FormatListID) = Constants.FieldFormat.noformat.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.None.ToString
         Row(Main.fldDescription) = ""
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.Upper.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.UpperCase.ToString
         Row(Main.fldDescription) = "LIKE THIS"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.Lower.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.LowerCase.ToString
         Row(Main.fldDescription) = "like this"
         dt.Rows.Add(Row)
 
@@ -240,7 +240,7 @@ Module Main
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.EveryWord.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Title.ToString
         Row(Main.fldDescription) = "Like This"
         dt.Rows.Add(Row)
         Return dt
@@ -259,25 +259,25 @@ Module Main
             .Columns.Add(Main.fldDescription, Type.GetType("System.String"))
         End With
         Dim Row As DataRow = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.noformat.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.None.ToString
         Row(Main.fldDescription) = ""
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.ShortDate.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Date2.ToString
         ' The sample is built from today's date each time the list is made. The short form follows
         ' the current culture.
         Row(Main.fldDescription) = "Short Date (" & Date.Today.ToShortDateString & ")"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.LongDate.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Date1.ToString
         ' Fixed pattern with the full month name and a two-digit day, whatever the culture.
         Row(Main.fldDescription) = "Long Date (" & Format(Date.Today, "MMMM dd, yyyy") & ")"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.NotaryFormat.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Date3.ToString
         Row(Main.fldDescription) = "Notary Format"
         dt.Rows.Add(Row)
 
@@ -297,18 +297,18 @@ Module Main
             .Columns.Add(Main.fldDescription, Type.GetType("System.String"))
         End With
         Dim Row As DataRow = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.noformat.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.None.ToString
         Row(Main.fldDescription) = ""
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.Currency.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Money2.ToString
         ' The numeric samples are fixed text, not formatted at run time.
         Row(Main.fldDescription) = "Currency ($27.00)"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.CurrencyNumber.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Money1.ToString
         Row(Main.fldDescription) = "Currency Number (27.00)"
         dt.Rows.Add(Row)
 
@@ -337,44 +337,44 @@ Module Main
             .Columns.Add(Main.fldDescription, Type.GetType("System.String"))
         End With
         Dim Row As DataRow = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.noformat.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.None.ToString
         Row(Main.fldDescription) = ""
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
         ' Check and Uncheck show a check-box mark, and the others show wording. The description
         ' text here is only for display.
-        Row(Main.FormatListID) = Constants.FieldFormat.Check.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Chk_Unchk.ToString
         Row(Main.fldDescription) = "Check/Uncheck"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.Uncheck.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Unchk_Chk.ToString
         Row(Main.fldDescription) = "Uncheck/Check "
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.YesNo.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Yes_No.ToString
         Row(Main.fldDescription) = "Yes/No"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.TrueFalse.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.True_False.ToString
         Row(Main.fldDescription) = "True/False"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.MaleFemale.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.Male_Female.ToString
         Row(Main.fldDescription) = "Male/Female"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.HeShe.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.He_She.ToString
         Row(Main.fldDescription) = "He/She"
         dt.Rows.Add(Row)
 
         Row = dt.NewRow
-        Row(Main.FormatListID) = Constants.FieldFormat.himher.ToString
+        Row(Main.FormatListID) = Constants.FieldFormat.him_her.ToString
         Row(Main.fldDescription) = "him/her"
         dt.Rows.Add(Row)
         Return dt

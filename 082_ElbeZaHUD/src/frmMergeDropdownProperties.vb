@@ -402,7 +402,7 @@ Public Class frmMergeDropdownProperties
         With TempColumn
             .Header.Caption = " "
             .Header.VisiblePosition = 0
-            .Style = ColumnStyle.Button
+            .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
             .ButtonDisplayStyle = ButtonDisplayStyle.Always
             .CellButtonAppearance.Image = My.Resources.Main.imgDelete
             .Width = 20
