@@ -75,3 +75,30 @@ CREATE TABLE CaseLog (
     updDate datetime,
     CONSTRAINT CaseType_CaseLog FOREIGN KEY (CaseTypeID) REFERENCES CaseType (CaseTypeID)
 );
+
+-- The case tasks and master task lists of the HUD business objects (038), with their priorities.
+CREATE TABLE DatabaseVersion (Version int NOT NULL);
+INSERT INTO DatabaseVersion (Version) VALUES (500);
+
+CREATE TABLE TaskPriorityType (TaskPriorityTypeID int NOT NULL PRIMARY KEY, Description nvarchar(50) NOT NULL);
+INSERT INTO TaskPriorityType (TaskPriorityTypeID, Description) VALUES (1, 'Low'), (2, 'Medium'), (3, 'High');
+
+CREATE TABLE CaseLogTaskList (
+    CaseLogTaskID uniqueidentifier NOT NULL PRIMARY KEY,
+    CaseLogID uniqueidentifier NOT NULL,
+    Description nvarchar(255), Assigned nvarchar(100), TaskPriorityTypeID int, CaseTypeID int,
+    Status bit, DueDate datetime, Notes ntext,
+    insUser nvarchar(50), insDate datetime, updUser nvarchar(50), updDate datetime
+);
+
+CREATE TABLE MasterTaskList (
+    MasterTaskID uniqueidentifier NOT NULL PRIMARY KEY,
+    Description nvarchar(255), Assigned nvarchar(100), TaskPriorityTypeID int, CaseTypeID int,
+    Status bit, DueDate datetime, Notes ntext, SortID int,
+    insUser nvarchar(50), insDate datetime, updUser nvarchar(50), updDate datetime
+);
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0001-4000-8000-000000000001', 'Order title search', 'Paralegal', 3, 1, 0, NULL, '', 1, 'setup', '2026-01-01', 'setup', '2026-01-01');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0002-4000-8000-000000000002', 'Review contract of sale', 'Attorney', 2, 1, 0, NULL, '', 2, 'setup', '2026-01-01', 'setup', '2026-01-01');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0003-4000-8000-000000000003', 'Schedule closing', 'Paralegal', 1, 1, 0, NULL, '', 3, 'setup', '2026-01-01', 'setup', '2026-01-01');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0004-4000-8000-000000000004', 'Order payoff letter', 'Paralegal', 3, 2, 0, NULL, '', 1, 'setup', '2026-01-01', 'setup', '2026-01-01');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0005-4000-8000-000000000005', 'Review loan commitment', 'Attorney', 2, 2, 0, NULL, '', 2, 'setup', '2026-01-01', 'setup', '2026-01-01');
