@@ -49,6 +49,7 @@ INSERT INTO RecordFee1201 VALUES ('6b1f6d7e-0002-4c1a-9a01-000000000002', 2, 60,
 INSERT INTO RecordFee1201 VALUES ('6b1f6d7e-0002-4c1a-9a01-000000000002', 3, 60, 1, 0, 0, 0);
 
 -- OtherRFGrpID 1-4 are lines 1202-1205; OtherRFTypeID 1 deed (on the sale price), 2 mortgage (on the loan).
+-- Tier1AmtLimitTypeID 1: tier 1 up to the limit, tier 2 above it; 2: one tier for the whole amount.
 CREATE TABLE StateOtherFeeGrp (
     StateOtherFeeGrpID uniqueidentifier NOT NULL PRIMARY KEY,
     HUDStateID int NOT NULL,
@@ -69,29 +70,29 @@ CREATE TABLE OtherFee (
     MaxAmount float
 );
 -- New York: 1202 county transfer tax, 1203 state transfer tax ($2 per $500), 1204 mortgage tax.
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0001-4d2b-8b02-000000000001', 1, 1, 'County Treasurer', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0001-4d2b-8b02-000000000001', 1, 1, 'County Treasurer', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0001-4d2b-8b02-000000000001', 1, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0001-4d2b-8b02-000000000001', 2, 0, 1, 0, 0, 1, 0, 0);
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0002-4d2b-8b02-000000000002', 1, 2, 'NYS Dept. of Taxation', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0002-4d2b-8b02-000000000002', 1, 2, 'NYS Dept. of Taxation', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0002-4d2b-8b02-000000000002', 1, 2, 500, 0, 2, 500, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0002-4d2b-8b02-000000000002', 2, 0, 1, 0, 0, 1, 0, 0);
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0003-4d2b-8b02-000000000003', 1, 3, 'County Clerk', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0003-4d2b-8b02-000000000003', 1, 3, 'County Clerk', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0003-4d2b-8b02-000000000003', 1, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0003-4d2b-8b02-000000000003', 2, 1.05, 100, 0, 1.05, 100, 100, 0);
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0004-4d2b-8b02-000000000004', 1, 4, '', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0004-4d2b-8b02-000000000004', 1, 4, '', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0004-4d2b-8b02-000000000004', 1, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0004-4d2b-8b02-000000000004', 2, 0, 1, 0, 0, 1, 0, 0);
 -- Connecticut: 1202 town conveyance tax 0.25%, 1203 state conveyance tax 0.75% up to 800,000 and 1.25% above.
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0005-4d2b-8b02-000000000005', 2, 1, 'Town Clerk', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0005-4d2b-8b02-000000000005', 2, 1, 'Town Clerk', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0005-4d2b-8b02-000000000005', 1, 0.25, 100, 0, 0.25, 100, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0005-4d2b-8b02-000000000005', 2, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0006-4d2b-8b02-000000000006', 2, 2, 'Dept. of Revenue Services', 1, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0006-4d2b-8b02-000000000006', 1, 0.75, 100, 800000, 1.25, 100, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0006-4d2b-8b02-000000000006', 2, 0, 1, 0, 0, 1, 0, 0);
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0007-4d2b-8b02-000000000007', 2, 3, '', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0007-4d2b-8b02-000000000007', 2, 3, '', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0007-4d2b-8b02-000000000007', 1, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0007-4d2b-8b02-000000000007', 2, 0, 1, 0, 0, 1, 0, 0);
-INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0008-4d2b-8b02-000000000008', 2, 4, '', 1, 0);
+INSERT INTO StateOtherFeeGrp VALUES ('7c2e7e8f-0008-4d2b-8b02-000000000008', 2, 4, '', 2, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0008-4d2b-8b02-000000000008', 1, 0, 1, 0, 0, 1, 0, 0);
 INSERT INTO OtherFee VALUES ('7c2e7e8f-0008-4d2b-8b02-000000000008', 2, 0, 1, 0, 0, 1, 0, 0);
 

@@ -1,0 +1,96 @@
+Imports ElbeZa.HUD
+Imports ElbeZa.HUD.BO
+Imports Xunit
+
+''' <summary>
+''' The HUD-1 figures the pages show: section totals and cash at settlement, the recording and
+''' transfer charges of lines 1201-1205 from the state-charges database, and tax proration.
+''' </summary>
+Public Class CalculationTests
+
+    <Fact>
+    Public Sub SectionTotalsGiveCashFromOrToBorrower()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO
+                .Group100.Line1Amount = 300000
+                .Group100.Line2Amount = 2000
+                .Group100.Line4.Amount = 150.25
+                Assert.Equal(302150.25, .Group100.Line20Amount)
+                .Group200.Line2Amount = 240000
+                .Group200.Line4.Amount = 10000
+                Assert.Equal(250000.0, .Group200.Line20Amount)
+                Assert.Equal(52150.25, .Group300.Line303Amount)
+                Assert.Equal("303. Cash From Borrower", .Group300.Line303Text)
+                .Group200.Line4.Amount = 70000
+                Assert.Equal(7849.75, .Group300.Line303Amount)
+                Assert.Equal("303. Cash To Borrower", .Group300.Line303Text)
+            End With
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The chosen state's rows: a two-tier conveyance tax above its limit, a rate per 100 of the
+    ''' sale price, and recording fees per page.
+    ''' </summary>
+    <Fact>
+    Public Sub StateChargesOfTheChosenJurisdiction()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim charges As New StateCharges(t.Manager.PurchaseBO)
+            Dim ct As Integer = charges.GetStateID("CT")
+            Assert.Equal("Connecticut", charges.GetStateDescription(ct))
+            charges.SaleAmt = 1000000
+            charges.LoadDataFromDB(ct)
+            Assert.Equal(2500.0, charges.BO1202.TotalAmount.Deed)
+            Assert.Equal(8500.0, charges.BO1203.TotalAmount.Deed)
+            Assert.Equal(0.0, charges.BO1202.TotalAmount.Mortgage)
+
+            Dim ny As Integer = charges.GetStateID("NY")
+            charges.SaleAmt = 500000
+            charges.LoadDataFromDB(ny)
+            Assert.Equal(2000.0, charges.BO1203.TotalAmount.Deed)
+            With charges.RecordFeeBO.RecFeeLineDeed
+                .FirstNumOfPages = 1
+                .SecondNumOfPages = 3
+                .CalculateTax()
+                Assert.Equal(60.0, .TotalAmount)
+            End With
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnknownJurisdictionHasNoCharges()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim charges As New StateCharges(t.Manager.PurchaseBO)
+            charges.SaleAmt = 500000
+            charges.LoadDataFromDB(charges.GetStateID("None"))
+            Assert.Equal(0.0, charges.BO1202.TotalAmount.Deed)
+            Assert.Equal(0.0, charges.BO1203.TotalAmount.Deed)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A calendar-year tax of 3650 paid by the seller, closing on June 30 with the closing day
+    ''' charged to the seller: 181 days at 10 a day are the seller's, the rest is over-paid.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxProrationSplitsTheYearAtClosing()
+        Dim tax As TaxProGrp = New TaxProration().CityTax
+        tax.PeriodType = Constants.TaxPeriodType.Annual
+        tax.ClosingDate = "06/30/2026"
+        tax.DueTaxAmount = 3650
+        tax.SellerAmt = 3650
+        Assert.Equal(365, tax.TaxDays)
+        Assert.Equal(10.0, tax.PerDiemAmount)
+        Assert.Equal(181, tax.SellerResponsibleDays)
+        Assert.Equal(1840.0, tax.BalanceAmount)
+        Assert.Equal("Over-Paid", tax.BalanceText)
+        tax.Include = False
+        Assert.Equal(180, tax.SellerResponsibleDays)
+        tax.SellerAmt = 0
+        Assert.Equal("Under-Paid", tax.BalanceText)
+    End Sub
+
+End Class
