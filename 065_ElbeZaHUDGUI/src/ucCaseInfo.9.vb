@@ -1,7 +1,6 @@
 #Region "Imports"
 
 Imports ElbeZa.HUD.BO
-Imports ElbeZa.HUD.Data.IDataProvider
 Imports ElbeZa.HUD.UI
 Imports System.Drawing
 Imports System.ComponentModel

@@ -23,7 +23,7 @@ Namespace Controls
         ''' <summary>
         ''' RefreshControl() - to Reload the Control's data from backend
         ''' </summary>
-        Public Sub RefreshControl() Implements ElbeZa.HUD.GUI.Controls.IHudRefControl.RefreshControl
+        Public Sub RefreshControl() Implements ElbeZa.HUD.GUI.IHudRefControl.RefreshControl
             '' Remap all the items on screen
 
             MapScreenControls()

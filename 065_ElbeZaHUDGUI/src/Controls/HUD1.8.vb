@@ -8,14 +8,6 @@ Partial Public Class HUD1
 
     ' Properties
 
-    ''' <summary>
-    ''' Each date checkbox binding is kept in a WithEvents field so its events can be handled for
-    ''' that one picker. The field is replaced every time the lines are mapped again.
-    ''' </summary>
-    Private WithEvents dt510FromCheckBinder As Binding
-    Private WithEvents dt511FromCheckBinder As Binding
-    Private WithEvents dt512FromCheckBinder As Binding
-
 #Region " Methods "
 
     ''' <summary>

@@ -208,24 +208,6 @@ Partial Public Class HUD1
     Private CaseManager_ As ElbeZa.HUD.BO.CaseManager
 
     ''' <summary>
-    ''' There is one Binding per DateTimePicker declared above: 106 to 108, 210 to 212, 406 to 408,
-    ''' 510 to 512, 901, and the settlement, funding and closing dates. Because they are WithEvents,
-    ''' the Binding's Format and Parse events can be handled with Handles clauses. Replacing a
-    ''' Binding object moves those handlers to the new one.
-    ''' </summary>
-    Friend WithEvents dt106FromCheckBinder As Binding
-    Friend WithEvents dt107FromCheckBinder As Binding
-    Friend WithEvents dt108FromCheckBinder As Binding
-    Friend WithEvents dt210FromCheckBinder As Binding
-    Friend WithEvents dt211FromCheckBinder As Binding
-    Friend WithEvents dt212FromCheckBinder As Binding
-    Friend WithEvents dt406FromCheckBinder As Binding
-    Friend WithEvents dt407FromCheckBinder As Binding
-    Friend WithEvents dt408FromCheckBinder As Binding
-    Friend WithEvents dtFundDtCheckBinder As Binding
-    Friend WithEvents dt901FromCheckBinder As Binding
-
-    ''' <summary>
     ''' Every name in each list shares the trailing As clause, so all of these are
     ''' TextExtentController.TextExtentController. Each stays Nothing until created. Being Private
     ''' and not WithEvents, none can be the target of a Handles clause.

@@ -1,5 +1,4 @@
 Imports ElbeZa.HUD.Common
-Imports ElbeZa.HUD.Data.IDataProvider
 Imports ElbeZa.HUD.BO
 Imports ElbeZa.HUD.ReleaseTracking
 Imports ElbeZa.HUD.GUI.Reports

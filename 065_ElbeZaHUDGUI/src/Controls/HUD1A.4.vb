@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports ElbeZa.HUD.BO
-Imports ElbeZa.HUD.Data.IDataProvider
 Imports ElbeZa.HUD.Common
 Imports ElbeZa.HUD._1099s
 Imports ElbeZa.HUD.ExportToQB

@@ -9,7 +9,6 @@ Imports System.Drawing
 Imports Infragistics.Win.UltraWinGrid
 Imports System.Data
 Imports ElbeZa.HUD.BO.Constants
-Imports ElbeZa.HUD.Data.IDataProvider
 Imports ElbeZa.MailSender.Configuration
 Imports ElbeZa.MailSender
 Imports ElbeZa.Utility.Other
