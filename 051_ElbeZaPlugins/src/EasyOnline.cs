@@ -7,6 +7,9 @@ namespace ElbeZa.Plugins
 {
     public class EasyOnline : Plugin
     {
+        private WebBrowser browser_;
+        private bool navigated_;
+
         /// <summary>
         /// Method inherited from Plugin; called by the shell when a plugin is selected to be installed
         /// </summary>
