@@ -22,18 +22,18 @@ Module Main
             .Columns.Add("Description", Type.GetType("System.String"))
 
             dr = .NewRow
-            dr("ID") = Constants.Seller1099SubmitionType.NotSubmitted
-            dr("Description") = Constants.Seller1099SubmitionType.NotSubmitted.ToString
+            dr("ID") = Constants.Seller1099SubmitionType.Orignal
+            dr("Description") = Constants.Seller1099SubmitionType.Orignal.ToString
             .Rows.Add(dr)
 
             dr = .NewRow
-            dr("ID") = Constants.Seller1099SubmitionType.Submitted
-            dr("Description") = Constants.Seller1099SubmitionType.Submitted.ToString
+            dr("ID") = Constants.Seller1099SubmitionType.Void
+            dr("Description") = Constants.Seller1099SubmitionType.Void.ToString
             .Rows.Add(dr)
 
             dr = .NewRow
-            dr("ID") = Constants.Seller1099SubmitionType.WillNotProduce
-            dr("Description") = Constants.Seller1099SubmitionType.WillNotProduce.ToString
+            dr("ID") = Constants.Seller1099SubmitionType.Corrected
+            dr("Description") = Constants.Seller1099SubmitionType.Corrected.ToString
             .Rows.Add(dr)
 
         End With

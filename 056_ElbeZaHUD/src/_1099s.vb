@@ -105,7 +105,7 @@ Public Class _1099s
     ''' Assigning the WithEvents field moves the Handles bindings to the new object, so events
     ''' from the old one are no longer handled here.
     ''' </summary>
-    Public Sub RefreshControl(ByVal _1099sBO As BO._1099s)
+    Public Sub RefreshControl(ByVal _1099sBO As BO._1099s) Implements I1099sControl.RefreshControl
 
         _1099sBO_ = _1099sBO
         SetMenuItems()

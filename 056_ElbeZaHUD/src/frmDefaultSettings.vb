@@ -248,10 +248,10 @@ Public Class frmDefaultSettings
         Dim sInputMask As String = "999999999"
 
         Select Case CType(Me.FilerBO_.FedIDType, Constants.TaxIdType)
-            Case Constants.TaxIdType.SocialSecurity
+            Case Constants.TaxIdType.SSN
                 sInputMask = "999-99-9999"
 
-            Case Constants.TaxIdType.FederalEmployerID
+            Case Constants.TaxIdType.EIN
                 sInputMask = "99-9999999"
         End Select
 

@@ -44,9 +44,9 @@ Public Class frmSubmit1099s
             ' Set Tax ID Mask.
             TaxType = .FedIDType
             Select Case TaxType
-                Case Constants.TaxIdType.EmployeeIdentificationNumber
+                Case Constants.TaxIdType.EIN
                     maskTIN = "99-9999999"
-                Case Constants.TaxIdType.SocialSecurityNumber
+                Case Constants.TaxIdType.SSN
                     maskTIN = "999-99-9999"
             End Select
             mskTaxID.InputMask = maskTIN

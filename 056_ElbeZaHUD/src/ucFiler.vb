@@ -9,13 +9,13 @@ Public Class ucFiler
 #Region " Member Variables "
     Const MenuEdit As String = "Edit"
     Private moDataProvider_ As ElbeZa.HUD.Data.IDataProvider
-    Private _1099sBO_ As _1099s
+    Private _1099sBO_ As BO._1099s
     Private FilerBO_ As Filer
 #End Region
 
 #Region " Constructors "
 
-    Public Sub New(ByVal _1099sBO As _1099s)
+    Public Sub New(ByVal _1099sBO As BO._1099s)
         MyBase.New()
         'This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -46,7 +46,7 @@ Public Class ucFiler
     ''' <summary>
     ''' The argument must not be Nothing, since its FilerBO is read at once.
     ''' </summary>
-    Public Sub RefreshControl(ByVal _1099sBO As _1099s)
+    Public Sub RefreshControl(ByVal _1099sBO As BO._1099s) Implements I1099sControl.RefreshControl
         _1099sBO_ = _1099sBO
         FilerBO_ = _1099sBO_.FilerBO
         MapScreenControls()
@@ -177,9 +177,9 @@ Public Class ucFiler
         ' the plain nine-digit mask is kept.
         If Not TypeOf cboFedIDType.SelectedValue Is DataRowView Then
             Select Case cboFedIDType.SelectedValue
-                Case Constants.TaxIdType.SocialSecurity
+                Case Constants.TaxIdType.SSN
                     sMask = "999-99-9999"
-                Case Constants.TaxIdType.EmployerIdentification
+                Case Constants.TaxIdType.EIN
                     sMask = "99-9999999"
             End Select
         End If

@@ -1,5 +1,4 @@
 Imports ElbeZa.HUD.BO
-Imports ElbeZa.HUD.Data.IDataProvider
 
 Public Class ucSeller
     Implements I1099sControl

@@ -25,7 +25,7 @@ Public Class ucSellersList
     Private Const MenuSubmissionReport As String = "SubmissionReport"
     Private WithEvents ToolStripGrid_ As ToolStrip
 
-    Private _1099sBO_ As _1099s
+    Private _1099sBO_ As BO._1099s
     Private SellersListBO_ As SellersList
     Private ParentBO_ As Purchase
 
@@ -236,7 +236,7 @@ Public Class ucSellersList
                     Dim Option6NASelected As Boolean = False
 
                     If e.ClickedItem.Name = MenuSubstitutePrint Then
-                        PrintOption = PrintBase.PrintType.Substitute
+                        PrintOption = PrintBase.PrintType.n1099AndCert
                     Else
                         Dim frmPrintOpt As New frmPrintOption
                         With frmPrintOpt
@@ -247,7 +247,7 @@ Public Class ucSellersList
                             ' Picking the substitute form from the exemption dialog means the
                             ' seller must file a return. The throw lands in the outer catch, so
                             ' nothing prints.
-                            If PrintOption = PrintBase.PrintType.Substitute Then
+                            If PrintOption = PrintBase.PrintType.n1099AndCert Then
                                 Throw New Exception("Based on Seller assurances selected, you are required to file 1099-S return.")
                             End If
                         End With
@@ -259,9 +259,9 @@ Public Class ucSellersList
                         ' afterwards.
                         Try
                             Select Case PrintOption
-                                Case PrintBase.PrintType.Exceptional
-                                    Me._1099sBO_.ValidatePrintingData(I1099sXml.PrintingForm.ExceptionForm, SelectedSellerID)
-                                Case PrintBase.PrintType.Substitute
+                                Case PrintBase.PrintType.SellerExemption
+                                    Me._1099sBO_.ValidatePrintingData(I1099sXml.PrintingForm.Exemption, SelectedSellerID)
+                                Case PrintBase.PrintType.n1099AndCert
                                     Me._1099sBO_.ValidatePrintingData(I1099sXml.PrintingForm.Substitute, SelectedSellerID)
                             End Select
                         Catch ex As Exception
@@ -316,12 +316,12 @@ Public Class ucSellersList
 
 #Region "Printing"
     Private Sub PrintFiler1099sReport(ByVal Filer1099sDT As DataTable)
-        Dim ReportCtrl As New Print.frmTextControl(Filer1099sDT, PrintBase.PrintType.Filer1099SReport)
+        Dim ReportCtrl As New Print.frmTextControl(Filer1099sDT, PrintBase.PrintType.Filer1099sRpt)
         ReportCtrl.ShowDialog()
     End Sub
 
     Private Sub Print1099s(ByVal SellerID As String)
-        Dim ReportCtrl As New Print.frmTextControl(ParentBO_, PrintBase.PrintType.Substitute, SellerID, False)
+        Dim ReportCtrl As New Print.frmTextControl(ParentBO_, PrintBase.PrintType.n1099AndCert, SellerID, False)
         ReportCtrl.ShowDialog()
     End Sub
 #End Region
@@ -331,7 +331,7 @@ Public Class ucSellersList
     ''' This replaces both business objects and rebuilds every tab, which discards any per-tab
     ''' controls.
     ''' </summary>
-    Friend Overloads Sub RefreshControl(ByVal _1099sBO As _1099s) Implements I1099sControl.RefreshControl
+    Friend Overloads Sub RefreshControl(ByVal _1099sBO As BO._1099s) Implements I1099sControl.RefreshControl
         Me._1099sBO_ = _1099sBO
         Me.SellersListBO_ = Me._1099sBO_.SellersList
         RefreshTabs()

@@ -4,11 +4,11 @@ Public Class ucTransInfo
     Implements I1099sControl
 
 
-    Private _1099sBO_ As _1099s
+    Private _1099sBO_ As BO._1099s
 
     Private TransBO_ As BO.TransactionInfo
 
-    Public Sub New(ByVal _1099sBO As _1099s)
+    Public Sub New(ByVal _1099sBO As BO._1099s)
 
         InitializeComponent()
 
@@ -21,7 +21,7 @@ Public Class ucTransInfo
 
     End Sub
 
-    Public Sub RefreshControl(ByVal _1099sBO As _1099s)
+    Public Sub RefreshControl(ByVal _1099sBO As BO._1099s) Implements I1099sControl.RefreshControl
 
         _1099sBO_ = _1099sBO
         TransBO_ = _1099sBO_.TransInfo
