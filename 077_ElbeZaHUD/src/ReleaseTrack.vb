@@ -132,7 +132,7 @@ Public Class ReleaseTrack
                         ' the reopen above.
                         Try
                             Dim DefSetting As New BO.DefaultRTSettings
-                            DefSetting.SaveFilerIdKey("<FILER_ID_KEY>", .FilerPasswrod, .RememberMe)
+                            DefSetting.SaveFilerIdKey(Main.EncryptDecryptKey, .FilerPasswrod, .RememberMe)
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
@@ -220,7 +220,7 @@ Public Class ReleaseTrack
 
     Private Sub tsPayoffEdit__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsPayoffEdit_.Click
         Try
-            Dim frm As New frmEditTemplate(GetRTTemplateName(Constants.RTTemplateID.PayoffLetter), GetRTTemplateFullName(Constants.RTTemplateID.PayoffLetter), GetUserRTTemplateFolderPath(False), True)
+            Dim frm As New frmEditTemplate(GetRTTemplateName(Constants.RTTemplateID.Payoff), GetRTTemplateFullName(Constants.RTTemplateID.Payoff), GetUserRTTemplateFolderPath(False), True)
 
             frm.ShowDialog()
         Catch ex As Exception
@@ -233,7 +233,7 @@ Public Class ReleaseTrack
             Dim msg As String = "All changes made to the template will be replaced with original template. Continue?"
 
             If MessageBox.Show(msg, "Restore", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
-                RenameTemplate(GetUserRTTemplateFolderPath(False), GetRTTemplateName(Constants.RTTemplateID.PayoffLetter), ".rtf")
+                RenameTemplate(GetUserRTTemplateFolderPath(False), GetRTTemplateName(Constants.RTTemplateID.Payoff), ".rtf")
                 MessageBox.Show("Restore complete successfully.")
             End If
 

@@ -229,7 +229,7 @@ Public Class frmFilerAccount
         Select Case loTaxIdType
             Case Constants.TaxIdType.SSN
                 lMask = "999-99-9999"
-            Case Constants.TaxIdType.FEIN
+            Case Constants.TaxIdType.EIN
                 lMask = "99-9999999"
         End Select
         mskFedID.InputMask = lMask

@@ -66,7 +66,7 @@ Public Class frmStatusRptOptions
 
     Private Sub SetControlsProperties()
         Dim sTaxIDmask As String = "999999999"
-        Dim lTaxType As Constants.TaxIdType = Constants.TaxIdType.Default_
+        Dim lTaxType As Constants.TaxIdType = Constants.TaxIdType.None
         Dim sTaxID As String = ""
         With ReleaseTrackBO_.FilerBO
             lTaxType = .FedIDType
@@ -101,7 +101,7 @@ Public Class frmStatusRptOptions
         Dim Settings As New BO.DefaultRTSettings
         With Settings
             If .RememberMe Then
-                txtPwd.Text = .GetFilerIdKey("YOUR_FILER_KEY")
+                txtPwd.Text = .GetFilerIdKey(Main.EncryptDecryptKey)
             End If
         End With
     End Sub

@@ -34,7 +34,7 @@ Public Class ucFilerPwd
         With New ElbeZa.HUD.BO.DefaultRTSettings()
             If .RememberMe Then
                 Me.chkRememberMe.Checked = True
-                Me.txtPwd.Text = .GetFilerIdKey("Z3BYuw0tDyyLVtYbuvoRUg==")
+                Me.txtPwd.Text = .GetFilerIdKey(Main.EncryptDecryptKey)
             End If
         End With
     End Sub

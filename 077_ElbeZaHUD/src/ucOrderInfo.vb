@@ -5,10 +5,10 @@ Imports ElbeZa.HUD.BO
 Public Class ucOrderInfo
     Implements ElbeZa.HUD.IRTrackControl
 
-    Private ReleaseTrackBO_ As ReleaseTrack
+    Private ReleaseTrackBO_ As BO.ReleaseTrack
     Private OrderBO_ As ReleaseOrderInfo
 
-    Public Sub New(ByVal ReleaseTrackBO As ReleaseTrack)
+    Public Sub New(ByVal ReleaseTrackBO As BO.ReleaseTrack)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         SetControlProperties()
@@ -18,7 +18,7 @@ Public Class ucOrderInfo
         RefreshControl(ReleaseTrackBO)
     End Sub
 
-    Public Sub RefreshControl(ByVal RTractBO As ReleaseTrack) Implements ElbeZa.HUD.IRTrackControl.RefreshControl
+    Public Sub RefreshControl(ByVal RTractBO As BO.ReleaseTrack) Implements ElbeZa.HUD.IRTrackControl.RefreshControl
         ReleaseTrackBO_ = RTractBO
         ' OrderInfo must not be Nothing; MapScreenControls reads OrderType from it at once.
         OrderBO_ = ReleaseTrackBO_.OrderInfo

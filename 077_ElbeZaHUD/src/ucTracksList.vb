@@ -26,7 +26,7 @@ Public Class ucTracksList
     Private Const MenuOrderStatus As String = "OrderStatus"
 
     Private WithEvents ToolStripGrid_ As ToolStrip
-    Private ReleaseTrackBO_ As ReleaseTrack
+    Private ReleaseTrackBO_ As BO.ReleaseTrack
     Private TracksListBO_ As TracksList
     Private ParentBO_ As Purchase
 
@@ -208,7 +208,7 @@ Public Class ucTracksList
                                 ' lets the documents print.
                                 Try
                                     Dim DefSettings As New DefaultRTSettings
-                                    DefSettings.SaveFilerIdKey("Z3IDnj7nCczCGuFzaycFEz==", .FilerPasswrod, .RememberMe)
+                                    DefSettings.SaveFilerIdKey(Main.EncryptDecryptKey, .FilerPasswrod, .RememberMe)
                                 Catch ex As Exception
                                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 End Try
@@ -250,7 +250,7 @@ Public Class ucTracksList
                             With StatusView
                                 .ShowDialog()
                                 If .PrintClicked Then
-                                    Dim prntTextControl As New Print.frmTextControl(dt, PrintBase.PrintType.RTackStatusReport)
+                                    Dim prntTextControl As New Print.frmTextControl(dt, PrintBase.PrintType.ReleaseLiens)
                                     prntTextControl.ShowDialog()
                                 End If
                             End With
@@ -283,13 +283,13 @@ Public Class ucTracksList
     ''' Replaces both business-object references and rebuilds every tab from the given release
     ''' track's list.
     ''' </summary>
-    Friend Sub RefreshControl(ByVal RTractBO As ReleaseTrack)
+    Friend Sub RefreshControl(ByVal RTractBO As BO.ReleaseTrack)
         Me.ReleaseTrackBO_ = RTractBO
         Me.TracksListBO_ = ReleaseTrackBO_.TracksList
         Me.RefreshTabs()
     End Sub           ' RefreshControl
 
-    Private Sub IRTrackControl_RefreshControl(ByVal RTractBO As ReleaseTrack) Implements IRTrackControl.RefreshControl
+    Private Sub IRTrackControl_RefreshControl(ByVal RTractBO As BO.ReleaseTrack) Implements IRTrackControl.RefreshControl
         Me.RefreshControl(RTractBO)
     End Sub
 
@@ -316,6 +316,6 @@ End Class
 ''' knowing the concrete type.
 ''' </summary>
 Public Interface IRTrackControl
-    Sub RefreshControl(ByVal RTractBO As ReleaseTrack)
+    Sub RefreshControl(ByVal RTractBO As BO.ReleaseTrack)
     Sub SaveToCache()
 End Interface
