@@ -115,9 +115,9 @@ Public Class CaseLogGrid
         Get
             Select Case ToolStripFilterCombo.SelectedItem
                 Case FilterActive
-                    Return ActiveFilterOptions.ActiveOnly
+                    Return ActiveFilterOptions.Active
                 Case FilterInactive
-                    Return ActiveFilterOptions.InActiveOnly
+                    Return ActiveFilterOptions.InActive
                 Case Else
                     Return ActiveFilterOptions.All
             End Select
@@ -726,7 +726,7 @@ Public Class CaseLogGrid
                 Try
                     ' This prints the whole table loaded for the current Show filter. Case-type
                     ' and search filters on the binding source are not applied to the printout.
-                    PrintData(CaseLogBO_.DataTable, PrintBase.PrintType.CASE_LOG_GRID_PRINT)
+                    PrintData(CaseLogBO_.DataTable, PrintBase.PrintType.CaseLog)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -773,7 +773,7 @@ Public Class CaseLogGrid
         Select Case e.ClickedItem.Name
             Case MenuPrint
                 Try
-                    PrintData(CaseLogTaskListBO_.DataTable, PrintBase.PrintType.CASE_LOG_TASK_LIST_BY_CASE_LOG_GRID_PRINT)
+                    PrintData(CaseLogTaskListBO_.DataTable, PrintBase.PrintType.CaselogTaskList)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try

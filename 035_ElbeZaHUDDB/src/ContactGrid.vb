@@ -70,7 +70,7 @@ Public Class ContactGrid
 
         ' Initialize BindingSource
         MainBinderSource = New BindingSource
-        ContactBO_ = moDataProvider_.GetContactBO(Guid.Empty)
+        ContactBO_ = moDataProvider_.GetContactBO(CategoryID_)
         MainBinderSource.DataSource = ContactBO_.DataTable
         grdMain.DataSource = MainBinderSource
 
@@ -264,6 +264,16 @@ Public Class ContactGrid
         End If
 
     End Function
+
+    ''' <summary>
+    ''' Shows the contacts of one category (its ID as text); an empty filter shows them all.
+    ''' </summary>
+    Public Sub SetGridFilter(ByVal CategoryID As String)
+        CategoryID_ = If(String.IsNullOrEmpty(CategoryID), Guid.Empty, New Guid(CategoryID))
+        If MainBinderSource Is Nothing Then Return
+        ContactBO_ = moDataProvider_.GetContactBO(CategoryID_)
+        MainBinderSource.DataSource = ContactBO_.DataTable
+    End Sub
 
     Private Sub RefreshContactGrid(ByVal ContactID As Guid)
 

@@ -205,8 +205,8 @@ Public Class HudDB
             ' the image key.
             imgList.Images.Add("Refinance Task List", Registrar.Instance.GetImage("imgRefinance"))
             imgList.Images.Add("Purchase Task List", Registrar.Instance.GetImage("imgPurchase"))
-            AddTaskListChild(tvMain, Main.GroupType.PurchaseTaskList, Constants.CaseType.Purchase, "Purchase Task List")
-            AddTaskListChild(tvMain, Main.GroupType.RefinanceTaskList, Constants.CaseType.Refinance, "Refinance Task List")
+            AddTaskListChild(tvMain, Main.GroupType.PurchaseTaskList, Constants.CaseType.HUD, "Purchase Task List")
+            AddTaskListChild(tvMain, Main.GroupType.RefinanceTaskList, Constants.CaseType.REF, "Refinance Task List")
 
             If DefaultSelectNode Is Nothing Then DefaultSelectNode = caseLog
 

@@ -99,9 +99,9 @@ Public Class MasterTaskListGrid
         SelectedCaseType = CaseTypeID
 
         Select Case SelectedCaseType
-            Case Constants.CaseType.Purchase
+            Case Constants.CaseType.HUD
                 lblMessage.Text = "Create your own 'default' task list to attach to each new purchase file you create. You can edit the program’s task list, remove tasks and add new tasks. Leave Status, Due Date and Notes blank as these will be updated as part of the case file."
-            Case Constants.CaseType.Refinance
+            Case Constants.CaseType.REF
                 lblMessage.Text = "Create your own 'default' task list to attach to each new refinance file you create. You can edit the program’s task list, remove tasks and add new tasks. Leave Status, Due Date and Notes blank as these will be updated as part of the case file."
         End Select
 
