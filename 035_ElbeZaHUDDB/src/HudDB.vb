@@ -153,6 +153,21 @@ Public Class HudDB
 
     End Sub
 
+    ''' <summary>
+    ''' The online-closing page is not offered from the case database, and it names no start tab.
+    ''' </summary>
+    Public ReadOnly Property IsEOCEnable() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
+    Public ReadOnly Property ApplicationStartTab() As String
+        Get
+            Return ""
+        End Get
+    End Property
+
     Public Sub ClearSelectedNode()
         LastSelectedNode = Nothing
     End Sub
