@@ -261,7 +261,7 @@ namespace ElbeZa.HUD.ExportToQB
 			// These tables feed both the grids and the export, so the export writes the data as
 			// loaded here.
 			dtDeposits_ = parentBO_.LedgerBO.Transactions.GetTransactionData(Constants.TransType.Deposit);
-			dtChecks_ = parentBO_.LedgerBO.Transactions.GetTransactionData(Constants.TransType.Check);
+			dtChecks_ = parentBO_.LedgerBO.Transactions.GetTransactionData(Constants.TransType.Payment);
 			
 			depositsGrid_.DataSource = dtDeposits_;			
 			checksGrid_.DataSource = dtChecks_;			
@@ -332,7 +332,7 @@ namespace ElbeZa.HUD.ExportToQB
 			}
 			
 			
-			strChecks = GenerateExportData(dtChecks_, Constants.TransType.Check);
+			strChecks = GenerateExportData(dtChecks_, Constants.TransType.Payment);
 			
 			// The header ends with "!ENDTRNS" and no newline, so one newline is added here.
 			string strExportData = strHeader + "\n" + strDeposit + strChecks;
@@ -380,7 +380,7 @@ namespace ElbeZa.HUD.ExportToQB
 				// transaction type.
 				strQBAmount_ = (dAmt_ * -1).ToString("#,##0.00");
 								
-				if(type == Constants.TransType.Check)
+				if(type == Constants.TransType.Payment)
 				{						
 					// TOPRINT is "Y" only for a wired check that has a non-empty reference number,
 					// and is left empty otherwise. Deposits never set it.

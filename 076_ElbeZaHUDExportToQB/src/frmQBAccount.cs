@@ -7,8 +7,6 @@ namespace ElbeZa.HUD.ExportToQB
     using System.IO;
     using System.Windows.Forms;
     using ElbeZa.QB.ExportToQB;
-    using ElbeZa.HUD.Common.Controls;
-    using ElbeZa.HUD.BusinessObjects;
 
     public class frmQBAccount : System.Windows.Forms.Form
     {
