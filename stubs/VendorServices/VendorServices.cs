@@ -4,6 +4,7 @@
 //   its own), so "Download Update" compares the installed revision with it.
 // - Product-code activation (DownloadCode, GetClientID, GetRenewalCode) is a licence server: it always
 //   refuses with a SOAP fault. No key is made here.
+// - 1099-S filing and release tracking: FilingServices.cs.
 // Start: mono bin/VendorServices.exe [port]   (default 8573, the port in the URL settings of 079/081/036)
 using System;
 using System.Data;
@@ -100,7 +101,8 @@ namespace VendorServices
                 case "GetRenewalCode":
                     throw new InvalidOperationException("Activation refused: this installation runs unlicensed.");
                 default:
-                    throw new InvalidOperationException("Unknown operation " + op + ".");
+                    result = FilingServices.Operation(call);
+                    break;
             }
             return "<" + op + "Response xmlns=\"" + ns + "\"><" + op + "Result>" + result + "</" + op + "Result></" + op + "Response>";
         }
