@@ -1,0 +1,57 @@
+''' <summary>
+''' Answers the modal windows (message boxes and dialogs) that a job opens, as a user would: it
+''' records each window's caption and text and presses the button named for it.
+''' </summary>
+Public Class Dialogs
+    Implements IDisposable
+
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly answers_ As Queue(Of String)
+    Private ReadOnly timer_ As New Timer With {.Interval = 100}
+    Private ReadOnly handled_ As New HashSet(Of Form)
+
+    ''' <summary>Answers: button texts in order ("OK", "Yes", ...); once used up, "OK".</summary>
+    Public Sub New(ByVal ParamArray answers As String())
+        answers_ = New Queue(Of String)(answers)
+        AddHandler timer_.Tick, AddressOf Tick
+        timer_.Start()
+    End Sub
+
+    ''' <summary>The text of every window answered, joined.</summary>
+    Public ReadOnly Property Text() As String
+        Get
+            Return String.Join(" | ", Seen)
+        End Get
+    End Property
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal OrElse handled_.Contains(f) Then Continue For
+            handled_.Add(f)
+            Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Seen.Add(f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f))))
+            Dim answer As String = If(answers_.Count > 0, answers_.Dequeue(), "OK")
+            Dim button As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+            If button IsNot Nothing Then button.PerformClick() Else f.Close()
+        Next
+    End Sub
+
+    ''' <summary>The control of that name on a window (the designers' fields are Friend).</summary>
+    Public Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True).First(), T)
+    End Function
+
+    Private Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grand As Control In AllControls(child)
+                Yield grand
+            Next
+        Next
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer_.Stop()
+        timer_.Dispose()
+    End Sub
+End Class
