@@ -402,8 +402,8 @@ Public Class ReleaseFiler
             .ContactEmail = Email
             .TaxID = FedID
 
-            ' The password leaves this object only in encrypted form.
-            .FillerPassword = ElbeZa.EncryptDecrypt.Encrypt(FilerPassword, "YOUR_ENCRYPTION_KEY", False)
+            ' The password leaves this object only in encrypted form, with the key the other order calls use.
+            .FillerPassword = ElbeZa.EncryptDecrypt.Encrypt(FilerPassword, "ENCRYPTION_KEY_PLACEHOLDER", False)
             .Address = objAddress
         End With
 
