@@ -444,7 +444,7 @@ Public Class ReleaseTrack
                     Dim SettingsBO As New DefaultRTSettings()
                     ' Only a successful change is stored locally, so a failed call keeps the
                     ' stored key unchanged.
-                    Call SettingsBO.SaveFilerIdKey("ENCRYPTION_KEY_PLACEHOLDER", NewPwd, False)
+                    Call SettingsBO.SaveFilerIdKey("<FILER_ID_KEY>", NewPwd, False)
 
                 Case ReturnTypeID.SoftError
 

@@ -225,7 +225,7 @@ Public Class _1099s
                     Dim objSettings As New Default1099Settings()
                     ' The new password is stored locally only after the service reports success,
                     ' so a rejected change leaves the saved value as it was.
-                    objSettings.SaveFilerIdKey("Z3BYuw0tDyyLVtYbuvoRUg==", NewPwd, False)
+                    objSettings.SaveFilerIdKey(Default1099Settings.EncryptDecryptKey, NewPwd, False)
                 Case ReturnTypeID.HardError
                     Throw New Exception(.Message)
             End Select

@@ -62,7 +62,6 @@ Public Class frmFiler1099sRpt
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            If dtFrom.Value.Date > dtTo.Value.Date Then Throw New Exception("From date must not be after To date.")
             Filer1099sData_ = _1099sBO_.GetFiler1099sSubmissionData(txtTaxID.Text, txtPwd.Text, dtFrom.Value.Date, dtTo.Value.Date)
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception

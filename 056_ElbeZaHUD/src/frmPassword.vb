@@ -2,7 +2,7 @@
 ''' Changes the filer's 1099-S service password: old, new and repeated new password go to
 ''' _1099s.UpdatePassword; CallerNeedRefresh tells the caller that the password changed.
 ''' </summary>
-Public Class frmPassword
+Friend Class frmPassword
     Inherits System.Windows.Forms.Form
 
 #Region " Fields "

@@ -5,7 +5,7 @@ Imports ElbeZa.HUD.BO
 ''' (SellerExemption), any one false means a 1099-S must be filed (n1099AndCert); Cancel gives None.
 ''' Option6NASelected: assurance 6 does not apply to the seller.
 ''' </summary>
-Public Class frmPrintOption
+Friend Class frmPrintOption
     Inherits System.Windows.Forms.Form
 
 #Region " Fields "

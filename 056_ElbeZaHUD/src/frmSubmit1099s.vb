@@ -67,7 +67,7 @@ Public Class frmSubmit1099s
         With _default1099Settings
             If .RememberMe Then
                 chkRememberMe.Checked = True
-                txtPwd.Text = .GetFilerIdKey(Main.EncryptDecryptKey)
+                txtPwd.Text = .GetFilerIdKey("REPLACE_WITH_24_CHAR_KEY")
             End If
         End With
     End Sub
@@ -106,7 +106,7 @@ Public Class frmSubmit1099s
             ' is shown, but the form still closes and the submission still counts as successful.
             Try
                 Dim _default1099Settings As ElbeZa.HUD.BO.Default1099Settings = New ElbeZa.HUD.BO.Default1099Settings()
-                _default1099Settings.SaveFilerIdKey(Main.EncryptDecryptKey, txtPwd.Text, chkRememberMe.Checked)
+                _default1099Settings.SaveFilerIdKey("REPLACE_WITH_24_CHAR_KEY", txtPwd.Text, chkRememberMe.Checked)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -132,7 +132,7 @@ Public Class ReleaseTrack
                         ' the reopen above.
                         Try
                             Dim DefSetting As New BO.DefaultRTSettings
-                            DefSetting.SaveFilerIdKey(Main.EncryptDecryptKey, .FilerPasswrod, .RememberMe)
+                            DefSetting.SaveFilerIdKey("<FILER_ID_KEY>", .FilerPasswrod, .RememberMe)
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try

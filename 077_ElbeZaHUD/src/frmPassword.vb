@@ -2,7 +2,7 @@
 ''' Changes the filer's Release Track password: old, new and repeated new password go to
 ''' ReleaseTrack.UpdatePassword; CallerNeedRefresh tells the caller that the password changed.
 ''' </summary>
-Public Class frmPassword
+Friend Class frmPassword
     Inherits System.Windows.Forms.Form
 
 #Region " Fields "

@@ -101,7 +101,7 @@ Public Class frmStatusRptOptions
         Dim Settings As New BO.DefaultRTSettings
         With Settings
             If .RememberMe Then
-                txtPwd.Text = .GetFilerIdKey(Main.EncryptDecryptKey)
+                txtPwd.Text = .GetFilerIdKey("<FILER_ID_KEY>")
             End If
         End With
     End Sub

@@ -34,7 +34,7 @@ Public Class ucFilerPwd
         With New ElbeZa.HUD.BO.DefaultRTSettings()
             If .RememberMe Then
                 Me.chkRememberMe.Checked = True
-                Me.txtPwd.Text = .GetFilerIdKey(Main.EncryptDecryptKey)
+                Me.txtPwd.Text = .GetFilerIdKey("<FILER_ID_KEY>")
             End If
         End With
     End Sub

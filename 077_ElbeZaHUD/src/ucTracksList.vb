@@ -208,7 +208,7 @@ Public Class ucTracksList
                                 ' lets the documents print.
                                 Try
                                     Dim DefSettings As New DefaultRTSettings
-                                    DefSettings.SaveFilerIdKey(Main.EncryptDecryptKey, .FilerPasswrod, .RememberMe)
+                                    DefSettings.SaveFilerIdKey("<FILER_ID_KEY>", .FilerPasswrod, .RememberMe)
                                 Catch ex As Exception
                                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 End Try

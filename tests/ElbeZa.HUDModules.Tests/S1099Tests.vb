@@ -52,12 +52,52 @@ Public Class S1099Tests
 
             Assert.True(Submit(s1099, 0, "secret1", True).Is1099sSuccessful)
             Assert.NotEqual("", seller.ConfirmationID)
+            Assert.DoesNotContain("Can not save password", answers.Text)
 
             Dim second As Seller = s1099.SellersList.Add()
             second.Name1 = "Bob Seller" : second.TaxID = "987654321"
             Assert.False(Submit(s1099, 1, "other99", True).Is1099sSuccessful)
             Assert.Contains("Invalid filer tax ID or password", answers.Text)
             Assert.Equal("", second.ConfirmationID)
+        End Using
+    End Sub
+
+    Private Shared Function Boxes(ByVal frm As Form) As List(Of TextBox)
+        Return frm.Controls.OfType(Of TextBox)().ToList()
+    End Function
+
+    <Fact>
+    Public Sub ChangedPasswordIsTheOneTheSubmissionReportTakes()
+        Services.Start()
+        Using t As New HudTestCase, answers As New Dialogs
+            Dim s1099 As BO._1099s = NewCase(t, Services.NewTaxID())
+            Assert.True(Submit(s1099, 0, "secret1", True).Is1099sSuccessful)
+
+            Dim pwd As Object = Activator.CreateInstance(GetType(frmSubmit1099s).Assembly.GetType("ElbeZa.HUD.frmPassword"), s1099)
+            pwd.Show()
+            For Each entry As String() In {New String() {"secret1", "short", "short"}, New String() {"secret1", "secret22", "secret23"}, New String() {"secret1", "secret22", "secret22"}}
+                For i As Integer = 0 To 2
+                    Boxes(pwd)(i).Text = entry(i)
+                Next
+                pwd.AcceptButton.PerformClick()
+            Next
+            Assert.Contains("Password must be between", answers.Seen(answers.Seen.Count - 3))
+            Assert.Contains("do not match", answers.Seen(answers.Seen.Count - 2))
+            Assert.True(pwd.CallerNeedRefresh, answers.Text)
+
+            Dim report As New frmFiler1099sRpt(s1099)
+            report.Show()
+            Boxes(report)(1).Text = "secret1"
+            report.AcceptButton.PerformClick()
+            Assert.False(report.Is1099sDataRetSuccessful)
+            Assert.Contains("Invalid filer tax ID or password", answers.Text)
+            Boxes(report)(1).Text = "secret22"
+            report.AcceptButton.PerformClick()
+            Assert.True(report.Is1099sDataRetSuccessful)
+            Dim row As DataRow = report.Filer1099sData.Rows(0)
+            Assert.Equal("Ann Seller", row("Name1"))
+            Assert.Equal("Title Firm", row("FirmName"))
+            Assert.Equal(300000.0, row("AllocationAmt"))
         End Using
     End Sub
 
