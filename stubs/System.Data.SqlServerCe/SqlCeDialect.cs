@@ -119,7 +119,7 @@ namespace System.Data.SqlServerCe
 
         private static readonly Regex UsDate = new Regex(@"^(\d{1,2})/(\d{1,2})/(\d{4})( \d{1,2}:\d{2}(:\d{2})?( ?[AP]M)?)?$", RegexOptions.IgnoreCase);
 
-        // Splits sql into tokens: quoted literals, [names], words, numbers, operators and spaces.
+        // Splits sql into tokens: quoted literals, [names], -- comments, words, numbers, operators and spaces.
         private static List<string> Tokens(string sql)
         {
             var list = new List<string>();
@@ -134,6 +134,7 @@ namespace System.Data.SqlServerCe
                     j = Math.Min(j + 1, sql.Length);
                 }
                 else if (c == '[') { j = sql.IndexOf(']', i); j = j < 0 ? sql.Length : j + 1; }
+                else if (c == '-' && j < sql.Length && sql[j] == '-') { j = sql.IndexOf('\n', i); j = j < 0 ? sql.Length : j; }
                 else if (char.IsWhiteSpace(c)) { while (j < sql.Length && char.IsWhiteSpace(sql[j])) j++; }
                 else if (char.IsLetterOrDigit(c) || c == '_' || c == '@') { while (j < sql.Length && (char.IsLetterOrDigit(sql[j]) || sql[j] == '_' || sql[j] == '.' || sql[j] == '@')) j++; }
                 list.Add(sql.Substring(i, j - i));
