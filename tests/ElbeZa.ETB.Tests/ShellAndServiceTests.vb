@@ -3,21 +3,7 @@
 ''' replacement on this machine (jobs 15-17): updates are answered, activation is refused.
 ''' </summary>
 Public Class ShellAndServiceTests
-    Implements IDisposable
-
-    Private ReadOnly listener_ As System.Net.HttpListener
-
-    Public Sub New()
-        Try
-            listener_ = VendorServices.VendorServer.Start(8573, IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ShellAndServiceTests).Assembly.Location), "VendorServices.versions.xml"))
-        Catch ex As System.Net.HttpListenerException
-            ' Already running on this machine; the tests use it.
-        End Try
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If listener_ IsNot Nothing Then listener_.Close()
-    End Sub
+    Implements IClassFixture(Of VendorServicesFixture)
 
     <Fact>
     Public Sub StatusBarShowsInTheShellBottomAreaWithItsText()
@@ -56,6 +42,28 @@ Public Class ShellAndServiceTests
         Assert.Throws(Of System.Web.Services.Protocols.SoapException)(Function() service.GetClientID("Owner", "SN-1", "KEY", EasyTimeBill.wsPCA.ValdaLorProductLine.ETB))
         service.AuthHeaderValue = New EasyTimeBill.wsPCA.AuthHeader()
         Assert.Throws(Of System.Web.Services.Protocols.SoapException)(Function() service.GetRenewalCode("CODE", EasyTimeBill.wsPCA.ValdaLorProductLine.ETB))
+    End Sub
+
+End Class
+
+''' <summary>
+''' The vendor-services replacement on the port of 036's URL settings, once for the class.
+''' </summary>
+Public Class VendorServicesFixture
+    Implements IDisposable
+
+    Private ReadOnly listener_ As System.Net.HttpListener
+
+    Public Sub New()
+        Try
+            listener_ = VendorServices.VendorServer.Start(8573, IO.Path.Combine(IO.Path.GetDirectoryName(GetType(VendorServicesFixture).Assembly.Location), "VendorServices.versions.xml"))
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Already running on this machine; the tests use it.
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If listener_ IsNot Nothing Then listener_.Stop()
     End Sub
 
 End Class
