@@ -174,7 +174,7 @@ Public Class DefaultEmail
             Try
                 r = regEmail.GetValue("Port")
                 If r Is Nothing Then
-                    regEmail.SetValue("Port", Port, Microsoft.Win32.RegistryValueKind.String)
+                    regEmail.SetValue("Port", CStr(Port), Microsoft.Win32.RegistryValueKind.String)
                 Else
                     Port = CInt(r.ToString())
                 End If
@@ -184,7 +184,7 @@ Public Class DefaultEmail
             Try
                 r = regEmail.GetValue("Authenticate")
                 If r Is Nothing Then
-                    regEmail.SetValue("Authenticate", 0, Microsoft.Win32.RegistryValueKind.String)
+                    regEmail.SetValue("Authenticate", "0", Microsoft.Win32.RegistryValueKind.String)
                 Else
                     Dim tempAuth As Double = 0
                     tempAuth = CDbl(r.ToString().Trim())
@@ -256,16 +256,16 @@ Public Class DefaultEmail
             End Try
 
             Try
-                regEmail.SetValue("Port", Port, Microsoft.Win32.RegistryValueKind.String)
+                regEmail.SetValue("Port", CStr(Port), Microsoft.Win32.RegistryValueKind.String)
             Catch ex As Exception
                 Common.CombineMessage(errMessage, ex.Message)
             End Try
 
             Try
                 If Authenticate Then
-                    regEmail.SetValue("Authenticate", 1, Microsoft.Win32.RegistryValueKind.String)
+                    regEmail.SetValue("Authenticate", "1", Microsoft.Win32.RegistryValueKind.String)
                 Else
-                    regEmail.SetValue("Authenticate", 0, Microsoft.Win32.RegistryValueKind.String)
+                    regEmail.SetValue("Authenticate", "0", Microsoft.Win32.RegistryValueKind.String)
                 End If
             Catch ex As Exception
                 Common.CombineMessage(errMessage, ex.Message)

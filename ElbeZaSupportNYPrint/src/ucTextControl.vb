@@ -48,7 +48,7 @@ Public Class ucTextControl
     End Sub
 
     Private Sub AppendTemplate(ByVal Name As String)
-        Dim Template As String = IO.Path.Combine(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, TemplateFolder), Name)
+        Dim Template As String = IO.Path.Combine(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, TemplateFolder), Name)
         If Not IO.File.Exists(Template) Then Throw New Exception(Template & " not found.")
         Dim Settings As New LoadSettings With {.ApplicationFieldFormat = ApplicationFieldFormat.HideMergeFields, _
                                                .ApplicationFieldTypeNames = New String() {"MERGEFIELD"}}

@@ -1,0 +1,46 @@
+Imports ElbeZa.SupportNY.Print
+
+''' <summary>File > Print (the documents merged from the case) and the main menu's commands.</summary>
+Public Class PrintAndMenuTests
+
+    <Fact>
+    Public Sub PrintPreview_FillsTheChosenDocumentsFromTheCase()
+        Dim Manager As CaseManager = NewCase()
+        Worksheet(Manager, 2, 60000, 40000)
+        Manager.GeneralInfoBO.IndexNo = "777/2011"
+        Assert.False(Manager.PrintBO.IsAnyPrintValueSelected)
+        Manager.PrintBO.TimeLog = True
+        Manager.PrintBO.ChildSupportWS = True
+        Dim Preview As New ucTextControl(Manager, Manager.PrintBO)
+        Dim Text As String = Preview.TextControl.Text
+        Assert.Contains("Child Support Worksheet", Text)
+        Assert.Contains("777/2011", Text)
+        Assert.Contains("$15,000", Text)
+        ' The worksheet is printed on its own; choosing it clears the other documents.
+        Assert.DoesNotContain("Time Log", Text)
+    End Sub
+
+    <Fact>
+    Public Sub MainMenu_EntriesAndToolbarRaiseTheirKeys_RecentFilesListed()
+        Dim Menu As New ElbeZa.SupportNY.MainMenu
+        Menu.InitPlugin(Nothing)
+        Menu.StartPlugin(Nothing)
+        Dim Raised As New List(Of String)
+        AddHandler Menu.OnMenuItemClicked, Sub(sender, key) Raised.Add(key)
+        Menu.AddSubMenu("File", "Open", "&Open...", "imgOpen", False, Shortcut.CtrlO)
+        Menu.AddPopupSubMenu("File", "SupportNYlite", "SupportNYlite", "imgDefault")
+        Menu.AddSubMenu("SupportNYlite", "EmailSupportNYLite", "E-Mail", "imgEmail", False, Shortcut.None)
+        Dim Recent As Infragistics.Win.UltraWinToolbars.ListTool = CType(Menu.RecentFileList, Infragistics.Win.UltraWinToolbars.ListTool)
+        Recent.ListToolItems.Add("c:\cases\a.cis", "c:\cases\a.cis")
+        Dim Strip As MenuStrip = ElbeZa.Registrar.Instance().Shell.ContainerForm.MainMenuStrip
+        Dim File As ToolStripMenuItem = CType(Strip.Items("File"), ToolStripMenuItem)
+        File.DropDownItems("Open").PerformClick()
+        CType(File.DropDownItems("SupportNYlite"), ToolStripMenuItem).DropDownItems("EmailSupportNYLite").PerformClick()
+        File.DropDownItems("SupportNYlite").PerformClick()
+        Assert.Equal(System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O, CType(File.DropDownItems("Open"), ToolStripMenuItem).ShortcutKeys)
+        Assert.Equal(New String() {"Open", "EmailSupportNYLite"}, Raised.ToArray)
+        Assert.True(Recent.Enabled)
+        Menu.DisableMenuItem("Open")
+        Assert.False(File.DropDownItems("Open").Enabled)
+    End Sub
+End Class
