@@ -179,6 +179,19 @@ namespace ElbeZa.SupportNY
 			return true;
 		}
 
+		/// <summary>A submenu; addToolbarItem also puts a button for it on the toolbar at toolbarIndex.</summary>
+		public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex)
+		{
+			AddPopupSubMenu(parentKey, key, displayText, imgId);
+			if (addToolbarItem)
+			{
+				ToolStripItem button = AddButton(key, displayText.Replace("&", ""), imgId, displayText.Replace("&", ""));
+				toolStrip_.Items.Remove(button);
+				toolStrip_.Items.Insert(Math.Min(Math.Max(toolbarIndex, 0), toolStrip_.Items.Count), button);
+			}
+			return true;
+		}
+
 		public bool AddToolbarItem(string key, string displayText, string imageid)
 		{
 			return AddToolbarItem(key, displayText, imageid, Shortcut.None, displayText);
