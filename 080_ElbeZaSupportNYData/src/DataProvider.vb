@@ -5,8 +5,8 @@ Imports ElbeZa.Data
 
 ''' <summary>
 ''' Supplies the case manager, template field groups and every fixed pick list to the screens. Each
-''' list is a two-column DataTable holding an Int16 or String ID and a description, and rows appear
-''' in the order they are added.
+''' list is a two-column DataTable holding an Int32 (asset and debt categories: Int16, as the asset
+''' rows' GroupID) or String ID and a description, and rows appear in the order they are added.
 ''' </summary>
 Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 #Region " Fields "
@@ -148,14 +148,14 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Public Function GetAttorneyForList() As DataTable Implements IDataProvider.GetAttorneyForList
         Dim dt As New DataTable
         With dt
-            .Columns.Add("AttorneyForID", Type.GetType("System.Int16"))
+            .Columns.Add("AttorneyForID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
         Dim row As DataRow
 
         row = dt.NewRow
-        ' Enum members are stored by their underlying number in the Int16 column. The description
+        ' Enum members are stored by their underlying number in the Int32 column. The description
         ' is the member name, so renaming a member changes the visible text.
         row("AttorneyForID") = AttForType.Petitioner
         row("Description") = AttForType.Petitioner.ToString
@@ -176,7 +176,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Public Function GetCountyList() As DataTable Implements IDataProvider.GetCountyList
         Dim dt As New DataTable
         With dt
-            .Columns.Add("CountyID", Type.GetType("System.Int16"))
+            .Columns.Add("CountyID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' County IDs here are positions in this list, not the County enum's own values; the enum
@@ -256,7 +256,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("BasisVenueID", Type.GetType("System.Int16"))
+            .Columns.Add("BasisVenueID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' ID 0 is the unselected entry, and the real bases start at 1.
@@ -271,7 +271,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int16"))
+            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' Blank is 0. The four choices keep IDs 1 to 4 regardless of the ResidenceOccupiedType
@@ -292,7 +292,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("CourtID", Type.GetType("System.Int16"))
+            .Columns.Add("CourtID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' BlankEntry adds a row with ID 0 ahead of the two courts. Without it, 0 has no matching
@@ -309,7 +309,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("FinancialsTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("FinancialsTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -323,7 +323,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("PriorFinancialsTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("PriorFinancialsTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -337,7 +337,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("FinancialsStPayPeriodTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("FinancialsStPayPeriodTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         AddDataRow(dt, "FinancialsStPayPeriodTypeID", 0, "")
@@ -350,7 +350,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("PaymentMadeTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("PaymentMadeTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -364,7 +364,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("DisplayExpAsID", Type.GetType("System.Int16"))
+            .Columns.Add("DisplayExpAsID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' There is no blank entry, so a bound combo always shows Weekly or Monthly.
@@ -375,7 +375,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Public Function GetYesNoList() As DataTable Implements IDataProvider.GetYesNoList
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -541,7 +541,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("TitleID", Type.GetType("System.Int16"))
+            .Columns.Add("TitleID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim row As DataRow
@@ -574,7 +574,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim cnst As String = "Petitioner_IsID"
         Dim dt As New DataTable
         With dt
-            .Columns.Add(cnst, Type.GetType("System.Int16"))
+            .Columns.Add(cnst, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -602,7 +602,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim cnst As String = "InsProID"
         Dim dt As New DataTable
         With dt
-            .Columns.Add(cnst, Type.GetType("System.Int16"))
+            .Columns.Add(cnst, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -638,7 +638,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
         Dim row As DataRow
@@ -672,7 +672,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("GenderID", Type.GetType("System.Int16"))
+            .Columns.Add("GenderID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
         Dim row As DataRow
@@ -692,7 +692,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("RaceID", Type.GetType("System.Int16"))
+            .Columns.Add("RaceID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -710,7 +710,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ColYesNoID", Type.GetType("System.Int16"))
+            .Columns.Add("ColYesNoID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -737,7 +737,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("NumOfDepID", Type.GetType("System.Int16"))
+            .Columns.Add("NumOfDepID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -762,7 +762,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -787,7 +787,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -806,7 +806,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim cnst As String = "StatementsForID"
         Dim dt As New DataTable
         With dt
-            .Columns.Add(cnst, Type.GetType("System.Int16"))
+            .Columns.Add(cnst, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -881,7 +881,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("TypeOfSecurityID", Type.GetType("System.Int16"))
+            .Columns.Add("TypeOfSecurityID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -898,7 +898,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("TypeOfSecurity2ID", Type.GetType("System.Int16"))
+            .Columns.Add("TypeOfSecurity2ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -911,7 +911,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("TypeOfVehiclesID", Type.GetType("System.Int16"))
+            .Columns.Add("TypeOfVehiclesID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -927,7 +927,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("StatusID", Type.GetType("System.Int16"))
+            .Columns.Add("StatusID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim row As DataRow
@@ -960,7 +960,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
         Dim dt As New DataTable
         With dt
-            .Columns.Add("DistributionOptionID", Type.GetType("System.Int16"))
+            .Columns.Add("DistributionOptionID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -981,7 +981,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Public Function GetBusinessTypeList() As DataTable Implements IDataProvider.GetBusinessTypeList
         Dim dt As New DataTable
         With dt
-            .Columns.Add("BusinessTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("BusinessTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -995,7 +995,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Public Function GetLocalityList() As DataTable Implements IDataProvider.GetLocalityList
         Dim dt As New DataTable
         With dt
-            .Columns.Add("LocalityID", Type.GetType("System.Int16"))
+            .Columns.Add("LocalityID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1011,7 +1011,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim cnst As String = "Plaintiff_IsID"
         Dim dt As New DataTable
         With dt
-            .Columns.Add(cnst, Type.GetType("System.Int16"))
+            .Columns.Add(cnst, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1034,7 +1034,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim dt As New DataTable
 
         With dt
-            .Columns.Add("PayPeriodID", Type.GetType("System.Int16"))
+            .Columns.Add("PayPeriodID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1052,7 +1052,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim dt As New DataTable
 
         With dt
-            .Columns.Add("TaxApplicationTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("TaxApplicationTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1069,7 +1069,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim dt As New DataTable
 
         With dt
-            .Columns.Add("YesNoNAID", Type.GetType("System.Int16"))
+            .Columns.Add("YesNoNAID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' Yes is 0 and No is 1 in this list, and the blank is 2. Code that treats 0 as "no answer"
@@ -1084,7 +1084,7 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
         Dim dt As New DataTable
 
         With dt
-            .Columns.Add("NatureOfBusinessID", Type.GetType("System.Int16"))
+            .Columns.Add("NatureOfBusinessID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         AddDataRow(dt, "NatureOfBusinessID", 1, "Partnership")
@@ -1102,9 +1102,8 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
     Private Sub AddDataRow(ByVal DT As DataTable, ByVal IDName As String, ByVal ID As Integer, ByVal Description As String)
         Dim row As DataRow
         row = DT.NewRow
-        ' The ID columns are Int16 while ID is an Integer. The value is converted when it is
-        ' stored, so an ID outside -32768 to 32767 fails on this assignment rather than when the
-        ' column is created.
+        ' The ID columns are Integer, as the values the screens bind them to (the categories'
+        ' GroupID is Int16: an ID outside -32768 to 32767 fails there on this assignment).
         row(IDName) = ID
         ' DataRow lookup by column name is case-insensitive when only one column matches. That is
         ' why this also fills tables whose text column is named "description", as in GetRaceList.

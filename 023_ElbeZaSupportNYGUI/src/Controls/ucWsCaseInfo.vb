@@ -47,6 +47,7 @@ Public Class ucWsCaseInfo
         LoadCourtCombo()
         LoadCountyCombo()
         LoadPetitionerIsCombo()
+        LoadAttorneyForCombo()
 
     End Sub
 
@@ -369,8 +370,8 @@ Public Class ucWsCaseInfo
         LoadCourtCombo()
         LoadCountyCombo()
         LoadPetitionerIsCombo()
-        ' Attorney-for is loaded only here; the other lists were filled in the constructor, so
-        ' their calls find the table cached and do nothing.
+        ' The lists were filled in the constructor, before any binding selects in them, so these
+        ' calls find the tables cached and do nothing.
         LoadAttorneyForCombo()
     End Sub
 
