@@ -73,6 +73,10 @@ Public Class SettingsAndLicenceTests
         Assert.Equal("127.0.0.1", Again.EmailSettings.SMTPServer)
         Assert.Equal(2525, Again.EmailSettings.Port)
         Assert.Equal("secret", Again.EmailSettings.Password)
+        Registry.CurrentUser.DeleteSubKeyTree("Software\ValdaLor\EzSupport\NY\Preference\Email")
+        Using Key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\EzSupport\NY\Preference", True)
+            Key.DeleteValue("AttName", False)
+        End Using
     End Sub
 
     <Fact>
