@@ -30,7 +30,7 @@ Namespace Controls
         Private WithEvents grdWarnings_ As Infragistics.Win.UltraWinGrid.UltraGrid
         Private WithEvents WarningBO_ As WarningData
         Private WithEvents WarningDataBinder_ As BindingSource
-        Private WithEvents SharedBO_ As Share
+        Private WithEvents SharedBO_ As BO.Share
         Private IsControlActive_ As Boolean = False
 #End Region
 

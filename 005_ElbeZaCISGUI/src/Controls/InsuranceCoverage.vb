@@ -156,7 +156,7 @@ Public Class InsuranceCoverage
 #End Region
 
 #Region "Public Members"
-    Public Sub RefreshControl() Implements Common.ICISControl.RefreshControl
+    Public Sub RefreshControl() Implements ICISControl.RefreshControl
         ' Rebinding runs before the editors refresh, so the boxes point at the current case's
         ' coverage first.
         MapScreenControls()

@@ -6,13 +6,13 @@ Public Class NonTaxableIncome
     Private WithEvents Col1NonTaxableIncome_ As BO.NonTaxableIncome
     Private WithEvents Col2NonTaxableIncome_ As BO.NonTaxableIncome
 
-    Private LoadFor_ As GUI.Income.LoadType = Income.LoadType.Both
+    Private LoadFor_ As Controls.Income.LoadType = Income.LoadType.Both
 
 
     ''' <summary>
     ''' Nothing is mapped here; the amounts stay empty until RefreshControl is called.
     ''' </summary>
-    Public Sub New(ByVal WorksheetBO As BO.Worksheet, ByVal LoadFor As GUI.Income.LoadType)
+    Public Sub New(ByVal WorksheetBO As BO.Worksheet, ByVal LoadFor As Controls.Income.LoadType)
         InitializeComponent()
         WorksheetBO_ = WorksheetBO
         LoadFor_ = LoadFor
@@ -53,7 +53,7 @@ Public Class NonTaxableIncome
 
         ' LoadFor_ is set only in the constructor, so for a single-party view the Col2 controls
         ' stay read-only for the life of this control.
-        If LoadFor_ <> GUI.Income.LoadType.Both Then Me.DisableNonCustodialControls()
+        If LoadFor_ <> Controls.Income.LoadType.Both Then Me.DisableNonCustodialControls()
 
         With Col1NonTaxableIncome_
             uccNonTax_Accident_C.MapScreenControls(.Accident_HealthInsProceeds)

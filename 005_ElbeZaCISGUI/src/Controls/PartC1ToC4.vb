@@ -4,7 +4,7 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinEditors
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports CISAmountCtl
 Imports CISCalcAmountCtl
 Imports ElbeZa.CIS.Print

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
 Imports System.ComponentModel
 Imports ElbeZa.CIS.Common.Util
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.BO
 Imports ElbeZa.CIS.Common
 Imports ElbeZa.CIS.GUI.Controls.Util

@@ -1,5 +1,5 @@
 Imports ElbeZa.CIS.Common
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.BO
 
 Namespace Controls

@@ -1,6 +1,6 @@
 Imports Infragistics.Win.UltraWinGrid
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 
 Namespace Controls
 

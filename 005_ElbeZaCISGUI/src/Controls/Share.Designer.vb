@@ -1,6 +1,6 @@
 Imports ElbeZa.CIS.BO
 Imports ElbeZa.CIS.Common
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 
 Namespace Controls
     <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -240,7 +240,6 @@ Namespace Controls
         Private TitleDT_ As System.Data.DataTable
         Private CountyDT_ As System.Data.DataTable
         Private WorkSheetBO_ As ElbeZa.CIS.BO.Worksheet
-        Friend WithEvents NonCustodialBO_ As ElbeZa.CIS.BO.MainParty
         Private IsControlActive_ As Boolean
 
     End Class

@@ -3,7 +3,7 @@
 Imports ElbeZa.CIS.BO
 Imports ElbeZa.CIS.BO.Enums
 Imports ElbeZa.CIS.Common
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 
 #End Region
 

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.GUI.Controls.ErrHanlding
 Imports ElbeZa.CIS.GUI.Interface
 Imports Infragistics.Win

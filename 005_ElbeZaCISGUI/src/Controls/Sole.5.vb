@@ -4,9 +4,9 @@ Partial Public Class Sole
     Implements ICISControl
 
     ''' <summary>
-    ''' Both parties raise UserNeedRefresh, which is handled by one shared handler.
+    ''' The custodial party; both parties raise UserNeedRefresh, which is handled by one shared handler.
     ''' </summary>
-    Private WithEvents CustodialBO_, NonCustodialBO_ As BO.MainParty
+    Private WithEvents CustodialBO_ As BO.MainParty
     Public Delegate Sub RefreshCaptionEventHandler()
 
     ''' <summary>

@@ -1,5 +1,5 @@
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Namespace Controls
 Public Class ucMiscParties
 

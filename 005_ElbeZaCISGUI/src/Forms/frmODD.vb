@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinEditors
 
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
+Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.GUI.Controls.Income
 Imports ElbeZa.Utility
 
