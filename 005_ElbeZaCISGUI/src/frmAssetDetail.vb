@@ -438,7 +438,7 @@ Public Class frmAssetDetail
         End If
     End Sub
 
-    Private Sub cboStatus_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboStatus_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStatus.SelectedValueChanged
         RefreshGrossValueCtrl()
     End Sub
 

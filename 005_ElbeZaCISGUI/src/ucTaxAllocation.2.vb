@@ -325,6 +325,14 @@ Partial Public Class ucTaxAllocation
 
 #End Region
 
+''' <summary>Shows and edits one tax allocation (Part C1's).</summary>
+    Public Sub New(ByVal TaxAllocationBO As ElbeZa.CIS.BO.TaxAllocation)
+        InitializeComponent()
+        TaxAllocationBO_ = TaxAllocationBO
+        MapScreenControls()
+        SetControlColor()
+    End Sub
+
 #Region "BO Events"
 
     ''' <summary>
@@ -332,7 +340,7 @@ Partial Public Class ucTaxAllocation
     ''' before adding, this can run any number of times without stacking bindings. It also re-reads
     ''' each part of TaxAllocationBO_, so the controls follow a part that has been replaced.
     ''' </summary>
-    Private Sub TaxAllocationBO__UserNeedRefresh(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TaxAllocationBO__UserNeedRefresh(ByVal sender As Object, ByVal e As EventArgs) Handles TaxAllocationBO_.UserNeedRefresh
         MapScreenControls()
     End Sub
 

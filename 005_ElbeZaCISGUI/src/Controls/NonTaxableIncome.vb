@@ -53,7 +53,7 @@ Public Class NonTaxableIncome
 
         ' LoadFor_ is set only in the constructor, so for a single-party view the Col2 controls
         ' stay read-only for the life of this control.
-        If LoadFor_ <> Controls.Income.LoadType.Both Then Me.DisableNonCustodialControls()
+        If LoadFor_ <> GUI.Controls.Income.LoadType.Both Then Me.DisableNonCustodialControls()
 
         With Col1NonTaxableIncome_
             uccNonTax_Accident_C.MapScreenControls(.Accident_HealthInsProceeds)

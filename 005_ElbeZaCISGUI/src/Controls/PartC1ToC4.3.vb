@@ -341,16 +341,208 @@ Partial Public Class PartC1ToC4
 #End Region
 
 
-#Region " PartC3 Variables "
+#Region " PartC3 Methods "
 
+    ''' <summary>
+    ''' Binds Part C3 (year-to-date income) to the current case: the dependants combo, the period
+    ''' dates (their check boxes through dtFrom/dtToDtCheckBinder), the amounts and the totals.
+    ''' </summary>
+    Private Sub MapPartC3ScreenControls()
+        LoadNumOfDepCombo()
+        PartC3_BO_ = CaseManager_.PartC.PartC3
 
+        With cboC3_NumDep
+            .DataBindings.Clear()
+            .DataBindings.Add("SelectedValue", PartC3_BO_, "NumOfDependents", False, DataSourceUpdateMode.OnPropertyChanged)
+        End With
+        With dtpC3_From
+            .DataBindings.Clear()
+            dtFromDtCheckBinder = New Binding("Checked", PartC3_BO_, "FromDateExists")
+            .DataBindings.Add(dtFromDtCheckBinder)
+        End With
+        With dtpC3_To
+            .DataBindings.Clear()
+            dtToDtCheckBinder = New Binding("Checked", PartC3_BO_, "ToDateExists")
+            .DataBindings.Add(dtToDtCheckBinder)
+        End With
+
+        ucaC3_GrossEarnedIncome.MapScreenControls(PartC3_BO_.GrossEarnedIncome)
+        Dim TaxDed() As AmtTXTAndDesc = {PartC3_BO_.TaxDeductions.A, PartC3_BO_.TaxDeductions.B, PartC3_BO_.TaxDeductions.C, PartC3_BO_.TaxDeductions.D, PartC3_BO_.TaxDeductions.E, PartC3_BO_.TaxDeductions.F, PartC3_BO_.TaxDeductions.G, PartC3_BO_.TaxDeductions.H, PartC3_BO_.TaxDeductions.I}
+        Dim OtherDed() As AmtTXTDescAndMandatory = {PartC3_BO_.OtherDeductions.A, PartC3_BO_.OtherDeductions.B, PartC3_BO_.OtherDeductions.C, PartC3_BO_.OtherDeductions.D, PartC3_BO_.OtherDeductions.E, PartC3_BO_.OtherDeductions.F, PartC3_BO_.OtherDeductions.G, PartC3_BO_.OtherDeductions.H, PartC3_BO_.OtherDeductions.I, PartC3_BO_.OtherDeductions.J}
+        For i As Integer = 0 To TaxDed.Length - 1
+            MapC3Item("TaxDed", ChrW(AscW("A"c) + i), TaxDed(i))
+        Next
+        For i As Integer = 0 To OtherDed.Length - 1
+            MapC3Item("OtherDed", ChrW(AscW("A"c) + i), OtherDed(i).AmtTxtAndDesc)
+            With CType(FindControl("chkC3OtherDed_" & ChrW(AscW("A"c) + i) & "_Flag"), CheckBox)
+                .DataBindings.Clear()
+                .DataBindings.Add("Checked", OtherDed(i), "Mandatory", False, DataSourceUpdateMode.OnPropertyChanged)
+            End With
+        Next
+
+        For Each pair As KeyValuePair(Of Control, String) In New KeyValuePair(Of Control, String)() {
+                New KeyValuePair(Of Control, String)(uceC3_NumWeeks, "NumOfWeeks"),
+                New KeyValuePair(Of Control, String)(uceC3GrossIncNetTaxes, "GrossIncNetTaxes"),
+                New KeyValuePair(Of Control, String)(uceC3_NetYTDEarnedIncome, "NetYTDIncome"),
+                New KeyValuePair(Of Control, String)(uceC3_NetAvIncPerMo, "NetIncomePerMo"),
+                New KeyValuePair(Of Control, String)(uceC3_NetAvIncPerWeek, "NetIncomePerWk")}
+            pair.Key.DataBindings.Clear()
+            pair.Key.DataBindings.Add("Value", PartC3_BO_, pair.Value)
+        Next
+        With uceC3TaxDed_Total
+            .DataBindings.Clear()
+            .DataBindings.Add("Value", PartC3_BO_.TaxDeductions, "Total")
+        End With
+        With uceC3OtherDed_Total
+            .DataBindings.Clear()
+            .DataBindings.Add("Value", PartC3_BO_.OtherDeductions, "Total")
+        End With
+        With txtC3_Net_YTD_Comments
+            .DataBindings.Clear()
+            .DataBindings.Add("Text", PartC3_BO_, "NetYTDComments")
+        End With
+    End Sub
+
+    ''' <summary>Binds one deduction line (amount, description and, where the screen has it, text) of Part C3.</summary>
+    Private Sub MapC3Item(ByVal Group As String, ByVal Letter As String, ByVal Item As AmtTXTAndDesc)
+        CType(FindControl("ucaC3" & Group & "_" & Letter & "_Amt"), CISAmountCtl.ucAmount).MapScreenControls(Item.Amount)
+        For Each pair As KeyValuePair(Of String, String) In New KeyValuePair(Of String, String)() {
+                New KeyValuePair(Of String, String)("_Desc", "Description"), New KeyValuePair(Of String, String)("_TXT", "TXT")}
+            Dim txt As Control = FindControl("txtC3" & Group & "_" & Letter & pair.Key)
+            If txt IsNot Nothing Then
+                txt.DataBindings.Clear()
+                txt.DataBindings.Add("Text", Item, pair.Value)
+            End If
+        Next
+    End Sub
+
+    Private Function FindControl(ByVal Name As String) As Control
+        Dim Found() As Control = Me.Controls.Find(Name, True)
+        If Found.Length = 0 Then Return Nothing
+        Return Found(0)
+    End Function
 
 #End Region
-
 
 #End Region
 
 #Region " Events "
+
+    Private Sub PartC1ToC4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If moDataProvider_ Is Nothing Then
+            moDataProvider_ = CType(ElbeZa.Registrar.Instance.GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
+        End If
+    End Sub
+
+    ''' <summary>Shows the end-note icon of each end-note button: a note or none.</summary>
+    Private Sub SetImages()
+        For Each btn As Button In EndNoteButtons()
+            RefreshButtonImage(btn)
+        Next
+    End Sub
+
+    Private Function EndNoteButtons() As Button()
+        Return New Button() {PartC1_AttachBen_EN, PartC1_AttachTax_EN, PartC1_EarnedIncome_EN, PartC1_TotalIncome_EN, PartC1_UnEarnedIncome_EN,
+            PartC2_AttachBasis_EN, PartC2_AttachStatement_EN, PartC2_Deduction_EN, PartC2_Income_EN, PartC2_Net_EN,
+            PartC3_GrossEarnedIncome_EN, PartC3_NumOfDep_EN, PartC3_OtherDed_A_EN, PartC3_OtherDed_B_EN, PartC3_OtherDed_C_EN,
+            PartC3_OtherDed_D_EN, PartC3_OtherDed_E_EN, PartC3_OtherDed_F_EN, PartC3_OtherDed_G_EN, PartC3_OtherDed_H_EN,
+            PartC3_OtherDed_I_EN, PartC3_OtherDed_J_EN, PartC3_TaxDed_A_EN, PartC3_TaxDed_B_EN, PartC3_TaxDed_C_EN,
+            PartC3_TaxDed_D_EN, PartC3_TaxDed_E_EN, PartC3_TaxDed_F_EN, PartC3_TaxDed_G_EN, PartC3_TaxDed_H_EN,
+            PartC3_TaxDed_I_EN, UnEarnedIncome_Total_EN}
+    End Function
+
+    Private Sub RefreshButtonImage(ByVal btn As Button)
+        If CaseManager_ Is Nothing Then Exit Sub
+        If CaseManager_.EndNotes.GetNote(btn.Name.Replace("_", ".")).Trim.Length > 0 Then
+            btn.Image = ElbeZa.Registrar.Instance().GetImage("imgEndNoteEdit")
+        Else
+            btn.Image = ElbeZa.Registrar.Instance().GetImage("imgEndNoteNew")
+        End If
+    End Sub
+
+    ''' <summary>One handler for every end-note button: the note's key is the button name with "_" as ".".</summary>
+    Private Sub OnEndNoteButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+            PartC1_AttachBen_EN.Click, PartC1_AttachTax_EN.Click, PartC1_EarnedIncome_EN.Click, PartC1_TotalIncome_EN.Click, PartC1_UnEarnedIncome_EN.Click,
+            PartC2_AttachBasis_EN.Click, PartC2_AttachStatement_EN.Click, PartC2_Deduction_EN.Click, PartC2_Income_EN.Click, PartC2_Net_EN.Click,
+            PartC3_GrossEarnedIncome_EN.Click, PartC3_NumOfDep_EN.Click, PartC3_OtherDed_A_EN.Click, PartC3_OtherDed_B_EN.Click, PartC3_OtherDed_C_EN.Click,
+            PartC3_OtherDed_D_EN.Click, PartC3_OtherDed_E_EN.Click, PartC3_OtherDed_F_EN.Click, PartC3_OtherDed_G_EN.Click, PartC3_OtherDed_H_EN.Click,
+            PartC3_OtherDed_I_EN.Click, PartC3_OtherDed_J_EN.Click, PartC3_TaxDed_A_EN.Click, PartC3_TaxDed_B_EN.Click, PartC3_TaxDed_C_EN.Click,
+            PartC3_TaxDed_D_EN.Click, PartC3_TaxDed_E_EN.Click, PartC3_TaxDed_F_EN.Click, PartC3_TaxDed_G_EN.Click, PartC3_TaxDed_H_EN.Click,
+            PartC3_TaxDed_I_EN.Click, UnEarnedIncome_Total_EN.Click
+        Dim btn As Button = CType(sender, Button)
+        Try
+            Dim frmEN As New frmEndNote()
+            frmEN.init(btn.Name.Replace("_", "."))
+            If frmEN.ShowDialog = DialogResult.OK Then RefreshButtonImage(btn)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+        End Try
+    End Sub
+
+    Private Sub PartC1_BO__UserNeedRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartC1_BO_.UserNeedRefresh
+        MapPartC1ScreenControls()
+    End Sub
+
+    Private Sub PartC2_BO__UserNeedRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartC2_BO_.UserNeedRefresh
+        MapPartC2ScreenControls()
+    End Sub
+
+    Private Sub PartC3_BO__UserNeedRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartC3_BO_.UserNeedRefresh
+        MapPartC3ScreenControls()
+    End Sub
+
+    Private Sub UnEarnedIncomeBO__TotalChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UnEarnedIncomeBO_.TotalChanged
+        MapTotalControl()
+    End Sub
+
+    ''' <summary>The picker shows the BO's date; without one it holds today while unchecked.</summary>
+    Private Sub dtFromDtCheckBinder_Format(ByVal sender As Object, ByVal e As ConvertEventArgs) Handles dtFromDtCheckBinder.Format
+        dtpC3_From.Value = If(PartC3_BO_.FromDateExists, CDate(PartC3_BO_.FromDate), DateTime.Today)
+    End Sub
+
+    Private Sub dtFromDtCheckBinder_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs) Handles dtFromDtCheckBinder.Parse
+        PartC3_BO_.FromDate = If(dtpC3_From.Checked, dtpC3_From.Value, DateTime.MinValue).ToShortDateString
+    End Sub
+
+    Private Sub dtToDtCheckBinder_Format(ByVal sender As Object, ByVal e As ConvertEventArgs) Handles dtToDtCheckBinder.Format
+        dtpC3_To.Value = If(PartC3_BO_.ToDateExists, CDate(PartC3_BO_.ToDate), DateTime.Today)
+    End Sub
+
+    Private Sub dtToDtCheckBinder_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs) Handles dtToDtCheckBinder.Parse
+        PartC3_BO_.ToDate = If(dtpC3_To.Checked, dtpC3_To.Value, DateTime.MinValue).ToShortDateString
+    End Sub
+
+    Private Sub btnC2_ImportIncomeFromWS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnC2_ImportIncomeFromWS.Click
+        PartC2_BO_.ImportIncomeFromWS()
+    End Sub
+
+    Private Sub btnC3_ImportIncomeFromWS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnC3_ImportIncomeFromWS.Click
+        PartC3_BO_.ImportIncomeFromWS()
+    End Sub
+
+    ''' <summary>Part C1's tax allocation in an OK/Cancel dialog; OK applies the changes.</summary>
+    Private Sub btnTaxAllocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTaxAllocation.Click
+        Dim Ctrl As New ucTaxAllocation(PartC1_BO_.TaxAllocation)
+        Using frm As New Form With {.Text = "Income Tax Allocation", .StartPosition = FormStartPosition.CenterParent, .AutoSize = True, .MinimizeBox = False, .MaximizeBox = False}
+            Dim pnlButtons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .FlowDirection = FlowDirection.RightToLeft, .Height = 34}
+            Dim btnCancel As New Button With {.Text = "Cancel", .DialogResult = DialogResult.Cancel}
+            Dim btnOK As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
+            pnlButtons.Controls.AddRange(New Control() {btnCancel, btnOK})
+            frm.Controls.Add(Ctrl)
+            frm.Controls.Add(pnlButtons)
+            frm.ClientSize = New Size(Ctrl.Width, Ctrl.Height + pnlButtons.Height)
+            frm.AcceptButton = btnOK
+            frm.CancelButton = btnCancel
+            If frm.ShowDialog() = DialogResult.OK Then PartC1_BO_.TaxAllocation.ApplyChanges()
+        End Using
+    End Sub
+
+    Private Sub optC2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optC2_Included.CheckedChanged, optC2_NotIncluded.CheckedChanged, optC2_NotPaidToYou.CheckedChanged
+        If PartC2_BO_ Is Nothing OrElse Not CType(sender, RadioButton).Checked Then Exit Sub
+        If sender Is optC2_Included Then PartC2_BO_.BonusType = Common.BonusType.Included
+        If sender Is optC2_NotIncluded Then PartC2_BO_.BonusType = Common.BonusType.NotIncluded
+        If sender Is optC2_NotPaidToYou Then PartC2_BO_.BonusType = Common.BonusType.NotPaidToYou
+    End Sub
 
 #End Region
 

@@ -100,7 +100,7 @@ Partial Public Class Sole
         ' CheckedChanged fires on both the radio that clears and the one that sets. Only the
         ' checked radio writes, so each switch stores one value.
         If (optPlaintiff.Checked) Then
-            CaseInfoBO_.CustodialParentIs = BO.Worksheet.CustodialIs.Plaintiff
+            CaseInfoBO_.CustodialParentIs = Common.CustodialParentIs.Plaintiff
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class Sole
         ByVal e As System.EventArgs) Handles optDefendant.CheckedChanged
 
         If (optDefendant.Checked) Then
-            CaseInfoBO_.CustodialParentIs = BO.Worksheet.CustodialIs.Defendant
+            CaseInfoBO_.CustodialParentIs = Common.CustodialParentIs.Defendant
         End If
 
     End Sub
@@ -125,18 +125,18 @@ Partial Public Class Sole
          optTaxMethod_Other_C.CheckedChanged
 
         If optTaxMethod_App9H_C.Checked Then
-            Me.CustodialBO_.TaxMethod = BO.Party.TaxMethod.App
+            Me.CustodialBO_.TaxMethod = Common.TaxMethod.App9H
         End If
         If optTaxMethod_Circe_C.Checked Then
-            Me.CustodialBO_.TaxMethod = BO.Party.TaxMethod.Circle
+            Me.CustodialBO_.TaxMethod = Common.TaxMethod.CircE
         End If
         If optTaxMethod_Other_C.Checked Then
-            Me.CustodialBO_.TaxMethod = BO.Party.TaxMethod.Others
+            Me.CustodialBO_.TaxMethod = Common.TaxMethod.Other
         End If
 
         ' The first "=" assigns and the second compares. The withheld amount can be edited only
         ' when the method is Others.
-        uccIncometaxWithheld_C.Enabled = Me.CustodialBO_.TaxMethod = BO.Party.TaxMethod.Others
+        uccIncometaxWithheld_C.Enabled = Me.CustodialBO_.TaxMethod = Common.TaxMethod.Other
     End Sub
 
 #End Region
@@ -151,17 +151,17 @@ Partial Public Class Sole
         optTaxMethod_Other_NC.CheckedChanged
 
         If optTaxMethod_App9H_NC.Checked Then
-            Me.NonCustodialBO_.TaxMethod = BO.Party.TaxMethod.App
+            Me.NonCustodialBO_.TaxMethod = Common.TaxMethod.App9H
         End If
         If optTaxMethod_Circe_NC.Checked Then
-            Me.NonCustodialBO_.TaxMethod = BO.Party.TaxMethod.Circle
+            Me.NonCustodialBO_.TaxMethod = Common.TaxMethod.CircE
         End If
         If optTaxMethod_Other_NC.Checked Then
-            Me.NonCustodialBO_.TaxMethod = BO.Party.TaxMethod.Others
+            Me.NonCustodialBO_.TaxMethod = Common.TaxMethod.Other
         End If
 
         ' Same rule as the custodial side: the withheld amount is editable only for Others.
-        uccIncometaxWithheld_NC.Enabled = Me.NonCustodialBO_.TaxMethod = BO.Party.TaxMethod.Others
+        uccIncometaxWithheld_NC.Enabled = Me.NonCustodialBO_.TaxMethod = Common.TaxMethod.Other
     End Sub
 #End Region
 
@@ -173,7 +173,7 @@ Partial Public Class Sole
         ByVal e As System.EventArgs) Handles optChildSupportOrder_Was.CheckedChanged
 
         If Me.optChildSupportOrder_Was.Checked Then
-            Me.CommentsBO_.ChildSupportOrderFlag = BO.CommentsAndRebuttal.ChildSupportOrder.Was
+            Me.CommentsBO_.ChildSupportOrderFlag = Common.ChildSupportOrderFlagType.Was
         End If
     End Sub
 
@@ -181,7 +181,7 @@ Partial Public Class Sole
             ByVal e As System.EventArgs) Handles optChildSupportOrder_WasNot.CheckedChanged
 
         If Me.optChildSupportOrder_WasNot.Checked Then
-            Me.CommentsBO_.ChildSupportOrderFlag = BO.CommentsAndRebuttal.ChildSupportOrder.WasNot
+            Me.CommentsBO_.ChildSupportOrderFlag = Common.ChildSupportOrderFlagType.WasNot
         End If
     End Sub
 

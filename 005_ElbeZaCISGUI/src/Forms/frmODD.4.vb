@@ -7,11 +7,11 @@ Partial Public Class frmODD
 
 #Region " Private Variable Declaration "
 
-    Private LoadFor_ As Controls.Income.LoadType = Controls.Income.LoadType.Both
+    Private LoadFor_ As GUI.Controls.Income.LoadType = GUI.Controls.Income.LoadType.Both
 
 #End Region
 
-    Public Sub New(ByVal WorkSheetBO As BO.Worksheet, ByVal LoadFor As Controls.Income.LoadType)
+    Public Sub New(ByVal WorkSheetBO As BO.Worksheet, ByVal LoadFor As GUI.Controls.Income.LoadType)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -99,7 +99,7 @@ Partial Public Class frmODD
         CustParentIs = WorkSheetBO_.CaseInfo.CustodialParentIs '/ 1-Plaintiff,2-Defendant
 
         Select Case LoadFor_
-            Case Controls.Income.LoadType.Custodial
+            Case GUI.Controls.Income.LoadType.Custodial
                 ' OrgParentBO_ and OtherParentBO_ are used in Handles clauses. Assigning them
                 ' rewires those handlers to the newly chosen objects.
                 OrgParentBO_ = WorkSheetBO_.Custodial
@@ -112,7 +112,7 @@ Partial Public Class frmODD
                 PartyTypeStr = "Custodial"
             ' Non-custodial is the opposite party. If the custodial parent is the plaintiff, the
             ' name comes from the defendant, and the reverse.
-            Case Controls.Income.LoadType.NonCustodial
+            Case GUI.Controls.Income.LoadType.NonCustodial
                 OrgParentBO_ = WorkSheetBO_.NonCustodial
                 OtherParentBO_ = WorkSheetBO_.NonCustodial.OtherDependent
                 If CustParentIs = ElbeZa.CIS.Common.CustodialParentIs.Plaintiff Then
