@@ -45,7 +45,7 @@ Public Class frmDetailEditor
     End Property
 
     ''' <summary>Adds the fields of Obj under a caption (none for the top object).</summary>
-    Protected Sub AddFields(ByVal Caption As String, ByVal Obj As Object)
+    Protected Friend Sub AddFields(ByVal Caption As String, ByVal Obj As Object)
         If Obj Is Nothing Then Exit Sub
         If Caption.Length > 0 Then pnlFields_.Controls.Add(New Label With {.Text = Caption, .AutoSize = True, .Font = New Font(Font, FontStyle.Bold), .Margin = New Padding(3, 10, 3, 3)})
         For Each prop As PropertyInfo In Obj.GetType().GetProperties(BindingFlags.Public Or BindingFlags.Instance)

@@ -179,6 +179,23 @@ namespace ElbeZa.CIS
 			return true;
 		}
 
+		/// <summary>
+		/// A popup menu; addToolbarItem also gives it a drop-down button at toolbarIndex of the
+		/// main toolbar, which offers the same entries.
+		/// </summary>
+		public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex)
+		{
+			AddPopupSubMenu(parentKey, key, displayText, imgId);
+			if (addToolbarItem)
+			{
+				ToolStripDropDownButton button = new ToolStripDropDownButton(displayText.Replace("&", ""), Registrar.Instance().GetImage(imgId));
+				button.Name = key;
+				button.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText;
+				toolStrip_.Items.Insert(Math.Min(toolbarIndex, toolStrip_.Items.Count), button);
+			}
+			return true;
+		}
+
 		public bool AddToolbarItem(string key, string displayText, string imageid)
 		{
 			return AddToolbarItem(key, displayText, imageid, Shortcut.None, displayText);
