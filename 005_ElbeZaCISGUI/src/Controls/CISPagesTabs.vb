@@ -106,17 +106,16 @@ Partial Public Class CISPagesTabs
     End Sub
 
     ''' <summary>
-    ''' Only the Assets and Liabilities pages are refreshed on selection, matched by comparing the
-    ''' page Name with the enum member name, so renaming either one silently stops the refresh.
+    ''' Only the Assets and Liabilities pages are refreshed on selection, matched by page Name.
     ''' Errors are shown, not rethrown.
     ''' </summary>
     Private Sub tabCisPages__Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tabCisPages_.Selected
         Try
 
             Select Case e.TabPage.Name
-                Case Common.CISPagesSection.Assets.ToString
+                Case tabAssets_.Name
                     CaseAssets_.RefreshControl()
-                Case Common.CISPagesSection.Liabilities.ToString
+                Case tabLiabilities_.Name
                     CaseLiabilities_.RefreshControl()
             End Select
 
