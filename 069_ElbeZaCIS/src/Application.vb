@@ -39,6 +39,12 @@ Public Class Application
         If started_ Then Return 0
         started_ = True
         Try
+            ' The data comes first: the pages show the case as soon as the explorer starts them.
+            ElbeZa.CIS.Data.DataManager.Instance()
+            moDataProvider_ = CType(ElbeZa.Registrar.Instance.GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
+            If moDataProvider_.GetDbVersion <> AppReqDBVersion Then
+                Throw New Exception("Database version does not match the version this application requires." & vbCrLf & "CIS will shut down.")
+            End If
             ElbeZa.Shell.Instance().Host.Visible = True
             For Each id As String In New String() {"ElbeZa.CIS.MainMenu", "ElbeZa.CIS.Information", "ElbeZa.CIS.Explorer", "ElbeZa.CIS.StatusBar"}
                 Dim aPlugin As ElbeZa.Plugin = ElbeZa.Registrar.Instance.GetPlugin(id)
@@ -62,11 +68,6 @@ Public Class Application
                 AddHandler menu_.OnMenuItemClicked, AddressOf OnMenuItemClicked
             End If
 
-            ElbeZa.CIS.Data.DataManager.Instance()
-            moDataProvider_ = CType(ElbeZa.Registrar.Instance.GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
-            If moDataProvider_.GetDbVersion <> AppReqDBVersion Then
-                Throw New Exception("Database version does not match the version this application requires." & vbCrLf & "CIS will shut down.")
-            End If
             GetRegistrationInfo()
             SetApplicationText()
             LoadRecentFiles()
