@@ -165,7 +165,7 @@ Public Class Asset
 
         Dim dtCategory As New DataTable
         With dtCategory
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 

@@ -38,11 +38,11 @@ Public Class AutoInsurance
         .Add("VehicleModel", GetType(String))
         .Add("VehicleYear", GetType(String))
         .Add("CoverageLimit", GetType(String))
-        .Add("UmbrellaCoverageFlag", GetType(System.Int16))
+        .Add("UmbrellaCoverageFlag", GetType(System.Int32))
         ' UmbrellaCoverageAmount is typed Object, so DBNull means no amount. IsBlankRow and Save
         ' test for DBNull rather than for empty text.
         .Add("UmbrellaCoverageAmount", GetType(Object))
-        .Add("LawsuitThreshold", GetType(System.Int16))
+        .Add("LawsuitThreshold", GetType(System.Int32))
         .Add("Drivers", GetType(String))
         .Add("LienHolder", GetType(String))
         .Add("LienHolderAdd1", GetType(String))
@@ -52,7 +52,7 @@ Public Class AutoInsurance
         ' IsBlankRow. Renaming a column means changing it in every one of those places, and in the
         ' XML attribute name too.
         .Add("LienHoldeZip", GetType(String))
-        .Add("UseOfVehicle", GetType(System.Int16))
+        .Add("UseOfVehicle", GetType(System.Int32))
       End With
       .PrimaryKey = dcols
     End With

@@ -30,7 +30,7 @@ Public Class CaseChildren
 
         With table_.Columns
             parentPrimaryKey(0) = .Add("ChildID", Type.GetType("System.Guid"))
-            .Add("PartyID", Type.GetType("System.Int16"))
+            .Add("PartyID", Type.GetType("System.Int32"))
             .Add("FName", Type.GetType("System.String"))
             .Add("MidInitials", Type.GetType("System.String"))
             .Add("LName", Type.GetType("System.String"))
@@ -40,13 +40,13 @@ Public Class CaseChildren
             .Add("City", Type.GetType("System.String"))
             .Add("State", Type.GetType("System.String"))
             .Add("Zip", Type.GetType("System.String"))
-            .Add("Sex", Type.GetType("System.Int16"))
+            .Add("Sex", Type.GetType("System.Int32"))
             .Add("Race", Type.GetType("System.String"))
             .Add("PlaceOfBirth", Type.GetType("System.String"))
             .Add("SSN", Type.GetType("System.String"))
-            .Add("OverrnightsCP", Type.GetType("System.Int16"))
-            .Add("OverrnightsNCP", Type.GetType("System.Int16"))
-            .Add("OverrnightsTotal", Type.GetType("System.Int16"))
+            .Add("OverrnightsCP", Type.GetType("System.Int32"))
+            .Add("OverrnightsNCP", Type.GetType("System.Int32"))
+            .Add("OverrnightsTotal", Type.GetType("System.Int32"))
         End With
 
         ' The primary key on ChildID is what Delete and SaveToCache rely on for Rows.Find.

@@ -40,7 +40,7 @@ Public Class HomeInsurance
 			.Add("DwellingCovLimit", Type.GetType("System.Object"))
 			.Add("UmbrellaCoverage", Type.GetType("System.Object"))
 			' Holds a YesNoBlankType value. Printing treats 1 as Yes and 2 as No.
-			.Add("UmbrellaCoverageFlag", Type.GetType("System.Int16"))
+			.Add("UmbrellaCoverageFlag", Type.GetType("System.Int32"))
 			.Add("Mortgagee", Type.GetType("System.String"))
 			.Add("MortgageeAdd1", Type.GetType("System.String"))
 			.Add("MortgageeCity", Type.GetType("System.String"))

@@ -210,12 +210,12 @@ Public Class Liability
     End Function
 
     ''' <summary>
-    ''' Lists GroupID values 1 to 5, typed Int16, in this order.
+    ''' Lists GroupID values 1 to 5, typed Int32, in this order.
     ''' </summary>
     Friend Overloads Overrides Function GetGroupCategoryList() As DataTable
         Dim dt As New DataTable
         With dt
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 

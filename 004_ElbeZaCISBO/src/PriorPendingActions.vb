@@ -152,9 +152,8 @@ Public Class PriorPendingActions
             ' The ID column is the primary key, which lets Rows.Find look rows up by Guid.
             tmp(0) = .Add("PriorPendingActionID", Type.GetType("System.Guid"))
             .Add("docketNumber", Type.GetType("System.String"))
-            ' The column is Int16 while the detail's County is Integer, so values outside the
-            ' Int16 range cannot be stored.
-            .Add("county", Type.GetType("System.Int16"))
+            ' The column is Integer, as the detail's County is.
+            .Add("county", Type.GetType("System.Int32"))
             .Add("State", Type.GetType("System.String"))
             .Add("disposition", Type.GetType("System.String"))
         End With

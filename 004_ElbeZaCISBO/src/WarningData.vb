@@ -40,7 +40,7 @@ Public Class WarningData
   Private Sub CreateDT()
     WarningDT_ = New DataTable("WarningDT")
     With WarningDT_
-      .Columns.Add(colWarningType, Type.GetType("System.Int16"))
+      .Columns.Add(colWarningType, Type.GetType("System.Int32"))
       .Columns.Add(colDescription, Type.GetType("System.String"))
     End With
   End Sub
@@ -191,7 +191,7 @@ Public Class WarningData
                                  ByVal WarnErrorText As String) As DataRow
     Dim Row As DataRow = Nothing
 
-    ' The WarningType column is Int16, so the enum is stored as its numeric value.
+    ' The WarningType column is Int32, so the enum is stored as its numeric value.
     Dim WarnTypeInt As Integer = WarnType
     Row = WarningDT_.NewRow
     Row(colWarningType) = WarnTypeInt

@@ -143,9 +143,9 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            ' The enum value is converted into this Int16 column when it is assigned, so it
-            ' must fit in -32768..32767.
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            ' The enum value is stored in this Int32 column, the type of the properties the combos
+            ' are bound to, so that a bound value finds its row.
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -174,7 +174,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("StateID", Type.GetType("System.Int16"))
+            .Columns.Add("StateID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -485,7 +485,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("DistributionOptionID", Type.GetType("System.Int16"))
+            .Columns.Add("DistributionOptionID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -765,7 +765,7 @@ Public Class DataProvider
         Dim Title As String = ""
 
         With dt
-            .Columns.Add("TitleID", Type.GetType("System.Int16"))
+            .Columns.Add("TitleID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -815,7 +815,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("StatusID", Type.GetType("System.Int16"))
+            .Columns.Add("StatusID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -861,7 +861,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add(fldName, Type.GetType("System.Int16"))
+            .Columns.Add(fldName, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -887,7 +887,7 @@ Public Class DataProvider
         Dim dtMarType As DataTable = New DataTable
 
         With dtMarType
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -912,7 +912,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int16"))
+            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -936,7 +936,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -957,7 +957,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("AttorneyForID", Type.GetType("System.Int16"))
+            .Columns.Add("AttorneyForID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -999,7 +999,7 @@ Public Class DataProvider
 
 
         With dt
-            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int32"))
             ' The column is named "description" in lower case here, as in the gender and
             ' personal-detail lists below.
             .Columns.Add("description", Type.GetType("System.String"))
@@ -1044,7 +1044,7 @@ Public Class DataProvider
 
 
         With dt
-            .Columns.Add("GenderID", Type.GetType("System.Int16"))
+            .Columns.Add("GenderID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -1072,7 +1072,7 @@ Public Class DataProvider
 
 
         With dt
-            .Columns.Add("GenderID", Type.GetType("System.Int16"))
+            .Columns.Add("GenderID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -1106,7 +1106,7 @@ Public Class DataProvider
         ' one, so the write lands here. A second column differing only in case would make the
         ' name ambiguous and the lookup throw.
         With dt
-            .Columns.Add("HairColorID", Type.GetType("System.Int16"))
+            .Columns.Add("HairColorID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -1131,7 +1131,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("EyeColorID", Type.GetType("System.Int16"))
+            .Columns.Add("EyeColorID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -1154,7 +1154,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("RaceID", Type.GetType("System.Int16"))
+            .Columns.Add("RaceID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -1177,7 +1177,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("YearID", Type.GetType("System.Int16"))
+            .Columns.Add("YearID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1224,7 +1224,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("UseOfVehicleID", Type.GetType("System.Int16"))
+            .Columns.Add("UseOfVehicleID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1260,7 +1260,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("ColYesNoID", Type.GetType("System.Int16"))
+            .Columns.Add("ColYesNoID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1291,7 +1291,7 @@ Public Class DataProvider
         Dim dr As DataRow
 
         With dt
-            .Columns.Add("MisInsTypeID", Type.GetType("System.Int16"))
+            .Columns.Add("MisInsTypeID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1316,7 +1316,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("NumOfDepID", Type.GetType("System.Int16"))
+            .Columns.Add("NumOfDepID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1346,7 +1346,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1375,7 +1375,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1399,7 +1399,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("CountyID", Type.GetType("System.Int16"))
+            .Columns.Add("CountyID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1441,7 +1441,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("LocalityID", Type.GetType("System.Int16"))
+            .Columns.Add("LocalityID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1463,7 +1463,7 @@ Public Class DataProvider
         Dim dtRoleType As DataTable = New DataTable
 
         With dtRoleType
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1483,7 +1483,7 @@ Public Class DataProvider
         Dim dt As DataTable = New DataTable
 
         With dt
-            .Columns.Add("MaritalFilingID", Type.GetType("System.Int16"))
+            .Columns.Add("MaritalFilingID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1502,7 +1502,7 @@ Public Class DataProvider
     Function GetAssetCategoryList() As DataTable Implements IDataProvider.GetAssetCategoryList
         Dim dt As DataTable = New DataTable
         With dt
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1531,7 +1531,7 @@ Public Class DataProvider
 
 
         With dt
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1548,8 +1548,8 @@ Public Class DataProvider
 
     ''' <summary>
     ''' Appends one row to DT, writing ID to the column named IDName and Description to
-    ''' "Description", so call order is display order. ID is an Integer but every caller's ID
-    ''' column is Int16, so it must fit in -32768..32767 or the assignment throws. No primary
+    ''' "Description", so call order is display order. ID is an Integer, as is every caller's ID
+    ''' column. No primary
     ''' key is set on these tables, so duplicate IDs are accepted without error.
     ''' </summary>
     Private Sub AddDataRow(ByVal DT As DataTable, ByVal IDName As String, ByVal ID As Integer, ByVal Description As String)

@@ -161,6 +161,7 @@ Public Class WorksheetsPage
         If moDataProvider_.CaseManager Is Nothing Then Exit Sub
         List_ = New ucWorksheetsList(moDataProvider_.CaseManager) With {.Dock = DockStyle.Fill}
         Widget_.Controls.Add(List_)
+        CType(List_, ElbeZa.CIS.GUI.IWorksheetControl).RefreshControl(moDataProvider_.CaseManager.ChildSupportWorksheets)
     End Sub
 
     Protected Overrides Sub SelectTab(ByVal TabName As String)
