@@ -1,0 +1,131 @@
+Imports System.IO
+Imports ElbeZa.CIS.BO
+Imports ElbeZa.Data
+Imports Xunit
+
+''' <summary>
+''' The CIS case through its business objects as the program drives them: new case, save and
+''' open of the secured case file, end notes, the worksheet calculation on the reference
+''' database the build makes (bin/CIS.cid), and the demo limits.
+''' </summary>
+Public Class CaseTests
+
+    Private Shared Function NewCase() As CaseManager
+        Dim server As IDataServer = New SqlCeServer
+        Assert.Equal(0, server.startServer(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "CIS.cid", "YOUR_DB_PASSWORD", False))
+        Dim cm As New CaseManager(server)
+        cm.CreateNew()
+        Return cm
+    End Function
+
+    Private Shared Function TempCaseFile() As String
+        Return Path.Combine(Path.GetTempPath(), "cis-test-" & Guid.NewGuid().ToString("N") & ".cis")
+    End Function
+
+    <Fact>
+    Public Sub SavedCaseReopensWithItsValuesAndEndNotes()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        cm.GroupAttorney.DocketNo = "FM-07-123"
+        cm.PartC.PartC1.EarnedIncome.Yours.Amount = 52000
+        cm.EndNotes.Update("PartB.Emp1.EN", "Employer changed in May")
+        Assert.True(cm.IsDirty)
+        Assert.Equal(0, cm.SaveFile(file))
+        Assert.False(cm.IsDirty)
+        cm.CreateNew()
+        Assert.False(System.IO.File.ReadAllText(file).Contains("FM-07-123"))
+
+        cm.LoadFile(file)
+        Assert.Equal("FM-07-123", cm.GroupAttorney.DocketNo)
+        Assert.Equal(52000L, CLng(cm.PartC.PartC1.EarnedIncome.Yours.Amount))
+        Assert.Equal("Employer changed in May", cm.EndNotes.GetNote("PartB.Emp1.EN"))
+        Assert.Equal("(1)", cm.EndNotes.GetIndexValue("PartB.Emp1.EN"))
+        Assert.Equal("", cm.EndNotes.GetIndexValue("PartB.Emp2.EN"))
+    End Sub
+
+    <Theory>
+    <InlineData(2700)>
+    Public Sub OlderFileVersionsOpen(ByVal version As Integer)
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        cm.GroupAttorney.DocketNo = "FM-" & version
+        cm.SaveFile(file)
+        cm.CreateNew()
+        Dim security As New ElbeZa.FileSecurity.Security
+        security.secureRead(file, "<file-security-key>")
+        System.IO.File.WriteAllText(file, System.IO.File.ReadAllText(file).Replace("docVersion=""2800""", "docVersion=""" & version & """"))
+        security.secureWrite(file, "<file-security-key>")
+
+        cm.LoadFile(file)
+        Assert.Equal("FM-" & version, cm.GroupAttorney.DocketNo)
+    End Sub
+
+    <Fact>
+    Public Sub NonCaseFileIsRefusedAndLeavesABlankCase()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        System.IO.File.WriteAllText(file, "just some text")
+        Assert.ThrowsAny(Of Exception)(Sub() cm.LoadFile(file))
+        Assert.Equal("", cm.LoadedFileName)
+    End Sub
+
+    <Fact>
+    Public Sub SoleWorksheetGivesASupportAmount()
+        Dim cm As CaseManager = NewCase()
+        Dim ws As Worksheet = cm.ChildSupportWorksheets.WorksheetsList(0)
+        ws.CustNonCustGrp.NumOfChildren.Amount = 2
+        ws.Custodial.TaxableIncome.FicaIncome.Salaries.Amount = 500
+        ws.NonCustodial.TaxableIncome.FicaIncome.Salaries.Amount = 1000
+        Assert.True(ws.NonCustodial.NetIncome > 0 AndAlso ws.NonCustodial.NetIncome < 1000)
+        Assert.True(ws.Sole.ChildSupportOrder > 0)
+        ' More income of the paying parent, more support.
+        Dim before As Integer = ws.Sole.ChildSupportOrder
+        ws.NonCustodial.TaxableIncome.FicaIncome.Salaries.Amount = 1500
+        Assert.True(ws.Sole.ChildSupportOrder > before)
+    End Sub
+
+    <Fact>
+    Public Sub AmountCalculatorConvertsPeriodsToTheWeeklyAmount()
+        Dim cm As CaseManager = NewCase()
+        Dim calc As CISCalcAmount = cm.ChildSupportWorksheets.WorksheetsList(0).Custodial.TaxableIncome.FicaIncome.Salaries
+        calc.Annually.Amount = 52000
+        Assert.Equal(1000L, calc.Total)
+        calc.Hourly.Amount = 10
+        Assert.Equal(1400L, calc.Total)
+        calc.ApplyChanges()
+        Assert.Equal(1400L, CLng(calc.Amount))
+        ' An unknown (TBD) amount keeps its value and does not take the calculation.
+        calc.TBD = True
+        calc.Annually.Amount = 0
+        calc.ApplyChanges()
+        calc.TBD = False
+        Assert.Equal(1400L, CLng(calc.Amount))
+    End Sub
+
+    <Fact>
+    Public Sub PartyAndAddressRules()
+        Assert.Equal(ALPartyType.Plaintiff, Common.ConverHWPartyTypeToPD(PlaintiffIs.Husband, ALOldPartyType.Husband))
+        Assert.Equal(ALPartyType.Defendant, Common.ConverHWPartyTypeToPD(PlaintiffIs.Wife, ALOldPartyType.Husband))
+        Assert.Equal(ALOldPartyType.Wife, Common.ConverPDPartyTypeToHW(PlaintiffIs.Wife, ALPartyType.Plaintiff))
+        Assert.Equal("1 Main St, Trenton, NJ 08601-1234", Common.GetFullAddress("1 Main St", "", "Trenton", "NJ", "086011234", AddressCombinedType.Horizontal))
+        Assert.Equal("Trenton, 08601", Common.GetFullAddress("", "", "Trenton", "", "08601", AddressCombinedType.Vertical))
+        Assert.Equal("", Common.ZeroAmountToBlank(0))
+        Assert.Equal("$1,234", Common.ZeroAmountToBlank(1234))
+        Assert.Equal("Doe, John Q", Common.GetLastFirstAndMidName("Doe", "John", "Q"))
+    End Sub
+
+    <Fact>
+    Public Sub DemoInstallRefusesSavesWithoutACounter()
+        Dim cm As CaseManager = NewCase()
+        Dim key As Microsoft.Win32.RegistryKey = Common.GetRegKey("Software\ValdaLor\CIS\Preference", True)
+        key.DeleteValue("FSC", False)
+        key.Close()
+        Assert.False(cm.DefaultSettingsBO.IsAllowedToSaveFile())
+        Dim text As String = "", err As String = ""
+        Dim licence As New CISKey.clsMain
+        Assert.False(licence.IsKeyValid(text, err))
+        Assert.Equal("Demo Version.", text)
+        Assert.False(licence.IsPracticeValid(CISKey.clsMain.CISModules.CIS, "", "", False))
+    End Sub
+
+End Class
