@@ -39,7 +39,7 @@ Public Class SupportOrdersTabs
     ''' Stops at the first or last page instead of wrapping, keeping SelectedIndex within 0 to
     ''' TabCount - 1.
     ''' </summary>
-    Public Sub ChangeTab(ByVal MoveTo As ElbeZa.SupportAZ.GUI.Common.ChangeTabTo)
+    Public Sub ChangeTab(ByVal MoveTo As ElbeZa.SupportAZ.Common.ChangeTabTo)
         Select Case MoveTo
             Case Common.ChangeTabTo.Privious
                 If tabSupportOrders_.SelectedIndex > 0 Then

@@ -1,5 +1,5 @@
 Imports ElbeZa.SupportAZ.BO
-Imports ElbeZa.SupportAZ.Data.IDataProvider
+Imports ElbeZa.SupportAZ.Data
 Imports ElbeZa.SupportAZ.GUI.Common
 
 Partial Class ucFinancesIncome

@@ -194,7 +194,7 @@ Partial Public Class ucSupportContributionToOtherGrid
                 ' The blank caption keeps the narrow delete column's header empty.
                 .Header.Caption = " "
                 .Header.VisiblePosition = 0
-                .Style = ColumnStyle.Button
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 .CellButtonAppearance.Image = Registrar.Instance.GetImage("imgRemoveSmall")
                 .Width = 20
@@ -241,7 +241,7 @@ Partial Public Class ucSupportContributionToOtherGrid
                 .Header.VisiblePosition = 4
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Hidden = False
-                .Style = ColumnStyle.DropDownList
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 ' Each drop-down column gets its own ValueList, built by a separate data fetch.
                 .ValueList = GetYesNoNAList()
@@ -254,7 +254,7 @@ Partial Public Class ucSupportContributionToOtherGrid
                 .Header.VisiblePosition = 5
                 .Header.Appearance.FontData.Bold = DefaultableBoolean.True
                 .Hidden = False
-                .Style = ColumnStyle.DropDownList
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
                 .ButtonDisplayStyle = ButtonDisplayStyle.Always
                 .ValueList = GetYesNoNAList()
                 .Width = 125
