@@ -3,24 +3,21 @@ Public Class SupportOrdersTabs
     Private WithEvents SupportOrder_ As ucSupportOrder
     Private WithEvents SupportModification_ As ucSupportModifications
 
-    ''' <summary>
-    ''' Both child controls are created only in the Load handler, so calling this before the control
-    ''' has loaded fails on a null reference.
-    ''' </summary>
     Public Sub RefreshControl()
+        If SupportOrder_ Is Nothing Then LoadAllControls()
         SupportOrder_.RefreshControl()
         SupportModification_.RefreshControl()
     End Sub
 
     ''' <summary>
-    ''' TabName must be a page's Name, such as "tabSupportOrder_", not its caption text.
+    ''' TabName is a section key (SupportOrderSection), the pages are in the section order.
     ''' </summary>
     Public Sub SelectTab(ByVal TabName As String)
-        Me.tabSupportOrders_.SelectedTab = tabSupportOrders_.TabPages(TabName.ToString)
+        Me.tabSupportOrders_.SelectedIndex = CInt([Enum].Parse(GetType(SupportOrderSection), TabName)) - 1
     End Sub
 
     Private Sub SupportOrdersTabs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadAllControls()
+        If SupportOrder_ Is Nothing Then LoadAllControls()
     End Sub
 
     Private Sub LoadAllControls()

@@ -270,6 +270,8 @@ namespace ElbeZa.SupportAZ
             throw new Exception("The method or operation is not implemented.");
         }
 
+        public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex) { throw new Exception("The method or operation is not implemented."); }
+
         public bool AddToolbarItem(string key, string displayText, string imageid)
         {
             throw new Exception("The method or operation is not implemented.");

@@ -179,6 +179,19 @@ namespace ElbeZa.SupportAZ
 			return true;
 		}
 
+		public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex)
+		{
+			AddPopupSubMenu(parentKey, key, displayText, imgId);
+			if (addToolbarItem)
+			{
+				ToolStripDropDownButton button = new ToolStripDropDownButton(displayText.Replace("&", ""), Registrar.Instance().GetImage(imgId));
+				button.Name = key;
+				button.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText;
+				toolStrip_.Items.Insert(Math.Min(toolbarIndex, toolStrip_.Items.Count), button);
+			}
+			return true;
+		}
+
 		public bool AddToolbarItem(string key, string displayText, string imageid)
 		{
 			return AddToolbarItem(key, displayText, imageid, Shortcut.None, displayText);
