@@ -83,6 +83,16 @@ Public Class ucFieldsPage
         Add(Caption, New TextBox With {.Width = 260}, "Text", DataSource, Member)
     End Sub
 
+    ''' <summary>A date kept as text where Date.MinValue means none: shown and entered as blank.</summary>
+    Public Sub DateField(ByVal Caption As String, ByVal DataSource As Object, ByVal Member As String)
+        Dim txt As New TextBox With {.Width = 120}
+        Add(Caption, txt, "Text", DataSource, Member)
+        Dim b As Binding = txt.DataBindings("Text")
+        AddHandler b.Format, Sub(sender, e) If IsDate(e.Value) AndAlso CDate(e.Value) = Date.MinValue Then e.Value = ""
+        AddHandler b.Parse, Sub(sender, e) If CStr(e.Value).Trim.Length = 0 Then e.Value = Date.MinValue.ToShortDateString
+        b.ReadValue()
+    End Sub
+
     ''' <summary>A caption and a drop-down list of a pick list (ID, Description) bound to DataSource.Member.</summary>
     Public Sub Choice(ByVal Caption As String, ByVal DataSource As Object, ByVal Member As String, ByVal List As DataTable)
         Dim cbo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
@@ -131,16 +141,16 @@ Public Class CaseInfoTabs
         p.Field("Case No.", G, "CaseNo")
         p.Field("ATLAS No.", G, "ATLASNo")
         p.Choice("County", G, "County", DataProvider.GetCountyList)
-        p.Field("Date Prepared", G, "PreparedDate")
+        p.DateField("Date Prepared", G, "PreparedDate")
         p.Choice("Attorney For", G, "AttorneyFor", DataProvider.GetAttorneyForList)
         p.Choice("Petitioner Is", G, "PetitionerIs", DataProvider.GetPetitioner_IsList)
         p.Field("Other Name", G, "OtherName")
         p.Choice("Residence Occupied By", G, "ResidenceOccupiedBy", DataProvider.GetResidenceOccupiedList)
-        p.Field("Date of Marriage", G, "MarriageDate")
-        p.Field("Date of Separation", G, "SeparationDate")
-        p.Field("Date of Complaint", G, "ComplaintDate")
-        p.Field("Date of Summons", G, "SummonDate")
-        p.Field("Date of Divorce", G, "DivorceDate")
+        p.DateField("Date of Marriage", G, "MarriageDate")
+        p.DateField("Date of Separation", G, "SeparationDate")
+        p.DateField("Date of Complaint", G, "ComplaintDate")
+        p.DateField("Date of Summons", G, "SummonDate")
+        p.DateField("Date of Divorce", G, "DivorceDate")
         p.Field("Marriage City", G, "MarriageCity")
         p.Field("Marriage County", G, "MarriageCounty")
         p.Field("Marriage State", G, "MarriageState")
@@ -157,7 +167,7 @@ Public Class CaseInfoTabs
         p.Field("Phone 2", P1, "Phone2")
         p.Field("Cell Phone", P1, "CellPhone")
         p.Field("E-mail", P1, "Email")
-        p.Field("Date of Birth", P1, "BirthDate")
+        p.DateField("Date of Birth", P1, "BirthDate")
         p.Field("SSN", P1, "SSN")
         p.Choice("Locality", P1, "Locality", DataProvider.GetLocalityList)
         p.Field("County", P1, "County")
@@ -218,7 +228,7 @@ Public Class CaseInfoTabs
             p.Field("Number " & i, m.MiscNumbers, "Field" & i)
         Next
         For i As Integer = 1 To 10
-            p.Field("Date " & i, m.MiscDates, "Field" & i & "Date")
+            p.DateField("Date " & i, m.MiscDates, "Field" & i & "Date")
         Next
     End Sub
 End Class
