@@ -24,6 +24,7 @@ Public Class MiscItems
         Buyer = 1
         Seller = 2
         Borrower = Buyer
+        BuySide = Buyer
     End Enum
 
     Public Enum GroupID
@@ -51,6 +52,38 @@ Public Class MiscItems
         Group1102 = L1102
         Group1104 = L1104
         Group1109 = L1109
+        Group801 = L801
+        Grp801 = L801
+        Line801 = L801
+        Group802 = L802
+        Grp802 = L802
+        Line802 = L802
+        Grp1100 = L1100oc
+        Line1100 = L1100oc
+        Grp1102 = L1102
+        Line1102 = L1102
+        Group1103 = L1103
+        Grp1103 = L1103
+        Line1103 = L1103
+        Grp1104 = L1104
+        Line1104 = L1104
+        Group1107 = L1107
+        Grp1107 = L1107
+        Line1107 = L1107
+        Group1108 = L1108
+        Grp1108 = L1108
+        Line1108 = L1108
+        Grp1109 = L1109
+        Line1109 = L1109
+        Grp801at = L801
+        Grp802rm = L802
+        Grp1100oc = L1100oc
+        Grp1102at = L1102
+        Grp1103p = L1103
+        Grp1104p = L1104
+        Grp1107e = L1107
+        Grp1108tr = L1108
+        Grp1109lp = L1109
     End Enum
 
 #Region " - Private vars. - "

@@ -308,6 +308,7 @@ Public MustInherit Class PrintBase
         CaseLogRpt = CaseLog
         LinkedDocsRpt = LinkedDocs
         ReleaseTrackRpt = ReleaseLiens
+        LinkedDocuments = LinkedDocs
     End Enum
 
     Public Enum PaperType

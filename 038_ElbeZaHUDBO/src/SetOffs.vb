@@ -20,6 +20,9 @@ Public Class SetOffs
         BuyerSeller = 1
         LenderBuyer = 2
         SellerLender = 3
+        BuyerToSeller = BuyerSeller	' names the set-off screen uses
+        BuyerToLender = LenderBuyer
+        SellerToLender = SellerLender
     End Enum
 
     Event SummaryNeedRefresh()

@@ -45,6 +45,8 @@ Public Class grp1200
     Public Enum IncludeToLine
         L1 = 1
         L3 = 3
+        Line1 = L1
+        Line3 = L3
     End Enum
 #Region "Current State"
     Private currentState_ As Integer = 1

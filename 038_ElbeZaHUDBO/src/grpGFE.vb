@@ -58,6 +58,13 @@ Public Class grpGFE
         Transfer = TenGFE3Percent
         NoCtrl = NoTolGFE6
         NoLimit = NoTolerance
+        ToleranceTotal = All
+        ToleranceNone = NoTolerance
+        Tolerance10Perc = TenPercent
+        HUD800 = ZeroPercent
+        POC = TenPercent
+        HUD900 = NoTolerance
+        HUD1000 = NoTolGFE11
     End Enum
 
     Public Enum GfeTolCategoryType
@@ -65,6 +72,11 @@ Public Class grpGFE
         ZeroPctTol = 1
         TenPctTol = 2
         NoTol = 3
+        a = ZeroPctTol	' names the GFE screen uses
+        b = TenPctTol
+        c = NoTol
+        d = 4
+        LenderCreditInGFE = 5
     End Enum
 
     Public Enum FixedRowTag
@@ -102,11 +114,36 @@ Public Class grpGFE
         L1307 = 1307
         L1308 = 1308
         L1516 = 1516
+        ' names the GFE screen uses
+        DiscountPoints_800_01 = L801
+        OriginationFee_800_02 = L802
+        BrokerCommission_800_03 = L803
+        WarehouseLenderCredit_800_03 = L803
+        UnderwriterCommission_800_04 = L804
+        ProcessingFee_800_05 = L805
+        AdjustmentDescription1_901 = L901
+        Adjustment2_902 = L902
+        R904 = L904
+        R905 = L905
+        R1101 = L1101
+        R1103 = L1103
+        R1302 = L1302
+        R1303 = L1303
+        R1304 = L1304
+        R1305 = L1305
+        R1306 = L1306
+        R1307 = L1307
+        BorrowerCredit_108 = 108
+        SellerCredit_1_200 = 200
     End Enum
 
     Public Enum GroupTag
         g800 = 800
         g900 = 900
+        T800 = g800	' names the GFE screen uses
+        T900G = g900
+        AdjustmentsAndOtherCredits_900 = g900
+        TransactionCharges_1100 = 1100
     End Enum
 
 #End Region

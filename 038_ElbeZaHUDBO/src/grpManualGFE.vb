@@ -26,6 +26,12 @@ Public Class grpManualGFE
         ZeroPctTol = 1
         TenPctTol = 2
         NoTol = 3
+        ' names the GFE screens use
+        ZeroTol = ZeroPctTol
+        GFE_NoTolerance = ZeroPctTol
+        TenTol = TenPctTol
+        GFE_10pct = TenPctTol
+        GFE_NoLimit = NoTol
     End Enum
 
     Public Enum DefaultLineNum

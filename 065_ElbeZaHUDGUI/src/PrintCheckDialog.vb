@@ -73,16 +73,16 @@ Public Class PrintCheckDialog
         ' CheckType value, CheckSheetSingle is used instead.
         Dim PrefKey As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\ValdaLor\HUD\Preference")
         If PrefKey Is Nothing Then
-            ChkType = CheckPrint.Constants.PrintCheckType.Continuous
+            ChkType = Constants.PrintCheckType.Continuous
         Else
-            ChkType = CStr(PrefKey.GetValue("CheckType", CheckPrint.Constants.PrintCheckType.CheckSheetSingle))
+            ChkType = CStr(PrefKey.GetValue("CheckType", Constants.PrintCheckType.CheckSheetSingle))
         End If
         ' If the value matches neither name, no option is checked and mChkType stays None. Print
         ' then refuses until the user picks one.
         Select Case ChkType
-            Case ElbeZa.HUD.CheckPrint.Constants.PrintCheckType.Continuous.ToString
+            Case Constants.PrintCheckType.Continuous.ToString
                 Me.optCCC.Checked = True
-            Case ElbeZa.HUD.CheckPrint.Constants.PrintCheckType.CheckSheetSingle.ToString
+            Case Constants.PrintCheckType.CheckSheetSingle.ToString
                 Me.optCSS.Checked = True
         End Select
     End Sub
@@ -125,11 +125,11 @@ Public Class PrintCheckDialog
     End Sub
 
     Private Sub optCCC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCCC.CheckedChanged
-        If Me.optCCC.Checked = True Then mChkType = CheckPrint.Constants.PrintCheckType.Continuous
+        If Me.optCCC.Checked = True Then mChkType = Constants.PrintCheckType.Continuous
     End Sub
 
     Private Sub optCSS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCSS.CheckedChanged
-        If Me.optCSS.Checked = True Then mChkType = CheckPrint.Constants.PrintCheckType.CheckSheetSingle
+        If Me.optCSS.Checked = True Then mChkType = Constants.PrintCheckType.CheckSheetSingle
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

@@ -35,7 +35,7 @@ Public Class ucHudDocsViewer
 
     Private moDataProvider_ As ElbeZa.HUD.Data.IDataProvider
     Private ParentBO_ As ElbeZa.HUD.BO.Purchase
-    Private WithEvents templateViewer_ As ElbeZa.HUD.GUI.ucTemplateViewer
+    Private WithEvents templateViewer_ As ElbeZa.HUD.ucTemplateViewer
     Private WithEvents tsTempViewer_ As System.Windows.Forms.ToolStrip
 
     Private SystemNodePos As Integer
@@ -132,7 +132,7 @@ Public Class ucHudDocsViewer
         End If
         ' Each call builds a new viewer, and passing ZoomFactor_ keeps the last zoom across node
         ' changes.
-        templateViewer_ = New ElbeZa.HUD.GUI.ucTemplateViewer(ParentBO_, ZoomFactor_)
+        templateViewer_ = New ElbeZa.HUD.ucTemplateViewer(ParentBO_, ZoomFactor_)
         templateViewer_.Dock = DockStyle.Fill
         splMain_.Panel2.Controls.Add(templateViewer_)
         ' The control at the front is docked last, so the Fill-docked viewer takes only the space

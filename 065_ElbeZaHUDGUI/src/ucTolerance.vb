@@ -525,7 +525,7 @@ Public Class ucTolerance
                 Not grid_.ActiveCell Is Nothing AndAlso _
                 grid_.ActiveCell.IsInEditMode Then
 
-                If grid_.ActiveCell.StyleResolved = ColumnStyle.DropDownList Then
+                If grid_.ActiveCell.StyleResolved = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList Then
                     ' While the list is dropped down, the arrow keys stay with the dropdown so
                     ' they move through its items instead of leaving the cell.
                     If Not grid_.ActiveCell.DroppedDown Then

@@ -115,6 +115,8 @@ Public Class Constants
 		e2010_GFE = 6
 		e2020_GFE = 7
 		PDF = 8
+		HUD = Purchase
+		REO = 9
 	End Enum
 
 
@@ -127,6 +129,19 @@ Public Class Constants
 		tbReleaseTrack = 6
 		tbCaseInfo = 7
 		tbDocs = 8
+		HUD1 = HUDPage1		'names the pages and menus use
+		Page1 = HUDPage1
+		Tab2 = HUDPage2
+		Page2 = HUDPage2
+		GFE = tbGFE
+		Page3 = tbGFE
+		Ledger = tbLedger
+		Page4 = tbLedger
+		Forms1099 = tb1099s
+		Page5 = tb1099s
+		ReleaseTrack = tbReleaseTrack
+		CaseInfo = tbCaseInfo
+		DOCUMENTS = tbDocs
 	End Enum
 
 	''' <summary>
@@ -139,11 +154,22 @@ Public Class Constants
 		tbLedger = 3
 		tbCaseInfo = 4
 		tbDocs = 5
+		HUD1 = tbPage1		'names the refinance pages use
+		Tab3 = tbGFE
+		Tab4 = tbLedger
+		Tab5 = tbCaseInfo
+		Tab6 = tbDocs
+		Tab2 = 6
+		HUD3 = 7
+		HUD4 = 8
 	End Enum
 
 	Public Enum GFETab
 		tabAutoGFE_ = 1
 		tabManualGFE_ = 2
+		GFEValues = tabManualGFE_	'names the pages use
+		ManualGFE = tabManualGFE_
+		GFEManualEntry = tabManualGFE_
 	End Enum
 
 	Public Enum GfeHudNegativeDiffPrintOption
@@ -236,11 +262,14 @@ Public Class Constants
 	Public Enum DirtyControls
 		RE_DOCS = 1
 		NOTES = 2
+		SmartForm = RE_DOCS	'names the pages use
 	End Enum
 
 
 	Public Enum PushDataControls
 		NotesData = 1
+		CaseNotesControl = NotesData	'names the pages use
+		Notes = NotesData
 	End Enum
 
 	Public Enum Proration901
@@ -287,6 +316,10 @@ Public Class Constants
 		ConvIns = 5
 		Uninsured = ConvUnins
 		Insured = ConvIns
+		Conv_Unins = ConvUnins		'names the pages use
+		CONVENTIONAL_UNINS = ConvUnins
+		Conv_Ins = ConvIns
+		CONVENTIONAL_INS = ConvIns
 	End Enum
 
 	Public Enum LenderFundTransferType
@@ -300,6 +333,8 @@ Public Class Constants
 	Public Enum MortgageType
 		First = 1
 		Dual = 2
+		Purchase = First		'names the ledger uses
+		Bwer = Dual
 	End Enum
 
 
@@ -366,6 +401,10 @@ Public Class Constants
 		OF1203 = 2
 		OF1204 = 3
 		OF1205 = 4
+		Group202State = OF1202	'names the state charges screen uses
+		Group203State = OF1203
+		Group204State = OF1204
+		Group205State = OF1205
 	End Enum
 
 	Public Enum RFType1201
@@ -390,6 +429,8 @@ Public Class Constants
 		BuyerCredit = Deposit
 		BuyerDebit = Payment
 		Withdraw = Payment
+		Credit = Deposit
+		Debit = Payment
 	End Enum
 
 	Public Enum AddressCombinedType

@@ -31,6 +31,7 @@ Public Class clsMain
         Demo_License = Demo : ModDemo = Demo : DemoMode = Demo : ExpiredTrial = Demo : hsNotLicensed = Demo : hdsDemo = Demo
         NotLicensed = Demo : NotInstalled = Demo : Disabled = Demo : UNCERTIFIED = Demo : LOCK_DEMO = Demo
         HUDIsInstalled = Full : Registered = Full : ModFull = Full : LICENSED = Full
+        Rpt = Demo : Update = Demo
     End Enum
    
     Private msCreator As String
@@ -142,7 +143,7 @@ Public Class clsMain
         LastPractice = 11
         HUDCoreModule = GE : Hud = GE : Ref = HUDRef : HUD_Ledger = Ledger : eLedger = Ledger
         mod1099 = s1099 : _1099S = s1099 : HUD_Trust = Export : eExpToTrust = Export
-        modCaseManagement = GE : modClosingStatement = AdvancePrint : UDF = REDocs
+        modCaseManagement = GE : modClosingStatement = AdvancePrint : UDF = REDocs : modFullHudLine = GE
     End Enum
     ''' <summary>
     ''' Returns Demo on any failed check. For annual keys it also sets LicExpiredOrExpiring and

@@ -216,11 +216,11 @@ Partial Public Class HUD1
         ' Only line1 and line3 are handled. Any other value changes neither option button, so they
         ' keep whatever state they had from a previous case.
         Select Case lineReferenceIndex6
-            Case grp1200.IncludeToLine.line1
+            Case BO.grp1200.IncludeToLine.Line1
                 ' This raises opt1206To1201_CheckedChanged, which stores the same line1 value back
                 ' into L6IncludeTo.
                 opt1206To1201.Checked = True
-            Case grp1200.IncludeToLine.line3
+            Case BO.grp1200.IncludeToLine.Line3
                 opt1206To1203.Checked = True
         End Select
         txt1206Desc.DataBindings.Clear()
@@ -233,9 +233,9 @@ Partial Public Class HUD1
         uce1206Amt.DataBindings.Add("Value", grp1200BO_.Line6, "BorrowerAmt", False, DataSourceUpdateMode.OnPropertyChanged)
 
         Select Case lineReferenceIndex7
-            Case grp1200.IncludeToLine.line1
+            Case BO.grp1200.IncludeToLine.Line1
                 opt1207To1201.Checked = True
-            Case grp1200.IncludeToLine.line3
+            Case BO.grp1200.IncludeToLine.Line3
                 opt1207To1203.Checked = True
         End Select
         txt1207Desc.DataBindings.Clear()
@@ -255,25 +255,25 @@ Partial Public Class HUD1
     ''' </summary>
     Private Sub opt1206To1201_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt1206To1201.CheckedChanged
         If opt1206To1201.Checked Then
-            grp1200BO_.L6IncludeTo = grp1200.IncludeToLine.line1
+            grp1200BO_.L6IncludeTo = BO.grp1200.IncludeToLine.Line1
         End If
     End Sub ' opt1206To1201_CheckedChanged
 
     Private Sub opt1206To1203_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt1206To1203.CheckedChanged
         If opt1206To1203.Checked Then
-            grp1200BO_.L6IncludeTo = grp1200.IncludeToLine.line3
+            grp1200BO_.L6IncludeTo = BO.grp1200.IncludeToLine.Line3
         End If
     End Sub ' opt1206To1203_CheckedChanged
 
     Private Sub opt1207To1201_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt1207To1201.CheckedChanged
         If opt1207To1201.Checked Then
-            grp1200BO_.L7IncludeTo = grp1200.IncludeToLine.line1
+            grp1200BO_.L7IncludeTo = BO.grp1200.IncludeToLine.Line1
         End If
     End Sub ' opt1207To1201_CheckedChanged
 
     Private Sub opt1207To1203_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt1207To1203.CheckedChanged
         If opt1207To1203.Checked Then
-            grp1200BO_.L7IncludeTo = grp1200.IncludeToLine.line3
+            grp1200BO_.L7IncludeTo = BO.grp1200.IncludeToLine.Line3
         End If
     End Sub ' opt1207To1203_CheckedChanged
     Private Sub Set1200LastLine()

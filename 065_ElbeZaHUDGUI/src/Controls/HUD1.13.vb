@@ -120,7 +120,7 @@ Partial Public Class HUD1
    
     Private Sub cmdCopyPropAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPropAddress.Click
         Try
-            Dim contAddress As Address = Nothing
+            Dim contAddress As BO.Address = Nothing
             ' The borrower address is the source whenever optSeller is not checked.
             If optSeller.Checked Then
                 contAddress = grpSellerBO_.Address

@@ -7,6 +7,7 @@ Imports ElbeZa.Plugin
 Imports ElbeZa.Registrar
 Imports TextExtentController
 Imports ElbeZa.Utility
+Imports DataView = System.Data.DataView
 
 Namespace Controls
     Partial Public Class HUD1

@@ -7,6 +7,7 @@ Imports ElbeZa.Plugins
 Imports HUDKey
 Imports ElbeZa.MailSender
 Imports ElbeZa.Utility
+Imports DataView = System.Data.DataView
 
 Namespace Controls
 Partial Public Class HUD1A

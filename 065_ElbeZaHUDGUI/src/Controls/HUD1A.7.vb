@@ -185,7 +185,7 @@ Partial Public Class HUD1A
         Try
             ' Only the document tab with changed template data prompts. Cancel is the default
             ' button, so Enter keeps the user on the tab; No leaves without saving.
-            If e.TabPage.Name = RefTabs.Tab6.ToString AndAlso DocVwCtrl_.DataChanged Then
+            If e.TabPage.Name = Constants.RefTabs.Tab6.ToString AndAlso DocVwCtrl_.DataChanged Then
                 Dim Result As DialogResult = Windows.Forms.DialogResult.Cancel
                 Dim Msg As String = "Template data has changed. Do you want to save this template with file?"
                 Result = MessageBox.Show(Msg, "Save Changes", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3)
@@ -209,7 +209,7 @@ Partial Public Class HUD1A
         ' The warning appears only while no ledger exists. Once the Selected handler creates one,
         ' later visits skip the prompt. Answering Cancel stops the tab change, so Selected does
         ' not run and no ledger is created.
-        If e.TabPage.Name = RefTabs.Tab4.ToString AndAlso Not PurchaseBO_.IsLedgerExist Then
+        If e.TabPage.Name = Constants.RefTabs.Tab4.ToString AndAlso Not PurchaseBO_.IsLedgerExist Then
             Dim Msg As String = "Once disbursement ledger is prepared, subsequent changes made in the Refinance" & vbNewLine & _
                     "will not be reflected in the ledger." & vbNewLine & _
                     "You can recreate ledger by clicking on ""Re-Import Ledger"". Continue?"
@@ -221,7 +221,7 @@ Partial Public Class HUD1A
 
     Private Sub tabMain__Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
         Try
-            If e.TabPage.Name = RefTabs.Tab4.ToString Then
+            If e.TabPage.Name = Constants.RefTabs.Tab4.ToString Then
                 ' Creates the ledger on the first visit only; later visits just refresh it.
                 ' Refinance changes made after that do not flow into the ledger, as the Selecting
                 ' prompt warns.
@@ -229,7 +229,7 @@ Partial Public Class HUD1A
                     PurchaseBO_.CreateLedger()
                 End If
                 LedCtrl_.RefreshControl()
-            ElseIf e.TabPage.Name = RefTabs.Tab3.ToString Then
+            ElseIf e.TabPage.Name = Constants.RefTabs.Tab3.ToString Then
                 GFECtrl_.RefreshControl()
                 GFEManualCtrl_.RefreshControl()
                 LTCtrl_.RefreshControl()
@@ -240,9 +240,9 @@ Partial Public Class HUD1A
                         tabGFE_.SelectedTab = tabGFE_.TabPages(Constants.GFETab.ManualGFE.ToString)
                     End If
                 End If
-            ElseIf e.TabPage.Name = RefTabs.Tab5.ToString Then
+            ElseIf e.TabPage.Name = Constants.RefTabs.Tab5.ToString Then
                 CaseInfoCtrl_.RefreshControl()
-            ElseIf e.TabPage.Name = RefTabs.Tab6.ToString Then
+            ElseIf e.TabPage.Name = Constants.RefTabs.Tab6.ToString Then
                 DocVwCtrl_.RefreshControl()
             End If
             ' Raised only after the refresh succeeded. An exception in any refresh skips it and
@@ -456,7 +456,7 @@ Partial Public Class HUD1A
         Dim sTabName As String = TabName.ToString
         Select Case TabName
             Case Constants.HudTabs.Tab2
-                sTabName = RefTabs.Tab2.ToString
+                sTabName = Constants.RefTabs.Tab2.ToString
         End Select
         tabMain_.SelectedTab = tabMain_.TabPages(sTabName)
     End Sub

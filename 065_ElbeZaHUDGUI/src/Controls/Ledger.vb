@@ -671,7 +671,7 @@ Public Class Ledger
             ' InitializeRow.
             With .Insert(0, colSelect)
                 .Header.Caption = colSelect
-                .Style = ColumnStyle.CheckBox
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.CheckBox
                 .Header.VisiblePosition = 0
                 .Hidden = False
                 .Width = 60
@@ -679,7 +679,7 @@ Public Class Ledger
 
             With .Item("transDate")
                 .Header.Caption = "Date"
-                .Style = ColumnStyle.Date
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Date
                 ' With SortMulti header clicks, the Date and Deposit indicators start the grid
                 ' sorted by date ascending, then deposit descending.
                 .SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Ascending
@@ -720,7 +720,7 @@ Public Class Ledger
             With .Insert(5, colDebit)
                 .Header.Caption = colDebit
                 .DataType = GetType(Double)
-                .Style = ColumnStyle.DoubleNonNegative
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DoubleNonNegative
                 .CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Format = "#,##0.00;(#,##0.00)"
                 .Header.VisiblePosition = 5
@@ -732,7 +732,7 @@ Public Class Ledger
             With .Insert(6, colCredit)
                 .Header.Caption = colCredit
                 .DataType = GetType(Double)
-                .Style = ColumnStyle.DoubleNonNegative
+                .Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DoubleNonNegative
                 .CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Format = "#,##0.00;(#,##0.00)"
                 .Header.VisiblePosition = 6
