@@ -11,6 +11,7 @@ Public Enum ActiveFilterOptions
     All = -1
     Active = 0
     InActive = 1
+    Everything = All
 End Enum
 #End Region
 

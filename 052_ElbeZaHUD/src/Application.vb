@@ -4,6 +4,7 @@ Imports ElbeZa.HUD.Print
 Imports System.IO
 Imports ElbeZa.HUD.GUI
 Imports Microsoft.Win32
+Imports DataView = System.Data.DataView
 
 
 Partial Public Class Application : Inherits ElbeZa.Plugin
@@ -254,7 +255,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
 
                 Dim settings As DefaultSettings = moDataProvider_.CaseManager.DefaultSettingsBO
                 If DirectCast(settings.SettlementAgent, grpParty).Name1.Trim.Length = 0 Then
-                    ShowFirmSettings(True, Constants.DefSettingsTabs.ClosingAgentInfo)
+                    ShowFirmSettings(True, Constants.DefSettingsTabs.tbSettlement)
                     Dim fType As Constants.FileType = Constants.FileType.Purchase
                     If settings.DefaultFileType = Constants.FileType.Refinance.ToString Then
                         fType = Constants.FileType.Refinance
@@ -479,7 +480,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
             End If
 
         ElseIf messageId = "DefaultSettings" Then
-            ShowFirmSettings(False, Constants.DefSettingsTabs.DefaultPrinters)
+            ShowFirmSettings(False, Constants.DefSettingsTabs.tbEmail)
         End If
     End Sub
 #End Region
@@ -698,7 +699,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
                 mfrmSS.ShowDialog()
 
             Case FirmSettings
-                ShowFirmSettings(False, Constants.DefSettingsTabs.ClosingAgentInfo)
+                ShowFirmSettings(False, Constants.DefSettingsTabs.tbSettlement)
             Case CaseManagement
                 ShowCaseManagement()
 
@@ -1505,7 +1506,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
 
     'Set True to use next time.
     'This function is used when user upgrades to newer version by downloading present on website mainly for those users not on subscription.
-    Private Sub SetHardUpdateKey(ByVal Path As String)
+    Private Sub SetHardUpdateKey(ByVal Path As String) Handles easyHUDKey_.OnHardUpdateKey
         If Path.Trim.Length > 0 Then
             ProductRegUpdateValue = True
         End If

@@ -95,6 +95,8 @@ Public Class Constants
 		SellerCopy = SellerOnly
 		LendorCopy = BuyerOnly
 		StateLocalEstimateCopy = NoTotal
+		AllData = All			'names the Application uses
+		WithoutTotal = NoTotal
 	End Enum
 
 	''' <summary>
@@ -142,6 +144,7 @@ Public Class Constants
 		ReleaseTrack = tbReleaseTrack
 		CaseInfo = tbCaseInfo
 		DOCUMENTS = tbDocs
+		Docs = tbDocs
 	End Enum
 
 	''' <summary>
@@ -263,6 +266,8 @@ Public Class Constants
 		RE_DOCS = 1
 		NOTES = 2
 		SmartForm = RE_DOCS	'names the pages use
+		DirtyPage1 = RE_DOCS	'names the Application uses
+		DirtyPage2 = NOTES
 	End Enum
 
 
@@ -270,6 +275,7 @@ Public Class Constants
 		NotesData = 1
 		CaseNotesControl = NotesData	'names the pages use
 		Notes = NotesData
+		Page2 = NotesData
 	End Enum
 
 	Public Enum Proration901
@@ -1491,6 +1497,8 @@ Public Class Constants
 		All = 0
 		HUD = 1
 		REF = 2
+		Purchase = HUD			'names the Application uses
+		Refinance = REF
 	End Enum
 
 	Public Enum TaskPriorityType	'used in casetasks table

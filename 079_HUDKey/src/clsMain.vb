@@ -143,7 +143,7 @@ Public Class clsMain
         LastPractice = 11
         HUDCoreModule = GE : Hud = GE : Ref = HUDRef : HUD_Ledger = Ledger : eLedger = Ledger
         mod1099 = s1099 : _1099S = s1099 : HUD_Trust = Export : eExpToTrust = Export
-        modCaseManagement = GE : modClosingStatement = AdvancePrint : UDF = REDocs : modFullHudLine = GE
+        modCaseManagement = GE : modClosingStatement = AdvancePrint : UDF = REDocs : modFullHudLine = GE : ItemizeSettlAddCharg = AdvancePrint
     End Enum
     ''' <summary>
     ''' Returns Demo on any failed check. For annual keys it also sets LicExpiredOrExpiring and
