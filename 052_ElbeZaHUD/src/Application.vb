@@ -231,7 +231,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
 
                 Dim UserServerAvailable As Boolean = moDataProvider_.IsUserServerAvailable
 
-                Dim dbMgr As Data.DataManager = Data.DataManager.Instance()
+                Dim dbMgr As Data.DataManager = ElbeZa.HUD.Data.DataManager.Instance()
 
                 GetRegistrationInfo(True)
 
@@ -271,7 +271,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
             End If
         Catch ex As Exception
             result = -2
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Console.Error.WriteLine(ex.ToString) : MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return result
