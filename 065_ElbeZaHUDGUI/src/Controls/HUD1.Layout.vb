@@ -1,0 +1,26 @@
+Namespace Controls
+Partial Public Class HUD1
+
+    ''' <summary>
+    ''' Creates the purchase screen's declared controls: the page tabs named as HudTabs, the GFE
+    ''' tabs named as GFETab, and the sections 100-600 on page 1, 700-1500 on page 2.
+    ''' </summary>
+    Public Sub New()
+        ScreenBuilder.CreateDeclaredControls(Me)
+        ScreenBuilder.AddPages(tabMain, HUDPage1, Constants.HudTabs.HUD1.ToString, HUDPage2, Constants.HudTabs.Tab2.ToString, _
+            tbGFE, Constants.HudTabs.GFE.ToString, tbLedger, Constants.HudTabs.Ledger.ToString, tb1099s, Constants.HudTabs.Forms1099.ToString, _
+            tbReleaseTrack, Constants.HudTabs.ReleaseTrack.ToString, tbCaseInfo, Constants.HudTabs.CaseInfo.ToString, _
+            tbTasksDocs, tbTasksDocs.Name, tbDocs, Constants.HudTabs.DOCUMENTS.ToString)
+        ScreenBuilder.AddPages(tabGFE_, tabAutoGFE_, Constants.GFETab.tabAutoGFE_.ToString, tabManualGFE_, Constants.GFETab.tabManualGFE_.ToString)
+        pnlGFE_.Dock = DockStyle.Fill
+        tabAutoGFE_.Controls.Add(pnlGFE_)
+        grpLoanTerm_.Dock = DockStyle.Bottom
+        grpLoanTerm_.Height = 220
+        tbGFE.Controls.Add(tabGFE_)
+        tbGFE.Controls.Add(grpLoanTerm_)
+        ScreenBuilder.LayoutSections(Me, HUDPage1, HUDPage2, 700)
+        Controls.Add(tabMain)
+    End Sub
+
+End Class
+End Namespace
