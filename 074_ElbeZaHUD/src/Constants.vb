@@ -90,6 +90,13 @@ Public Class Constants
 		BlankForm = 7				'every field blank
 		ClearAllData = BlankForm
 		UnderWriter = BlankForm
+		Actual = All			'names the print screens use
+		BorrowerCopy = All
+		SellerCopy = SellerOnly
+		LendorCopy = BuyerOnly
+		StateLocalEstimateCopy = NoTotal
+		AllData = All			'names the Application uses
+		WithoutTotal = NoTotal
 	End Enum
 
 	''' <summary>
@@ -110,6 +117,8 @@ Public Class Constants
 		e2010_GFE = 6
 		e2020_GFE = 7
 		PDF = 8
+		HUD = Purchase
+		REO = 9
 	End Enum
 
 
@@ -122,6 +131,20 @@ Public Class Constants
 		tbReleaseTrack = 6
 		tbCaseInfo = 7
 		tbDocs = 8
+		HUD1 = HUDPage1		'names the pages and menus use
+		Page1 = HUDPage1
+		Tab2 = HUDPage2
+		Page2 = HUDPage2
+		GFE = tbGFE
+		Page3 = tbGFE
+		Ledger = tbLedger
+		Page4 = tbLedger
+		Forms1099 = tb1099s
+		Page5 = tb1099s
+		ReleaseTrack = tbReleaseTrack
+		CaseInfo = tbCaseInfo
+		DOCUMENTS = tbDocs
+		Docs = tbDocs
 	End Enum
 
 	''' <summary>
@@ -134,11 +157,22 @@ Public Class Constants
 		tbLedger = 3
 		tbCaseInfo = 4
 		tbDocs = 5
+		HUD1 = tbPage1		'names the refinance pages use
+		Tab3 = tbGFE
+		Tab4 = tbLedger
+		Tab5 = tbCaseInfo
+		Tab6 = tbDocs
+		Tab2 = 6
+		HUD3 = 7
+		HUD4 = 8
 	End Enum
 
 	Public Enum GFETab
 		tabAutoGFE_ = 1
 		tabManualGFE_ = 2
+		GFEValues = tabManualGFE_	'names the pages use
+		ManualGFE = tabManualGFE_
+		GFEManualEntry = tabManualGFE_
 	End Enum
 
 	Public Enum GfeHudNegativeDiffPrintOption
@@ -210,6 +244,8 @@ Public Class Constants
 	Public Enum RTTemplateID
 		Invoice = 0
 		Payoff = 1
+		RT_INVOICE_TEMPLATEfile = Invoice
+		RT_PAYOFF_TEMPLATEfile = Payoff
 	End Enum
 
 	Public Enum RTOrderType
@@ -229,11 +265,17 @@ Public Class Constants
 	Public Enum DirtyControls
 		RE_DOCS = 1
 		NOTES = 2
+		SmartForm = RE_DOCS	'names the pages use
+		DirtyPage1 = RE_DOCS	'names the Application uses
+		DirtyPage2 = NOTES
 	End Enum
 
 
 	Public Enum PushDataControls
 		NotesData = 1
+		CaseNotesControl = NotesData	'names the pages use
+		Notes = NotesData
+		Page2 = NotesData
 	End Enum
 
 	Public Enum Proration901
@@ -280,6 +322,10 @@ Public Class Constants
 		ConvIns = 5
 		Uninsured = ConvUnins
 		Insured = ConvIns
+		Conv_Unins = ConvUnins		'names the pages use
+		CONVENTIONAL_UNINS = ConvUnins
+		Conv_Ins = ConvIns
+		CONVENTIONAL_INS = ConvIns
 	End Enum
 
 	Public Enum LenderFundTransferType
@@ -293,6 +339,8 @@ Public Class Constants
 	Public Enum MortgageType
 		First = 1
 		Dual = 2
+		Purchase = First		'names the ledger uses
+		Bwer = Dual
 	End Enum
 
 
@@ -359,6 +407,10 @@ Public Class Constants
 		OF1203 = 2
 		OF1204 = 3
 		OF1205 = 4
+		Group202State = OF1202	'names the state charges screen uses
+		Group203State = OF1203
+		Group204State = OF1204
+		Group205State = OF1205
 	End Enum
 
 	Public Enum RFType1201
@@ -383,6 +435,8 @@ Public Class Constants
 		BuyerCredit = Deposit
 		BuyerDebit = Payment
 		Withdraw = Payment
+		Credit = Deposit
+		Debit = Payment
 	End Enum
 
 	Public Enum AddressCombinedType
@@ -408,6 +462,7 @@ Public Class Constants
 		NoCityCountyZip = Street
 		CityStateZip = 4		'city, state, zip only
 		CSZ_NoCounty = CityStateZip
+		Address1_2City_State_Zip = All
 	End Enum
 
 	Public Enum RefDisclosureOption
@@ -1420,6 +1475,10 @@ Public Class Constants
 		Final = 4
 		Amended = 5
 		Pending = Preliminary
+		Official = Final		'names the print preview uses
+		WorkingCopy = Draft
+		Complete = Preliminary
+		Locked = Amended
 	End Enum
 
 	''' <summary>
@@ -1438,6 +1497,8 @@ Public Class Constants
 		All = 0
 		HUD = 1
 		REF = 2
+		Purchase = HUD			'names the Application uses
+		Refinance = REF
 	End Enum
 
 	Public Enum TaskPriorityType	'used in casetasks table
