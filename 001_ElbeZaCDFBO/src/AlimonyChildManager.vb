@@ -79,7 +79,7 @@ Public Class AlimonyChildPayment
 
 		row = table_.NewRow
 		With row
-			.Item(colAliCSPayParamID) = AliCSPaymentParamType.CSPayment
+			.Item(colAliCSPayParamID) = AliCSPaymentParamType.ChildSupportParam
 			.Item(colDescription) = "Child Support"
 			.Item(colPaymentFrequencyID) = PaymentFrequency.Monthly
 			.Item(colPayingPartyID) = PartyType.Client01
@@ -88,7 +88,7 @@ Public Class AlimonyChildPayment
 
 		row = table_.NewRow
 		With row
-			.Item(colAliCSPayParamID) = AliCSPaymentParamType.AliPayment
+			.Item(colAliCSPayParamID) = AliCSPaymentParamType.AlimonyParam
 			Select Case ReportID_
 				Case AliVsCSReport.GeneralAliVsCS
 					.Item(colDescription) = "Alimony"

@@ -97,8 +97,8 @@ Public Class Ver200 : Inherits BaseReader
                     xmlReportNode = xmlCaseInfoNode.SelectSingleNode(c_ReceiverAlimonyBudgetReport)
             End Select
             If xmlReportNode IsNot Nothing Then
-                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.Ordered, ReportID)
-                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.Actual, ReportID)
+                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.ChildSupportParam, ReportID, "Ordered")
+                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.AlimonyParam, ReportID, "Actual")
             End If
         End If
     End Sub
@@ -114,8 +114,8 @@ Public Class Ver200 : Inherits BaseReader
             xmlCaseInfoNode = xmlDFNode.SelectSingleNode(Case_Info_NODE)
             xmlReportNode = xmlCaseInfoNode.SelectSingleNode(c_AlimonyChildTradeoffReport)
             If xmlReportNode IsNot Nothing Then
-                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.Ordered)
-                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.Actual)
+                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.ChildSupportParam, "Ordered")
+                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.AlimonyParam, "Actual")
                 ' A blank step count keeps the business object's current value. CInt rounds
                 ' half to even, so "2.5" gives 2 and "3.5" gives 4. Text that is not a number
                 ' throws.
@@ -264,8 +264,8 @@ Public Class Ver300 : Inherits BaseReader
             End Select
 
             If xmlReportNode IsNot Nothing Then
-                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.Ordered, ReportID)
-                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.Actual, ReportID)
+                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.ChildSupportParam, ReportID, "Ordered")
+                LoadACPReportParams(xmlReportNode, AliCSPaymentParamType.AlimonyParam, ReportID, "Actual")
             End If
         End If
     End Sub
@@ -282,8 +282,8 @@ Public Class Ver300 : Inherits BaseReader
             ' CInt rounds half to even.
             xmlReportNode = xmlDFNode.SelectSingleNode(c_AlimonyChildTradeoffReport)
             If xmlReportNode IsNot Nothing Then
-                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.Ordered)
-                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.Actual)
+                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.ChildSupportParam, "Ordered")
+                LoadACSTradeoffReportParams(xmlReportNode, AliCSPaymentParamType.AlimonyParam, "Actual")
                 Dim sNumAnalysisSteps As String = GetNodeDescriptionValue(xmlReportNode, c_NumAnalysisSteps)
                 If sNumAnalysisSteps.Trim.Length > 0 Then
                     CaseManager_.AlimonyChildTradeoffBO.AnalysisSteps = CInt(sNumAnalysisSteps)

@@ -678,48 +678,50 @@ Public MustInherit Class BaseReader
     ''' leaves ParamsRow as Nothing, and nothing is written.
     ''' </summary>
     Protected Sub LoadACPReportParams(ByVal ReportNode As XmlNode, _
-        ByVal ParamType As CDFEnum.AliCSPaymentParamType, ByVal ReportID As CDFEnum.AliVsCSReport)
+        ByVal ParamType As CDFEnum.AliCSPaymentParamType, ByVal ReportID As CDFEnum.AliVsCSReport, Optional ByVal Prefix As String = Nothing)
+        If Prefix Is Nothing Then Prefix = ParamType.ToString
         Dim ParamsRow As DataRow = Nothing
         Select Case ReportID
             Case CDFEnum.AliVsCSReport.AlimonyChildPayment
-                ParamsRow = CaseManager_.AlimonyChildPaymentBO.alimonyChildPayment_Params(ParamType)
+                ParamsRow = CaseManager_.AlimonyChildPaymentBO.GetRow(ParamType)
 
             Case CDFEnum.AliVsCSReport.ReceiverAlimonyBudget
-                ParamsRow = CaseManager_.ReceiverAlimonyBudgetBO.ReceiverAlimonyBudget_Params(ParamType)
+                ParamsRow = CaseManager_.ReceiverAlimonyBudgetBO.GetRow(ParamType)
 
         End Select
 
 
         If Not ParamsRow Is Nothing Then
             ParamsRow("PaymentFrequencyID") = _
-                GetNodeDescriptionValue(ReportNode, ParamType.ToString + "PaymentFrequencyID")
+                GetNodeDescriptionValue(ReportNode, Prefix + "PaymentFrequencyID")
             ParamsRow("PayingPartyID") = _
-                GetNodeDescriptionValue(ReportNode, ParamType.ToString + "PayingPartyID")
+                GetNodeDescriptionValue(ReportNode, Prefix + "PayingPartyID")
 
-            ' Case columns run from Case1 to CaseN inclusive, where N is MaxAnalysisNum, so
+            ' Case columns run from Case1 to CaseN inclusive, where N is MaxCaseCnt, so
             ' the row must have a column for each of them.
-            For i As Integer = 1 To CaseManager_.MaxAnalysisNum
+            For i As Integer = 1 To AliCSPaymentReport.MaxCaseCnt
                 ParamsRow("Case" & i.ToString) = _
-                    GetNodeDescriptionValue(ReportNode, ParamType.ToString + "Case" & i.ToString)
+                    GetNodeDescriptionValue(ReportNode, Prefix + "Case" & i.ToString)
             Next
         End If
 
     End Sub
-    Protected Sub LoadACSTradeoffReportParams(ByVal ReportNode As XmlNode, ByVal ParamType As CDFEnum.AliCSPaymentParamType)
+    Protected Sub LoadACSTradeoffReportParams(ByVal ReportNode As XmlNode, ByVal ParamType As CDFEnum.AliCSPaymentParamType, Optional ByVal Prefix As String = Nothing)
+        If Prefix Is Nothing Then Prefix = ParamType.ToString
 
         Dim aBO As AlimonyChildTradeoff = CaseManager_.AlimonyChildTradeoffBO
         Select Case ParamType
-            Case CDFEnum.AliCSPaymentParamType.ChildSupport
+            Case CDFEnum.AliCSPaymentParamType.ChildSupportParam
                 ' A missing element yields an empty string here, and CInt and CDbl throw
                 ' InvalidCastException on it. Both tradeoff elements must therefore be present
                 ' for the requested type.
-                aBO.ChildSupportPayFrequencyID = CInt(GetNodeDescriptionValue(ReportNode, ParamType.ToString + "PaymentFrequencyID"))
-                aBO.ChildSupportAmt = CDbl(GetNodeDescriptionValue(ReportNode, ParamType.ToString + "AliCSValue"))
-            Case CDFEnum.AliCSPaymentParamType.Alimony
-                aBO.AlimonyPayFrequencyID = CInt(GetNodeDescriptionValue(ReportNode, ParamType.ToString + "PaymentFrequencyID"))
-                aBO.AlimonyAmt = CDbl(GetNodeDescriptionValue(ReportNode, ParamType.ToString + "AliCSValue"))
+                aBO.ChildSupportPayFrequencyID = CInt(GetNodeDescriptionValue(ReportNode, Prefix + "PaymentFrequencyID"))
+                aBO.ChildSupportAmt = CDbl(GetNodeDescriptionValue(ReportNode, Prefix + "AliCSValue"))
+            Case CDFEnum.AliCSPaymentParamType.AlimonyParam
+                aBO.AlimonyPayFrequencyID = CInt(GetNodeDescriptionValue(ReportNode, Prefix + "PaymentFrequencyID"))
+                aBO.AlimonyAmt = CDbl(GetNodeDescriptionValue(ReportNode, Prefix + "AliCSValue"))
             Case Else
-                ' Only ChildSupport and Alimony are valid parameter types here.
+                ' Only ChildSupportParam and AlimonyParam are valid parameter types here.
                 Throw New System.Exception("Invaild Alimony-Child support report parameter type.")
 
         End Select

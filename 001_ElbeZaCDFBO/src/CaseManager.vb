@@ -1060,7 +1060,7 @@ Public Class CaseManager
         Dim retStr As String
 
         Dim tbl As DataTable
-        tbl = GetTaxFilingStatusList()
+        tbl = Common.GetTaxFilingStatusList()
 
         retStr = ""
         ' Filters on the enum's numeric value. Only a single match gives a description; no match
@@ -1356,7 +1356,7 @@ Public Class CaseManager
                 TaxYear = DefaultTaxYear_
             End If
 
-            PayorFillingState = .StateID(CDFEnum.PartyType.Payor)
+            PayorFillingState = .GetTaxFillingState(CDFEnum.PartyType.Payor)
             ' The receiver's stored state is used only when the payor's is present. If the payor
             ' has no state, both parties get the default filing state.
             If PayorFillingState.Trim().Length = 0 Then
@@ -1368,7 +1368,7 @@ Public Class CaseManager
                 PayorFillingState = State
                 ReceiverFillingState = State
             Else
-                ReceiverFillingState = .StateID(CDFEnum.PartyType.Recipient)
+                ReceiverFillingState = .GetTaxFillingState(CDFEnum.PartyType.Recipient)
             End If
 
         End With
@@ -1564,7 +1564,7 @@ Public Class CaseManager
         Return tbl
     End Function
     Friend Function GetLSACatogary() As DataTable
-        Dim LSACategoryView2 As DataView = Nothing
+        Dim LSACategoryView2 As BODataView = Nothing
         ' The view is a local that starts as Nothing, so a new view is filled on every call.
         If LSACategoryView2 Is Nothing Then
             LSACategoryView2 = New LSACategoryView(iData_)

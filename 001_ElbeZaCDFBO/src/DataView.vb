@@ -4,7 +4,7 @@ Imports ElbeZa.Data
 ''' DataSet named after its main table. DataTable points to the table of that name after Init,
 ''' or to the first table after Fill.
 ''' </summary>
-Public Class DataView
+Public Class BODataView
     Inherits DataSet
 
     Private moParent As BaseObject

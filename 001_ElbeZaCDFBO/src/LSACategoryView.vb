@@ -5,7 +5,7 @@ Imports System.Data
 ''' Category list read from LSA_Category.
 ''' </summary>
 Public Class LSACategoryView
-    Inherits DataView
+    Inherits BODataView
 
     Private table As System.Data.DataTable
 

@@ -805,15 +805,15 @@ Public Class LifeStyleAnalyzer
         sdv_ = New DataView(Statement)
         sdv_.RowFilter = DateRowFilter
 
-        ' 1 maps to _41 and 2 maps to _42. Any other value, including the default 3, maps to
-        ' _43.
+        ' 1 maps to Payor and 2 maps to Receiver. Any other value, including the default 3, maps to
+        ' Joint.
         Select Case LSAnalysis4
             Case 1
-                Analysis4 = CDFEnum.LSAnalysisFor._41.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Payor.ToString()
             Case 2
-                Analysis4 = CDFEnum.LSAnalysisFor._42.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Receiver.ToString()
             Case Else
-                Analysis4 = CDFEnum.LSAnalysisFor._43.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Joint.ToString()
         End Select
 
         SDTDR = SDT_.NewRow
@@ -920,11 +920,11 @@ Public Class LifeStyleAnalyzer
 
         Select Case LSAnalysis4
             Case 1
-                Analysis4 = CDFEnum.LSAnalysisFor._41.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Payor.ToString()
             Case 2
-                Analysis4 = CDFEnum.LSAnalysisFor._42.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Receiver.ToString()
             Case Else
-                Analysis4 = CDFEnum.LSAnalysisFor._43.ToString()
+                Analysis4 = CDFEnum.LSAnalysisFor.Joint.ToString()
         End Select
 
         'Change Credit card Beg and End balance in postive Amt.

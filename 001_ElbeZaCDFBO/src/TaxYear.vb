@@ -205,10 +205,10 @@ Public Class TaxYear
         IncomeVar = IncomeAmount
         If NumOfChildren > 0 Then
             If NumOfChildren = 1 Then
-                CCThresholdFldName = FixedValCol.MaxCredit1.ToString
+                CCThresholdFldName = [Enum].CDFEnum.FixedValCol.MaxCredit1.ToString
                 CCCTaxFldName = "MaxCredit1"
             Else
-                CCThresholdFldName = FixedValCol.MaxCredit2More.ToString
+                CCThresholdFldName = [Enum].CDFEnum.FixedValCol.MaxCredit2More.ToString
                 CCCTaxFldName = "MaxCreditMore"
             End If
 

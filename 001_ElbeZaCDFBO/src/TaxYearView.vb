@@ -1,7 +1,7 @@
 Imports ElbeZa.Data
 
 Public Class TaxYearView
-    Inherits DataView
+    Inherits BODataView
 
     Private table As DataTable
 

@@ -110,7 +110,7 @@ Public Class frmTransaction
 
     Private Sub LoadCategoryCombo()
         With cboCategory
-            .DataSource = CType(moDataProvider_.GetLSACatogary, ElbeZa.CDF.BO.DataView).DataTable
+            .DataSource = CType(moDataProvider_.GetLSACatogary, ElbeZa.CDF.BO.BODataView).DataTable
             .DisplayMember = "Description"
             .ValueMember = "LSA_CategoryID"
         End With

@@ -18,11 +18,32 @@ Public Class CDFEnum
         AlimonyAndChildSupportPaymentCases = 2
         AlimonyReceiverBasedPaymentScenarios = 3
         AlimonyCSTradeOff = 4
+        AliVsCS_Report = TaxAnalysis
+        A_CS_PaySummary = AlimonyAndChildSupportPaymentCases
+        AliVsCSReport = AlimonyAndChildSupportPaymentCases
+        APTVsCSReport = AlimonyAndChildSupportPaymentCases
+        AlimonyVsChildPayment = AlimonyAndChildSupportPaymentCases
+        GeneralAliVsCS = AlimonyAndChildSupportPaymentCases
+        AlimonyChildPaymentReport = AlimonyAndChildSupportPaymentCases
+        AlimonyChildPayment = AlimonyAndChildSupportPaymentCases
+        CSP = AlimonyAndChildSupportPaymentCases
+        ChildSupportByAlimony = AlimonyAndChildSupportPaymentCases
+        PayorGetDefaultAlimonyBased = AlimonyAndChildSupportPaymentCases
+        Ali_Rec_PaySummary = AlimonyReceiverBasedPaymentScenarios
+        RALVsCSReport = AlimonyReceiverBasedPaymentScenarios
+        RecieverChildPayment = AlimonyReceiverBasedPaymentScenarios
+        CombinedAliVsCS = AlimonyReceiverBasedPaymentScenarios
+        ReceiverAlimonyBudgetReport = AlimonyReceiverBasedPaymentScenarios
+        ReceiverAlimonyBudget = AlimonyReceiverBasedPaymentScenarios
+        AB = AlimonyReceiverBasedPaymentScenarios
+        AlimonyByChildSupport = AlimonyReceiverBasedPaymentScenarios
+        PayorMinAliFromCSNTI = AlimonyReceiverBasedPaymentScenarios
+        A_CS_Tradeoffs = AlimonyCSTradeOff
     End Enum
 
     Public Enum AliCSPaymentParamType
-        CS = 1
-        Alimony = 2
+        ChildSupportParam = 1
+        AlimonyParam = 2
     End Enum
 
     Public Enum TransType
@@ -34,6 +55,9 @@ Public Class CDFEnum
         ActType = 1
         ActName = 2
         Statement = 3
+        AccountTypeLevel = ActType
+        AccountNameLevel = ActName
+        StatementLevel = Statement
     End Enum
 
     Public Enum GenderType
@@ -45,6 +69,8 @@ Public Class CDFEnum
     Public Enum LifeExpectancyType
         UP94 = 1
         RP2000 = 2
+        Ind = UP94
+        UKTi = RP2000
     End Enum
 
     Public Enum LifeExpectancyTableYear
@@ -54,6 +80,8 @@ Public Class CDFEnum
         ''' </summary>
         UP94 = 1994
         RP2000 = 2000
+        Ind1994 = UP94
+        Ind2000 = RP2000
     End Enum
 
     Public Enum LifeExpectancyTable
@@ -61,6 +89,9 @@ Public Class CDFEnum
         UP94Unisex = 2
         RP2000GenderSpecific = 3
         RP2000Unisex = 4
+        Ind1994 = UP94GenderSpecific
+        Ind1994Unisex = UP94Unisex
+        UKTi2000 = RP2000GenderSpecific
     End Enum
 
     Public Enum PayorStatus
@@ -73,16 +104,25 @@ Public Class CDFEnum
         Percent = 2
         PadOwingToSpouse = 3
         PerOfNetAmt = 4
+        Dollar = Amount
+        Percentage = Percent
     End Enum
 
     Public Enum PartyType
         Payor = 1
         Receiver = 2
+        Recipient = Receiver
+        Client01 = Payor
+        NONEJERSEY = Payor
     End Enum
 
     Public Enum AssetLiability
         Assets = 1
         Liabilities = 2
+        Asset = Assets
+        Liability = Liabilities
+        Libility = Liabilities
+        NavGrp = Assets
     End Enum
 
     Public Enum ExportGroup
@@ -104,6 +144,31 @@ Public Class CDFEnum
         LifeInsurance
         LoanReceivables
         Others
+        RealEstate = RealProperty
+        RealProperties = RealProperty
+        Real_Property = RealProperty
+        BankCD = BankAcctsCDs
+        BanksAndCDs = BankAcctsCDs
+        CD_MMF = BankAcctsCDs
+        bankAccounts = BankAcctsCDs
+        Vehicle = Vehicles
+        TPP = TangiblePersonalProperty
+        Tangible_Property = TangiblePersonalProperty
+        Stock = StocksAndBonds
+        Stock_Bonds = StocksAndBonds
+        Pension = PensionRetirementPlans
+        PensionOrRetirements = PensionRetirementPlans
+        IRA = IRAs
+        IRA_Keogh = IRAs
+        Business = BusinessesPartnerships
+        BusinessPartner = BusinessesPartnerships
+        Life_Insurance = LifeInsurance
+        Loan = LoanReceivables
+        Loan_Receivables = LoanReceivables
+        loansReceivable = LoanReceivables
+        OtherAssets = Others
+        Other_Assets = Others
+        other = Others
     End Enum
 
     Public Enum LibilityGroup
@@ -111,6 +176,17 @@ Public Class CDFEnum
         OtherLongTermDebts
         RevolvingCharges
         OtherShortTermDebts
+        Mortgage = Mortgages
+        realEstate = Mortgages
+        OtherLTD = OtherLongTermDebts
+        OtherLongTerm = OtherLongTermDebts
+        OLT = OtherLongTermDebts
+        longtermDebts = OtherLongTermDebts
+        Revolving = RevolvingCharges
+        OtherSTD = OtherShortTermDebts
+        OtherShortTerm = OtherShortTermDebts
+        OST = OtherShortTermDebts
+        shorttermDebts = OtherShortTermDebts
     End Enum
 
     Public Enum TaxType
@@ -131,12 +207,29 @@ Public Class CDFEnum
         ''' </summary>
         FirstCategory = 1
         LastCategory = 4
+        Gross = Income
+        Adjustments = Adjustment
+        StateAdjustment = Adjustment
+        Deductions = Deduction
+        ItemizedDeduction = Deduction
+        ItemizedDeductions = Deduction
+        ItemDed = Deduction
+        StateItemizedDeduction = Deduction
+        Credit = TaxCredit
+        FedTaxCredit = TaxCredit
+        Tax = TaxCredit
+        AMT = AMTSelfCalcEntry
+        InformationOnly = AMTSelfCalcEntry
     End Enum
 
     Public Enum ReductionType
         Deduction = 1
         Exemption
         TaxCredit
+        Fed = Deduction
+        Num = Exemption
+        Credit = TaxCredit
+        BeginIncome = Deduction
     End Enum
 
     Public Enum DataItem
@@ -210,6 +303,12 @@ Public Class CDFEnum
         v400 = 400 '2002/3/13
         'define latest version here
         LatestVer = 400
+        VER_200 = v200
+        VER_300 = v300
+        VER_301 = v301
+        VER_302 = v302
+        VER_303 = v303
+        VER_400 = v400
 
     End Enum
 
@@ -218,6 +317,12 @@ Public Class CDFEnum
         MarriedFilingJointly
         MarriedFilingSeperately
         HeadOfHousehold
+        MarriedJointly = MarriedFilingJointly
+        Joint = MarriedFilingJointly
+        MarriedSingle = MarriedFilingSeperately
+        Seperate = MarriedFilingSeperately
+        HeadOfHouse = HeadOfHousehold
+        Household = HeadOfHousehold
     End Enum
 
 
@@ -237,6 +342,9 @@ Public Class CDFEnum
         ExportIncome = 1
         ExportAssetLiability
         ExportLSA
+        Income = ExportIncome
+        AL = ExportAssetLiability
+        CL = ExportLSA
     End Enum
 
     Public Enum AliVsCS
@@ -249,6 +357,8 @@ Public Class CDFEnum
     Public Enum WorkSheetType
         Sole = 1
         Share = 2
+        SoleCustody = Sole
+        SharedCustody = Share
     End Enum
 
     Public Enum YesNoType
@@ -260,8 +370,8 @@ Public Class CDFEnum
     End Enum
 
     Public Enum FixedValCol
-        One_child_CC_Threshold
-        More_child_CC_Threshold
+        MaxCredit1
+        MaxCredit2More
     End Enum
 
     ''' <summary>
@@ -352,12 +462,50 @@ Public Class CDFEnum
 
     Public Const UPDATE_PRODUCT As String = "ProductUpdate"
 
+    Public Enum Gender
+        Male = 1
+        Female = 2
+    End Enum
+
+    Public Enum ClientStatus
+        SolvableMarriage = 2
+    End Enum
+
+    Public Enum PaymentTypeEnum
+        Weekly = 1
+        Monthly = 2
+        Annually = 3
+    End Enum
+
+    Public Enum PaymentDurationTypeEnum
+        Months = 1
+        Years = 2
+    End Enum
+
+    Public Enum PayablePayralEnum
+        Payable = 1
+        Payroll = 2
+    End Enum
+
+    Public Enum PensionEnum
+        Payor = 1
+        Receiver = 2
+    End Enum
+
+    Public Enum SyncCISType
+        NONE = 0
+    End Enum
+
 #Region "AL Enums"
     Public Enum ALPartyType
         None
         H
         W
         J
+        DontKnow = None
+        Payor = H
+        Receiver = W
+        Marital = J
     End Enum
 
     Public Enum ALExportCol
@@ -385,6 +533,16 @@ Public Class CDFEnum
         DistributionPercent
         EquitableDistribuionAmt
         ReconciliationType
+        TotalOwed
+        AmtSubToDis
+        DistribPer_H
+        DistributionOptionID
+        DistribAmt_H
+        DistribAmt_W
+        EffectDistribPer_H
+        EffectDistributionOptionID
+        EffectDistribAmt_H
+        EffectDistribAmt_W
     End Enum
 #End Region
 

@@ -32,13 +32,13 @@ Namespace Controls
             Get
                 ' Each read builds a new PaymentCase from the current row, so it reflects edits
                 ' made in the grid since the last read.
-                Return GetParamData(AliCSPaymentParamType.ChildSupport)
+                Return GetParamData(AliCSPaymentParamType.ChildSupportParam)
             End Get
         End Property
 
         Public ReadOnly Property AlimonyData() As PaymentCase
             Get
-                Return GetParamData(AliCSPaymentParamType.Alimony)
+                Return GetParamData(AliCSPaymentParamType.AlimonyParam)
             End Get
         End Property
 

@@ -92,13 +92,13 @@ Public Class DefaultSetting
     Private Sub LoadTaxStateCombo()
 
         With cboPrepState
-            .DataSource = CType(moDataProvider_.GetStates, BO.DataView).DataTable
+            .DataSource = CType(moDataProvider_.GetStates, BO.BODataView).DataTable
             .DisplayMember = "ShortDescription"
             .ValueMember = "StateID"
         End With
 
         With cboFillingState
-            .DataSource = CType(moDataProvider_.GetStates, BO.DataView).DataTable
+            .DataSource = CType(moDataProvider_.GetStates, BO.BODataView).DataTable
             .DisplayMember = "ShortDescription"
             .ValueMember = "StateID"
         End With
