@@ -508,10 +508,10 @@ Public MustInherit Class PartyBase
 
     ''' <summary>
     ''' Sums this party's column over the items FedFicaStateDataItems returns for
-    ''' Category.Deduction.
+    ''' Category.Income.
     ''' </summary>
     Private Function TotalGrossIncome() As Double
-        Dim DV As DataView = CaseManager_.DataItemsObject.FedFicaStateDataItems(Category.Deduction)
+        Dim DV As DataView = CaseManager_.DataItemsObject.FedFicaStateDataItems(Category.Income)
         Dim TotalIncomeAmount As Double = 0
         Dim i As Integer = 0
         For i = 0 To DV.Count - 1

@@ -1,0 +1,29 @@
+Imports ElbeZa.Data
+Imports Application = System.Windows.Forms.Application
+
+''' <summary>
+''' Starts the database engine on the CDF database in the startup folder and hands it to the
+''' data provider plugin, once per run.
+''' </summary>
+Public Class DataManager
+#Region "Constants"
+    Private Const DB_NAME As String = "CDF.cdd"
+    Private Const DB_PWD As String = "YOUR_DB_PASSWORD"
+#End Region
+
+#Region "Singleton Members"
+    Private Shared _this As DataManager
+#End Region
+
+    Public Shared Function Instance() As DataManager
+        If _this Is Nothing Then
+            _this = New DataManager
+            Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
+            Dim dbServer As IDataServer = New SqlCeServer
+            If dbServer.startServer(Application.StartupPath, DB_NAME, DB_PWD, False) = 0 Then
+                dataProvider.DbServer = dbServer
+            End If
+        End If
+        Return _this
+    End Function
+End Class
