@@ -431,7 +431,7 @@ Public Class ChildSupportCalculator
             End If
 
             If AlimonyReceiverBudget > ReceiverIncome Then
-                Increment = Increment + AlimonyReceiverBudget + ReceiverIncome
+                Increment = Increment + (AlimonyReceiverBudget - ReceiverIncome)
             ElseIf AlimonyReceiverBudget < ReceiverIncome Then
                 Increment = Increment - (ReceiverIncome - AlimonyReceiverBudget)
             Else

@@ -247,11 +247,11 @@ Public Class frmTransaction
         mbDataChanged_ = True
     End Sub
 
-    Private Sub optIncome_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optIncome_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optIncome.CheckedChanged
         mbDataChanged_ = True
     End Sub
 
-    Private Sub optExpence_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optExpence_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optExpence.CheckedChanged
         mbDataChanged_ = True
     End Sub
 

@@ -56,7 +56,7 @@ Module modMain
                     If grid_.ActiveCell.IsInEditMode Then
 
                         ' Check if current active cell is a DropDownList.
-                        If grid_.ActiveCell.StyleResolved = ColumnStyle.DropDownList Then
+                        If grid_.ActiveCell.StyleResolved = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList Then
 
                             ' User pressed the Up or Down arrows on the keyboard to select from the
                             ' list of items without opening the DropDown list.

@@ -1,6 +1,5 @@
 Imports ElbeZa.CDF.Enum
 Imports ElbeZa.CDF.BO
-Imports ElbeZa.CDF.Data.IDataProvider
 Imports ElbeZa.Plugin
 
 Public Class ucAlimonyRecapture

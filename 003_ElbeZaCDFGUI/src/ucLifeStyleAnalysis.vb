@@ -79,16 +79,16 @@ Public Class ucLifeStyleAnalysis
 
         Select Case DataLoadType_
             Case CDFEnum.LifeStyleTreeLevel.Account
-                Dim lAccountTypeID As BO.LifeStyleAnalyzer.AccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.Asset
+                Dim lAccountTypeID As BO.LifeStyleAnalyzer.AccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.BankAccount
                 ' What ParentID_ holds depends on the level. At Account it is an account type name
                 ' compared with the enum's ToString, and anything else, including empty, gives
                 ' Asset. At Statement it is an account name ID, and at Transaction a statement ID;
                 ' both are parsed with New Guid below.
-                If ParentID_.Trim.Length > 0 AndAlso ParentID_ = BO.LifeStyleAnalyzer.AccountTypeID.Liability.ToString Then
-                    lAccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.Liability
+                If ParentID_.Trim.Length > 0 AndAlso ParentID_ = BO.LifeStyleAnalyzer.AccountTypeID.CreditCardAccount.ToString Then
+                    lAccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.CreditCardAccount
                 End If
                 GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetAccountView(lAccountTypeID)
-            Case CDFEnum.LifeStyleTreeLevel.Statement
+            Case CDFEnum.LifeStyleTreeLevel.ActName
                 GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetStatementView(ParentID_)
             Case CDFEnum.LifeStyleTreeLevel.Transaction
                 GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetTransactionView(ParentID_)
@@ -110,7 +110,7 @@ Public Class ucLifeStyleAnalysis
         ToolStripTrans_.Items(MenuExportFromCIS).Visible = CaseManager_.LoadedFileName.Trim.Length > 0
         ' Only these two levels can give the handler an account name ID; at any other level the
         ' handler throws.
-        ToolStripTrans_.Items(MenuPrintStatement).Enabled = DataLoadType_ = CDFEnum.LifeStyleTreeLevel.Transaction Or DataLoadType_ = CDFEnum.LifeStyleTreeLevel.Statement
+        ToolStripTrans_.Items(MenuPrintStatement).Enabled = DataLoadType_ = CDFEnum.LifeStyleTreeLevel.Transaction Or DataLoadType_ = CDFEnum.LifeStyleTreeLevel.ActName
 
     End Sub
 
@@ -452,7 +452,7 @@ Public Class ucLifeStyleAnalysis
                 StatementBand_InitializeLayout(e.Layout.Bands(1))
                 TransactionBand_InitializeLayout(e.Layout.Bands(2))
 
-            Case CDFEnum.LifeStyleTreeLevel.Statement
+            Case CDFEnum.LifeStyleTreeLevel.ActName
                 StatementBand_InitializeLayout(e.Layout.Bands(0))
                 TransactionBand_InitializeLayout(e.Layout.Bands(1))
 
@@ -544,7 +544,7 @@ Public Class ucLifeStyleAnalysis
                         ' The export runs, and the success message appears, only when the dialog
                         ' sets NeedExport.
                         If .NeedExport Then
-                            OnImportExport(CDFEnum.ImportExport.Export)
+                            OnImportExport(CDFEnum.ImportExport.ExportLSA)
                             MessageBox.Show("Data Successfully Transferred.")
                         End If
                     End With
@@ -560,7 +560,7 @@ Public Class ucLifeStyleAnalysis
                     Dim lStatementID As Guid = Guid.Empty
                     Dim lAccountTypeID As String
                     Select Case DataLoadType_
-                        Case CDFEnum.LifeStyleTreeLevel.Statement
+                        Case CDFEnum.LifeStyleTreeLevel.ActName
                             lAccountNameID = New Guid(ParentID_)
                         Case CDFEnum.LifeStyleTreeLevel.Transaction
                             lStatementID = New Guid(ParentID_)

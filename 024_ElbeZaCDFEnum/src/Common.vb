@@ -58,6 +58,8 @@ Public Class CDFEnum
         AccountTypeLevel = ActType
         AccountNameLevel = ActName
         StatementLevel = Statement
+        Account = ActType
+        Transaction = Statement
     End Enum
 
     Public Enum GenderType

@@ -449,7 +449,7 @@ Namespace Controls
 
                             Cursor.Current = Cursors.WaitCursor
 
-                            OnImportExport(CDFEnum.ImportExport.Export)
+                            OnImportExport(CDFEnum.ImportExport.ExportIncome)
 
                             ' Shown only if OnImportExport returns without throwing.
                             MessageBox.Show("Data Successfully Transferred.")

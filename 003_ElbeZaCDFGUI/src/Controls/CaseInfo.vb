@@ -1,5 +1,4 @@
 Imports ElbeZa.CDF.[Enum]
-Imports ElbeZa.CDF.Data.IDataProvider
 Imports ElbeZa.CDF.BO
 
 Namespace Controls
@@ -68,19 +67,19 @@ Public Class CaseInfo
     Private Sub LoadTaxStateCombo()
 
         With Me.cboReceiverTaxState
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As ElbeZa.CDF.BO.BODataView
             ' Each combo gets the result of its own call. Two combos bound to the same list object
             ' share one currency position in the BindingContext, so picking a state in one would
             ' move the other.
             lodvLookupValue = moDataProvider_.GetStates()
-            ' States and tax years bind the DataTable. The other lookups bind the DataView itself.
+            ' States and tax years bind the DataTable. The other lookups bind their table itself.
             .DataSource = lodvLookupValue.DataTable
             .DisplayMember = "ShortDescription"
             .ValueMember = "StateID"
         End With
 
         With Me.cboPayorTaxState
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As ElbeZa.CDF.BO.BODataView
             lodvLookupValue = moDataProvider_.GetStates()
             .DataSource = lodvLookupValue.DataTable
             .DisplayMember = "ShortDescription"
@@ -92,7 +91,7 @@ Public Class CaseInfo
     Private Sub LoadTaxYearCombo()
 
         With Me.cboCaseYear
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As ElbeZa.CDF.BO.BODataView
             lodvLookupValue = moDataProvider_.GetTaxYears()
             .DataSource = lodvLookupValue.DataTable
             ' Display and value are the same column, so the selected value is the year shown.
@@ -105,7 +104,7 @@ Public Class CaseInfo
     Private Sub LoadGender()
 
         With Me.cboPayorGender
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetGender()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -113,7 +112,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverGender
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetGender()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -124,7 +123,7 @@ Public Class CaseInfo
     Private Sub LoadTaxFilingStatusCombo()
 
         With Me.cboPayorFilingStatus
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetTaxFilingStatusList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -132,7 +131,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverFilingStatus
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetTaxFilingStatusList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -143,7 +142,7 @@ Public Class CaseInfo
     Private Sub LoadPayorStatusCombo()
 
         With Me.cboPayorStatus
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetPayorStatusList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -158,7 +157,7 @@ Public Class CaseInfo
     Private Sub LoadAdditionDedCombo()
 
         With Me.cboPayorAge
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -166,7 +165,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverAge
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -174,7 +173,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboPayorBlind
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -182,7 +181,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverBlind
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -190,7 +189,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboPayorDisable
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -198,7 +197,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverDisable
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -206,7 +205,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboPayorEducation
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -214,7 +213,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverEducation
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -222,7 +221,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboPayorOther
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -230,7 +229,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverOther
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -238,7 +237,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboPayorDependant
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -246,7 +245,7 @@ Public Class CaseInfo
         End With
 
         With Me.cboReceiverDependant
-            Dim lodvLookupValue As ElbeZa.CDF.BO.DataView
+            Dim lodvLookupValue As DataTable
             lodvLookupValue = moDataProvider_.GetAdditionDeductionNumberList()
             .DataSource = lodvLookupValue
             .DisplayMember = "Description"
@@ -554,12 +553,12 @@ Public Class CaseInfo
         ' Only these two types move the radio buttons. Any other WorkSheetType leaves both buttons
         ' as they were.
         Select Case CaseManager_.WorkSheetType
-            Case WorkSheetType.SoleCustody
+            Case CDFEnum.WorkSheetType.SoleCustody
                 ' Setting Checked raises optSole_CheckedChanged, which writes the same type back
                 ' to CaseManager_. Checking one button also unchecks the other, since both sit in
                 ' grpChildSupport.
                 optSole.Checked = True
-            Case WorkSheetType.SharedCustody
+            Case CDFEnum.WorkSheetType.SharedCustody
                 optShared.Checked = True
         End Select
     End Sub
@@ -571,13 +570,13 @@ Public Class CaseInfo
     ''' </summary>
     Private Sub optSole_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSole.CheckedChanged
         If optSole.Checked Then
-            CaseManager_.WorkSheetType = WorkSheetType.SoleCustody
+            CaseManager_.WorkSheetType = CDFEnum.WorkSheetType.SoleCustody
         End If
     End Sub
 
     Private Sub optShared_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optShared.CheckedChanged
         If optShared.Checked Then
-            CaseManager_.WorkSheetType = WorkSheetType.SharedCustody
+            CaseManager_.WorkSheetType = CDFEnum.WorkSheetType.SharedCustody
         End If
     End Sub
 

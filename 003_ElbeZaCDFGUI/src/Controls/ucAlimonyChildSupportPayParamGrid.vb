@@ -137,6 +137,40 @@ Namespace Controls
 
 #End Region
 
+        ''' <summary>
+        ''' Fills the child support row of the grid's object with NJ's child support for the five
+        ''' alimony cases; data item 45 (which the calculator overwrites) is put back as it was.
+        ''' </summary>
+        Private Sub TSCalcSC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSCalcSC.Click
+            Dim Warn As String = ""
+            Dim Item45() As DataRow = moDataProvider_.CaseManager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(BO.DataItems.DataItem.AlimonyPaidPriorMarriage))
+            Dim Saved() As Object = Nothing
+            Try
+                grd_AliCSPayParam_.PerformAction(UltraGridAction.ExitEditMode)
+                If Item45.Length > 0 Then Saved = New Object() {Item45(0)("PayorValue"), Item45(0)("ReceiverValue")}
+                Dim CS As PaymentCase = moDataProvider_.CaseManager.ChildSupportCalculatorBO.GetChildSupportAmount(ReportID_, AlimonyData, Warn)
+                Dim Row As DataRow
+                If ReportID_ = AliVsCSReport.RALVsCSReport Then
+                    Row = moDataProvider_.CaseManager.ReceiverAlimonyBudgetBO.GetRow(AliCSPaymentParamType.ChildSupportParam)
+                Else
+                    Row = moDataProvider_.CaseManager.AlimonyChildPaymentBO.GetRow(AliCSPaymentParamType.ChildSupportParam)
+                End If
+                Row("PaymentFrequencyID") = CS.Frequency
+                Row("PayingPartyID") = CS.PayingParty
+                For i As Integer = 0 To 4
+                    Row("Case" & (i + 1).ToString) = CS.Value(i)
+                Next
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                If Saved IsNot Nothing Then
+                    Item45(0)("PayorValue") = Saved(0)
+                    Item45(0)("ReceiverValue") = Saved(1)
+                End If
+            End Try
+            If Warn.Length > 0 Then MessageBox.Show(Warn, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Sub
+
 #Region "Child Support and Alimony Grid Events"
 
         Private Sub grd_AliCSPayParam__AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd_AliCSPayParam_.AfterExitEditMode

@@ -181,6 +181,33 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Puts NJ's yearly child support for the alimony entered into ChildSupportAmt; data item 45
+    ''' (which the calculator overwrites) is put back as it was.
+    ''' </summary>
+    Private Sub btnAutoCalcCS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Warn As String = ""
+        Dim Item45() As DataRow = moDataProvider_.CaseManager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(DataItems.DataItem.AlimonyPaidPriorMarriage))
+        Dim Saved() As Object = Nothing
+        Try
+            Me.Validate()
+            If Item45.Length > 0 Then Saved = New Object() {Item45(0)("PayorValue"), Item45(0)("ReceiverValue")}
+            With moDataProvider_.CaseManager().AlimonyChildTradeoffBO()
+                .ChildSupportAmt = moDataProvider_.CaseManager.ChildSupportCalculatorBO.GetChildSupportAmount(.AlimonyPayFrequencyID, .AlimonyAmt, AlimonyData.PayingParty, Warn)
+                .ChildSupportPayFrequencyID = PaymentFrequency.Yearly
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Saved IsNot Nothing Then
+                Item45(0)("PayorValue") = Saved(0)
+                Item45(0)("ReceiverValue") = Saved(1)
+            End If
+        End Try
+        AliCSTradeoffControlParamDataBinder_.ResetBindings(False)
+        If Warn.Length > 0 Then MessageBox.Show(Warn, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+    End Sub
+
     Private Sub chkFixedCS__CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFixedCS_.CheckedChanged
         SetAliControls(chkFixedCS_.Checked)
     End Sub

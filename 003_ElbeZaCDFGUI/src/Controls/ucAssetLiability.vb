@@ -860,7 +860,7 @@ Public Class ucAssetLiability
                              & "Divorce Financials file will be saved. Continue?"
                     If MessageBox.Show(Message, MenuExportFromCIS, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                         ' Call the Export-From-Cis method
-                        OnImportExport(ImportExport.Export)
+                        OnImportExport(ImportExport.ExportAssetLiability)
                         ' The success message is shown only if OnImportExport returns without an
                         ' exception. Any exception goes to the Catch below, which shows its
                         ' message instead.

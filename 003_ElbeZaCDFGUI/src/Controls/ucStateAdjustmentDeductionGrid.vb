@@ -2,7 +2,6 @@ Imports ElbeZa.Plugin
 Imports ElbeZa.Registrar
 
 Imports ElbeZa.CDF.Enum
-Imports ElbeZa.CDF.Data.IDataProvider
 Imports ElbeZa.CDF.BO
 
 Imports Infragistics.Shared

@@ -1,7 +1,6 @@
 Option Strict On
 Imports ElbeZa.Registrar
 Imports ElbeZa.CDF.Data
-Imports ElbeZa.CDF.Data.IDataProvider
 Imports ElbeZa.CDF.Constants
 Imports ElbeZa.CDF.BO
 Imports ElbeZa.Utility
