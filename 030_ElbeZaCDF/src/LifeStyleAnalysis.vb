@@ -105,7 +105,7 @@ Public Class LifeStyleAnalysis
 
     Public Overrides Function associate() As Integer
         Dim oPlugin As Plugin
-        oPlugin = CDF.Registrar.Instance().GetPlugin("ElbeZa.CDF.Explorer")
+        oPlugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.Explorer")
         ' The plugin adds itself to the Explorer's children only when the Explorer plugin is
         ' registered.
         If Not oPlugin Is Nothing Then oPlugin.Childs.Add(Me)
@@ -113,7 +113,7 @@ Public Class LifeStyleAnalysis
     End Function
     Private Sub setParentText(Optional ByVal NeedFocus As Boolean = False)
         Dim oPlugin As Plugin
-        oPlugin = CDF.Registrar.Instance().GetPlugin(Me.Parent)
+        oPlugin = ElbeZa.Registrar.Instance().GetPlugin(Me.Parent)
         ' A single '&' marks an access key in Windows Forms text, so it is doubled to show it
         ' literally.
         oPlugin.Text = Me.Name.Replace("&", "&&")
@@ -340,7 +340,7 @@ Public Class LifeStyleAnalysis
 
                 If ParentNode Is Nothing Then
                     'Following command will add node in treeview
-                    If KeyFld = BO.LifeStyleAnalyzer.AccountTypeID.BANK_ACCOUNT.ToString() Then
+                    If KeyFld = BO.LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString() Then
                         SelectedImageKey = imgATBank
                     Else
                         SelectedImageKey = imgATCC
@@ -363,7 +363,7 @@ Public Class LifeStyleAnalysis
                             If TypeOf ParentNode.Tag Is NodeTag Then
                                 ' The parent's NodeID is the account type key, which picks the
                                 ' bank or credit-card image.
-                                If CType(ParentNode.Tag, NodeTag).NodeID = BO.LifeStyleAnalyzer.AccountTypeID.BANK_ACCOUNT.ToString() Then
+                                If CType(ParentNode.Tag, NodeTag).NodeID = BO.LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString() Then
                                     SelectedImageKey = imgBankName
                                 Else
                                     SelectedImageKey = imgCCName
@@ -497,8 +497,8 @@ Public Class LifeStyleAnalysis
                                 ' New Guid throws FormatException if Parentid is not a Guid; the
                                 ' Catch below reports it.
                                 FrmStatement = New frmStatement(LifeStyleAnalyzerBO_, ID, New Guid(Parentid))
-                                ' The check compares against the enum's integer value as text.
-                                If AccountTypeID = CType(BO.LifeStyleAnalyzer.AccountTypeID.BANK_ACCOUNT, Integer).ToString() Then
+                                ' The check compares against the enum's member name, the stored key.
+                                If AccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString() Then
                                     FrmStatement.Text = "Enter New Bank Statement"
                                 Else
                                     FrmStatement.Text = "Enter New CC Statement"
@@ -516,7 +516,7 @@ Public Class LifeStyleAnalysis
                                 FrmStatement = Nothing
 
                                 FrmStatement = New frmStatement(LifeStyleAnalyzerBO_, ID, New Guid(Parentid))
-                                If AccountTypeID = CType(BO.LifeStyleAnalyzer.AccountTypeID.BANK_ACCOUNT, Integer).ToString() Then
+                                If AccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString() Then
                                     FrmStatement.Text = "Edit Bank Statement"
                                 Else
                                     FrmStatement.Text = "Edit CC Statement"

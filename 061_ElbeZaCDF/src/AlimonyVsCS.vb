@@ -39,7 +39,7 @@ Public Class AlimonyVsCS
     Private WithEvents IncomeDataInfo_ As CaseIncome
     Private WithEvents FedTaxInfo_ As FedTax
     Private WithEvents StateTaxInfo_ As StateTax
-    Private WithEvents Reportctrl_ As ReportViewer
+    Private WithEvents Reportctrl_ As ReportViewer.ReportViewer
     Private WithEvents A_CS_PayGrid As ucAlimonyChildSupportPayParamGrid
     Private WithEvents ReceiverAlimonyPayGrid As ucAlimonyChildSupportPayParamGrid
     Private WithEvents A_CS_TradeoffGrid As ucAlimonyChildSupportTradeoffParamGrid
@@ -146,7 +146,7 @@ Public Class AlimonyVsCS
         FedTaxInfo_.Dock = DockStyle.Fill
         StateTaxInfo_ = New StateTax
         StateTaxInfo_.Dock = DockStyle.Fill
-        Reportctrl_ = New ReportViewer
+        Reportctrl_ = New ReportViewer.ReportViewer
         Reportctrl_.Dock = DockStyle.Fill
     End Sub
 

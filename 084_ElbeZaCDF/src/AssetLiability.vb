@@ -26,7 +26,7 @@ Public Class AssetLiability
     Private WithEvents CaseAssets_ As Assets
     Private WithEvents CaseLiabilities_ As Liabilities
 
-    Private WithEvents Reportctrl_ As ReportViewer
+    Private WithEvents Reportctrl_ As ReportViewer.ReportViewer
 
     Private WithEvents SummaryGridCtrl_ As ucALSummary
 #End Region
@@ -151,7 +151,7 @@ Public Class AssetLiability
         CaseLiabilities_ = New Liabilities()
         CaseLiabilities_.Dock = DockStyle.Fill
 
-        Reportctrl_ = New ReportViewer()
+        Reportctrl_ = New ReportViewer.ReportViewer()
         Reportctrl_.Dock = DockStyle.Fill
 
         InitSummaryGridControl()
