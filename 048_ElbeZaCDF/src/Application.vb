@@ -854,7 +854,7 @@ Partial Public Class Application
     ''' <summary>
     ''' Only ever sets the flag. An empty or blank path leaves it unchanged.
     ''' </summary>
-    Private Sub SetHardUpdateKey(ByVal Path As String)
+    Private Sub SetHardUpdateKey(ByVal Path As String) Handles easyDFKey_.OnHardUpdateKey
         If Path.Trim.Length > 0 Then
             ProductRegUpdateValue = True
         End If
