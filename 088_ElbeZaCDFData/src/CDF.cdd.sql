@@ -12,6 +12,8 @@ INSERT INTO TaxYear VALUES ('85247cdf-b258-571e-9b8c-ff8e9cf82c28', '2009', 1068
 INSERT INTO TaxYear VALUES ('08efde41-ba1b-50cc-9cbb-a118a2527e86', '2010', 106800, 0.0145, 0.062, 0.062, 0.075, 0.1, 0.02, 0.25, 0, 0.15, 209, 1000);
 
 CREATE TABLE State (StateID nvarchar(2) NOT NULL PRIMARY KEY, Description nvarchar(50) NOT NULL, ShortDescription nvarchar(20) NOT NULL, HiddenFlag bit NOT NULL);
+-- The blank state is the "none chosen" entry of the state lists (a preparer without a state).
+INSERT INTO State VALUES ('', '', '', 0);
 INSERT INTO State VALUES ('NJ', 'New Jersey', 'NJ', 0);
 INSERT INTO State VALUES ('NY', 'New York', 'NY', 0);
 INSERT INTO State VALUES ('01', 'Federal', '01', 1);

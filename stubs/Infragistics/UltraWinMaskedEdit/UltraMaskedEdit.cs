@@ -19,6 +19,9 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
+        /// <summary>As with the control, the text the designer sets up (mask, prompt, text) raises no TextChanged before the box is shown.</summary>
+        protected override void OnTextChanged(EventArgs e) { if (IsHandleCreated) base.OnTextChanged(e); }
+
         public EditAsType EditAs { get; set; }
         public MaskedEditTabNavigation TabNavigation { get; set; }
         public MaskMode DisplayMode { get; set; }
