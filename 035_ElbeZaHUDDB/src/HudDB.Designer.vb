@@ -73,6 +73,8 @@ Partial Class HudDB
         'imgList
         '
         Me.imgList.ImageStream = CType(resources.GetObject("imgList.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        ' The first commit has no art for the list: four blank placeholders stand in for it.
+        If Me.imgList.Images.Count = 0 Then Me.imgList.Images.AddRange(Enumerable.Repeat(ElbeZa.Registrar.Instance().GetImage("imgList"), 4).ToArray())
         Me.imgList.TransparentColor = System.Drawing.Color.Transparent
         Me.imgList.Images.SetKeyName(0, "cog.png")
         Me.imgList.Images.SetKeyName(1, "page.png")
