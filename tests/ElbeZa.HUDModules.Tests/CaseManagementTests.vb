@@ -62,4 +62,63 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    Private Shared Function Click(ByVal parent As Control, ByVal text As String) As Boolean
+        All(parent).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub ContactsNeedANameAndACategoryAndAUsedCategoryStays()
+        Using t As New HudTestCase, answers As New Dialogs()
+            RegisterProvider()
+            Dim categories As BO.Category = t.Provider.GetCategoryBO()
+            Dim edit As New EditCategory(categories)
+            edit.Show()
+            All(edit).OfType(Of TextBox)().First().Text = "Lenders"
+            Click(edit, "Add")
+            Assert.True(edit.CallerNeedRefresh)
+            Dim lenders As Guid = CType(t.Provider.GetCategoryBO().DataTable.Rows(0)("CategoryID"), Guid)
+
+            Dim host As New Form
+            Dim grid As New ContactGrid
+            host.Controls.Add(grid)
+            host.Show()
+            Dim gridRows = Function()
+                               Application.DoEvents()
+                               Return All(grid).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First().Rows.Count
+                           End Function
+            Dim fill As Action(Of Form) =
+                Sub(f)
+                    Click(f, "Save")
+                    Dim company As TextBox = Dialogs.Find(Of TextBox)(f, "txtCompany")
+                    company.Text = "First Bank"
+                    company.DataBindings("Text").WriteValue()
+                    Click(f, "Save")
+                    Dim category As ComboBox = Dialogs.Find(Of ComboBox)(f, "cboCategory")
+                    category.SelectedValue = lenders
+                    category.DataBindings("SelectedValue").WriteValue()
+                    Click(f, "Save")
+                End Sub
+            answers.Enqueue(fill)
+            Dialogs.ClickItem(All(grid).OfType(Of ToolStrip)().First().Items("New"))
+            Assert.Contains("Name or Company is required to save contact.", answers.Text)
+            Assert.Contains("Category is required to save contact.", answers.Text)
+            Assert.Equal("First Bank", t.Provider.GetContactBO(lenders).DataTable.Rows(0)("CompanyName"))
+            Assert.Equal(1, gridRows())
+
+            grid.SetGridFilter(Guid.NewGuid().ToString())
+            Assert.Equal(0, gridRows())
+            grid.SetGridFilter(lenders.ToString())
+            Assert.Equal(1, gridRows())
+            host.Close()
+
+            All(edit).OfType(Of ListBox)().First().SelectedIndex = 0
+            answers.Enqueue("Yes")
+            Click(edit, "Delete")
+            Assert.Contains("One or more Contact exist(s) for this Category", answers.Text)
+            Assert.Equal(1, t.Provider.GetCategoryBO().DataTable.Rows.Count)
+            edit.Close()
+        End Using
+    End Sub
+
 End Class

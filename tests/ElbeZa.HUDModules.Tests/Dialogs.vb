@@ -6,15 +6,25 @@ Public Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Seen As New List(Of String)
-    Private ReadOnly answers_ As Queue(Of String)
+    Private ReadOnly answers_ As Queue(Of Object)
     Private ReadOnly timer_ As New Timer With {.Interval = 100}
     Private ReadOnly handled_ As New HashSet(Of Form)
 
-    ''' <summary>Answers: button texts in order ("OK", "Yes", ...); once used up, "OK".</summary>
-    Public Sub New(ByVal ParamArray answers As String())
-        answers_ = New Queue(Of String)(answers)
+    ''' <summary>
+    ''' Answers in order: a button text ("OK", "Yes", ...) or an Action(Of Form) that works the
+    ''' window itself; once used up, "OK".
+    ''' </summary>
+    Public Sub New(ByVal ParamArray answers As Object())
+        answers_ = New Queue(Of Object)(answers)
         AddHandler timer_.Tick, AddressOf Tick
         timer_.Start()
+    End Sub
+
+    ''' <summary>More answers, for the windows still to come.</summary>
+    Public Sub Enqueue(ByVal ParamArray answers As Object())
+        For Each answer As Object In answers
+            answers_.Enqueue(answer)
+        Next
     End Sub
 
     ''' <summary>The text of every window answered, joined.</summary>
@@ -30,10 +40,20 @@ Public Class Dialogs
             handled_.Add(f)
             Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Seen.Add(f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f))))
-            Dim answer As String = If(answers_.Count > 0, answers_.Dequeue(), "OK")
-            Dim button As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+            Dim answer As Object = If(answers_.Count > 0, answers_.Dequeue(), "OK")
+            If TypeOf answer Is Action(Of Form) Then
+                ' Run from the message loop, so that the windows it opens are answered in turn.
+                f.BeginInvoke(CType(answer, Action(Of Form)), f)
+                Continue For
+            End If
+            Dim button As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = CStr(answer))
             If button IsNot Nothing Then button.PerformClick() Else f.Close()
         Next
+    End Sub
+
+    ''' <summary>A click on a tool-strip item as the mouse gives it: the strip's ItemClicked.</summary>
+    Public Shared Sub ClickItem(ByVal item As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.Owner, {New ToolStripItemClickedEventArgs(item)})
     End Sub
 
     ''' <summary>The control of that name on a window (the designers' fields are Friend).</summary>

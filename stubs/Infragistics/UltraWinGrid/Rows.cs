@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinGrid
     {
         internal readonly List<UltraGridRow> list_ = new List<UltraGridRow>();
         internal IList source_;
+        bool stale_; // the item properties changed: these rows wait for the rebind and take no more changes
         internal readonly Dictionary<string, SummaryValue> summaryValues_ = new Dictionary<string, SummaryValue>();
 
         internal RowsCollection(UltraGridBand band, UltraGridRow parentRow, IList source)
@@ -56,6 +57,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         void Source_ListChanged(object sender, ListChangedEventArgs e)
         {
+            if (stale_) return;
             if (e.ListChangedType == ListChangedType.ItemChanged && e.NewIndex >= 0 && e.NewIndex < list_.Count
                 && ReferenceEquals(list_[e.NewIndex].ListObject, source_[e.NewIndex]))
             {
@@ -64,6 +66,7 @@ namespace Infragistics.Win.UltraWinGrid
             else if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted
                      || e.ListChangedType == ListChangedType.PropertyDescriptorChanged)
             {
+                stale_ = true;
                 if (Grid != null) Grid.BeginInvokeRebind();
                 return;
             }
