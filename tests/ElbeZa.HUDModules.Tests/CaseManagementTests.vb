@@ -9,19 +9,14 @@ Imports Xunit
 ''' </summary>
 Public Class CaseManagementTests
 
-    Private Shared registered_ As Boolean
-
+    ''' <summary>
+    ''' The HUD data provider in the Registrar under its plugin ID, where the program's plugin list
+    ''' puts it (the test runner's configuration names no plugin list, so it is added directly).
+    ''' </summary>
     Private Shared Sub RegisterProvider()
-        If registered_ Then Return
-        registered_ = True
-        File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ElbeZa.HUDModules.Tests.plugins.xml"),
-            "<plugins><plugin id=""ElbeZa.HUD.Data.DataProvider"" name=""DataProvider"" parent="""" assembly=""ElbeZaHUDData"" imageId="""" visibleIndex=""-1"" /></plugins>")
-        ElbeZa.Registrar.Instance().Start()
+        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins("ElbeZa.HUD.Data.DataProvider") = New ElbeZa.HUD.Data.DataProvider
     End Sub
-
-    Private Shared Function Tree(ByVal frm As Form) As TreeView
-        Return frm.Controls.Find("", True).OfType(Of TreeView)().FirstOrDefault()
-    End Function
 
     Private Shared Iterator Function All(ByVal c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
