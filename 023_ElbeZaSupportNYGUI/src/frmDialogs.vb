@@ -49,7 +49,7 @@ Public Class frmAsset
     Private Manager_ As CaseManager
     Private Group_ As Integer
     Private RecID_ As Guid
-    Private Values_ As New DataTable
+    Private Entries_ As New Dictionary(Of String, Control)
 #End Region
 
     Public Sub New(ByVal Manager As CaseManager)
@@ -61,24 +61,25 @@ Public Class frmAsset
     Public Sub init(ByVal Group As Integer, ByVal RecID As Guid)
         Group_ = Group
         RecID_ = RecID
-        For Each Field() As String In Fields_
-            Values_.Columns.Add(Field(0), GetType(String))
-        Next
-        Values_.Columns.Add("TitleID", GetType(Object))
-        Values_.Columns.Add("Exempt", GetType(Boolean))
         Dim Source As DataRow = FindRow()
-        Dim Row As DataRow = Values_.NewRow
-        For Each Col As DataColumn In Values_.Columns
-            Row(Col.ColumnName) = If(Source Is Nothing, If(Col.DataType Is GetType(Boolean), CObj(False), ""), Source(Col.ColumnName))
-        Next
-        Values_.Rows.Add(Row)
-        Dim View As DataView = Values_.DefaultView
-        For i As Integer = 0 To Fields_.Length - 1
-            AddField(Me, i, Fields_(i)(1), View, Fields_(i)(0))
-        Next
         Dim Provider As IDataProvider = DirectCast(Registrar.Instance.GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
-        AddField(Me, Fields_.Length, "Title", View, "TitleID", NewPickList(Provider.GetTitleList))
-        AddField(Me, Fields_.Length + 1, "Exempt", View, "Exempt", New CheckBox)
+        For i As Integer = 0 To Fields_.Length + 1
+            Dim Key As String = If(i < Fields_.Length, Fields_(i)(0), If(i = Fields_.Length, "TitleID", "Exempt"))
+            Dim Entry As Control = If(Key = "TitleID", NewPickList(Provider.GetTitleList), If(Key = "Exempt", New CheckBox, CType(New TextBox, Control)))
+            Controls.Add(New Label With {.Text = If(i < Fields_.Length, Fields_(i)(1), Key.Replace("ID", "")), .Location = New Point(12, 15 + i * 28), .Size = New Size(150, 20)})
+            Entry.SetBounds(167, 12 + i * 28, 210, 21)
+            Controls.Add(Entry)
+            Entries_(Key) = Entry
+            If Source Is Nothing OrElse Source.IsNull(Key) Then Continue For
+            If TypeOf Entry Is CheckBox Then
+                CType(Entry, CheckBox).Checked = CBool(Source(Key))
+            ElseIf TypeOf Entry Is ComboBox Then
+                CType(Entry, ComboBox).SelectedValue = CInt(Source(Key))
+            Else
+                Entry.Text = Source(Key).ToString
+            End If
+        Next
+        ActiveControl = Entries_("Description")
     End Sub
 
     Private Function FindRow() As DataRow
@@ -90,16 +91,17 @@ Public Class frmAsset
     End Function
 
     Protected Overrides Sub ApplyChanges()
-        Dim Values As DataRow = Values_.Rows(0)
         For Each Amount As String In New String() {"OriginalPrice", "Balance"}
-            If CStr(Values(Amount)).Trim.Length > 0 AndAlso Not IsNumeric(Values(Amount)) Then Throw New Exception("Value must be numeric.")
+            If Entries_(Amount).Text.Trim.Length > 0 AndAlso Not IsNumeric(Entries_(Amount).Text) Then Throw New Exception("Value must be numeric.")
         Next
         Dim Row As DataRow = FindRow()
         If Row Is Nothing Then Row = Manager_.AssetsDebts.Assets.AddNew(CType(Group_, AssetGroup))
-        For Each Col As DataColumn In Values_.Columns
-            Dim Value As Object = Values(Col.ColumnName)
-            If TypeOf Value Is String AndAlso CStr(Value).Trim.Length = 0 AndAlso Row.Table.Columns(Col.ColumnName).DataType IsNot GetType(String) Then Value = DBNull.Value
-            If Not Row(Col.ColumnName).Equals(Value) Then Row(Col.ColumnName) = Value
+        For Each Entry As KeyValuePair(Of String, Control) In Entries_
+            Dim Value As Object = Entry.Value.Text.Trim
+            If TypeOf Entry.Value Is CheckBox Then Value = CType(Entry.Value, CheckBox).Checked
+            If TypeOf Entry.Value Is ComboBox Then Value = If(CType(Entry.Value, ComboBox).SelectedValue, DBNull.Value)
+            If Value.Equals("") AndAlso Row.Table.Columns(Entry.Key).DataType IsNot GetType(String) Then Value = DBNull.Value
+            If Not Row(Entry.Key).Equals(Value) Then Row(Entry.Key) = Value
         Next
         Manager_.AssetsDebts.CalculateNetWorth()
     End Sub

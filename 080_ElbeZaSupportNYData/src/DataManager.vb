@@ -1,5 +1,4 @@
 Imports ElbeZa.Data
-Imports Application = System.Windows.Forms.Application
 
 ''' <summary>
 ''' Starts the EzSupport-NY database engine once and hands it to the data provider plugin, which then
@@ -8,7 +7,7 @@ Imports Application = System.Windows.Forms.Application
 Public Class DataManager
 #Region "Constants"
     ''' <summary>
-    ''' Looked up in the application's startup folder, not the working directory.
+    ''' Looked up beside the program's assemblies, not in the working directory.
     ''' </summary>
     Private Const DB_NAME As String = "SupportNY.nyd"
     Private Const DB_PWD As String = "YOUR_DB_PASSWORD"
@@ -27,7 +26,7 @@ Public Class DataManager
             Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
 
             ' Only a zero result hands the engine over to the provider.
-            If dbServer.startServer(Application.StartupPath, DB_NAME, DB_PWD, False) = 0 Then
+            If dbServer.startServer(AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False) = 0 Then
                 dataProvider.DbServer = dbServer
             End If
         End If

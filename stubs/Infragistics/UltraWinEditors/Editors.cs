@@ -19,6 +19,24 @@ namespace Infragistics.Win.UltraWinEditors
         public event BeforeExitEditModeEventHandler BeforeExitEditMode;
         public event EventHandler ValueChanged;
 
+        protected TextEditorControlBase()
+        {
+            // Windows Forms shows the change an object bound to the editor notifies through
+            // INotifyPropertyChanged (a total, say); Mono's binding does not, so the editor reads the
+            // bound value again itself, unless the user is typing in it.
+            DataBindings.CollectionChanged += (s, e) =>
+            {
+                Binding b = e.Element as Binding;
+                INotifyPropertyChanged source = b == null ? null : b.DataSource as INotifyPropertyChanged;
+                if (e.Action != CollectionChangeAction.Add || source == null) return;
+                source.PropertyChanged += (o, pe) =>
+                {
+                    if (Focused || b.Control != this || b.BindingManagerBase == null) return;
+                    if (string.IsNullOrEmpty(pe.PropertyName) || pe.PropertyName == b.BindingMemberInfo.BindingField) b.ReadValue();
+                };
+            };
+        }
+
         public MaskedEditTabNavigation TabNavigation { get; set; }
         public char PromptChar { get; set; }
         public bool AlwaysInEditMode { get; set; }
