@@ -6,14 +6,20 @@ dotnet build ElbeZa.sln -v quiet -nologo
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all LANG=en_US.UTF-8
 # One Mono process a test assembly: Mono's Windows Forms does not survive several in one process.
-status=0
+rm -f bin/*.Tests.xml
 for t in bin/*.Tests.dll; do
-  xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || status=1
+  # The results file decides: a process that hangs on its way out after the last test is ended.
+  timeout -k 10 900 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
 done
 python3 - <<'PY'
-import glob, xml.etree.ElementTree as E
-a = [x for f in glob.glob('bin/*.Tests.xml') for x in E.parse(f).getroot().findall('assembly')]
-f = sum(int(x.get('failed')) + int(x.get('errors', 0)) for x in a)
+import glob, os, sys, xml.etree.ElementTree as E
+a, f = [], 0
+for t in glob.glob('bin/*.Tests.dll'):
+    x = t[:-4] + '.xml'
+    if not os.path.exists(x):
+        print('no results from ' + t); f += 1; continue
+    a += E.parse(x).getroot().findall('assembly')
+f += sum(int(x.get('failed')) + int(x.get('errors', 0)) for x in a)
 print(f"{sum(int(x.get('passed')) for x in a)} passed, {f} failed")
+sys.exit(1 if f else 0)
 PY
-exit $status
