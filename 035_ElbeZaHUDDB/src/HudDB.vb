@@ -153,6 +153,21 @@ Public Class HudDB
 
     End Sub
 
+    ''' <summary>
+    ''' The online-closing page is not offered from the case database, and it names no start tab.
+    ''' </summary>
+    Public ReadOnly Property IsEOCEnable() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
+    Public ReadOnly Property ApplicationStartTab() As String
+        Get
+            Return ""
+        End Get
+    End Property
+
     Public Sub ClearSelectedNode()
         LastSelectedNode = Nothing
     End Sub
@@ -205,8 +220,8 @@ Public Class HudDB
             ' the image key.
             imgList.Images.Add("Refinance Task List", Registrar.Instance.GetImage("imgRefinance"))
             imgList.Images.Add("Purchase Task List", Registrar.Instance.GetImage("imgPurchase"))
-            AddTaskListChild(tvMain, Main.GroupType.PurchaseTaskList, Constants.CaseType.Purchase, "Purchase Task List")
-            AddTaskListChild(tvMain, Main.GroupType.RefinanceTaskList, Constants.CaseType.Refinance, "Refinance Task List")
+            AddTaskListChild(tvMain, Main.GroupType.PurchaseTaskList, Constants.CaseType.HUD, "Purchase Task List")
+            AddTaskListChild(tvMain, Main.GroupType.RefinanceTaskList, Constants.CaseType.REF, "Refinance Task List")
 
             If DefaultSelectNode Is Nothing Then DefaultSelectNode = caseLog
 

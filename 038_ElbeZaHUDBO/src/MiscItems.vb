@@ -23,6 +23,8 @@ Public Class MiscItems
     Public Enum ItemPartyID
         Buyer = 1
         Seller = 2
+        Borrower = Buyer
+        BuySide = Buyer
     End Enum
 
     Public Enum GroupID
@@ -35,6 +37,53 @@ Public Class MiscItems
         L1107 = 1107
         L1108 = 1108
         L1109 = 1109
+        ' names the screens and reports use
+        Misc = L801
+        MiscTwo = L802
+        rbkprice = L802
+        OCLine1 = L1100oc
+        OCLine3 = L1102
+        OCLine4 = L1103
+        OCLine5 = L1104
+        OCLine8 = L1107
+        NewHomeWarranty1 = L1108
+        NewHomeWarranty2 = L1109
+        Group1100 = L1100oc
+        Group1102 = L1102
+        Group1104 = L1104
+        Group1109 = L1109
+        Group801 = L801
+        Grp801 = L801
+        Line801 = L801
+        Group802 = L802
+        Grp802 = L802
+        Line802 = L802
+        Grp1100 = L1100oc
+        Line1100 = L1100oc
+        Grp1102 = L1102
+        Line1102 = L1102
+        Group1103 = L1103
+        Grp1103 = L1103
+        Line1103 = L1103
+        Grp1104 = L1104
+        Line1104 = L1104
+        Group1107 = L1107
+        Grp1107 = L1107
+        Line1107 = L1107
+        Group1108 = L1108
+        Grp1108 = L1108
+        Line1108 = L1108
+        Grp1109 = L1109
+        Line1109 = L1109
+        Grp801at = L801
+        Grp802rm = L802
+        Grp1100oc = L1100oc
+        Grp1102at = L1102
+        Grp1103p = L1103
+        Grp1104p = L1104
+        Grp1107e = L1107
+        Grp1108tr = L1108
+        Grp1109lp = L1109
     End Enum
 
 #Region " - Private vars. - "

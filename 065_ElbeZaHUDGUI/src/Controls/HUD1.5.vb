@@ -7,6 +7,7 @@ Imports ElbeZa.Plugin
 Imports ElbeZa.Registrar
 Imports TextExtentController
 Imports ElbeZa.Utility
+Imports DataView = System.Data.DataView
 
 Namespace Controls
     Partial Public Class HUD1
@@ -23,7 +24,7 @@ Namespace Controls
         ''' <summary>
         ''' RefreshControl() - to Reload the Control's data from backend
         ''' </summary>
-        Public Sub RefreshControl() Implements ElbeZa.HUD.GUI.Controls.IHudRefControl.RefreshControl
+        Public Sub RefreshControl() Implements ElbeZa.HUD.GUI.IHudRefControl.RefreshControl
             '' Remap all the items on screen
 
             MapScreenControls()

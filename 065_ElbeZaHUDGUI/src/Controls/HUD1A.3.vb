@@ -1,5 +1,4 @@
 Imports ElbeZa.HUD.Common
-Imports ElbeZa.HUD.Data.IDataProvider
 Imports ElbeZa.HUD.BO
 Imports ElbeZa.HUD.ReleaseTracking
 Imports ElbeZa.HUD.GUI.Reports
@@ -8,6 +7,7 @@ Imports ElbeZa.Plugins
 Imports HUDKey
 Imports ElbeZa.MailSender
 Imports ElbeZa.Utility
+Imports DataView = System.Data.DataView
 
 Namespace Controls
 Partial Public Class HUD1A
