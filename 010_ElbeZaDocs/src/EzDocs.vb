@@ -162,7 +162,7 @@ Public Class EzDocs
     ''' <summary>
     ''' Yes cancels the close so the user can still save. No lets it close and the edits are lost.
     ''' </summary>
-    Public Overrides Sub BeforeStopPlugin(ByVal e As ElbeZa.CIS.BO.CancelArgs)
+    Public Overrides Sub BeforeStopPlugin(ByVal e As ElbeZa.CancelArgs)
         If DataChanged Then
             Dim loResult As DialogResult = MessageBox.Show("To save template changes ""Click YES"".", "Save Changes", MessageBoxButtons.YesNo, _
                                                                         MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)

@@ -6,7 +6,6 @@ Imports ElbeZa.TxTextField
 Imports ElbeZa.Utility
 Imports ElbeZa.CIS.Data
 Imports ElbeZa.CIS.BO
-Imports ElbeZa.CIS.Data.IDataProvider
 Imports ElbeZa.CIS.Common
 Imports System.Windows.Forms
 

@@ -469,8 +469,8 @@ Public Class ucTemplateViewer
                         StartRowNum = StartRowNum + 1
                     End If
 
-                    .GetItem(StartRowNum, 1).Text = ParentBO_.PartA.Children.GetFieldData(dv(i), "FullName")
-                    .GetItem(StartRowNum, 2).Text = ParentBO_.PartA.Children.GetFieldData(dv(i), "DOB")
+                    .GetItem(StartRowNum, 1).Text = ParentBO_.PartA.Children(dv(i), "FullName")
+                    .GetItem(StartRowNum, 2).Text = ParentBO_.PartA.Children(dv(i), "DOB")
                     HasBeenFilled = True
                 End If
             End With

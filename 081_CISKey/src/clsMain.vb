@@ -47,6 +47,7 @@ Public Class clsMain
         CaseManager = CIS
         TimeWorksheet = WorksheetMagic
         CISModule_SP = FSImport
+        MODULE_LETTERWRITING = FamilyDocs
     End Enum
 
     Public Event OnUpdatePathFound(ByVal Message As String, ByVal Path As String)

@@ -635,6 +635,35 @@ Public Module Common
         None = 0
     End Enum
 
+    ''' <summary>The formats of a document's merge fields; the names are stored in the templates.</summary>
+    Public Enum FieldFormat
+        NoFormat
+        Trim
+        Split
+        Check_Uncheck
+        UnCheck_Check
+        UPPERCASE
+        lowercase
+        FirstCharUpper
+        AllTitleCase
+        date_dd_mmmm_yyyy
+        date_month_dd_yyyy
+        Currency_USD
+        Currency_NoCurrency
+        Numercic
+        Percent
+        Yes_No
+        True_False
+        Male_Female
+        He_She
+        him_her
+    End Enum
+
+    ''' <summary>The messages the Application sends to ask a page whether it holds unsaved changes.</summary>
+    Public Enum DirtyControls
+        CheckDirty
+    End Enum
+
     Public Enum WarningType
         [Error] = 1
         Warning = 2
