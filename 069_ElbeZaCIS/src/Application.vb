@@ -316,12 +316,23 @@ Public Class Application
         End Using
     End Sub
 
-    ''' <summary>The Docs page asks whether newer document templates can be had (as HUD's AskForDocsUpdate).</summary>
+    ''' <summary>
+    ''' The Docs page asks, on its first visit, for newer document templates (as HUD's
+    ''' AskForDocsUpdate): an unlicensed FamilyDocs module is told so; a newer version than the
+    ''' installed one is offered for download.
+    ''' </summary>
     Private Sub Ask4DocsUpdate()
-        Dim Versions As DataTable = CISKey_.GetFamilyDocsAvailableVersions()
-        If Versions Is Nothing OrElse Versions.Rows.Count = 0 Then
-            MessageBox.Show("No update of the documents is available.", "Documents Update", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If Not CISKey_.IsPracticeValid(CISKey.clsMain.CISModules.FamilyDocs, "", "", False) Then
+            MessageBox.Show("FamilyDocs is not licensed. Only few forms will be shown and demo will be printed on Forms.", "FamilyDocs", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
+        Dim Versions As DataTable = CISKey_.GetFamilyDocsAvailableVersions()
+        If Versions Is Nothing Then Exit Sub
+        Dim Installed As Integer = moDataProvider_.CaseManager.DefaultSettingsBO.GetDocsInstalledVersion()
+        For Each Row As DataRow In Versions.Rows
+            If CInt(Row("VersionNum")) > Installed AndAlso MessageBox.Show("Updated System Templates Available. Do you want to download?", "Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                Process.Start(Row("UpdatePath").ToString)
+            End If
+        Next
     End Sub
 #End Region
 
