@@ -219,7 +219,7 @@ Public Class DefaultEmail
                 obj = oRegKey.GetValue("Port")
                 If obj Is Nothing Then
                     'Default Registry value
-                    oRegKey.SetValue("Port", Me.Port, RegistryValueKind.String)
+                    oRegKey.SetValue("Port", CStr(Me.Port), RegistryValueKind.String)
                 Else
                     Me.Port = obj.ToString
                 End If
@@ -232,7 +232,7 @@ Public Class DefaultEmail
                 obj = oRegKey.GetValue("Authenticate")
                 If obj Is Nothing Then
                     'Default Registry value
-                    oRegKey.SetValue("Authenticate", 0, RegistryValueKind.String)
+                    oRegKey.SetValue("Authenticate", "0", RegistryValueKind.String)
                 Else
                     If CDbl(obj.ToString.Trim) = 1 Then
                         Me.Authenticate = True
@@ -309,7 +309,7 @@ Public Class DefaultEmail
             Try
 
 
-                oRegKey.SetValue("Port", Me.Port, RegistryValueKind.String)
+                oRegKey.SetValue("Port", CStr(Me.Port), RegistryValueKind.String)
 
 
             Catch ex As Exception
@@ -319,9 +319,9 @@ Public Class DefaultEmail
             Try
                 'Authenticate flag 1=true, 0=false
                 If Me.Authenticate Then
-                    oRegKey.SetValue("Authenticate", 1, RegistryValueKind.String)
+                    oRegKey.SetValue("Authenticate", "1", RegistryValueKind.String)
                 Else
-                    oRegKey.SetValue("Authenticate", 0, RegistryValueKind.String)
+                    oRegKey.SetValue("Authenticate", "0", RegistryValueKind.String)
                 End If
             Catch ex As Exception
                 Common.CombineMessage(sError, ex.Message)

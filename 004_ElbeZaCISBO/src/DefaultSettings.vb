@@ -246,7 +246,7 @@ Public Class DefaultSettings
             Try
                 Val = RK.GetValue("PrepCounty")
                 If Val Is Nothing Then
-                    RK.SetValue("PrepCounty", DefaultCounty_, RegistryValueKind.String)
+                    RK.SetValue("PrepCounty", CStr(DefaultCounty_), RegistryValueKind.String)
                 Else
                     ' This goes through the property setter, so the text is converted to Integer.
                     ' A non-numeric value throws, the exception is swallowed, and the default of 1
@@ -551,7 +551,7 @@ Public Class DefaultSettings
                 CombineMessage(Status, ex.Message)
             End Try
             Try
-                RegKey.SetValue("PrepCounty", DefaultCounty, RegistryValueKind.String)
+                RegKey.SetValue("PrepCounty", CStr(DefaultCounty), RegistryValueKind.String)
             Catch ex As Exception
                 CombineMessage(Status, ex.Message)
             End Try

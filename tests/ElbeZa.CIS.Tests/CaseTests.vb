@@ -115,6 +115,21 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub DefaultSettingsAreKeptInTheRegistry()
+        Dim settings As New DefaultSettings
+        settings.AttName = "Jane Preparer"
+        settings.DefaultCounty = County.CapeMay
+        settings.EmailSettings.Port = 2525
+        settings.EmailSettings.Authenticate = True
+        settings.Save()
+        Dim again As New DefaultSettings
+        Assert.Equal("Jane Preparer", again.AttName)
+        Assert.Equal(CInt(County.CapeMay), again.DefaultCounty)
+        Assert.Equal(2525, again.EmailSettings.Port)
+        Assert.True(again.EmailSettings.Authenticate)
+    End Sub
+
+    <Fact>
     Public Sub DemoInstallRefusesSavesWithoutACounter()
         Dim cm As CaseManager = NewCase()
         Dim key As Microsoft.Win32.RegistryKey = Common.GetRegKey("Software\ValdaLor\CIS\Preference", True)
