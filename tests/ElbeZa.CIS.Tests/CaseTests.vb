@@ -114,6 +114,28 @@ Public Class CaseTests
         Assert.Equal("Doe, John Q", Common.GetLastFirstAndMidName("Doe", "John", "Q"))
     End Sub
 
+    ''' <summary>The CIS-Lite form shipped in Forms\, as a client returns it with a few fields filled in.</summary>
+    Private Shared Function LiteForm(ByVal Version As String) As String
+        Dim Rtf As String = System.IO.File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "Forms", "CISlite-Form.rtf"))
+        For Each Pair As String() In New String()() {New String() {"CISliteverno", Version}, New String() {"A_YP_FName", "John"},
+                                                      New String() {"EA_A_RP1_Desc", "Marital home"}, New String() {"EA_A_RP1_Value", "250000"}}
+            Rtf = System.Text.RegularExpressions.Regex.Replace(Rtf, "(\\ffname " & Pair(0) & "\}\}\}\}\{\\fldrslt\{)[^}]*", "${1}" & Pair(1))
+        Next
+        Dim FileName As String = Path.Combine(Path.GetTempPath(), "cislite-" & Guid.NewGuid().ToString("N") & ".rtf")
+        System.IO.File.WriteAllText(FileName, Rtf)
+        Return FileName
+    End Function
+
+    <Fact>
+    Public Sub CISLiteFormFillsTheCase()
+        Dim cm As CaseManager = NewCase()
+        cm.GroupAttorney.AttorneyFor = AttForType.Plaintiff
+        cm.LoadCISLite(LiteForm("4"))
+        Assert.Equal("John", cm.PlaintiffInfoBO.Name1)
+        Assert.Equal(250000L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.ThrowsAny(Of Exception)(Sub() cm.LoadCISLite(LiteForm("9")))
+    End Sub
+
     <Fact>
     Public Sub DefaultSettingsAreKeptInTheRegistry()
         Dim settings As New DefaultSettings
