@@ -61,6 +61,30 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub IncomeExportedByCDFIsMergedOnOpen()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        cm.SaveFile(file)
+        cm.CreateNew()
+        Dim security As New ElbeZa.FileSecurity.Security
+        security.secureRead(file, "<file-security-key>")
+        Dim xml As New System.Xml.XmlDocument
+        xml.Load(file)
+        Dim export As System.Xml.XmlElement = xml.CreateElement("ExportIncome")
+        export.SetAttribute("docVersion", "3000")
+        export.SetAttribute("ExportedBy", "2")
+        export.InnerXml = "<TaxItems><item1 id=""1"" CP=""600"" NCP=""900"" /></TaxItems>"
+        xml.DocumentElement.AppendChild(export)
+        xml.Save(file)
+        security.secureWrite(file, "<file-security-key>")
+
+        cm.LoadFile(file)
+        Dim ws As Worksheet = cm.ChildSupportWorksheets.WorksheetsList(0)
+        Assert.Equal(600L, CLng(ws.Custodial.TaxableIncome.FicaIncome.Salaries.Amount))
+        Assert.Equal(900L, CLng(ws.NonCustodial.TaxableIncome.FicaIncome.Salaries.Amount))
+    End Sub
+
+    <Fact>
     Public Sub NonCaseFileIsRefusedAndLeavesABlankCase()
         Dim cm As CaseManager = NewCase()
         Dim file As String = TempCaseFile()
