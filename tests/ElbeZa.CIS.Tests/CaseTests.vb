@@ -61,6 +61,30 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub IncomeExportedByCDFIsMergedOnOpen()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        cm.SaveFile(file)
+        cm.CreateNew()
+        Dim security As New ElbeZa.FileSecurity.Security
+        security.secureRead(file, "<file-security-key>")
+        Dim xml As New System.Xml.XmlDocument
+        xml.Load(file)
+        Dim export As System.Xml.XmlElement = xml.CreateElement("ExportIncome")
+        export.SetAttribute("docVersion", "3000")
+        export.SetAttribute("ExportedBy", "2")
+        export.InnerXml = "<TaxItems><item1 id=""1"" CP=""600"" NCP=""900"" /></TaxItems>"
+        xml.DocumentElement.AppendChild(export)
+        xml.Save(file)
+        security.secureWrite(file, "<file-security-key>")
+
+        cm.LoadFile(file)
+        Dim ws As Worksheet = cm.ChildSupportWorksheets.WorksheetsList(0)
+        Assert.Equal(600L, CLng(ws.Custodial.TaxableIncome.FicaIncome.Salaries.Amount))
+        Assert.Equal(900L, CLng(ws.NonCustodial.TaxableIncome.FicaIncome.Salaries.Amount))
+    End Sub
+
+    <Fact>
     Public Sub NonCaseFileIsRefusedAndLeavesABlankCase()
         Dim cm As CaseManager = NewCase()
         Dim file As String = TempCaseFile()
@@ -112,6 +136,43 @@ Public Class CaseTests
         Assert.Equal("", Common.ZeroAmountToBlank(0))
         Assert.Equal("$1,234", Common.ZeroAmountToBlank(1234))
         Assert.Equal("Doe, John Q", Common.GetLastFirstAndMidName("Doe", "John", "Q"))
+    End Sub
+
+    ''' <summary>The CIS-Lite form shipped in Forms\, as a client returns it with a few fields filled in.</summary>
+    Private Shared Function LiteForm(ByVal Version As String) As String
+        Dim Rtf As String = System.IO.File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "Forms", "CISlite-Form.rtf"))
+        For Each Pair As String() In New String()() {New String() {"CISliteverno", Version}, New String() {"A_YP_FName", "John"},
+                                                      New String() {"EA_A_RP1_Desc", "Marital home"}, New String() {"EA_A_RP1_Value", "250000"}}
+            Rtf = System.Text.RegularExpressions.Regex.Replace(Rtf, "(\\ffname " & Pair(0) & "\}\}\}\}\{\\fldrslt\{)[^}]*", "${1}" & Pair(1))
+        Next
+        Dim FileName As String = Path.Combine(Path.GetTempPath(), "cislite-" & Guid.NewGuid().ToString("N") & ".rtf")
+        System.IO.File.WriteAllText(FileName, Rtf)
+        Return FileName
+    End Function
+
+    <Fact>
+    Public Sub CISLiteFormFillsTheCase()
+        Dim cm As CaseManager = NewCase()
+        cm.GroupAttorney.AttorneyFor = AttForType.Plaintiff
+        cm.LoadCISLite(LiteForm("4"))
+        Assert.Equal("John", cm.PlaintiffInfoBO.Name1)
+        Assert.Equal(250000L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.ThrowsAny(Of Exception)(Sub() cm.LoadCISLite(LiteForm("9")))
+    End Sub
+
+    <Fact>
+    Public Sub DefaultSettingsAreKeptInTheRegistry()
+        Dim settings As New DefaultSettings
+        settings.AttName = "Jane Preparer"
+        settings.DefaultCounty = County.CapeMay
+        settings.EmailSettings.Port = 2525
+        settings.EmailSettings.Authenticate = True
+        settings.Save()
+        Dim again As New DefaultSettings
+        Assert.Equal("Jane Preparer", again.AttName)
+        Assert.Equal(CInt(County.CapeMay), again.DefaultCounty)
+        Assert.Equal(2525, again.EmailSettings.Port)
+        Assert.True(again.EmailSettings.Authenticate)
     End Sub
 
     <Fact>
