@@ -109,7 +109,7 @@ Public Class DataProvider
         With retDT
             ' The IDs come from AttForType and the captions are fixed text. There is no blank
             ' row, so Petitioner is selected first when bound.
-            .Columns.Add("AttorneyForID", Type.GetType("System.Int16"))
+            .Columns.Add("AttorneyForID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -135,7 +135,7 @@ Public Class DataProvider
         '*** 3	 , Respondent	
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ObligorID", Type.GetType("System.Int16"))
+            .Columns.Add("ObligorID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -159,7 +159,7 @@ Public Class DataProvider
     Public Function GetCountyList() As DataTable Implements IDataProvider.GetCountyList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("CountyID", Type.GetType("System.Int16"))
+            .Columns.Add("CountyID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' County IDs are hard-coded positions, with 1 as the blank "no county" entry. Stored
@@ -187,7 +187,7 @@ Public Class DataProvider
     Public Function GetStateList() As DataTable Implements IDataProvider.GetStateList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("StateID", Type.GetType("System.Int16"))
+            .Columns.Add("StateID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' State IDs follow the same scheme: 1 is blank and the rest run alphabetically from 2.
@@ -258,7 +258,7 @@ Public Class DataProvider
         '*** 1, Yes
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -283,7 +283,7 @@ Public Class DataProvider
         '*** 4, N/A
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -480,7 +480,7 @@ Public Class DataProvider
     Public Function GetLocalityList() As DataTable Implements IDataProvider.GetLocalityList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("LocalityID", Type.GetType("System.Int16"))
+            .Columns.Add("LocalityID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' There is no blank entry in this list, so the first locality is selected by default
@@ -495,7 +495,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add("RelationshipID", Type.GetType("System.Int16"))
+            .Columns.Add("RelationshipID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -552,7 +552,7 @@ Public Class DataProvider
     Public Function GetTitleList() As DataTable Implements IDataProvider.GetTitleList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("TitleID", Type.GetType("System.Int16"))
+            .Columns.Add("TitleID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -582,7 +582,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add(str, Type.GetType("System.Int16"))
+            .Columns.Add(str, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         newRow = retDT.NewRow()
@@ -606,7 +606,7 @@ Public Class DataProvider
     Public Function GetChildResidesWithList(ByVal party As ChildParty) As DataTable Implements IDataProvider.GetChildResidesWithList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildResidesWithID", Type.GetType("System.Int32"))
             ' This list and the gender and race lists declare the caption column in lower
             ' case. AddDataRow and the direct assignments below depend on the same spelling or
             ' on a case-insensitive match.
@@ -647,7 +647,7 @@ Public Class DataProvider
     Public Function GetGenderList() As DataTable Implements IDataProvider.GetGenderList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("GenderID", Type.GetType("System.Int16"))
+            .Columns.Add("GenderID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -665,7 +665,7 @@ Public Class DataProvider
     Public Function GetResidenceOccupiedList() As DataTable Implements IDataProvider.GetResidenceOccupiedList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int16"))
+            .Columns.Add("ResidenceOccupiedID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' 0 is the blank entry here, while the county and state lists use 1 for blank. The
@@ -682,7 +682,7 @@ Public Class DataProvider
     Public Function GetRaceList() As DataTable Implements IDataProvider.GetRaceList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("RaceID", Type.GetType("System.Int16"))
+            .Columns.Add("RaceID", Type.GetType("System.Int32"))
             .Columns.Add("description", Type.GetType("System.String"))
         End With
 
@@ -704,7 +704,7 @@ Public Class DataProvider
     Public Function GetCalYearList() As DataTable Implements IDataProvider.GetCalYearList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("YearID", Type.GetType("System.Int16"))
+            .Columns.Add("YearID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -741,7 +741,7 @@ Public Class DataProvider
     Public Function GetCostType() As DataTable Implements IDataProvider.GetCostType
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("CostID", Type.GetType("System.Int16"))
+            .Columns.Add("CostID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -782,7 +782,7 @@ Public Class DataProvider
     Public Function GetPayRateType() As DataTable Implements IDataProvider.GetPayRateType
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("PayRateID", Type.GetType("System.Int16"))
+            .Columns.Add("PayRateID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -814,7 +814,7 @@ Public Class DataProvider
     Function GetMonthYearType() As DataTable Implements IDataProvider.GetMonthYearType
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("MonthYearID", Type.GetType("System.Int16"))
+            .Columns.Add("MonthYearID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -834,7 +834,7 @@ Public Class DataProvider
     Public Function GetWeekMonthType() As DataTable Implements IDataProvider.GetWeekMonthType
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("WeekMonthID", Type.GetType("System.Int16"))
+            .Columns.Add("WeekMonthID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -858,7 +858,7 @@ Public Class DataProvider
         '*** 2, No
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ColYesNoID", Type.GetType("System.Int16"))
+            .Columns.Add("ColYesNoID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         Dim newRow As DataRow
@@ -883,7 +883,7 @@ Public Class DataProvider
     Function GetNumOfDepList() As DataTable Implements IDataProvider.GetNumOfDepList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("NumOfDepID", Type.GetType("System.Int16"))
+            .Columns.Add("NumOfDepID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' -1 is the blank, meaning "not chosen", and 0 is a real count of zero dependants.
@@ -909,7 +909,7 @@ Public Class DataProvider
     Public Function GetNumOfChildrenList() As DataTable Implements IDataProvider.GetNumOfChildrenList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' The same convention applies here: -1 means no selection, and 0 to 10 are real child
@@ -935,7 +935,7 @@ Public Class DataProvider
     Function GetNumOfODDChildrenList() As DataTable Implements IDataProvider.GetNumOfODDChildrenList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("ChildID", Type.GetType("System.Int16"))
+            .Columns.Add("ChildID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         AddDataRow(retDT, "ChildID", 0, "0")
@@ -953,7 +953,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add(str, Type.GetType("System.Int16"))
+            .Columns.Add(str, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         newRow = retDT.NewRow()
@@ -983,7 +983,7 @@ Public Class DataProvider
         '*** 9, Miscellaneous Assets
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' GroupIDs 1 to 9 are fixed numbers that match the header comment. Captions may be
@@ -1005,7 +1005,7 @@ Public Class DataProvider
 
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("GroupID", Type.GetType("System.Int16"))
+            .Columns.Add("GroupID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         AddDataRow(retDT, "GroupID", 1, "")
@@ -1026,7 +1026,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add("StatusID", Type.GetType("System.Int16"))
+            .Columns.Add("StatusID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         newRow = retDT.NewRow()
@@ -1055,7 +1055,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add("DistributionOptionID", Type.GetType("System.Int16"))
+            .Columns.Add("DistributionOptionID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         newRow = retDT.NewRow()
@@ -1079,7 +1079,7 @@ Public Class DataProvider
         Dim retDT As DataTable = New DataTable
         Dim newRow As DataRow
         With retDT
-            .Columns.Add(str, Type.GetType("System.Int16"))
+            .Columns.Add(str, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 
@@ -1100,7 +1100,7 @@ Public Class DataProvider
     Public Function GetPayPeriodList() As DataTable Implements IDataProvider.GetPayPeriodList
         Dim retDT As DataTable = New DataTable
         With retDT
-            .Columns.Add("PayPeriodID", Type.GetType("System.Int16"))
+            .Columns.Add("PayPeriodID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         ' 0 is the blank pay period and 1 to 6 run from Weekly to Annually. Saved values use
@@ -1127,7 +1127,7 @@ Public Class DataProvider
         Dim newRow As DataRow
 
         With retDT
-            .Columns.Add(str, Type.GetType("System.Int16"))
+            .Columns.Add(str, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         newRow = retDT.NewRow()
@@ -1182,8 +1182,7 @@ Public Class DataProvider
         ' declare "description" in lower case still work here.
         Dim row As DataRow
         row = DT.NewRow()
-        ' The ID is passed as an Integer but most target columns are Int16, so the value is
-        ' converted on assignment. Anything outside -32768 to 32767 makes the assignment fail.
+        ' The ID columns are Int32, the type of the properties the lists are bound to.
         row(IDName) = ID
         row("Description") = Description
         ' Rows appear in the order of the calls, and that order is the display order. IDs are
