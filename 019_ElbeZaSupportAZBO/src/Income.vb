@@ -152,7 +152,6 @@ Public Class Income
 
     Private Sub AmountChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
             Salaries_Wages_Commissions_.AmountChanged, Salaries_Wages_Commissions_.TBDChanged, _
-            BusinessSelfemployment_.AmountChanged, BusinessSelfemployment_.TBDChanged, _
             Bonuses_Royalties_.AmountChanged, Bonuses_Royalties_.TBDChanged, _
             CapitalGains_.AmountChanged, CapitalGains_.TBDChanged, _
             Interest_Dividends_.AmountChanged, Interest_Dividends_.TBDChanged, _
@@ -172,8 +171,10 @@ Public Class Income
         RaiseEvent GrossIncomeChanged()
     End Sub
 
+    ''' <summary>The FICA deduction follows business income before the gross income is taken.</summary>
     Private Sub BusinessSelfemployment__Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles BusinessSelfemployment_.AmountChanged, BusinessSelfemployment_.TBDChanged
         RaiseEvent FicaIncomeChanged()
+        RaiseEvent GrossIncomeChanged()
     End Sub
 
     Public Sub SaveData() Implements IWorkSheetsXML.SaveData

@@ -540,19 +540,19 @@ Public Class WSCommon
             ParentBO_.Wife.ParentingTimeCostAdj = 0
             PTCAPercent = 0.0
         ElseIf ParentBO_.BasicInfo.CustodialParentIs = CustodialParent.Mother Then
-            ' The lookup uses the wife's overnight count, and the adjustment is credited to
-            ' the wife.
-            Pect = Manager_.DataProvider.GetParentingTimeAdjPect(NumOfOverNightsWife, PTTableType)
+            ' The lookup uses the husband's (the noncustodial parent's) overnight count, and the
+            ' adjustment is credited to the husband.
+            Pect = Manager_.DataProvider.GetParentingTimeAdjPect(NumOfOverNightsHusband, PTTableType)
             ' The adjustment is the table fraction times basic support, rounded to whole
             ' dollars. Example: 0.2 * 1000 = 200, and PTCAPercent becomes 20.
-            ParentBO_.Wife.ParentingTimeCostAdj = CInt(Format(Pect * CombindBasicSupportAmt, "0"))
-            ParentBO_.Husband.ParentingTimeCostAdj = 0
+            ParentBO_.Husband.ParentingTimeCostAdj = CInt(Format(Pect * CombindBasicSupportAmt, "0"))
+            ParentBO_.Wife.ParentingTimeCostAdj = 0
             CalAdjSubTotal()
             PTCAPercent = Pect * 100.0
         ElseIf ParentBO_.BasicInfo.CustodialParentIs = CustodialParent.Father Then
-            Pect = Manager_.DataProvider.GetParentingTimeAdjPect(NumOfOverNightsHusband, PTTableType)
-            ParentBO_.Husband.ParentingTimeCostAdj = CInt(Format(Pect * CombindBasicSupportAmt, "0"))
-            ParentBO_.Wife.ParentingTimeCostAdj = 0
+            Pect = Manager_.DataProvider.GetParentingTimeAdjPect(NumOfOverNightsWife, PTTableType)
+            ParentBO_.Wife.ParentingTimeCostAdj = CInt(Format(Pect * CombindBasicSupportAmt, "0"))
+            ParentBO_.Husband.ParentingTimeCostAdj = 0
             CalAdjSubTotal()
             PTCAPercent = Pect * 100.0
         ElseIf PTTableAFlag = False And PTTableBFlag = False Then
@@ -640,9 +640,9 @@ Public Class WSCommon
             PTTableBFlag = False
             intNCPOverNights = 0
         ElseIf ParentBO_.BasicInfo.CustodialParentIs = CustodialParent.Mother Then
-            intNCPOverNights = ParentBO_.Wife.NumOfOverNights
-        ElseIf ParentBO_.BasicInfo.CustodialParentIs = CustodialParent.Father Then
             intNCPOverNights = ParentBO_.Husband.NumOfOverNights
+        ElseIf ParentBO_.BasicInfo.CustodialParentIs = CustodialParent.Father Then
+            intNCPOverNights = ParentBO_.Wife.NumOfOverNights
         End If
         NCPOverNights_ = intNCPOverNights
         NCPOverNightsUpdate = intNCPOverNights
