@@ -221,7 +221,7 @@ Public Class DefaultEmail
                 If Not regValue Is Nothing Then
 
                     If Not String.IsNullOrEmpty(regValue) Then
-                        regValue = Decrypt(regValue.ToString, "", False)
+                        regValue = Decrypt(regValue.ToString, "<ENCRYPTION_KEY>", False)
                         Password = regValue.ToString
                     End If
                 Else

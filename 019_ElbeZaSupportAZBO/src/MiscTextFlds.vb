@@ -377,7 +377,7 @@ Public Class MiscTextFlds
             .WriteAttributeString("fld" & 9, Field9)
             .WriteAttributeString("fld" & 10, Field10)
             ' Notes are written untrimmed. Only the Notes_Label tag trims them.
-            .WriteAttributeString("notes", Notes)
+            .WriteAttributeString("Notes", Notes)
             .WriteEndElement()
         End With
     End Sub
