@@ -271,7 +271,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
             End If
         Catch ex As Exception
             result = -2
-            Console.Error.WriteLine(ex.ToString) : MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return result

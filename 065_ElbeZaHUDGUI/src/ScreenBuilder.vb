@@ -98,14 +98,12 @@ Friend Module ScreenBuilder
                 For Each Line As KeyValuePair(Of Integer, List(Of Control)) In Rows(Group)
                     Dim X As Integer = 8
                     For Each Item As Control In Line.Value.OrderBy(Function(c) KindOrder(c))
-                        If Line.Key = 0 OrElse TypeOf Item Is CheckBox OrElse TypeOf Item Is Button Then
-                            If Item.Text.Length = 0 AndAlso Not TypeOf Item Is TextBoxBase Then Item.Text = Item.Name.Substring(3)
-                        End If
+                        If TypeOf Item Is ButtonBase AndAlso Item.Text.Length = 0 Then Item.Text = Caption(Item.Name)
                         If Line.Key <> 0 AndAlso X = 8 Then
                             Group.Controls.Add(New Label With {.Text = CStr(Line.Key) & ".", .Location = New Point(X, Y + 3), .Width = 40})
                             X += 44
                         ElseIf Line.Key = 0 Then
-                            Group.Controls.Add(New Label With {.Text = Item.Name.Substring(3), .Location = New Point(X, Y + 3), .Width = 110})
+                            Group.Controls.Add(New Label With {.Text = Caption(Item.Name), .Location = New Point(X, Y + 3), .Width = 110})
                             X += 114
                         End If
                         Item.Location = New Point(X, Y)
@@ -129,6 +127,12 @@ Friend Module ScreenBuilder
         Dim Number As Match = LineNumber.Match(Name)
         If Number.Success Then Return CInt(Number.Value)
         Return 0
+    End Function
+
+    ''' <summary>A control's name without its lower-case type prefix: txtFileNum gives FileNum.</summary>
+    Private Function Caption(ByVal Name As String) As String
+        Dim Text As String = Regex.Replace(Name, "^[a-z]+", "").TrimEnd("_"c)
+        Return If(Text.Length = 0, Name, Text)
     End Function
 
     Private Function KindOrder(ByVal Item As Control) As Integer
