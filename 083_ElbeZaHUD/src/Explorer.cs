@@ -37,7 +37,7 @@ namespace ElbeZa.HUD
 				Plugin childPlugin = container_.SelectedGroup.Tag as Plugin;
 				if(childPlugin != null)
 				{
-					childPlugin.RefreshPlugin(null);
+					childPlugin.RefreshPlugin(data);
 				}
 			}
 			base.RefreshPlugin (data);
