@@ -20,6 +20,16 @@ Partial Public Class HUD1
         tbGFE.Controls.Add(grpLoanTerm_)
         ScreenBuilder.LayoutSections(Me, HUDPage1, HUDPage2, 700)
         Controls.Add(tabMain)
+        ' The handlers written without a Handles clause.
+        AddHandler optFHA.CheckedChanged, AddressOf optFHA_CheckedChanged
+        AddHandler optRHS.CheckedChanged, AddressOf optRHS_CheckedChanged
+        AddHandler optConvUnins.CheckedChanged, AddressOf optConvUnins_CheckedChanged
+        AddHandler optVA.CheckedChanged, AddressOf optVA_CheckedChanged
+        AddHandler optConvIns.CheckedChanged, AddressOf optConvIns_CheckedChanged
+        AddHandler tabMain.Deselecting, AddressOf tabMain_Deselecting
+        AddHandler tabMain.Selecting, AddressOf tabMain_Selecting
+        AddHandler tabMain.Selected, AddressOf tabMain_Selected
+        AddHandler btnBorrMore.Click, AddressOf btnBorrMore_Click
     End Sub
 
 End Class

@@ -19,6 +19,15 @@ Partial Public Class HUD1A
         tbGFE.Controls.Add(grpLoanTerm_)
         ScreenBuilder.LayoutSections(Me, tbPage1, tbPage1, Integer.MaxValue)
         Controls.Add(tabMain_)
+        ' The handlers written without a Handles clause.
+        AddHandler tabMain_.Deselecting, AddressOf tabMain__Deselecting
+        AddHandler tabMain_.Selecting, AddressOf tabMain__Selecting
+        AddHandler tabMain_.Selected, AddressOf tabMain__Selected
+        AddHandler btnBorrMore.Click, AddressOf btnBorrMore_Click
+        AddHandler cmdCopyPropAddress.Click, AddressOf cmdCopyPropAddress_Click
+        AddHandler btnLenderList.Click, AddressOf btnLenderList_Click
+        AddHandler btnBorroList.Click, AddressOf btnBorroList_Click
+        AddHandler lblA.Click, AddressOf lblA_Click
     End Sub
 
 End Class
