@@ -81,3 +81,25 @@ Public Class CaseFileTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The demo save allowance: with no save count stored, all five demo saves count as used, so the
+''' Application answers Save with the demo message.
+''' </summary>
+Public Class DemoSaveTests
+
+    <Fact>
+    Public Sub WithoutAStoredSaveCountNoDemoSaveIsLeft()
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
+            Dim stored As Object = key.GetValue("DFSC")
+            key.DeleteValue("DFSC", False)
+            Try
+                Assert.False(New DefaultSettings().IsAllowedToSaveFile())
+                Assert.Null(key.GetValue("DFSC"))
+            Finally
+                If stored IsNot Nothing Then key.SetValue("DFSC", stored)
+            End Try
+        End Using
+    End Sub
+
+End Class
