@@ -20,7 +20,7 @@ Public Class HUD
 
     Public Overrides Function InitPlugin(ByVal data As Object) As Integer
         imageId_ = "imgCaseinfo"
-        shortcut_ = Shortcut.CtrlL
+        shortcut_ = Shortcut.None
 
 
         HudContainer_ = New Panel
