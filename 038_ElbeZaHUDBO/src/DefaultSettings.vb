@@ -818,9 +818,9 @@ Public Class DefaultSettings
     End Sub
     Private Sub SaveDefaultCheckTypeValue(ByVal RegKey As RegistryKey)
         If DefaultCheckType = Constants.PrintCheckType.BlankWithPlacedEndoresment.ToString Then
-            RegKey.SetValue("CheckType", Constants.PrintCheckType.BlankWithPlacedEndoresment, RegistryValueKind.String)
+            RegKey.SetValue("CheckType", Constants.PrintCheckType.BlankWithPlacedEndoresment.ToString, RegistryValueKind.String)
         Else
-            RegKey.SetValue("CheckType", Constants.PrintCheckType.Blank, RegistryValueKind.String)
+            RegKey.SetValue("CheckType", Constants.PrintCheckType.Blank.ToString, RegistryValueKind.String)
         End If
     End Sub
     Private Sub SaveCheckAddiotnalInfoValue(ByVal RegKey As RegistryKey)

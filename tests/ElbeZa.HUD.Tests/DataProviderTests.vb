@@ -71,3 +71,36 @@ Public Class DataProviderTests
     End Sub
 
 End Class
+
+''' <summary>
+''' Tools, Default Settings: saving asks for the settlement agent's name; a new database folder
+''' then gets a user database, and the provider reads the case database from there.
+''' </summary>
+Public Class DefaultSettingsTests
+
+    <Fact>
+    Public Sub NewDatabaseFolderGetsAUserDatabaseOnceTheSettlementAgentIsNamed()
+        Const AgentKey As String = "Software\ValdaLor\HUD\Preference\SettlementAgent"
+        Using t As New HudTestCase
+            Dim storedName As Object = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AgentKey).GetValue("Name")
+            Try
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AgentKey).DeleteValue("Name", False)
+                Dim folder As String = Path.Combine(t.Folder, "Office")
+                Dim settings As New DefaultSettings
+                settings.DatabaseLocation = folder
+                Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() settings.Save())
+                Assert.Contains("Settlement Agent name is required", ex.Message)
+                settings.SettlementAgent.Name1 = "Ann Agent"
+                settings.Save()
+                Assert.True(File.Exists(Path.Combine(folder, "EasyHUDData.ehd")))
+                Assert.Equal(Path.Combine(folder, "EasyHUDData.ehd"), t.Provider.ConnectedDataBase)
+                Assert.Equal(3, t.Provider.GetMasterTaskBO(Constants.CaseType.HUD).DataTable.Rows.Count)
+            Finally
+                Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(AgentKey)
+                    If storedName Is Nothing Then key.DeleteValue("Name", False) Else key.SetValue("Name", storedName)
+                End Using
+            End Try
+        End Using
+    End Sub
+
+End Class
