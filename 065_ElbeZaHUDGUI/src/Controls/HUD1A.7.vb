@@ -451,12 +451,22 @@ Partial Public Class HUD1A
     ''' </summary>
     ''' <param name="TabName"></param>
     Public Sub MoveToTab(ByVal TabName As Constants.HudTabs) Implements IHudRefControl.MoveToTab
-        ' HudTabs names double as tab page names, except Tab2, which maps to the RefTabs name used
-        ' on this screen.
+        ' The pages of this screen carry RefTabs names: each HudTabs page maps to the RefTabs page of
+        ' the same content.
         Dim sTabName As String = TabName.ToString
         Select Case TabName
             Case Constants.HudTabs.Tab2
                 sTabName = Constants.RefTabs.Tab2.ToString
+            Case Constants.HudTabs.HUD1
+                sTabName = Constants.RefTabs.HUD1.ToString
+            Case Constants.HudTabs.GFE
+                sTabName = Constants.RefTabs.Tab3.ToString
+            Case Constants.HudTabs.Ledger
+                sTabName = Constants.RefTabs.Tab4.ToString
+            Case Constants.HudTabs.CaseInfo
+                sTabName = Constants.RefTabs.Tab5.ToString
+            Case Constants.HudTabs.DOCUMENTS
+                sTabName = Constants.RefTabs.Tab6.ToString
         End Select
         tabMain_.SelectedTab = tabMain_.TabPages(sTabName)
     End Sub
