@@ -1229,6 +1229,10 @@ Public Class Purchase
         grpTasks_ = New grpTasks(Me)
         grpLinkedDocs_ = New grpLinkedDocs(Me)
         grpLenderItems_ = New LenderItems(Me)
+        ' The file reader fills these when a file holds them; Is1099Exist and IsReleaseTrackExist stay
+        ' False until ReCreate1099/ReCreateReleaseTrack or the reader sets them.
+        _1099sBO_ = New _1099s(Me)
+        ReleaseTrackBO_ = New ReleaseTrack(Me)
 
         ' New cases start without a ledger, 1099-S or release track, so Save skips those until
         ' they are created.

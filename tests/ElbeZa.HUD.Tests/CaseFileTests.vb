@@ -103,3 +103,31 @@ Public Class DemoSaveTests
     End Sub
 
 End Class
+
+''' <summary>
+''' A case whose 1099-S was prepared keeps it through save and open.
+''' </summary>
+Public Class Case1099FileTests
+
+    <Fact>
+    Public Sub Prepared1099SIsSavedAndOpensAgain()
+        Using t As New HudTestCase
+            Dim file As String = Path.Combine(t.Folder, "Brown.hud")
+            With t.Manager
+                .CreateNew(Constants.FileType.Purchase)
+                Assert.False(.PurchaseBO.Is1099Exist)
+                Assert.NotNull(.PurchaseBO._1099sBO)
+                .PurchaseBO.Seller.Name1 = "Carl Brown"
+                .PurchaseBO.Group100.Line1Amount = 380000
+                .PurchaseBO.ReCreate1099()
+                Assert.True(.PurchaseBO.Is1099Exist)
+                .SaveFile(file, False, False)
+                .CreateNew(Constants.FileType.Purchase)
+                .LoadFile(file)
+                Assert.True(.PurchaseBO.Is1099Exist)
+                Assert.Equal(1, .PurchaseBO._1099sBO.SellersList.Count)
+            End With
+        End Using
+    End Sub
+
+End Class
