@@ -58,7 +58,7 @@ Public Class Common
         Dim lRow As DataRow
 
         With dtRet
-            .Columns.Add("TFSID", Type.GetType("System.Int16"))
+            .Columns.Add("TFSID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
 

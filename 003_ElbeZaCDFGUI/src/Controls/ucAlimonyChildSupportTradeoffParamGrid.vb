@@ -71,7 +71,7 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
     Private Function GetCaseNumList() As DataTable
         Dim nDT As New DataTable
         With nDT
-            .Columns.Add(CaseNumID, Type.GetType("System.Int16"))
+            .Columns.Add(CaseNumID, Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
         End With
         'Load num of Case combos
