@@ -81,7 +81,7 @@ Public Class ucLSASummary
         ' not the one that was current when the provider was first cached.
         LifeStyleAnalyzerBO_ = moDataProvider_.CaseManager.LifeStyleAnalyzerBO
 
-        SummaryDataBinder_.DataSource = LifeStyleAnalyzerBO_.GetSummaryView()
+        BindView(SummaryDataBinder_, LifeStyleAnalyzerBO_.GetSummaryView())
         grdLSASummary_.DataSource = SummaryDataBinder_
 
     End Sub

@@ -87,11 +87,11 @@ Public Class ucLifeStyleAnalysis
                 If ParentID_.Trim.Length > 0 AndAlso ParentID_ = BO.LifeStyleAnalyzer.AccountTypeID.CreditCardAccount.ToString Then
                     lAccountTypeID = BO.LifeStyleAnalyzer.AccountTypeID.CreditCardAccount
                 End If
-                GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetAccountView(lAccountTypeID)
+                BindView(GrdBinder_, LifeStyleAnalyzerBO_.GetAccountView(lAccountTypeID))
             Case CDFEnum.LifeStyleTreeLevel.ActName
-                GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetStatementView(ParentID_)
+                BindView(GrdBinder_, LifeStyleAnalyzerBO_.GetStatementView(ParentID_))
             Case CDFEnum.LifeStyleTreeLevel.Transaction
-                GrdBinder_.DataSource = LifeStyleAnalyzerBO_.GetTransactionView(ParentID_)
+                BindView(GrdBinder_, LifeStyleAnalyzerBO_.GetTransactionView(ParentID_))
         End Select
 
         grdDetails_.DataSource = GrdBinder_

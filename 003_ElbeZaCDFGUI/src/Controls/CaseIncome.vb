@@ -253,7 +253,7 @@ Namespace Controls
         Private Sub RefreshCaseDataItemsGrid()
 
             ' Only Gross category items are listed.
-            ItemsDataBinder_.DataSource = CaseManager_.DataItemsObject.FedFicaStateDataItems(CDF.Enum.CDFEnum.Category.Gross)
+            BindView(ItemsDataBinder_, CaseManager_.DataItemsObject.FedFicaStateDataItems(CDF.Enum.CDFEnum.Category.Gross))
 
             grdItems_.DataSource = ItemsDataBinder_
 

@@ -367,7 +367,7 @@ Public Class ucALSummary
         End If
 
         ' Refresh Main Summary
-        SummaryDataBinder_.DataSource = CaseManager_.Assets.SummaryDataView
+        BindView(SummaryDataBinder_, CaseManager_.Assets.SummaryDataView)
         ' Assigning the data source raises InitializeLayout, which hides and sets up the columns
         ' before the summaries are attached.
         grdSummary_.DataSource = SummaryDataBinder_

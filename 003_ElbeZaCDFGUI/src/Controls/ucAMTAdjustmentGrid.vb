@@ -82,7 +82,7 @@ Public Class ucAMTAdjustmentGrid
 
         ' The data source is reassigned on every refresh so the grid shows the adjustment items of
         ' the case that is current now.
-        Me.AdjustmentDataBinder_.DataSource = CaseManager_.DataItemsObject.AMTDataItems(CDFEnum.Category.Adjustment)
+        BindView(Me.AdjustmentDataBinder_, CaseManager_.DataItemsObject.AMTDataItems(CDFEnum.Category.Adjustment))
         Me.grdAdjustments_.DataSource = Me.AdjustmentDataBinder_
     End Sub
     '----------------------------------------------------------------------------------

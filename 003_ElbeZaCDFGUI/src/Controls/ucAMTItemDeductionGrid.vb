@@ -132,7 +132,7 @@ Public Class ucAMTItemDeductionGrid
             CaseManager_ = moDataProvider_.CaseManager()
         End If
 
-        ItemDedDataBinder_.DataSource = CaseManager_.DataItemsObject.AMTDataItems(CDFEnum.Category.ItemizedDeductions)
+        BindView(ItemDedDataBinder_, CaseManager_.DataItemsObject.AMTDataItems(CDFEnum.Category.ItemizedDeductions))
         grdItemDed_.DataSource = ItemDedDataBinder_
     End Sub
 #End Region

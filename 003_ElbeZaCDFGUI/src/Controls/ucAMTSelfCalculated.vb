@@ -79,7 +79,7 @@ Public Class ucAMTSelfCalculated
             CaseManager_ = moDataProvider_.CaseManager()
         End If
 
-        TentativeSelfCalcDataBinder_.DataSource = CaseManager_.DataItemsObject.TentativeSelfCalculatedMinimumTax()
+        BindView(TentativeSelfCalcDataBinder_, CaseManager_.DataItemsObject.TentativeSelfCalculatedMinimumTax())
         grdTentativeSelfCalc_.DataSource = TentativeSelfCalcDataBinder_
     End Sub
 #End Region

@@ -73,7 +73,7 @@ Public Class ucAMTTopSummary
 
         ' The summary view is re-read on every refresh, so the grid shows the case's current items
         ' each time.
-        SummaryDataBinder_.DataSource = CaseManager_.DataItemsObject.SummaryDataView()
+        BindView(SummaryDataBinder_, CaseManager_.DataItemsObject.SummaryDataView())
 
         grdSummary_.DataSource = SummaryDataBinder_
 

@@ -212,9 +212,9 @@ Public Class ucAssetLiability
         End If
 
         If Type_ = AssetLiability.Asset Then
-            AssetLiabilityDataBinder_.DataSource = CaseManager_.Assets.GetDataView(Group_)
+            BindView(AssetLiabilityDataBinder_, CaseManager_.Assets.GetDataView(Group_))
         Else
-            AssetLiabilityDataBinder_.DataSource = CaseManager_.Liabilities.GetDataView(Group_)
+            BindView(AssetLiabilityDataBinder_, CaseManager_.Liabilities.GetDataView(Group_))
         End If
 
         ' Assigning the DataSource makes the grid raise InitializeLayout, which builds the columns

@@ -198,7 +198,7 @@ Public Class ucFedAdjustmentGrid
             CaseManager_ = moDataProvider_.CaseManager
         End If
 
-        AdjustmentDataBinder_.DataSource = CaseManager_.DataItemsObject.FedDataItems(CDFEnum.Category.Adjustments)
+        BindView(AdjustmentDataBinder_, CaseManager_.DataItemsObject.FedDataItems(CDFEnum.Category.Adjustments))
         grdAdjustments_.DataSource = AdjustmentDataBinder_
 
     End Sub

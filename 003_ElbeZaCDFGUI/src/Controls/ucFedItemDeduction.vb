@@ -204,7 +204,7 @@ Public Class ucFedItemDeduction
         End If
         ' The data source is set again on each refresh, so the grid shows the current ItemDed
         ' items.
-        ItemDedDataBinder_.DataSource = CaseManager_.DataItemsObject.FedDataItems(Category.ItemDed)
+        BindView(ItemDedDataBinder_, CaseManager_.DataItemsObject.FedDataItems(Category.ItemDed))
         grdItemDed_.DataSource = ItemDedDataBinder_
     End Sub
 

@@ -742,7 +742,7 @@ Public Class ucFedSummary
         End If
         ' Reassigned on every refresh to pick up the current SummaryDataView from the case
         ' manager.
-        SummaryDataBinder_.DataSource = CaseManager_.DataItemsObject.SummaryDataView
+        BindView(SummaryDataBinder_, CaseManager_.DataItemsObject.SummaryDataView)
         ' Binding the grid raises InitializeLayout, which formats the columns below before the
         ' footer summaries are added.
         grdSummary_.DataSource = SummaryDataBinder_

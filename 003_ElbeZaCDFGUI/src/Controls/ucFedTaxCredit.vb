@@ -119,7 +119,7 @@ Public Class ucFedTaxCredit
     End If
 
     ' Rebinds on every refresh so the grid follows the case's current tax credit items.
-    TaxCreditDataBinder_.DataSource = CaseManager_.DataItemsObject.FedDataItems(CDFEnum.Category.FedTaxCredit)
+    BindView(TaxCreditDataBinder_, CaseManager_.DataItemsObject.FedDataItems(CDFEnum.Category.FedTaxCredit))
     grdTaxCredit_.DataSource = TaxCreditDataBinder_
   End Sub
 

@@ -168,7 +168,7 @@ Public Class ucStateAdjustmentDeductionGrid
 
         ' The binder is pointed again at the current items on every refresh, so a reloaded case is
         ' shown.
-        AdjItemDedDataBinder_.DataSource = CaseManager_.DataItemsObject.StateItemDedAndAdjustmentItems
+        BindView(AdjItemDedDataBinder_, CaseManager_.DataItemsObject.StateItemDedAndAdjustmentItems)
         grdAdjItemDed_.DataSource = AdjItemDedDataBinder_
     End Sub
 

@@ -343,7 +343,7 @@ Public Class ucStateSummary
 
     ' The view is reread on every refresh. Setting the grid's DataSource rebinds it and raises
     ' InitializeLayout again.
-    Me.SummaryDataBinder_.DataSource = CaseManager_.DataItemsObject.SummaryDataView
+    BindView(Me.SummaryDataBinder_, CaseManager_.DataItemsObject.SummaryDataView)
     grdSummary_.DataSource = Me.SummaryDataBinder_
   End Sub
 

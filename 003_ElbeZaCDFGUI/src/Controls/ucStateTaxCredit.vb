@@ -94,7 +94,7 @@ Namespace Controls
                 CaseManager_ = moDataProvider_.CaseManager()
             End If
             ' Rebinding on every refresh picks up the case manager's current tax credit items.
-            TaxCreditDataBinder_.DataSource = CaseManager_.DataItemsObject.StateDataItems(CDFEnum.Category.TaxCredit)
+            BindView(TaxCreditDataBinder_, CaseManager_.DataItemsObject.StateDataItems(CDFEnum.Category.TaxCredit))
             grdTaxCredit_.DataSource = TaxCreditDataBinder_
         End Sub
 
