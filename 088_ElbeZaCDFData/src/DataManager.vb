@@ -1,8 +1,7 @@
 Imports ElbeZa.Data
-Imports Application = System.Windows.Forms.Application
 
 ''' <summary>
-''' Starts the database engine on the CDF database in the startup folder and hands it to the
+''' Starts the database engine on the CDF database beside the program and hands it to the
 ''' data provider plugin, once per run.
 ''' </summary>
 Public Class DataManager
@@ -20,7 +19,7 @@ Public Class DataManager
             _this = New DataManager
             Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
             Dim dbServer As IDataServer = New SqlCeServer
-            If dbServer.startServer(Application.StartupPath, DB_NAME, DB_PWD, False) = 0 Then
+            If dbServer.startServer(AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False) = 0 Then
                 dataProvider.DbServer = dbServer
             End If
         End If

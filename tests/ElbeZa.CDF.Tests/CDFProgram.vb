@@ -1,0 +1,38 @@
+Imports ElbeZa.CDF.Data
+
+''' <summary>
+''' CDF started as its starter starts it (the plugin list, the Application plugin, the database),
+''' once per test run, with a preparer set so the first-run dialog stays shut.
+''' </summary>
+Public Module CDFProgram
+    Private started_ As Boolean
+
+    Public Function Provider() As IDataProvider
+        If Not started_ Then
+            Using Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Fabrikam\CIS\Preference")
+                If String.IsNullOrEmpty(CStr(Key.GetValue("Preparer", ""))) Then Key.SetValue("Preparer", "Test Preparer")
+            End Using
+            Assert.True(ElbeZa.Registrar.Instance().Start())
+            started_ = True
+        End If
+        Return CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
+    End Function
+
+    ''' <summary>File > New: a blank case of the newest tax year, NJ for both parties.</summary>
+    Public Function NewCase() As CaseManager
+        Dim Manager As CaseManager = Provider().CaseManager
+        Manager.CreateNew()
+        Return Manager
+    End Function
+
+    ''' <summary>Sets a party's amount of a data item (as the Income and tax grids do).</summary>
+    Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
+        Dim Row As DataRow = Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)
+        Row("PayorValue") = PayorValue
+        Row("ReceiverValue") = ReceiverValue
+    End Sub
+
+    Public Function ItemValue(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal Column As String) As Double
+        Return CDbl(Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)(Column))
+    End Function
+End Module
