@@ -140,7 +140,7 @@ Public Class ucSellersList
 #Region "Tab Operations"
     Private Sub SetSellerMenu()
         ' With no tab selected, the menu keeps its current state.
-        If tabMain_.SelectedTab Is Nothing = False Then
+        If tabMain_.TabPages.Count > 0 AndAlso tabMain_.SelectedTab Is Nothing = False Then
             Dim ConfirmationID As String = SellersListBO_(tabMain_.SelectedTab.Tag.ToString).ConfirmationID
             With ToolStripGrid_
                 ' A seller with a confirmation ID has already been submitted, so it cannot be
@@ -164,9 +164,6 @@ Public Class ucSellersList
 
     Private Sub AddNewTab(ByVal SellerBO As Seller, ByVal TabNum As Integer, ByVal SelectTab As Boolean)
         Dim SellerTab As New TabPage
-        With tabMain_
-            .Controls.Add(SellerTab)
-        End With
         With SellerTab
             .Name = "tabSeller" & CStr(TabNum)
             .Text = "Seller " & CStr(TabNum)
@@ -175,6 +172,10 @@ Public Class ucSellersList
             .Tag = SellerBO.TransID
             .UseVisualStyleBackColor = True
             .AutoScroll = True
+        End With
+        ' Added once the tag is set: adding the first page selects it, and the selection reads the tag.
+        With tabMain_
+            .Controls.Add(SellerTab)
         End With
 
         AddSellerCtrl(SellerBO, SellerTab)
