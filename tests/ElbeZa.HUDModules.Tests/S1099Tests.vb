@@ -101,4 +101,32 @@ Public Class S1099Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AddedSellersGetNumberedTabsAndDeleteRenumbersThem()
+        Using t As New HudTestCase, answers As New Dialogs
+            Dim s1099 As BO._1099s = NewCase(t, Services.NewTaxID())
+            Dim host As New Form
+            Dim sellers As New ucSellersList(t.Manager.PurchaseBO)
+            host.Controls.Add(sellers)
+            host.Show()
+            Dim tabs As TabControl = Dialogs.Find(Of TabControl)(sellers, "tabMain_")
+            Dim items As ToolStripItemCollection = sellers.Controls.Find("grpSeller_", True).First().Controls.OfType(Of ToolStrip)().First().Items
+            Assert.Equal({"Seller 1"}, tabs.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+            Assert.False(items("Delete").Available)
+
+            Dialogs.ClickItem(items("Add"))
+            Dialogs.ClickItem(items("Add"))
+            Assert.Equal({"Seller 1", "Seller 2", "Seller 3"}, tabs.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+            Assert.Equal(3, s1099.SellersList.Count)
+            Assert.True(items("Delete").Available)
+
+            tabs.SelectedIndex = 1
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(items("Delete"))
+            Assert.Equal({"Seller 1", "Seller 2"}, tabs.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+            Assert.Equal(2, s1099.SellersList.Count)
+            host.Close()
+        End Using
+    End Sub
+
 End Class

@@ -14,7 +14,7 @@ Public NotInheritable Class Services
         Dim bin As String = Path.GetDirectoryName(GetType(VendorServices.VendorServer).Assembly.Location)
         Try
             VendorServices.VendorServer.Start(8573, Path.Combine(bin, "VendorServices.versions.xml"))
-        Catch ex As System.Net.HttpListenerException
+        Catch ex As Exception When TypeOf ex Is System.Net.HttpListenerException OrElse TypeOf ex Is System.Net.Sockets.SocketException
             ' The README's start command already runs the stand-in on this port.
         End Try
     End Sub
