@@ -9,7 +9,7 @@ export MONO_IOMAP=all LANG=en_US.UTF-8
 rm -f bin/*.Tests.xml
 for t in bin/*.Tests.dll; do
   # The results file decides: a process that hangs on its way out after the last test is ended.
-  timeout -k 10 900 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  timeout -k 10 300 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
 done
 python3 - <<'PY'
 import glob, os, sys, xml.etree.ElementTree as E
