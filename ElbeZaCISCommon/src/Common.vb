@@ -219,8 +219,8 @@ Public Module Common
         MarriedJointly = 2
         IsMarriedJointly = MarriedJointly
         Married = MarriedJointly
-        MarriedSeparately = 3
-        Head_of_Household = 4
+        Head_of_Household = 3
+        MarriedSeparately = 4
     End Enum
 
     Public Enum DistributionType
@@ -517,8 +517,9 @@ Public Module Common
         No = 2
     End Enum
 
+    ''' <summary>The New Jersey counties, as the county list numbers them (1 is blank).</summary>
     Public Enum County
-        Unknown = 0
+        Unknown = 1
         Atlantic
         Bergen
         Burlington
@@ -578,16 +579,16 @@ Public Module Common
         Blonde
         Brown
         Red
-        Bald
+        Bald = 6
         Blue
         Green
     End Enum
 
     Public Enum RaceType
         None = 0
-        Asian
-        Caucasian
-        Hispanic
+        Asian = 2
+        Caucasian = 3
+        Hispanic = 5
     End Enum
 
     Public Enum MarriageType
