@@ -206,9 +206,21 @@ Public Class Application
 
     ''' <summary>Ends the edit of the focused box so its value reaches the case before a save or print.</summary>
     Private Sub ExecuteLostFocus()
-        Dim Host As Form = ElbeZa.Registrar.Instance.Shell.ContainerForm
-        If Host IsNot Nothing Then Host.Validate()
+        Dim FocusedControl As Control = GetFocusedControl(ElbeZa.Registrar.Instance.Shell.Host)
+        If FocusedControl Is Nothing Then Return
+        For Each Bound As Binding In FocusedControl.DataBindings
+            Bound.WriteValue()
+        Next
     End Sub
+
+    Private Function GetFocusedControl(ByVal CurrentControl As Control) As Control
+        If CurrentControl.Focused Then Return CurrentControl
+        For Each ChildControl As Control In CurrentControl.Controls
+            Dim Found As Control = GetFocusedControl(ChildControl)
+            If Found IsNot Nothing Then Return Found
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>A new case filled from a client's CIS-Lite Word form, for the client status chosen first.</summary>
     Private Sub OnImportCISLite()
