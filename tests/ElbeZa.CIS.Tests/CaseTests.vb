@@ -43,6 +43,30 @@ Public Class CaseTests
         Assert.Equal("", cm.EndNotes.GetIndexValue("PartB.Emp2.EN"))
     End Sub
 
+    <Fact>
+    Public Sub PagesKeepTheirValuesThroughSaveAndOpen()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        Dim ws As Worksheet = cm.ChildSupportWorksheets.WorksheetsList(0)
+        ws.Custodial.TaxableIncome.FicaIncome.Salaries.Amount = 700
+        ws.NonCustodial.TaxableIncome.FicaIncome.Salaries.Amount = 1100
+        cm.GroupAttorney.Preparer_C_Is = Preparer_C_Is.NonCustodial
+        cm.PartC.PartC2.ImportIncomeFromWS()
+        Assert.Equal(1100L, CLng(cm.PartC.PartC2.Income.Yours.Amount))
+        Dim asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.RealProperty)
+        asset("Description") = "Marital home"
+        asset("CurrentValue") = 300000
+        cm.CommissionSummary.CommissionAndBonus = "Yearly bonus"
+        cm.SaveFile(file)
+        cm.CreateNew()
+        Assert.Equal(0L, CLng(cm.PartE.TotalAssetsValue))
+
+        cm.LoadFile(file)
+        Assert.Equal(1100L, CLng(cm.PartC.PartC2.Income.Yours.Amount))
+        Assert.Equal(300000L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.Equal("Yearly bonus", cm.CommissionSummary.CommissionAndBonus)
+    End Sub
+
     <Theory>
     <InlineData(2700)>
     Public Sub OlderFileVersionsOpen(ByVal version As Integer)
