@@ -81,3 +81,53 @@ Public Class CaseFileTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The demo save allowance: with no save count stored, all five demo saves count as used, so the
+''' Application answers Save with the demo message.
+''' </summary>
+Public Class DemoSaveTests
+
+    <Fact>
+    Public Sub WithoutAStoredSaveCountNoDemoSaveIsLeft()
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
+            Dim stored As Object = key.GetValue("DFSC")
+            key.DeleteValue("DFSC", False)
+            Try
+                Assert.False(New DefaultSettings().IsAllowedToSaveFile())
+                Assert.Null(key.GetValue("DFSC"))
+            Finally
+                If stored IsNot Nothing Then key.SetValue("DFSC", stored)
+            End Try
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' A case whose 1099-S was prepared keeps it through save and open.
+''' </summary>
+Public Class Case1099FileTests
+
+    <Fact>
+    Public Sub Prepared1099SIsSavedAndOpensAgain()
+        Using t As New HudTestCase
+            Dim file As String = Path.Combine(t.Folder, "Brown.hud")
+            With t.Manager
+                .CreateNew(Constants.FileType.Purchase)
+                Assert.False(.PurchaseBO.Is1099Exist)
+                Assert.NotNull(.PurchaseBO._1099sBO)
+                .PurchaseBO.Seller.Name1 = "Carl Brown"
+                .PurchaseBO.Group100.Line1Amount = 380000
+                .PurchaseBO.ReCreate1099()
+                Assert.True(.PurchaseBO.Is1099Exist)
+                .SaveFile(file, False, False)
+                .CreateNew(Constants.FileType.Purchase)
+                .LoadFile(file)
+                Assert.True(.PurchaseBO.Is1099Exist)
+                Assert.Equal(1, .PurchaseBO._1099sBO.SellersList.Count)
+            End With
+        End Using
+    End Sub
+
+End Class
