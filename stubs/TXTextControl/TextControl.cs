@@ -221,6 +221,8 @@ namespace TXTextControl
         public void Load(string path, StreamType type) => Load(path, type, null);
         public void Load(string path, StreamType type, LoadSettings settings)
         {
+            // No file name (the documents page clearing its viewer): an empty document.
+            if (string.IsNullOrEmpty(path)) { ResetContents(); return; }
             if (type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat) Load(File.ReadAllBytes(path), BinaryStreamType.InternalUnicodeFormat);
             else Load(File.ReadAllText(path, Encoding.Default), StringStreamType.RichTextFormat, settings);
         }
