@@ -511,6 +511,16 @@ Partial Public Class frmODD
 
     End Sub
 
+    ''' <summary>As CustodialTaxMethodChanged, for the original relationship's parent.</summary>
+    Private Sub OrgParentTaxMethodChanged(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles optTaxMethod_App9H_ORP.CheckedChanged, optTaxMethod_Circe_ORP.CheckedChanged, optTaxMethod_Other_ORP.CheckedChanged
+
+        If optTaxMethod_App9H_ORP.Checked Then OrgParentBO_.TaxMethod = Common.TaxMethod.App9H
+        If optTaxMethod_Circe_ORP.Checked Then OrgParentBO_.TaxMethod = Common.TaxMethod.CircE
+        If optTaxMethod_Other_ORP.Checked Then OrgParentBO_.TaxMethod = Common.TaxMethod.Other
+
+    End Sub
+
     Private Sub OrgParentBO__OnCSOverrideAmtFlagChanged(ByVal sender As Object, ByVal e As EventArgs) _
         Handles OrgParentBO_.OnCSOverrideAmtFlagChanged
 
