@@ -104,4 +104,86 @@ Public Class AppTests
         Assert.True(App.Form.Visible)
         Assert.Equal("E-1", App.Manager.GeneralInfoBO.CaseNo)
     End Sub
+    <Fact>
+    Public Sub Print_NoFormTicked_AsksForOne_PreviewMergesTheChosenForms()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 100)
+        App.Manager.GeneralInfoBO.CaseNo = "P-1"
+        Using Options As New ElbeZa.SupportAZ.Print.frmPrintOptions
+            Options.Show()
+            Using Catcher As New DialogCatcher(DialogResult.OK)
+                DirectCast(Options.Controls.Find("btnPreview", True)(0), Button).PerformClick()
+                Assert.Equal(New String() {": Please select atleast one form to print."}, Catcher.Shown.ToArray)
+            End Using
+        End Using
+        App.Manager.PrintBO.ChildSupportWS = True
+        App.Manager.PrintBO.SupportWSAlerts = True
+        Dim Preview As New ElbeZa.SupportAZ.Print.ucTextControl(App.Manager, App.Manager.PrintBO)
+        Preview.LoadData()
+        Dim Text As String = FindTextControl(Preview).Text
+        Assert.Contains("Child Support Worksheet", Text)
+        Assert.Contains("P-1", Text)
+        Assert.Contains(Format(ws.WSCommon.CombindBasicSupportAmt, "$#,##0"), Text)
+        Assert.Contains(Format(ws.Husband.GuidLineSupportAmt, "$#,##0"), Text)
+        Assert.Contains("Support Worksheet Alerts", Text)
+        App.Manager.PrintBO.ChildSupportWS = False
+        App.Manager.PrintBO.SupportWSAlerts = False
+    End Sub
+
+    Private Shared Function FindTextControl(ByVal Parent As Control) As TXTextControl.TextControl
+        For Each Child As Control In Parent.Controls
+            If TypeOf Child Is TXTextControl.TextControl Then Return DirectCast(Child, TXTextControl.TextControl)
+            Dim Found As TXTextControl.TextControl = FindTextControl(Child)
+            If Found IsNot Nothing Then Return Found
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub Timer_StartStop_AddsATimeEntry_LogShowsIt()
+        Dim Rows As Integer = App.Manager.TimerBO.GetDataView().Count
+        Assert.Empty(App.Click("Start"))
+        Assert.False(App.MenuItem("Start").Enabled)
+        Dim Shown() As String = App.Click("Stop", DialogResult.OK)
+        Assert.Equal(New String() {"Time Spent: frmTimerDetail"}, Shown)
+        Assert.Equal(Rows + 1, App.Manager.TimerBO.GetDataView().Count)
+        Assert.Equal(Environment.UserName, App.Manager.TimerBO.GetDataView()(Rows)("UserName"))
+        Assert.True(App.MenuItem("Start").Enabled)
+        Assert.Single(App.Click("Log", DialogResult.Cancel))
+    End Sub
+
+    <Fact>
+    Public Sub Help_MissingFilesAreReported_UpdateNeedsConfirmation_About()
+        Dim Shown() As String = App.Click("PDFUsersManual", DialogResult.OK)
+        Assert.Single(Shown)
+        Assert.EndsWith("EzSupport - AZ User Manual.pdf file not found.", Shown(0))
+        Shown = App.Click("How Do I", DialogResult.OK)
+        Assert.Single(Shown)
+        Assert.EndsWith(".chm file not found.", Shown(0))
+        ' A demo install asks to close, then finds no update and stays open.
+        Assert.Equal(New String() {"Update Download: To download update, EzSupport-AZ needs to be closed." & vbCrLf & "Do you want to continue?"}, _
+                     App.Click("Download Update", DialogResult.Yes))
+        Assert.True(App.Form.Visible)
+        Assert.Equal(New String() {"About EzSupport-AZ: About"}, App.Click("About", DialogResult.OK))
+    End Sub
+
+    <Fact>
+    Public Sub DefaultSettings_FromTheToolsMenu_SavesTheFirm()
+        Assert.Contains("Default Settings: frmDefaultSettings", App.Click("Default Settings", DialogResult.Cancel, DialogResult.No))
+        Assert.Equal("Jane Lawyer", New DefaultSettings().AttName)
+    End Sub
+
+    <Fact>
+    Public Sub ExplorerGroupOrViewMenu_ShowsThatPage_CaptionNamesWhoPays()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 100)
+        App.MenuItem("ElbeZa.SupportAZ.ChildSupportWorksheets").PerformClick()
+        Dim Shown As List(Of String) = App.Texts(App.Form)
+        Assert.Contains("Main Worksheet", Shown)
+        Assert.Contains(Shown, Function(t) t.Contains("(Support Pay By Husband $" & Format(ws.Husband.SupportToBeOrder, "#,##0") & ")"))
+        App.MenuItem("ElbeZa.SupportAZ.Finances").PerformClick()
+        Assert.Contains("Children's Expenses", App.Texts(App.Form))
+        App.MenuItem("ElbeZa.SupportAZ.SupportOrder").PerformClick()
+        Assert.Contains("Support Modification", App.Texts(App.Form))
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Assert.Contains("Misc Values", App.Texts(App.Form))
+    End Sub
 End Class

@@ -63,10 +63,20 @@ Public Class DialogCatcher
     Private Sub Timer__Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_.Tick
         For Each f As Form In System.Windows.Forms.Application.OpenForms
             If Keep_.Contains(f) OrElse Not f.Visible Then Continue For
+            Keep_.Add(f)
             Dim Text As Object = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
             Shown.Add(f.Text & ": " & If(Text, f.GetType().Name).ToString)
-            f.DialogResult = If(Answers_.Count > 0, Answers_.Dequeue(), DialogResult.Cancel)
-            f.Close()
+            Dim Answer As DialogResult = If(Answers_.Count > 0, Answers_.Dequeue(), DialogResult.Cancel)
+            ' Answered after this tick, so a message the answer brings up is answered in turn. A
+            ' dialog of the program's own is answered with its OK button, so its entries apply.
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                If Answer = DialogResult.OK AndAlso Text Is Nothing AndAlso f.AcceptButton IsNot Nothing Then
+                                                    f.AcceptButton.PerformClick()
+                                                Else
+                                                    f.DialogResult = Answer
+                                                End If
+                                                f.Close()
+                                            End Sub))
             Exit For
         Next
     End Sub
