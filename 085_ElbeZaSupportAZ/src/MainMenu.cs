@@ -30,7 +30,6 @@ namespace ElbeZa.SupportAZ
 			menuStrip_ = new MenuStrip();
 			toolStrip_ = new ToolStrip();
 			toolStrip_.Name = MainToolbar;
-			toolStrip_.ItemClicked += strip_ItemClicked;
 			foreach (string menu in new string[] { "File", "View", "Tools", "Help" })
 			{
 				AddMenu(menu, "&" + menu);
@@ -72,6 +71,8 @@ namespace ElbeZa.SupportAZ
 			button.Name = key;
 			button.ToolTipText = toolTip;
 			button.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText;
+			// The button's own Click, so a click from the keyboard or from code raises it too.
+			button.Click += delegate { Raise(key); };
 			toolStrip_.Items.Add(button);
 			return button;
 		}
@@ -106,11 +107,6 @@ namespace ElbeZa.SupportAZ
 		private void Raise(string key)
 		{
 			if (OnMenuItemClicked != null) OnMenuItemClicked(this, key);
-		}
-
-		private void strip_ItemClicked(object sender, ToolStripItemClickedEventArgs e)
-		{
-			Raise(e.ClickedItem.Name);
 		}
 
 		private ToolStripMenuItem NewEntry(string key, string displayText, string imgId)

@@ -186,4 +186,93 @@ Public Class AppTests
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Assert.Contains("Misc Values", App.Texts(App.Form))
     End Sub
+    ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
+    Private Function Tabs(ByVal Caption As String) As TabControl
+        Return AllControls(App.Form).OfType(Of TabControl).First(Function(t) t.Visible AndAlso t.TabPages.Cast(Of TabPage).Any(Function(p) p.Text = Caption))
+    End Function
+
+    Private Shared Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Dim All As New List(Of Control)
+        For Each Child As Control In Parent.Controls
+            All.Add(Child)
+            All.AddRange(AllControls(Child))
+        Next
+        Return All
+    End Function
+
+    Private Sub ClickButton(ByVal Key As String)
+        App.Toolbar.Items(Key).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub PagesPreviousNext_MoveBetweenSections_CaseInfoEditsAreSavedWithTheCase()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Dim CaseTabs As TabControl = Tabs("Wife/Mother")
+        CaseTabs.SelectedIndex = 0
+        ClickButton("NextTab")
+        Assert.Equal("Wife/Mother", CaseTabs.SelectedTab.Text)
+        Dim FirstName As TextBox = AllControls(CaseTabs.SelectedTab).OfType(Of TextBox).First()
+        FirstName.Text = "Mary"
+        FirstName.DataBindings("Text").WriteValue()
+        ClickButton("PreviousTab")
+        ClickButton("PreviousTab")
+        Assert.Equal("General", CaseTabs.SelectedTab.Text)
+        Assert.Equal("Mary", App.Manager.WifeInfoBO.Name1)
+        Dim FileName As String = Path.Combine(Path.GetTempPath(), "aztests", "caseinfo.cis")
+        App.Manager.SaveFile(FileName)
+        App.Manager.CreateNew()
+        Dim Again As CaseManager = NewCase()
+        Again.LoadFile(FileName)
+        Assert.Equal("Mary", Again.WifeInfoBO.Name1)
+        Again.CreateNew()
+
+        App.MenuItem("ElbeZa.SupportAZ.Finances").PerformClick()
+        Dim FinTabs As TabControl = Tabs("Debts")
+        FinTabs.SelectedIndex = 5
+        ClickButton("NextTab")
+        ClickButton("NextTab")
+        Assert.Equal("Debts", FinTabs.SelectedTab.Text)
+        App.MenuItem("ElbeZa.SupportAZ.SupportOrder").PerformClick()
+        Dim OrderTabs As TabControl = Tabs("Support Modification")
+        ClickButton("NextTab")
+        Assert.Equal("Support Modification", OrderTabs.SelectedTab.Text)
+        ClickButton("PreviousTab")
+        Assert.Equal("Support Order", OrderTabs.SelectedTab.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CalcButton_PeriodicAmountsGiveTheMonthlyAmount()
+        Dim Amount As SupportAZCalcAmount = App.Manager.DefaultWorkSheet.Husband.Income.Salaries_Wages_Commissions
+        Amount.Weekly.Amount = 100
+        Amount.Annually.Amount = 1200
+        Dim Ctl As New ElbeZa.SupportAZ.CalcAmountCtl.ucCalcAmount
+        Ctl.MapScreenControls(Amount)
+        Using Catcher As New DialogCatcher(DialogResult.OK)
+            Ctl.Controls.OfType(Of Button).First().PerformClick()
+            Assert.Equal(New String() {"Calc: frmCalcAmount"}, Catcher.Shown.ToArray)
+        End Using
+        ' 100 a week is 434.81 a month, 1,200 a year 100.
+        Assert.Equal(535L, Amount.GetAmount)
+        Assert.Equal(535, App.Manager.DefaultWorkSheet.Husband.GrossIncome)
+    End Sub
+
+    <Fact>
+    Public Sub EndNoteAndDebtDetails_AreKeptWithTheCase()
+        Using Note As New frmEndNote
+            Note.init("FinBasicInfo.Notes")
+            Note.Show()
+            AllControls(Note).OfType(Of TextBoxBase).First().Text = "see the lease"
+            AllControls(Note).OfType(Of Button).First(Function(b) b.Name = "btnSave").PerformClick()
+        End Using
+        Assert.Equal("see the lease", App.Manager.EndNotes.GetNote("FinBasicInfo.Notes"))
+        Dim Debt As New DebtDetail()
+        Using Dialog As New frmDebtDetail(Debt)
+            Dialog.init(False)
+            Dialog.Show()
+            Dialog.Controls.OfType(Of TextBox).First().Text = "Car loan"
+            Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
+            Assert.Equal(DialogResult.OK, Dialog.DialogResult)
+        End Using
+        Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView().Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
+    End Sub
 End Class
