@@ -99,4 +99,14 @@ Public Class WorksheetRuleTests
         Assert.Equal(78, ws.Husband.NumOfOverNights)
         Assert.Equal(365 - 78, ws.Wife.NumOfOverNights)
     End Sub
+    <Fact>
+    Public Sub Warnings_IncomeOverTheScheduleAndMoreThanSixChildren()
+        Dim ws As Worksheet = Worksheet(NewCase(), 2, 9000, 9000, 100)
+        Assert.Equal(0, ws.WarningBO.WarningDT.Rows.Count)
+        ws.Wife.Income.Bonuses_Royalties.Amount = 2500
+        ws.BasicInfo.ChildThisGuidelines.Amount = 7
+        ws.Husband.NumOfOverNights = 90
+        Assert.Equal(2, ws.WarningBO.WarningDT.Rows.Count)
+        Assert.Contains("20,000", CStr(ws.WarningBO.WarningDT.Rows(0)("Description")) & CStr(ws.WarningBO.WarningDT.Rows(1)("Description")))
+    End Sub
 End Class
