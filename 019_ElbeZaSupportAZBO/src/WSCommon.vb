@@ -336,7 +336,7 @@ Public Class WSCommon
             If Label13Text_ <> Value Then
                 Label13Text_ = Value
                 MarkDirty = True
-                NotifyPropertyChanged("Label13Text")
+                NotifyPropertyChanged("Labell3Text")
             End If
         End Set
     End Property

@@ -70,8 +70,13 @@ Public Class WorksheetRuleTests
         Dim Manager As CaseManager = NewCase()
         Dim ws As Worksheet = Worksheet(Manager, 4, 1200, 9000, 0)
         ' The father's guideline amount is more than his income above the $903 reserve.
+        Dim Changed As New List(Of String)
+        AddHandler ws.WSCommon.PropertyChanged, Sub(sender, e) Changed.Add(e.PropertyName)
+        ws.Wife.Income.Rents.Amount = 100
         Assert.True(ws.Husband.GuidLineSupportAmt > 1200 - 903)
         Assert.Equal(1200 - 903, ws.Husband.SupportToBeOrder)
+        Assert.Equal("Self support reserve test applied. Maximum child support allowed is $297", ws.WSCommon.Labell3Text)
+        Assert.Contains("Labell3Text", Changed)
     End Sub
 
     <Fact>
