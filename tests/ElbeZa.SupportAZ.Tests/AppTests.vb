@@ -275,4 +275,36 @@ Public Class AppTests
         End Using
         Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView().Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
     End Sub
+    <Fact>
+    Public Sub ParentingDaysButton_OvernightCalculator_OtherParentGetsTheRest()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 0)
+        ws.Husband.Overnight.Weekly12to24hr = 1
+        Using Host As New Form
+            Dim Page As New ElbeZa.SupportAZ.GUI.Controls.CaseInfo(ws)
+            Host.Controls.Add(Page)
+            Host.Show()
+            Using Catcher As New DialogCatcher(DialogResult.OK)
+                DirectCast(Page.Controls.Find("btnParentingDays_F", True)(0), Button).PerformClick()
+                Assert.Single(Catcher.Shown)
+            End Using
+        End Using
+        Assert.Equal(52, ws.Husband.NumOfOverNights)
+        Assert.Equal(365 - 52, ws.Wife.NumOfOverNights)
+    End Sub
+
+    <Fact>
+    Public Sub ChildCareDialog_TaxCreditOnAndOff()
+        Dim ws As Worksheet = Worksheet(App.Manager, 1, 4000, 3000, 100)
+        ws.Wife.ChildCare.ChildCareCost.Amount = 300
+        Assert.Equal(50, ws.Wife.ChildCare.TaxCredit)
+        Using Dialog As New GUI.Forms.frmChildCare(ws, 1)
+            Dialog.Show()
+            Dim Credit As CheckBox = DirectCast(Dialog.Controls.Find("chkChildTaxCreditCalc", True)(0), CheckBox)
+            Credit.Checked = False
+            Assert.Equal(0, ws.Wife.ChildCare.TaxCredit)
+            Assert.Equal(300, ws.WSCommon.ComNetChildCareCosts)
+            Credit.Checked = True
+            Assert.Equal(250, ws.WSCommon.ComNetChildCareCosts)
+        End Using
+    End Sub
 End Class

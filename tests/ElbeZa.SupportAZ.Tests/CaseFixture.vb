@@ -70,8 +70,9 @@ Public Class DialogCatcher
             ' Answered after this tick, so a message the answer brings up is answered in turn. A
             ' dialog of the program's own is answered with its OK button, so its entries apply.
             f.BeginInvoke(New MethodInvoker(Sub()
-                                                If Answer = DialogResult.OK AndAlso Text Is Nothing AndAlso f.AcceptButton IsNot Nothing Then
-                                                    f.AcceptButton.PerformClick()
+                                                Dim OK As IButtonControl = If(f.AcceptButton, f.Controls.Find("btnOK", True).OfType(Of Button).FirstOrDefault)
+                                                If Answer = DialogResult.OK AndAlso Text Is Nothing AndAlso OK IsNot Nothing Then
+                                                    OK.PerformClick()
                                                 Else
                                                     f.DialogResult = Answer
                                                 End If
