@@ -121,7 +121,9 @@ namespace TXTextControl
             {
                 base.ReadOnly = false;
                 base.Select(pos, len);
-                SelectedText = text;
+                // Mono replaces the text, then scrolls to the caret, which fails while the window's
+                // layout is not made yet (a maximized preview being loaded): the text is in by then.
+                try { SelectedText = text; } catch (IndexOutOfRangeException) { }
                 base.ReadOnly = ro;
                 // The input position stays where it was in the text around the change.
                 base.Select(selS >= pos + len ? selS + text.Length - len : Math.Min(selS, pos + text.Length), 0);

@@ -117,9 +117,12 @@ Public Class AppTests
         End Using
         App.Manager.PrintBO.ChildSupportWS = True
         App.Manager.PrintBO.SupportWSAlerts = True
+        App.Manager.PrintBO.TimeLog = True
         Dim Preview As New ElbeZa.SupportAZ.Print.ucTextControl(App.Manager, App.Manager.PrintBO)
-        Preview.LoadData()
+        Dim Shown As New ElbeZa.SupportAZ.Print.frmTextControl(Preview, App.Manager)
+        Shown.Show()
         Dim Text As String = FindTextControl(Preview).Text
+        Shown.Close()
         Assert.Contains("Child Support Worksheet", Text)
         Assert.Contains("P-1", Text)
         Assert.Contains(Format(ws.WSCommon.CombindBasicSupportAmt, "$#,##0"), Text)
