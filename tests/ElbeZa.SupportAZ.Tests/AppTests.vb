@@ -67,6 +67,14 @@ Public Class AppTests
             Assert.Equal(New String() {": " & Missing & " does not exists."}, Catcher.Shown.ToArray)
         End Using
         Assert.Equal(-1, Recent.ListToolItems.IndexOf(Missing))
+        Dim Other As String = Path.Combine(Path.GetTempPath(), "aztests", "other-app.cis")
+        File.WriteAllText(Other, "<?xml version=""1.0""?><valdalor><other /></valdalor>")
+        Recent.ListToolItems.Add(Other, Other)
+        Using Catcher As New DialogCatcher(DialogResult.OK)
+            Recent.DropDownItems(Other).PerformClick()
+            Assert.Equal(New String() {"Error: This is not a EzSupport-AZ file."}, Catcher.Shown.ToArray)
+        End Using
+        Assert.Equal("EzSupport-AZ (Untitled)", App.Form.Text)
         Recent.DropDownItems(Files(0)).PerformClick()
         Assert.Equal("R-1", App.Manager.GeneralInfoBO.CaseNo)
         Assert.Contains(Files(0), App.Form.Text)
