@@ -61,7 +61,7 @@ Public Class Dialogs
         Return CType(parent.Controls.Find(name, True).First(), T)
     End Function
 
-    Private Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+    Public Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
             Yield child
             For Each grand As Control In AllControls(child)

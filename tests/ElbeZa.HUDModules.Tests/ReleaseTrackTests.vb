@@ -54,6 +54,7 @@ Public Class ReleaseTrackTests
             Assert.Equal("First Bank", status.Rows(0)("PayoffEntity"))
             Assert.Equal("Title Firm", status.Rows(0)("FirmName"))
             Assert.Equal(Of Integer)(1, rt.GetFilerOrders(taxID, "secret1", Today, Today).Rows.Count)
+            Assert.Equal("From date must not be later than To date.", Assert.ThrowsAny(Of Exception)(Function() rt.GetFilerOrders(taxID, "secret1", Today, Today.AddDays(-1))).Message)
 
             Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() rt.OpenForEditing("wrong99"))
             Assert.Contains("Invalid filer tax ID, password or order number", ex.Message)
@@ -63,6 +64,33 @@ Public Class ReleaseTrackTests
             Assert.False(rt.IsReleaseTrackSubmitted)
             Assert.Equal("", rt.OrderInfo.ConfirmationID)
             Assert.Equal(Of Integer)(0, rt.GetFilerOrders(taxID, "secret1", Today, Today).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LiensGetNumberedTabsUpToFourAndDeleteRenumbersThem()
+        Using t As New HudTestCase, answers As New Dialogs
+            Dim rt As BO.ReleaseTrack = NewOrder(t, Services.NewTaxID())
+            Dim host As New Form
+            Dim liens As New ucTracksList(t.Manager.PurchaseBO)
+            host.Controls.Add(liens)
+            host.Show()
+            Dim tabs As TabControl = Dialogs.Find(Of TabControl)(liens, "tabMain_")
+            Dim items As ToolStripItemCollection = Dialogs.AllControls(liens).OfType(Of ToolStrip)().First().Items
+            Dim names = Function() tabs.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray()
+            For i As Integer = 1 To 3
+                Dialogs.ClickItem(items("Add"))
+            Next
+            Assert.Equal({"Lien 1", "Lien 2", "Lien 3", "Lien 4"}, names())
+            Assert.False(items("Add").Enabled)
+
+            tabs.SelectedIndex = 2
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(items("Delete"))
+            Assert.Equal({"Lien 1", "Lien 2", "Lien 3"}, names())
+            Assert.Equal(3, rt.TracksList.Count)
+            Assert.True(items("Add").Enabled)
+            host.Close()
         End Using
     End Sub
 
