@@ -26,13 +26,13 @@ Public Module CDFProgram
     End Function
 
     ''' <summary>Sets a party's amount of a data item (as the Income and tax grids do).</summary>
-    Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
+    Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As Integer, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
         Dim Row As DataRow = Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)
         Row("PayorValue") = PayorValue
         Row("ReceiverValue") = ReceiverValue
     End Sub
 
-    Public Function ItemValue(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal Column As String) As Double
+    Public Function ItemValue(ByVal Manager As CaseManager, ByVal Item As Integer, ByVal Column As String) As Double
         Return CDbl(Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)(Column))
     End Function
 End Module

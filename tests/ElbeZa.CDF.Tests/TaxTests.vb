@@ -1,0 +1,93 @@
+''' <summary>Case Information, Income, Federal and State Tax: the figures the data pages show.</summary>
+Public Class TaxTests
+
+    Private Shared Function Fed(ByVal Party As PartyBase) As CalcTypeFed
+        Return CType(Party.FED, CalcTypeFed)
+    End Function
+
+    Private Shared Function State(ByVal Party As PartyBase) As CalcTypeState
+        Return CType(Party.STATE, CalcTypeState)
+    End Function
+
+    <Fact>
+    Public Sub CaseInformation_PartiesYearStatesStatusesAndChildrenKept()
+        Dim Manager As CaseManager = NewCase()
+        Manager.PayorName = "John Doe"
+        Manager.CaseYearID = "2009"
+        Manager.PayorStateID = "NY"
+        Manager.PayorTaxFillingStatusID = CDFEnum.TaxFilingStatus.HeadOfHousehold
+        Manager.NumChildrenBelow12 = 2
+        Assert.True(Manager.IsDirty)
+        Assert.Equal("John Doe", Manager.PayorName)
+        Assert.Equal("2009", Manager.CaseYearID)
+        Assert.Equal("NY", Manager.GetStateShortDesc(Manager.PayorStateID))
+        Assert.Equal("NJ", Manager.ReceiverStateID)
+        Assert.Equal(CInt(CDFEnum.TaxFilingStatus.HeadOfHousehold), Manager.PayorTaxFillingStatusID)
+        Assert.Equal(2, Manager.NumChildrenBelow12)
+        ' The year's data items are loaded for the new year.
+        Assert.NotEmpty(Manager.DataItemsObject.DataTable.Select("DataItemID = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Income_ItemsPerParty_FederalAndStateGrossTotals()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 30000)
+        SetItem(Manager, CDFEnum.DataItem.InterestOrdinaryDividends, 1000, 0)
+        Assert.Equal(51000, Fed(Manager.Payor).GrossIncome)
+        Assert.Equal(30000, Fed(Manager.Receiver).GrossIncome)
+        Assert.Equal(51000, State(Manager.Payor).GrossIncome)
+        ' Non-taxable income is income of the party but is no taxable income.
+        SetItem(Manager, DataItems.DataItem.NonTaxableIncome, 4000, 0)
+        Assert.Equal(51000, Fed(Manager.Payor).GrossIncome)
+    End Sub
+
+    <Fact>
+    Public Sub FederalTax_BracketsStandardDeductionExemptionFICA()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 30000)
+        With Fed(Manager.Payor)
+            Assert.Equal(5700, .StandardDeduction)
+            Assert.Equal(3650, .AppliedExemptions)
+            Assert.Equal(40650, .TaxableIncome)
+            ' 2010 single: 10% to 8,375, 15% to 34,000, 25% above (each bracket rounded).
+            Assert.Equal(838 + 3844 + 1663, .FederalTax)
+            Assert.Equal(0, .AlternativeMinTax)
+        End With
+        Assert.Equal(3825, Manager.Payor.FICADeduction)
+        ' Married filing jointly has wider brackets and a larger standard deduction.
+        Manager.PayorTaxFillingStatusID = CDFEnum.TaxFilingStatus.MarriedFilingJointly
+        Assert.Equal(11400, Fed(Manager.Payor).StandardDeduction)
+        Assert.True(Fed(Manager.Payor).FederalTax < 6345)
+    End Sub
+
+    <Fact>
+    Public Sub FederalTax_AdjustmentsAndItemizedDeductions()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 100000, 0)
+        SetItem(Manager, DataItems.DataItem.AlimonyPaidPriorMarriage, 10000, 0)
+        Assert.Equal(90000, Manager.Payor.AdjustedGrossIncome)
+        ' Charity above the standard deduction is itemized instead.
+        SetItem(Manager, DataItems.DataItem.CharityContributions, 9000, 0)
+        Assert.Equal(9000, Fed(Manager.Payor).AppliedDeductions)
+    End Sub
+
+    <Fact>
+    Public Sub StateTax_NJBracketsAfterExemption_OtherStateDiffers()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 50000)
+        Assert.Equal(1000, State(Manager.Payor).StateExemptions)
+        Assert.Equal(49000, State(Manager.Payor).StateTaxableIncome)
+        Assert.Equal(1215, State(Manager.Payor).StateTax)
+        Manager.ReceiverStateID = "NY"
+        Assert.NotEqual(State(Manager.Payor).StateTax, State(Manager.Receiver).StateTax)
+    End Sub
+
+    <Fact>
+    Public Sub DisposableIncome_IsGrossIncomeLessAllTaxes_NonTaxableIncomeCounts()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 0)
+        Assert.Equal(50000 - 6345 - 1215 - 3825, Manager.Payor.DisposalIncome)
+        SetItem(Manager, DataItems.DataItem.NonTaxableIncome, 5000, 0)
+        Assert.Equal(55000 - 6345 - 1215 - 3825, Manager.Payor.DisposalIncome)
+    End Sub
+End Class
