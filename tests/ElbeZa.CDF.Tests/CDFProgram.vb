@@ -36,3 +36,21 @@ Public Module CDFProgram
         Return CDbl(Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)(Column))
     End Function
 End Module
+
+''' <summary>A case file under the temp folder, and its plain XML as the key opens it.</summary>
+Public Module CaseFiles
+    Public Function TempCaseFile() As String
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "cdf-tests-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        Return IO.Path.Combine(Folder, "case.cis")
+    End Function
+
+    Public Function ReadPlain(ByVal FileName As String) As Xml.XmlDocument
+        Dim Copy As String = FileName & ".plain"
+        IO.File.Copy(FileName, Copy, True)
+        Call New ElbeZa.FileSecurity.Security().secureRead(Copy, "<SECURE_KEY>")
+        Dim Doc As New Xml.XmlDocument
+        Doc.Load(Copy)
+        Return Doc
+    End Function
+End Module
