@@ -54,3 +54,17 @@ Public Module CaseFiles
         Return Doc
     End Function
 End Module
+
+''' <summary>The tables a CDF report shows, and the buttons of the screens.</summary>
+Public Module Screens
+    Public Function ReportTables(ByVal Viewer As ElbeZa.CDF.ReportViewer.ReportViewer) As List(Of DataTable)
+        Dim Inner As Microsoft.Reporting.WinForms.ReportViewer = Viewer.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer)().Single
+        Return Inner.LocalReport.DataSources.Select(Function(d) CType(d.Value, DataTable)).ToList
+    End Function
+
+    ''' <summary>Clicks a button a screen keeps in a WithEvents field of its own.</summary>
+    Public Sub Click(ByVal Screen As Object, ByVal Field As String)
+        Dim Info As Reflection.PropertyInfo = Screen.GetType.GetProperty(Field, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        CType(Info.GetValue(Screen, Nothing), Button).PerformClick()
+    End Sub
+End Module

@@ -1,0 +1,116 @@
+Imports ElbeZa.CDF.GUI.Controls
+
+
+''' <summary>Alimony vs CS reports: tax analysis, the five-case scenarios, the trade-off, NJ child support.</summary>
+Public Class ReportTests
+
+    ''' <summary>Payor 100,000 and receiver 30,000 of wages, two young children.</summary>
+    Private Shared Function CaseWithChildren() As CaseManager
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 100000, 30000)
+        Manager.NumChildrenBelow12 = 2
+        Return Manager
+    End Function
+
+    Private Shared Function Items45And60(ByVal Manager As CaseManager) As Double()
+        Return {ItemValue(Manager, DataItems.DataItem.AlimonyPaidPriorMarriage, "PayorValue"), ItemValue(Manager, DataItems.DataItem.AlimonyPaidPriorMarriage, "ReceiverValue"),
+                ItemValue(Manager, DataItems.DataItem.NonTaxableIncome, "PayorValue"), ItemValue(Manager, DataItems.DataItem.NonTaxableIncome, "ReceiverValue")}
+    End Function
+
+    <Fact>
+    Public Sub TaxAnalysis_ReportShowsTheCaseFigures()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 0)
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.LoadTaxAnalysisSummaryReport()
+        Dim Tables As List(Of DataTable) = ReportTables(Viewer)
+        Assert.Equal("Test Preparer", Tables(0).Rows(0)("Preparer"))
+        Dim FedTax As DataRow = Tables.SelectMany(Function(t) t.Rows.Cast(Of DataRow)).First(Function(r) r.Table.Columns.Contains("Description") AndAlso CStr(r("Description")) = "Federal Tax (pre AMT)")
+        Assert.Equal(6345.0, CDbl(FedTax("PayorValue")))
+        Viewer.ClearReport()
+        Assert.Empty(ReportTables(Viewer))
+    End Sub
+
+    <Fact>
+    Public Sub Scenarios_AutoCalculatedChildSupport_FiveCaseReport_CaseUnchanged()
+        Dim Manager As CaseManager = CaseWithChildren()
+        Dim Before() As Double = Items45And60(Manager)
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Grid.RefreshControl()
+        Dim Alimony As DataRow = Manager.AlimonyChildPaymentBO.GetRow(CDFEnum.AliCSPaymentParamType.AlimonyParam)
+        Alimony("PaymentFrequencyID") = CDFEnum.PaymentFrequency.Yearly
+        For i As Integer = 1 To 5
+            Alimony("Case" & i) = (i - 1) * 10000
+        Next
+        Click(Grid, "TSCalcSC")
+        Dim CS As AliCSPaymentReport.PaymentCase = Grid.ChildSupportData
+        Assert.Equal(CDFEnum.PaymentFrequency.Yearly, CS.Frequency)
+        Assert.True(CS.Value(0) > 0)
+        ' More alimony from the payor leaves less income to share: child support falls.
+        Assert.True(CS.Value(4) < CS.Value(0))
+        Assert.Equal(Before, Items45And60(Manager))
+
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.AlimonyChildPayCaseReport(CS, Grid.AlimonyData, CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim Main As DataTable = ReportTables(Viewer)(1)
+        Assert.Equal(CDFEnum.AlimonyChildSupportPaymentReportCaption, ReportTables(Viewer)(0).Rows(0).ItemArray.OfType(Of String).First(Function(s) s = CDFEnum.AlimonyChildSupportPaymentReportCaption))
+        Assert.NotEmpty(Main.Rows)
+        Assert.Equal(Before, Items45And60(Manager))
+    End Sub
+
+    <Fact>
+    Public Sub ReceiverBudget_ScenarioConvergesOnTheBudget()
+        Dim Manager As CaseManager = CaseWithChildren()
+        Dim Before() As Double = Items45And60(Manager)
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.RALVsCSReport)
+        Grid.RefreshControl()
+        Dim Budget As DataRow = Manager.ReceiverAlimonyBudgetBO.GetRow(CDFEnum.AliCSPaymentParamType.AlimonyParam)
+        Budget("PaymentFrequencyID") = CDFEnum.PaymentFrequency.Yearly
+        For i As Integer = 1 To 5
+            Budget("Case" & i) = 40000 + i * 5000
+        Next
+        Click(Grid, "TSCalcSC")
+        Dim CS As AliCSPaymentReport.PaymentCase = Grid.ChildSupportData
+        Assert.True(CS.Value(0) > 0)
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.AlimonyChildPayCaseReport(CS, Grid.AlimonyData, CDFEnum.AliVsCSReport.Ali_Rec_PaySummary)
+        Assert.NotEmpty(ReportTables(Viewer)(1).Rows)
+        Assert.Equal(Before, Items45And60(Manager))
+    End Sub
+
+    <Fact>
+    Public Sub TradeOff_AutoCalculatedChildSupport_StepsTable()
+        Dim Manager As CaseManager = CaseWithChildren()
+        Dim Before() As Double = Items45And60(Manager)
+        Dim Grid As New ucAlimonyChildSupportTradeoffParamGrid
+        Grid.RefreshControl()
+        With Manager.AlimonyChildTradeoffBO
+            .AlimonyPayFrequencyID = CDFEnum.PaymentFrequency.Yearly
+            .AlimonyAmt = 10000
+            Click(Grid, "btnAutoCalcCS")
+            Assert.Equal(CInt(CDFEnum.PaymentFrequency.Yearly), .ChildSupportPayFrequencyID)
+            Assert.True(.ChildSupportAmt > 0)
+            Assert.Equal(Before, Items45And60(Manager))
+            .AnalysisSteps = 5
+            .FixedChildSupportFlag = True
+            .AlimonyFromAmt = 0
+            .AlimonyToAmt = 25000
+            Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+            Viewer.AliCSTradeoffReport(Grid.ChildSupportData, Grid.AlimonyData, .AnalysisSteps, .FixedChildSupportFlag, .AlimonyFromAmt, .AlimonyToAmt)
+            Assert.Equal(6, ReportTables(Viewer)(1).Rows.Count)
+        End With
+        Assert.Equal(Before, Items45And60(Manager))
+    End Sub
+
+    <Fact>
+    Public Sub ChildSupport_NoChildrenOrOverTheTable()
+        Dim Manager As CaseManager = NewCase()
+        Dim Warn As String = ""
+        Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Function() Manager.ChildSupportCalculatorBO.GetChildSupportAmount(CDFEnum.PaymentFrequency.Yearly, 0, CDFEnum.PartyType.Payor, Warn))
+        Assert.Equal("Please enter number of children in Case Information.", ex.Message)
+        Manager.NumChildrenBelow12 = 1
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 400000, 0)
+        Assert.Equal(0, Manager.ChildSupportCalculatorBO.GetChildSupportAmount(CDFEnum.PaymentFrequency.Yearly, 0, CDFEnum.PartyType.Payor, Warn))
+        Assert.Contains("$3600/week", Warn)
+    End Sub
+End Class
