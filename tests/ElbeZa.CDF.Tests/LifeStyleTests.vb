@@ -1,0 +1,45 @@
+''' <summary>Life Style Analysis: accounts, statements, transactions, their summary and reports.</summary>
+Public Class LifeStyleTests
+
+    <Fact>
+    Public Sub Accounts_AddEditRemove_EmptyOrDuplicateNameRefused()
+        Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
+        Dim Bank As String = LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString
+        Lsa.AddAccountName(Bank, "First Bank")
+        Assert.Throws(Of Exception)(Sub() Lsa.AddAccountName(Bank, "First Bank"))
+        Assert.Throws(Of Exception)(Sub() Lsa.AddAccountName(Bank, "  "))
+        Dim ID As Guid = CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid)
+        Lsa.EditAccountName(ID, "Second Bank")
+        Assert.Equal(1, Lsa.GetAccountView(Bank).Count)
+        Assert.Equal("Second Bank", Lsa.GetAccountView(Bank)(0)(LifeStyleAnalyzer.colDescription))
+        Lsa.DeleteAccountName(ID)
+        Assert.Equal(0, Lsa.GetAccountView(Bank).Count)
+    End Sub
+
+    <Fact>
+    Public Sub StatementsAndTransactions_SummaryAndReports()
+        Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
+        Dim Bank As String = LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString
+        Lsa.AddAccountName(Bank, "First Bank")
+        Dim Account As Guid = CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid)
+        Lsa.AddStatement(Account, #1/31/2010#, 1000, 500)
+        Assert.Throws(Of Exception)(Sub() Lsa.AddStatement(Account, #1/31/2010#, 0, 0))
+        Dim Statement As Guid = CType(Lsa.Statement.Rows(0)(LifeStyleAnalyzer.colStatementID), Guid)
+        Lsa.AddTransaction(Statement, #1/5/2010#, "Grocer", 300, "1", CDFEnum.TransType.Expense, False, "")
+        Lsa.AddTransaction(Statement, #1/9/2010#, "Grocer", 200, "1", CDFEnum.TransType.Expense, False, "")
+        Assert.Equal(2, Lsa.GetTransactionView(Statement.ToString).Count)
+        ' The summary's second row holds the expenses of the bank accounts.
+        Dim Expenses As Func(Of Double) = Function() CDbl(Lsa.GetSummaryView().Cast(Of DataRowView).Single(Function(r) CInt(r(LifeStyleAnalyzer.colSummaryID)) = 2)(LifeStyleAnalyzer.colSIBankTotal))
+        Assert.Equal(500.0, Expenses())
+        Dim Second As Guid = CType(Lsa.Transaction.Rows(1)(LifeStyleAnalyzer.colTransID), Guid)
+        Lsa.DeleteTransaction(Second)
+        Assert.Equal(1, Lsa.GetTransactionView(Statement.ToString).Count)
+        Assert.Equal(300.0, Expenses())
+
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.LoadLSPrintStatReport(Account, Statement, "First Bank", Bank)
+        Assert.Contains(ReportTables(Viewer).SelectMany(Function(t) t.Rows.Cast(Of DataRow)), Function(r) r.ItemArray.Contains("Grocer"))
+        Viewer.LoadLSAnalysisReport(#1/1/2010#, #12/31/2010#)
+        Assert.NotEmpty(ReportTables(Viewer)(0).Rows)
+    End Sub
+End Class
