@@ -24,7 +24,7 @@ Public Class ReportTests
         Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
         Viewer.LoadTaxAnalysisSummaryReport()
         Dim Tables As List(Of DataTable) = ReportTables(Viewer)
-        Assert.Equal("Test Preparer", Tables(0).Rows(0)("Preparer"))
+        Assert.Equal(Manager.DefaultSettingsBO.Preparer, Tables(0).Rows(0)("Preparer"))
         Dim FedTax As DataRow = Tables.SelectMany(Function(t) t.Rows.Cast(Of DataRow)).First(Function(r) r.Table.Columns.Contains("Description") AndAlso CStr(r("Description")) = "Federal Tax (pre AMT)")
         Assert.Equal(6345.0, CDbl(FedTax("PayorValue")))
         Viewer.ClearReport()

@@ -8,7 +8,9 @@ Public Class StartTests
         Dim Data As IDataProvider = Provider()
         Assert.Equal(310, Data.GetDbVersion)
         Assert.False(Data.IsAppActive)
-        Dim Manager As CaseManager = Data.CaseManager
+        Assert.StartsWith("Divorce Financials (", ElbeZa.Registrar.Instance().Shell.ContainerForm.Text)
+        ' Other tests change the one case of the run; a new case is the one of the first screen.
+        Dim Manager As CaseManager = NewCase()
         Assert.Equal("2010", Manager.CaseYearID)
         Assert.Equal("NJ", Manager.PayorStateID)
         Assert.Equal("NJ", Manager.ReceiverStateID)
