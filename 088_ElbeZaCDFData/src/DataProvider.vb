@@ -129,7 +129,7 @@ Public Class DataProvider
     End Function
 
     Function GetTitleList() As DataTable Implements IDataProvider.GetTitleList
-        Return MakeList("TID", CDFEnum.ALPartyType.H, "Payor", CDFEnum.ALPartyType.W, "Receiver", CDFEnum.ALPartyType.J, "Joint")
+        Return MakeList("TID", CDFEnum.ALPartyType.None, "", CDFEnum.ALPartyType.H, "Payor", CDFEnum.ALPartyType.W, "Receiver", CDFEnum.ALPartyType.J, "Joint")
     End Function
 
     Function GetDistributionTypeList() As DataTable Implements IDataProvider.GetDistributionTypeList
