@@ -100,9 +100,10 @@ Dim Dt_ As Date
 Dim Writer_ As XmlTextWriter = Manager_.DataKeeper.TextWriter()
 
 Writer_.WriteStartElement(NodeNameStr_)
-Writer_.WriteAttributeString(CDFEnum.ALExportCol.GroupID.ToString, row("GroupID").ToString)
+Writer_.WriteAttributeString(CDFEnum.ALExportCol.AssetGroupID.ToString, row("GroupID").ToString)
 Writer_.WriteAttributeString(CDFEnum.ALExportCol.Description.ToString, row("Description").ToString)
-Writer_.WriteAttributeString(CDFEnum.ALExportCol.TitleID.ToString, row("TitleID").ToString)
+Writer_.WriteAttributeString(CDFEnum.ALExportCol.OwnerID.ToString, row("TitleID").ToString)
+Writer_.WriteAttributeString(CDFEnum.ALExportCol.StatusID.ToString, "")
 Writer_.WriteAttributeString(CDFEnum.ALExportCol.Exempt.ToString, row("Exempt").ToString)
 ' Amounts are written with two decimals, so 1234.567 becomes "1234.57".
 Writer_.WriteAttributeString(CDFEnum.ALExportCol.CurrentValue.ToString, Format(row("CurrentValue"), "0.00"))
@@ -110,13 +111,13 @@ Writer_.WriteAttributeString(CDFEnum.ALExportCol.CurrentValue.ToString, Format(r
 Writer_.WriteAttributeString(CDFEnum.ALExportCol.TotalOwed.ToString, CType(0, String))
 
 ' A missing date is still written, as an empty attribute, so every element carries
-' EvalDate.
+' EvaluationDate.
 If row.IsNull("EvalDate") = True Then
-	Writer_.WriteAttributeString(CDFEnum.ALExportCol.EvalDate.ToString, "")
+	Writer_.WriteAttributeString(CDFEnum.ALExportCol.EvaluationDate.ToString, "")
 Else
 	Dt_ = CDate(row("EvalDate").ToString)
 	' The short date text follows the current culture.
-	Writer_.WriteAttributeString(CDFEnum.ALExportCol.EvalDate.ToString, Dt_.ToShortDateString)
+	Writer_.WriteAttributeString(CDFEnum.ALExportCol.EvaluationDate.ToString, Dt_.ToShortDateString)
 End If
 
 Writer_.WriteAttributeString(CDFEnum.ALExportCol.AmtSubToDis.ToString, Format(row("AmtSubjectToDisburse"), "0.00"))

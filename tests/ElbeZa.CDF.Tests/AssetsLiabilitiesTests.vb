@@ -67,7 +67,7 @@ Public Class AssetsLiabilitiesTests
         Assert.Equal("1000", Wages.Attributes("NCP").Value)
         Dim House As Xml.XmlNode = Doc.SelectSingleNode("//ExportAL/assets/*[@Description='House']")
         Assert.Equal("300000.00", House.Attributes(CDFEnum.ALExportCol.CurrentValue.ToString).Value)
-        Assert.Equal(CInt(CDFEnum.AssetGroup.RealProperty).ToString, House.Attributes(CDFEnum.ALExportCol.GroupID.ToString).Value)
+        Assert.Equal(CInt(CDFEnum.AssetGroup.RealProperty).ToString, House.Attributes(CDFEnum.ALExportCol.AssetGroupID.ToString).Value)
         Assert.NotNull(Doc.SelectSingleNode("//ExportExpenses"))
     End Sub
 End Class
