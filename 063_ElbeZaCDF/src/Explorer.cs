@@ -95,7 +95,7 @@ namespace ElbeZa.CDF
 					{
 						menu_.AddSubMenu(
 										"View", Childs[i].ID, 
-										Childs[i].Name, 
+										Childs[i].Name.Replace("&", "&&"), 
 										Childs[i].ImageId, 
 										false, 
 										Childs[i].ShortCut, 
@@ -147,7 +147,8 @@ namespace ElbeZa.CDF
 			// find its group by key.
 			group.Key = pin.ID;
 	
-			group.Text = pin.Name;
+			// "&" marks a mnemonic in a caption; doubled, it shows (Assets & Liabilities).
+			group.Text = pin.Name.Replace("&", "&&");
 				
 			group.Container = cont;
 			group.Settings.AppearancesSmall.HeaderAppearance.Image = Registrar.Instance().GetImage(pin.ImageId);

@@ -107,7 +107,8 @@ namespace ElbeZa.CDF
                         // The tab key is the child's ID. Explorer selection messages find tabs by
                         // this key, and line 102 uses it to reach the page.
                         tab.Key = p.ID;
-                        tab.Text = p.Name;
+                        // "&" marks a mnemonic in a caption; doubled, it shows (Assets & Liabilities).
+                        tab.Text = p.Name.Replace("&", "&&");
                         tab.Tag = p;
                         container_.Tabs.Add(tab);
 
