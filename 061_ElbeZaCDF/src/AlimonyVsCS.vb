@@ -363,6 +363,8 @@ Public Class AlimonyVsCS
             .ImageAlign = ContentAlignment.MiddleLeft
             .Image = Registrar.Instance.GetImage("imgReports")
             .TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+            ' Under Mono an AutoSize button in a tool strip host keeps its default width.
+            .Size = .PreferredSize
         End With
         Dim cHost As New Windows.Forms.ToolStripControlHost(btnShowReport)
         cHost.AutoSize = True

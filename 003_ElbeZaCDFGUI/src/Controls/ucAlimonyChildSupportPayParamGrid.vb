@@ -94,6 +94,8 @@ Namespace Controls
                 ' Alpha 0 makes the button fully transparent, so the toolbar background shows
                 ' through.
                 .BackColor = Color.FromArgb(0, 255, 0, 0)
+                ' Under Mono an AutoSize button in a tool strip host keeps its default width.
+                .Size = .PreferredSize
             End With
             ' A ToolStrip only holds ToolStripItems, so the Button is wrapped in a host item.
             Dim Button As New ToolStripControlHost(TSCalcSC)
