@@ -176,6 +176,9 @@ Public Class AttorneyInfo
                     With New DefaultSettings
                         Result = .FooterFileName
                     End With
+                Case "Notes_Label", "OtherAttNOtes"
+                    ' Blank notes print nothing; the label names the screen the notes are kept on.
+                    Result = If(Notes.Trim.Length = 0, "", If(FieldName = "Notes_Label", "Your Firm", "Opposing Attorney") & vbCrLf & Notes.Trim)
                 Case Else
                     Result = GetBaseFieldData(FieldName)
             End Select

@@ -126,6 +126,9 @@ Public Class AppTests
         App.Manager.PrintBO.ChildSupportWS = True
         App.Manager.PrintBO.SupportWSAlerts = True
         App.Manager.PrintBO.TimeLog = True
+        App.Manager.PrintBO.InternalCaseNotes = True
+        App.Manager.AttorneyInfoBO.Notes = "Firm note"
+        App.Manager.OtherAttorneyBO.Notes = "Opposing note"
         Dim Preview As New ElbeZa.SupportAZ.Print.ucTextControl(App.Manager, App.Manager.PrintBO)
         Dim Shown As New ElbeZa.SupportAZ.Print.frmTextControl(Preview, App.Manager)
         Shown.Show()
@@ -136,6 +139,8 @@ Public Class AppTests
         Assert.Contains(Format(ws.WSCommon.CombindBasicSupportAmt, "$#,##0"), Text)
         Assert.Contains(Format(ws.Husband.GuidLineSupportAmt, "$#,##0"), Text)
         Assert.Contains("Support Worksheet Alerts", Text)
+        Assert.Contains("Firm note", Text)
+        Assert.Contains("Opposing note", Text)
         App.Manager.PrintBO.ChildSupportWS = False
         App.Manager.PrintBO.SupportWSAlerts = False
     End Sub
