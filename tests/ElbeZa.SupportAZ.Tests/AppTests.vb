@@ -168,6 +168,28 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub TimeLog_DeleteButton_RemovesTheEntryOfItsRow()
+        For Each Text As String In New String() {"first", "second"}
+            App.Manager.TimerBO.AddNew()("Description") = Text
+        Next
+        Using Log As New ElbeZa.SupportAZ.GUI.Forms.frmTimer
+            Log.Show()
+            Dim Grid As DataGridView = AllControls(Log).OfType(Of DataGridView).First()
+            Dim Row As Integer = Enumerable.Range(0, Grid.Rows.Count).First(Function(i) CStr(Grid.Rows(i).Cells("Description").Value) = "second")
+            ' A click on the row's delete button: the cell becomes current, then its button is pressed.
+            Grid.CurrentCell = Grid.Rows(Row).Cells("Delete")
+            Using Catcher As New DialogCatcher(DialogResult.Yes)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns("Delete").Index, Row)})
+                Assert.Equal(New String() {"Delete: Delete selected record. Continue?"}, Catcher.Shown.ToArray)
+            End Using
+        End Using
+        Dim Left As List(Of String) = App.Manager.TimerBO.GetDataView().Cast(Of DataRowView).Select(Function(r) CStr(r("Description"))).ToList
+        Assert.Contains("first", Left)
+        Assert.DoesNotContain("second", Left)
+    End Sub
+
+    <Fact>
     Public Sub Help_MissingFilesAreReported_UpdateNeedsConfirmation_About()
         Dim Shown() As String = App.Click("PDFUsersManual", DialogResult.OK)
         Assert.Single(Shown)
