@@ -144,6 +144,8 @@ Partial Public Class ucAssetDebt
         Else
             AssetDebtDataBinder_.DataSource = CaseManager_.AssetDebt.Debts.GetDataView(CType(Group_, Common.DebtGroup))
         End If
+        ' Mono's BindingSource clears the view's group filter as it takes the view, so it gets the filter too.
+        AssetDebtDataBinder_.Filter = "GroupID = " & Group_
 
         ' Setting the data source makes the grid raise InitializeLayout. Its drop-down lists
         ' read moDataProvider_, so the provider must be assigned above before this line runs.

@@ -190,6 +190,43 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub AssetsGrids_AddNewAndDelete_InTheirOwnGroup()
+        Dim Assets As Asset = App.Manager.AssetDebt.Assets
+        Dim Others As Integer = Assets.GetDataView(AssetGroup.StockBond).Count
+        Using Host As New Form
+            Dim Page As New ucAssets()
+            Host.Controls.Add(Page)
+            Host.Show()
+            Page.RefreshControl()
+            System.Windows.Forms.Application.DoEvents()
+            Dim Banks As ucAssetDebt = AllControls(Page).OfType(Of ucAssetDebt).First(Function(c) AllControls(c).OfType(Of ToolStrip).First().Items(0).Text.StartsWith("1."))
+            Dim Grid As DataGridView = AllControls(Banks).OfType(Of DataGridView).First()
+            Dim Count As Integer = Assets.GetDataView(AssetGroup.BankCD).Count
+            Assert.Equal(Count, Grid.Rows.Count)
+            ' Mono's PerformClick raises no ItemClicked: the tool strip is told of the click.
+            Dim Strip As ToolStrip = AllControls(Banks).OfType(Of ToolStrip).First()
+            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Strip, {New ToolStripItemClickedEventArgs(Strip.Items("Add"))})
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(Count + 1, Assets.GetDataView(AssetGroup.BankCD).Count)
+            Assert.Equal(Count + 1, Grid.Rows.Count)
+            Dim Bank As DataView = Assets.GetDataView(AssetGroup.BankCD)
+            Bank(0)("Description") = "Bank A"
+            Bank(1)("Description") = "Bank B"
+            Dim Row As Integer = Enumerable.Range(0, Grid.Rows.Count).First(Function(i) CStr(Grid.Rows(i).Cells("Description").Value) = "Bank B")
+            Grid.CurrentCell = Grid.Rows(Row).Cells("Delete")
+            Using Catcher As New DialogCatcher(DialogResult.Yes)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns("Delete").Index, Row)})
+                Assert.Equal(New String() {"Delete: Delete selected record. Continue?"}, Catcher.Shown.ToArray)
+            End Using
+        End Using
+        Dim Left As List(Of String) = Assets.GetDataView(AssetGroup.BankCD).Cast(Of DataRowView).Select(Function(r) CStr(r("Description"))).ToList
+        Assert.Contains("Bank A", Left)
+        Assert.DoesNotContain("Bank B", Left)
+        Assert.Equal(Others, Assets.GetDataView(AssetGroup.StockBond).Count)
+    End Sub
+
+    <Fact>
     Public Sub Help_MissingFilesAreReported_UpdateNeedsConfirmation_About()
         Dim Shown() As String = App.Click("PDFUsersManual", DialogResult.OK)
         Assert.Single(Shown)
