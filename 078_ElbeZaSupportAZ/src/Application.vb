@@ -301,11 +301,11 @@ Partial Public Class Application
     ''' <summary>
     ''' Keeps a most-recent-first list of at most 4 entries. Example with A,B,C,D (A newest):
     ''' opening E drops the last entry, giving E,A,B,C. Reopening C moves it up, giving C,A,B,D.
-    ''' With fewer than 4 entries the name is inserted at the top without looking for an
-    ''' existing entry. The list is saved after every change.
+    ''' With fewer than 4 entries a new name is inserted at the top. The list is saved after
+    ''' every change.
     ''' </summary>
     Private Sub UpdateRecentFileList(ByVal CurrentFileName As String)
-        If FileListTool_.ListToolItems.Count < 4 Then
+        If FileListTool_.ListToolItems.Count < 4 AndAlso FileListTool_.ListToolItems.IndexOf(CurrentFileName) = -1 Then
             FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
         Else
             Dim FileListToolItem As Infragistics.Win.UltraWinToolbars.ListToolItem = Nothing

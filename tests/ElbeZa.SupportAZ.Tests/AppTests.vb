@@ -78,6 +78,7 @@ Public Class AppTests
         Recent.DropDownItems(Files(0)).PerformClick()
         Assert.Equal("R-1", App.Manager.GeneralInfoBO.CaseNo)
         Assert.Contains(Files(0), App.Form.Text)
+        Assert.Equal(New String() {Files(0), Other}, New DefaultSettings().GetRecentFileList())
         ' With four entries, the one opened moves to the top and the list stays four long.
         Recent.ListToolItems.Clear()
         For i As Integer = 0 To 3
