@@ -403,6 +403,8 @@ namespace TXTextControl
                     i = some ? Math.Max(0, ps.FromPage - 1) : 0;
                     last = some && ps.ToPage > 0 ? Math.Min(pages.Count, ps.ToPage) : pages.Count;
                 }
+                // The page is drawn in page coordinates, whatever a PrintPage handler before this one turned.
+                e.Graphics.ResetTransform();
                 DrawPage(e.Graphics, e.MarginBounds, pages[i], i + 1, pages.Count);
                 i++;
                 e.HasMorePages = i < last;
