@@ -146,7 +146,7 @@ Public Module Common
 
     Public Enum DebtGroup
         HomeDebt = 1
-        Debts = 2
+        Debts = 1
     End Enum
 
     Public Enum ALPartyType

@@ -349,7 +349,7 @@ Public Class AppTests
             Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
             Assert.Equal(DialogResult.OK, Dialog.DialogResult)
         End Using
-        Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView().Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
+        Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView(DebtGroup.Debts).Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
     End Sub
     <Fact>
     Public Sub ParentingDaysButton_OvernightCalculator_OtherParentGetsTheRest()

@@ -269,6 +269,8 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (Column.property_ == null) return unboundValue_;
                 if (Row.ListObject == null) return null;
+                // A row taken out of its table keeps no values until the grid rebinds.
+                if (Row.ListObject is System.Data.DataRowView v && v.Row.RowState == System.Data.DataRowState.Detached && !v.Row.HasVersion(System.Data.DataRowVersion.Proposed)) return null;
                 return Column.property_.GetValue(Row.ListObject);
             }
             set { SetValue(value, false); }
