@@ -129,4 +129,21 @@ Public Class S1099Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExemptionFormWithAnAssuranceMissingAsksForA1099S()
+        Using t As New HudTestCase, answers As New Dialogs
+            Dim s1099 As BO._1099s = NewCase(t, Services.NewTaxID())
+            Dim host As New Form
+            Dim sellers As New ucSellersList(t.Manager.PurchaseBO)
+            host.Controls.Add(sellers)
+            host.Show()
+            Dim items As ToolStripItemCollection = Dialogs.AllControls(sellers).OfType(Of ToolStrip)().First().Items
+            answers.Enqueue(New Action(Of Form)(Sub(f) Dialogs.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()))
+            Dialogs.ClickItem(items("PrintException"))
+            Assert.Contains("Seller Assurances", answers.Seen(0))
+            Assert.Contains("you are required to file 1099-S return", answers.Text)
+            host.Close()
+        End Using
+    End Sub
+
 End Class
