@@ -97,8 +97,8 @@ CREATE TABLE MasterTaskList (
     Status bit, DueDate datetime, Notes ntext, SortID int,
     insUser nvarchar(50), insDate datetime, updUser nvarchar(50), updDate datetime
 );
-INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0001-4000-8000-000000000001', 'Order title search', 'Paralegal', 3, 1, 0, NULL, '', 1, 'setup', '2026-01-01', 'setup', '2026-01-01');
-INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0002-4000-8000-000000000002', 'Review contract of sale', 'Attorney', 2, 1, 0, NULL, '', 2, 'setup', '2026-01-01', 'setup', '2026-01-01');
-INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0003-4000-8000-000000000003', 'Schedule closing', 'Paralegal', 1, 1, 0, NULL, '', 3, 'setup', '2026-01-01', 'setup', '2026-01-01');
-INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0004-4000-8000-000000000004', 'Order payoff letter', 'Paralegal', 3, 2, 0, NULL, '', 1, 'setup', '2026-01-01', 'setup', '2026-01-01');
-INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0005-4000-8000-000000000005', 'Review loan commitment', 'Attorney', 2, 2, 0, NULL, '', 2, 'setup', '2026-01-01', 'setup', '2026-01-01');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0001-4000-8000-000000000001', 'Order title search', 'Paralegal', 3, 1, 0, NULL, '', 1, 'setup', '2026-01-01 00:00:00', 'setup', '2026-01-01 00:00:00');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0002-4000-8000-000000000002', 'Review contract of sale', 'Attorney', 2, 1, 0, NULL, '', 2, 'setup', '2026-01-01 00:00:00', 'setup', '2026-01-01 00:00:00');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0003-4000-8000-000000000003', 'Schedule closing', 'Paralegal', 1, 1, 0, NULL, '', 3, 'setup', '2026-01-01 00:00:00', 'setup', '2026-01-01 00:00:00');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0004-4000-8000-000000000004', 'Order payoff letter', 'Paralegal', 3, 2, 0, NULL, '', 1, 'setup', '2026-01-01 00:00:00', 'setup', '2026-01-01 00:00:00');
+INSERT INTO MasterTaskList VALUES ('b2c3d4e5-0005-4000-8000-000000000005', 'Review loan commitment', 'Attorney', 2, 2, 0, NULL, '', 2, 'setup', '2026-01-01 00:00:00', 'setup', '2026-01-01 00:00:00');

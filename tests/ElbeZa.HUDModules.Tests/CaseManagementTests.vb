@@ -116,4 +116,30 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MasterTasksAddedAndRemovedAreSavedAndNewFilesGetThem()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim host As New Form
+            Dim tasks As New MasterTaskListGrid
+            host.Controls.Add(tasks)
+            host.Show()
+            tasks.SetGridFilter(Constants.CaseType.HUD)
+            Dim items As ToolStripItemCollection = All(tasks).OfType(Of ToolStrip)().First().Items
+            Dialogs.ClickItem(items("Add"))
+            Dialogs.ClickItem(items("Add"))
+            tasks.SaveData()
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Assert.Equal(5, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(items("Remove"))
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Assert.Equal(4, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+            t.Manager.CreateNew(Constants.FileType.Refinance)
+            Assert.Equal(2, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+            host.Close()
+        End Using
+    End Sub
+
 End Class
