@@ -429,7 +429,7 @@ Public Class CaseLogGrid
     End Function
 
     Private Sub ClearSearchControls()
-        With ToolStripSrchCombo
+        With ToolStripSrchCombo.ComboBox
             .SelectedIndex = -1
             .SelectedIndex = -1
         End With
@@ -659,7 +659,7 @@ Public Class CaseLogGrid
         col.Hidden = False
         col.CellClickAction = CellClickAction.CellSelect
 
-        ToolStripSrchCombo.SelectedIndex = -1
+        ToolStripSrchCombo.ComboBox.SelectedIndex = -1
         ToolStripSrchText.Text = ""
 
     End Sub

@@ -142,4 +142,45 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CaseLogListsSavedFilesFindsClearsAndRemoves()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim log As BO.CaseLog = t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All)
+            log.AddEdit(Path.Combine(t.Folder, "Smith.hud"), Constants.CaseType.HUD, "John Smith", "", "Ann Seller", "", "me", "F-1", "", "", "", "Newark", "NJ", "")
+            log.AddEdit(Path.Combine(t.Folder, "Jones.ref"), Constants.CaseType.REF, "Bob Jones", "", "", "", "me", "F-2", "", "", "", "Trenton", "NJ", "")
+
+            Dim host As New Form
+            Dim grid As New CaseLogGrid
+            host.Controls.Add(grid)
+            host.Show()
+            Dim cases As Infragistics.Win.UltraWinGrid.UltraGrid = All(Dialogs.Find(Of Panel)(grid, "pnlCaseLog_")).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First()
+            Dim rows = Function()
+                           Application.DoEvents()
+                           Return cases.Rows.Count
+                       End Function
+            grid.SetGridFilter(0)
+            Assert.Equal(2, rows())
+            grid.SetGridFilter(Constants.CaseType.REF)
+            Assert.Equal(1, rows())
+            grid.SetGridFilter(0)
+
+            Dim strip As ToolStrip = All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find"))
+            Dim search As ToolStripItem() = strip.Items.Cast(Of ToolStripItem)().Where(Function(i) TypeOf i Is ToolStripControlHost).ToArray()
+            CType(search(0), ToolStripComboBox).SelectedIndex = 1
+            CType(search(1), ToolStripComboBox).SelectedItem = "LIKE"
+            CType(search(2), ToolStripTextBox).Text = "Smith"
+            Dialogs.ClickItem(strip.Items("Find"))
+            Assert.Equal(1, rows())
+            Dialogs.ClickItem(strip.Items("Clear"))
+            Assert.Equal(2, rows())
+
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(strip.Items("Remove"))
+            Assert.Equal(1, rows())
+            Assert.Equal(1, t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All).DataTable.Rows.Count)
+            host.Close()
+        End Using
+    End Sub
+
 End Class
