@@ -364,7 +364,7 @@ Public Class DefaultRTSettings
         Try
             If DecryptKey = FilerIdKeySecret Then
                 If IdKey_.Trim.Length > 0 Then
-                    DecIdKey = EncryptDecrypt.Decrypt(IdKey_, "", False)
+                    DecIdKey = EncryptDecrypt.Decrypt(IdKey_, FilerIdKeySecret, False)
                 Else
                     DecIdKey = IdKey_.Trim
                 End If

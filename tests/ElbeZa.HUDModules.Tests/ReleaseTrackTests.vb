@@ -47,6 +47,10 @@ Public Class ReleaseTrackTests
             Assert.Equal("Release Track account created.", rt.FilerBO.CreateAccount("secret1", "secret1"))
 
             rt.SubmitOrder("secret1")
+            Call New BO.DefaultRTSettings().SaveFilerIdKey("<FILER_ID_KEY>", "secret1", True)
+            Dim pwd As New frmFilerPwd(rt, frmFilerPwd.PwdFor.Edit)
+            Assert.Equal("secret1", pwd.FilerPasswrod)
+            Assert.True(pwd.RememberMe)
             Assert.True(rt.IsReleaseTrackSubmitted)
             Assert.StartsWith(rt.OrderInfo.ConfirmationID & "-", rt.TracksList(0).ConfirmationID)
 
