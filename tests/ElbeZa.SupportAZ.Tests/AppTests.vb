@@ -92,6 +92,16 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub Open_ShowsTheOpenDialog_CancelLoadsNothing()
+        App.Manager.GeneralInfoBO.CaseNo = "O-1"
+        Dim Shown() As String = App.Click("Open", DialogResult.No, DialogResult.Cancel)
+        Assert.Equal(2, Shown.Length)
+        Assert.Equal("Save: Do you want to save changes?", Shown(0))
+        Assert.StartsWith("Open", Shown(1))
+        Assert.Equal("EzSupport-AZ (Untitled)", App.Form.Text)
+    End Sub
+
+    <Fact>
     Public Sub Save_InTheDemo_IsRefused()
         Dim FileName As String = CaseFile("demo.cis", "D-1")
         Dim Recent As Infragistics.Win.UltraWinToolbars.ListTool = DirectCast(App.MenuItem("RecentFiles"), Infragistics.Win.UltraWinToolbars.ListTool)
