@@ -80,8 +80,8 @@ Public Class Email
 
 		Text = "As part of collecting information necessary to process your Case Information Statement Form, please follow the following steps:" & vbCrLf & vbCrLf
 
-		Text += "(1) Attached is a Microsoft Word Form (called CISlite) which is used by us to collect initial information from clients.  " & _
-			"CISlite is a long document and will likely require you to gather information from many documents. Review each section carefully " & _
+		Text += "(1) Attached is a Microsoft Word Form (called SupportNYlite) which is used by us to collect initial information from clients.  " & _
+			"SupportNYlite is a long document and will likely require you to gather information from many documents. Review each section carefully " & _
 			"and fill in the information as completely as possible.  Ensure to save the document periodically as sections are completed." & vbCrLf
 
 		Text += "(2) If any section is not clear, please call our office for clarification." & vbCrLf

@@ -64,6 +64,8 @@ namespace Infragistics.Win.UltraWinGrid
             else if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted
                      || e.ListChangedType == ListChangedType.PropertyDescriptorChanged)
             {
+                // the rows' columns are the old schema's: they take no further change of this list
+                Detach();
                 if (Grid != null) Grid.BeginInvokeRebind();
                 return;
             }
