@@ -60,8 +60,9 @@ Public Module modMain
         Ctrl.Location = New Point(x + 155, 12 + Row * 28)
         If Ctrl.Width < 150 OrElse TypeOf Ctrl Is TextBox Then Ctrl.Width = 210
         Dim Prop As String = If(TypeOf Ctrl Is CheckBox, "Checked", If(TypeOf Ctrl Is ComboBox, "SelectedValue", "Text"))
-        Ctrl.DataBindings.Add(Prop, DataSource, Member, False, DataSourceUpdateMode.OnValidation)
+        ' Added first, so a pick list holds its items before the bound value selects one.
         Parent.Controls.Add(Ctrl)
+        Ctrl.DataBindings.Add(Prop, DataSource, Member, False, DataSourceUpdateMode.OnValidation)
         Return Ctrl
     End Function
 
