@@ -13,7 +13,7 @@ Public Class SupportNYLiteReader
     Private CaseManager_ As CaseManager
     Private FileVerBO_ As BaseSupportNYLite
     Private appWord_ As Object
-    Const InvalidVersionMsg As String = "CISlite form version does not match with your CIS software. Call Fabrikam Tech Support department."
+    Const InvalidVersionMsg As String = "SupportNYlite form version does not match with your SupportNY software. Call Fabrikam Tech Support department."
     Const ver100 = "100"
     Private blnQuitWord_ As Boolean
 
