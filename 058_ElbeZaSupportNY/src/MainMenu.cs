@@ -54,6 +54,7 @@ namespace ElbeZa.SupportNY
 				form.Controls.Add(toolStrip_);
 				form.Controls.Add(menuStrip_);
 				form.MainMenuStrip = menuStrip_;
+				form.HelpRequested += form_HelpRequested;
 			}
 			menuStrip_.Visible = toolStrip_.Visible = true;
 			return 0;
@@ -111,6 +112,26 @@ namespace ElbeZa.SupportNY
 		private void strip_ItemClicked(object sender, ToolStripItemClickedEventArgs e)
 		{
 			Raise(e.ClickedItem.Name);
+		}
+
+		/// <summary>Mono turns F1 into a help request, not a shortcut key: the entry of that shortcut is run.</summary>
+		private void form_HelpRequested(object sender, HelpEventArgs e)
+		{
+			ToolStripMenuItem item = FindShortcut(menuStrip_.Items, Keys.F1);
+			if (item == null || !item.Enabled) return;
+			e.Handled = true;
+			item.PerformClick();
+		}
+
+		private static ToolStripMenuItem FindShortcut(ToolStripItemCollection items, Keys keys)
+		{
+			foreach (ToolStripItem entry in items)
+			{
+				ToolStripMenuItem item = entry as ToolStripMenuItem;
+				ToolStripMenuItem found = item == null || item.ShortcutKeys == keys ? item : FindShortcut(item.DropDownItems, keys);
+				if (found != null) return found;
+			}
+			return null;
 		}
 
 		private ToolStripMenuItem NewEntry(string key, string displayText, string imgId)
