@@ -10,6 +10,11 @@ Partial Public Class Application
     ''' </summary>
     Private Sub ExecuteLostFocus()
         Dim FocusedControl As Control = GetFocusedControl(Registrar.Instance.Shell.Host)
+        ' A menu entry clicked on Mono holds the focus itself: the edit is then the form's active control.
+        If FocusedControl Is Nothing Then FocusedControl = Registrar.Instance.Shell.ContainerForm
+        Do While TypeOf FocusedControl Is ContainerControl AndAlso CType(FocusedControl, ContainerControl).ActiveControl IsNot Nothing
+            FocusedControl = CType(FocusedControl, ContainerControl).ActiveControl
+        Loop
         If FocusedControl Is Nothing Then Return
         For Each Bound As Binding In FocusedControl.DataBindings
             Bound.WriteValue()
