@@ -43,4 +43,18 @@ Public Class PrintAndMenuTests
         Menu.DisableMenuItem("Open")
         Assert.False(File.DropDownItems("Open").Enabled)
     End Sub
+
+    ''' <summary>Help > How Do I by F1, which Mono hands to the window as a help request.</summary>
+    <Fact>
+    Public Sub F1_RunsTheEntryOfThatShortcut()
+        Dim Menu As New ElbeZa.SupportNY.MainMenu
+        Menu.InitPlugin(Nothing)
+        Menu.StartPlugin(Nothing)
+        Dim Raised As New List(Of String)
+        AddHandler Menu.OnMenuItemClicked, Sub(sender, key) Raised.Add(key)
+        Menu.AddSubMenu("Help", "How Do I", "&How Do I", "imgHelp", False, Shortcut.F1)
+        Dim Shell As Form = ElbeZa.Registrar.Instance().Shell.ContainerForm
+        GetType(Control).GetMethod("OnHelpRequested", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Shell, {New HelpEventArgs(Point.Empty)})
+        Assert.Equal(New String() {"How Do I"}, Raised.ToArray)
+    End Sub
 End Class

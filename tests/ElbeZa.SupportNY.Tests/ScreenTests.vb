@@ -1,5 +1,6 @@
 Imports System.IO
 Imports ElbeZa.SupportNY.Data
+Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Screens over the case the data provider holds: the provider is started by the Registrar from a
@@ -35,5 +36,61 @@ Public Class ScreenTests
         Assert.Equal("Wallet", Row("Description"))
         Assert.Equal(750L, Manager.AssetsDebts.Assets.TotalCurrentValue)
         Dialog.Close()
+    End Sub
+
+    ''' <summary>A page as the program shows it: on a form with a window.</summary>
+    Private Shared Function Shown(ByVal Page As Control) As Control
+        Dim Host As New Form
+        Host.Controls.Add(Page)
+        Host.Show()
+        Return Page
+    End Function
+
+    ''' <summary>An EN button: the note is kept with the case, shown again, and Clear with Save drops it.</summary>
+    <Fact>
+    Public Sub EndNoteDialog_KeepsTheNoteWithTheCase()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Dialog As New ElbeZa.SupportNY.GUI.frmEndNote
+        Dialog.init("Fin.HomeExp.Rent.EN")
+        Dialog.Show()
+        Assert.Equal("Add Endnote", Dialog.Text)
+        Dialog.Controls.Find("txtEndNote", True)(0).Text = "paid by husband"
+        CType(Dialog.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        Assert.Equal("paid by husband", Manager.EndNotes.GetNote("Fin.HomeExp.Rent.EN"))
+        Dim Again As New ElbeZa.SupportNY.GUI.frmEndNote
+        Again.init("Fin.HomeExp.Rent.EN")
+        Again.Show()
+        Assert.Equal("Edit Endnote", Again.Text)
+        CType(Again.Controls.Find("btnClear", True)(0), Button).PerformClick()
+        CType(Again.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        Assert.Equal("", Manager.EndNotes.GetNote("Fin.HomeExp.Rent.EN"))
+    End Sub
+
+    ''' <summary>File > New while a grid page is shown: the page shows the new case's rows.</summary>
+    <Fact>
+    Public Sub NewCase_SalaryGridShowsTheNewCasesRows()
+        Dim Data As IDataProvider = Provider()
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucSalaryOrWages(Data.CaseManager)
+        Shown(Page)
+        Page.RefreshControl()
+        Data.CaseManager.CreateNew()
+        Page.RefreshControl()
+        Dim Grid As UltraGrid = Page.Controls.OfType(Of UltraGrid).First
+        Assert.Equal(Data.CaseManager.FinancesIncome.SalaryOrWage.GetDataView.Count, Grid.Rows.Count)
+        Assert.Same(Data.CaseManager.FinancesIncome.SalaryOrWage.GetDataView.Table, CType(Grid.Rows(0).ListObject, DataRowView).Row.Table)
+    End Sub
+
+    ''' <summary>Case Info, General: the pick lists show the case's Attorney For and Plaintiff Is.</summary>
+    <Fact>
+    Public Sub GeneralPage_PickListsShowTheCasesChoice()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Manager.GeneralInfoBO.AttorneyFor = AttForType.Respondent
+        Manager.GeneralInfoBO.PlaintiffIs = PlaintiffIs.Wife
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucGeneral
+        Shown(Page)
+        Page.RefreshControl()
+        Dim Lists As List(Of ComboBox) = Page.Controls.OfType(Of ComboBox).ToList
+        Assert.Equal(CInt(AttForType.Respondent), CInt(Lists(1).SelectedValue))
+        Assert.Equal(CInt(PlaintiffIs.Wife), CInt(Lists(2).SelectedValue))
     End Sub
 End Class
