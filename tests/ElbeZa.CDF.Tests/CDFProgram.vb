@@ -26,13 +26,45 @@ Public Module CDFProgram
     End Function
 
     ''' <summary>Sets a party's amount of a data item (as the Income and tax grids do).</summary>
-    Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
+    Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As Integer, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
         Dim Row As DataRow = Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)
         Row("PayorValue") = PayorValue
         Row("ReceiverValue") = ReceiverValue
     End Sub
 
-    Public Function ItemValue(ByVal Manager As CaseManager, ByVal Item As DataItems.DataItem, ByVal Column As String) As Double
+    Public Function ItemValue(ByVal Manager As CaseManager, ByVal Item As Integer, ByVal Column As String) As Double
         Return CDbl(Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)(Column))
     End Function
+End Module
+
+''' <summary>A case file under the temp folder, and its plain XML as the key opens it.</summary>
+Public Module CaseFiles
+    Public Function TempCaseFile() As String
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "cdf-tests-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        Return IO.Path.Combine(Folder, "case.cis")
+    End Function
+
+    Public Function ReadPlain(ByVal FileName As String) As Xml.XmlDocument
+        Dim Copy As String = FileName & ".plain"
+        IO.File.Copy(FileName, Copy, True)
+        Call New ElbeZa.FileSecurity.Security().secureRead(Copy, "<SECURE_KEY>")
+        Dim Doc As New Xml.XmlDocument
+        Doc.Load(Copy)
+        Return Doc
+    End Function
+End Module
+
+''' <summary>The tables a CDF report shows, and the buttons of the screens.</summary>
+Public Module Screens
+    Public Function ReportTables(ByVal Viewer As ElbeZa.CDF.ReportViewer.ReportViewer) As List(Of DataTable)
+        Dim Inner As Microsoft.Reporting.WinForms.ReportViewer = Viewer.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer)().Single
+        Return Inner.LocalReport.DataSources.Select(Function(d) CType(d.Value, DataTable)).ToList
+    End Function
+
+    ''' <summary>Clicks a button a screen keeps in a WithEvents field of its own.</summary>
+    Public Sub Click(ByVal Screen As Object, ByVal Field As String)
+        Dim Info As Reflection.PropertyInfo = Screen.GetType.GetProperty(Field, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        CType(Info.GetValue(Screen, Nothing), Button).PerformClick()
+    End Sub
 End Module

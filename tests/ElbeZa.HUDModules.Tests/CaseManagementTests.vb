@@ -9,19 +9,14 @@ Imports Xunit
 ''' </summary>
 Public Class CaseManagementTests
 
-    Private Shared registered_ As Boolean
-
+    ''' <summary>
+    ''' The HUD data provider in the Registrar under its plugin ID, where the program's plugin list
+    ''' puts it (the test runner's configuration names no plugin list, so it is added directly).
+    ''' </summary>
     Private Shared Sub RegisterProvider()
-        If registered_ Then Return
-        registered_ = True
-        File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ElbeZa.HUDModules.Tests.plugins.xml"),
-            "<plugins><plugin id=""ElbeZa.HUD.Data.DataProvider"" name=""DataProvider"" parent="""" assembly=""ElbeZaHUDData"" imageId="""" visibleIndex=""-1"" /></plugins>")
-        ElbeZa.Registrar.Instance().Start()
+        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins("ElbeZa.HUD.Data.DataProvider") = New ElbeZa.HUD.Data.DataProvider
     End Sub
-
-    Private Shared Function Tree(ByVal frm As Form) As TreeView
-        Return frm.Controls.Find("", True).OfType(Of TreeView)().FirstOrDefault()
-    End Function
 
     Private Shared Iterator Function All(ByVal c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
@@ -59,6 +54,132 @@ Public Class CaseManagementTests
             Dim notice As Label = All(frm).OfType(Of Label)().First(Function(l) l.Text.EndsWith(" database Not available."))
             Assert.StartsWith(Path.Combine(t.Folder, "none"), notice.Text)
             frm.Close()
+        End Using
+    End Sub
+
+    Private Shared Function Click(ByVal parent As Control, ByVal text As String) As Boolean
+        All(parent).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub ContactsNeedANameAndACategoryAndAUsedCategoryStays()
+        Using t As New HudTestCase, answers As New Dialogs()
+            RegisterProvider()
+            Dim categories As BO.Category = t.Provider.GetCategoryBO()
+            Dim edit As New EditCategory(categories)
+            edit.Show()
+            All(edit).OfType(Of TextBox)().First().Text = "Lenders"
+            Click(edit, "Add")
+            Assert.True(edit.CallerNeedRefresh)
+            Dim lenders As Guid = CType(t.Provider.GetCategoryBO().DataTable.Rows(0)("CategoryID"), Guid)
+
+            Dim host As New Form
+            Dim grid As New ContactGrid
+            host.Controls.Add(grid)
+            host.Show()
+            Dim gridRows = Function()
+                               Application.DoEvents()
+                               Return All(grid).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First().Rows.Count
+                           End Function
+            Dim fill As Action(Of Form) =
+                Sub(f)
+                    Click(f, "Save")
+                    Dim company As TextBox = Dialogs.Find(Of TextBox)(f, "txtCompany")
+                    company.Text = "First Bank"
+                    company.DataBindings("Text").WriteValue()
+                    Click(f, "Save")
+                    Dim category As ComboBox = Dialogs.Find(Of ComboBox)(f, "cboCategory")
+                    category.SelectedValue = lenders
+                    category.DataBindings("SelectedValue").WriteValue()
+                    Click(f, "Save")
+                End Sub
+            answers.Enqueue(fill)
+            Dialogs.ClickItem(All(grid).OfType(Of ToolStrip)().First().Items("New"))
+            Assert.Contains("Name or Company is required to save contact.", answers.Text)
+            Assert.Contains("Category is required to save contact.", answers.Text)
+            Assert.Equal("First Bank", t.Provider.GetContactBO(lenders).DataTable.Rows(0)("CompanyName"))
+            Assert.Equal(1, gridRows())
+
+            grid.SetGridFilter(Guid.NewGuid().ToString())
+            Assert.Equal(0, gridRows())
+            grid.SetGridFilter(lenders.ToString())
+            Assert.Equal(1, gridRows())
+            host.Close()
+
+            All(edit).OfType(Of ListBox)().First().SelectedIndex = 0
+            answers.Enqueue("Yes")
+            Click(edit, "Delete")
+            Assert.Contains("One or more Contact exist(s) for this Category", answers.Text)
+            Assert.Equal(1, t.Provider.GetCategoryBO().DataTable.Rows.Count)
+            edit.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MasterTasksAddedAndRemovedAreSavedAndNewFilesGetThem()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim host As New Form
+            Dim tasks As New MasterTaskListGrid
+            host.Controls.Add(tasks)
+            host.Show()
+            tasks.SetGridFilter(Constants.CaseType.HUD)
+            Dim items As ToolStripItemCollection = All(tasks).OfType(Of ToolStrip)().First().Items
+            Dialogs.ClickItem(items("Add"))
+            Dialogs.ClickItem(items("Add"))
+            tasks.SaveData()
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Assert.Equal(5, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(items("Remove"))
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Assert.Equal(4, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+            t.Manager.CreateNew(Constants.FileType.Refinance)
+            Assert.Equal(2, t.Manager.PurchaseBO.GroupTasks.GetDataView().Count)
+            host.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CaseLogListsSavedFilesFindsClearsAndRemoves()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim log As BO.CaseLog = t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All)
+            log.AddEdit(Path.Combine(t.Folder, "Smith.hud"), Constants.CaseType.HUD, "John Smith", "", "Ann Seller", "", "me", "F-1", "", "", "", "Newark", "NJ", "")
+            log.AddEdit(Path.Combine(t.Folder, "Jones.ref"), Constants.CaseType.REF, "Bob Jones", "", "", "", "me", "F-2", "", "", "", "Trenton", "NJ", "")
+
+            Dim host As New Form
+            Dim grid As New CaseLogGrid
+            host.Controls.Add(grid)
+            host.Show()
+            Dim cases As Infragistics.Win.UltraWinGrid.UltraGrid = All(Dialogs.Find(Of Panel)(grid, "pnlCaseLog_")).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First()
+            Dim rows = Function()
+                           Application.DoEvents()
+                           Return cases.Rows.Count
+                       End Function
+            grid.SetGridFilter(0)
+            Assert.Equal(2, rows())
+            grid.SetGridFilter(Constants.CaseType.REF)
+            Assert.Equal(1, rows())
+            grid.SetGridFilter(0)
+
+            Dim strip As ToolStrip = All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find"))
+            Dim search As ToolStripItem() = strip.Items.Cast(Of ToolStripItem)().Where(Function(i) TypeOf i Is ToolStripControlHost).ToArray()
+            CType(search(0), ToolStripComboBox).SelectedIndex = 1
+            CType(search(1), ToolStripComboBox).SelectedItem = "LIKE"
+            CType(search(2), ToolStripTextBox).Text = "Smith"
+            Dialogs.ClickItem(strip.Items("Find"))
+            Assert.Equal(1, rows())
+            Dialogs.ClickItem(strip.Items("Clear"))
+            Assert.Equal(2, rows())
+
+            answers.Enqueue("Yes")
+            Dialogs.ClickItem(strip.Items("Remove"))
+            Assert.Equal(1, rows())
+            Assert.Equal(1, t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All).DataTable.Rows.Count)
+            host.Close()
         End Using
     End Sub
 

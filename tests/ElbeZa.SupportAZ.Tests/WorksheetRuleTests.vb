@@ -70,8 +70,13 @@ Public Class WorksheetRuleTests
         Dim Manager As CaseManager = NewCase()
         Dim ws As Worksheet = Worksheet(Manager, 4, 1200, 9000, 0)
         ' The father's guideline amount is more than his income above the $903 reserve.
+        Dim Changed As New List(Of String)
+        AddHandler ws.WSCommon.PropertyChanged, Sub(sender, e) Changed.Add(e.PropertyName)
+        ws.Wife.Income.Rents.Amount = 100
         Assert.True(ws.Husband.GuidLineSupportAmt > 1200 - 903)
         Assert.Equal(1200 - 903, ws.Husband.SupportToBeOrder)
+        Assert.Equal("Self support reserve test applied. Maximum child support allowed is $297", ws.WSCommon.Labell3Text)
+        Assert.Contains("Labell3Text", Changed)
     End Sub
 
     <Fact>
@@ -98,5 +103,15 @@ Public Class WorksheetRuleTests
         ' Half a night a week and two nights every second week: 26 + 52.
         Assert.Equal(78, ws.Husband.NumOfOverNights)
         Assert.Equal(365 - 78, ws.Wife.NumOfOverNights)
+    End Sub
+    <Fact>
+    Public Sub Warnings_IncomeOverTheScheduleAndMoreThanSixChildren()
+        Dim ws As Worksheet = Worksheet(NewCase(), 2, 9000, 9000, 100)
+        Assert.Equal(0, ws.WarningBO.WarningDT.Rows.Count)
+        ws.Wife.Income.Bonuses_Royalties.Amount = 2500
+        ws.BasicInfo.ChildThisGuidelines.Amount = 7
+        ws.Husband.NumOfOverNights = 90
+        Assert.Equal(2, ws.WarningBO.WarningDT.Rows.Count)
+        Assert.Contains("20,000", CStr(ws.WarningBO.WarningDT.Rows(0)("Description")) & CStr(ws.WarningBO.WarningDT.Rows(1)("Description")))
     End Sub
 End Class
