@@ -17,7 +17,12 @@ Partial Public Class Application
         Loop
         If FocusedControl Is Nothing Then Return
         For Each Bound As Binding In FocusedControl.DataBindings
-            Bound.WriteValue()
+            ' Text the value cannot take (a mistyped date) is given up for the case's value.
+            Try
+                Bound.WriteValue()
+            Catch ex As Exception
+                Bound.ReadValue()
+            End Try
         Next
     End Sub
 
