@@ -120,7 +120,10 @@ namespace ElbeZa
 
 		private bool Shell_OnClosing()
 		{
-			return stopping_ || root_ == null || root_.StopPlugin(null) != -1;
+			bool close = stopping_ || root_ == null || root_.StopPlugin(null) != -1;
+			// Mono drops a window close that waited on the save prompt: the loop is ended as Stop ends it.
+			if (close && !stopping_) { stopping_ = true; Application.Exit(); }
+			return close;
 		}
 
 		/// <summary>
