@@ -933,17 +933,17 @@ Public Class CaseManager
 				.WriteAttributeString("DistributionOptionID", CStr(CInt(eDisOpt)))
                    ' In the export the "H" party is taken from P or D depending on which side the
                    ' plaintiff is.
-                   If Me.GroupAttorney.PlaintiffIs = Common.PlaintiffIs.Defendant Then
+                   If Me.GroupAttorney.PlaintiffIs = Common.PlaintiffIs.Husband Then
                        .WriteAttributeString("DistribPer_H", CStr(GetAmount(row("DistribPer_P"))))
                    Else
                        .WriteAttributeString("DistribPer_H", CStr(GetAmount(row("DistribPer_D"))))
                    End If
 
                    iDistribAmt_P = GetAmount(row("DistribAmt_D"))
-                   ' When the plaintiff is the defendant, the stored share belongs to the other
+                   ' When the plaintiff is the husband, the stored share belongs to the other
                    ' side, so its complement is written: a 40 percent share becomes 60, and 4000
                    ' of a 10000 amount subject to distribution becomes 6000.
-                   If Me.GroupAttorney.PlaintiffIs = Common.PlaintiffIs.Defendant Then
+                   If Me.GroupAttorney.PlaintiffIs = Common.PlaintiffIs.Husband Then
                        If eDisOpt = Common.DistributionType.Percent Then
                            .WriteAttributeString("DistribAmt_H", CStr(100 - iDistribAmt_P))
                        Else

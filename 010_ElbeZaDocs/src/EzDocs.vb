@@ -551,7 +551,7 @@ Public Class EzDocs
             Dim lsFile As String
 
             For Each lsFile In larrFiles
-                lsFileNameWOPath = lsFile.Substring(lsFile.LastIndexOf("\") + 1)
+                lsFileNameWOPath = IO.Path.GetFileName(lsFile)
                 ' Drops the ".rtf" extension for the node text, e.g. "Lease.rtf" has length 9, 9 -
                 ' 3 - 1 = 5, giving "Lease". This relies on the "*.rtf" search pattern above.
                 lsFileNameWOPath = lsFileNameWOPath.Substring(0, lsFileNameWOPath.Length - "rtf".Length - 1)
