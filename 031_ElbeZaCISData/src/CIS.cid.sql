@@ -580,8 +580,8 @@ INSERT INTO PPRThreshold (CISVersionID, TotalPerson, Income) VALUES
 
 CREATE TABLE FldGroup (FldGroupID uniqueidentifier NOT NULL PRIMARY KEY, Description nvarchar(100) NOT NULL, SortID int NOT NULL);
 INSERT INTO FldGroup (FldGroupID, Description, SortID) VALUES ('6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f60', 'Case Information', 1), ('6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', 'Parties', 2);
-CREATE TABLE TemplateFld (TemplateFldID uniqueidentifier NOT NULL PRIMARY KEY, FldGroupID uniqueidentifier NOT NULL, FldName nvarchar(100) NOT NULL, Description nvarchar(100) NOT NULL, SortID int NOT NULL);
-INSERT INTO TemplateFld (TemplateFldID, FldGroupID, FldName, Description, SortID) VALUES
-    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f60', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f60', 'gi.DocketNum', 'Docket Number', 1),
-    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', 'wi.FullName', 'Plaintiff Name', 1),
-    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f62', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', 'hi.FullName', 'Defendant Name', 2);
+CREATE TABLE TemplateFld (TemplateFldID uniqueidentifier NOT NULL PRIMARY KEY, FldGroupID uniqueidentifier NOT NULL, FldName nvarchar(100) NOT NULL, FldTypeID int NOT NULL, Description nvarchar(100) NOT NULL, SortID int NOT NULL);
+INSERT INTO TemplateFld (TemplateFldID, FldGroupID, FldName, FldTypeID, Description, SortID) VALUES
+    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f60', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f60', 'Attorney.DocketNo', 1, 'Docket Number', 1),
+    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', 'Attorney.Plaintiff', 1, 'Plaintiff Name', 1),
+    ('7b2f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f62', '6a1f3b9e-3c1d-4d5e-9a51-1b2c3d4e5f61', 'Attorney.Defendant', 1, 'Defendant Name', 2);
