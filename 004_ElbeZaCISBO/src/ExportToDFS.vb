@@ -50,8 +50,8 @@ Public Class ExportAssetLiabilityToDFS
 
     Public Overrides Sub Save()
         WriteExportStart("ExportAL")
-        Manager_.CreateAssetsLiabilitiesItems(Common.AssetLiability.Assets)
-        Manager_.CreateAssetsLiabilitiesItems(Common.AssetLiability.Liabilities)
+        Manager_.ExportAssetsLiabilitiesItems(Common.AssetLiability.Assets)
+        Manager_.ExportAssetsLiabilitiesItems(Common.AssetLiability.Liabilities)
         Manager_.TextWriter.WriteEndElement()
     End Sub
 
