@@ -35,7 +35,7 @@ Public Class DataManager
 
             ' Start DBMS engine
             Dim result = dbServer.startServer( _
-                        Application.StartupPath, DB_NAME, DB_PWD, False)
+                        AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False)
 
             ' Only a zero result hands the engine over; on any other result the provider gets
             ' no server, yet the instance is still returned.

@@ -1,0 +1,30 @@
+Imports ElbeZa.CIS.Data
+Imports Xunit
+
+''' <summary>CIS started as its starter starts it (the plugin list, the Application plugin, the database).</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartShowsABlankCaseAndExitWithChangesCanBeCancelled()
+        Assert.True(ElbeZa.Registrar.Instance().Start())
+        Dim Data As IDataProvider = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
+        Assert.Equal(400, Data.GetDbVersion)
+        Assert.Equal(5, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Information").Childs.Count)
+        Assert.False(Data.CaseManager.IsDirty)
+
+        ' File > Exit with a change: the save prompt answered with Cancel keeps the program.
+        Data.CaseManager.GroupAttorney.DocketNo = "FM-01-1"
+        Dim Answer As New Timer With {.Interval = 300}
+        AddHandler Answer.Tick, Sub()
+                                    For Each Prompt As Form In System.Windows.Forms.Application.OpenForms
+                                        For Each Button As Control In Prompt.Controls
+                                            If TypeOf Button Is Button AndAlso Button.Text.Replace("&", "") = "Cancel" Then Answer.Stop() : CType(Button, Button).PerformClick() : Return
+                                        Next
+                                    Next
+                                End Sub
+        Answer.Start()
+        Assert.Equal(-1, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Application").StopPlugin(Nothing))
+        Assert.Equal("FM-01-1", Data.CaseManager.GroupAttorney.DocketNo)
+    End Sub
+
+End Class
