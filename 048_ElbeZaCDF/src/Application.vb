@@ -397,7 +397,11 @@ Partial Public Class Application
             Case FirmSettings
                 ShowFirmSettings(False)
             Case Calculator
-                System.Diagnostics.Process.Start("calc.exe")
+                Try
+                    System.Diagnostics.Process.Start("calc.exe")
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End Try
             Case mnuAbout
                 Try
                     Dim Dlg As New About()
