@@ -90,7 +90,7 @@ Public Class frmStatement
         If StatementID_ <> Guid.Empty Then
             ' StatementID_ must be a key in the Statement table.
             Dim drStatement As DataRow = Me.LifeStyleAnalyzerBO_.Statement.Rows.Find(Me.StatementID_)
-            Me.dtStEndDt.Text = drStatement("StatementDate").ToString
+            Me.dtStEndDt.Value = CDate(drStatement("StatementDate"))
             Me.uceStBegBalance.Value = CType(drStatement("StatementBeginingBalance").ToString, Decimal)
             Me.uceStEndBalance.Value = CType(drStatement("StatementEndingBalance").ToString, Decimal)
 

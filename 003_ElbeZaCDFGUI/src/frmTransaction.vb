@@ -62,10 +62,10 @@ Public Class frmTransaction
             Dim dtStatement As DataTable = LifeStyleAnalyzerBO_.Statement
             Dim drStatement As DataRow
             drStatement = dtStatement.Rows.Find(StatementID_)
-            dtTransDt.Text = drStatement("StatementDate").ToString
+            dtTransDt.Value = CDate(drStatement("StatementDate"))
         Else
             Dim drTransaction As DataRow = LifeStyleAnalyzerBO_.Transaction.Rows.Find(TransID_)
-            dtTransDt.Text = drTransaction("TransDate").ToString
+            dtTransDt.Value = CDate(drTransaction("TransDate"))
             uceAmount.Value = CDec(drTransaction("Amount").ToString)
             txtPayee.Text = drTransaction("Payee").ToString
             cboCategory.SelectedValue = drTransaction("Category")
