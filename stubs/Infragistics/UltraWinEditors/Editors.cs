@@ -102,6 +102,7 @@ namespace Infragistics.Win.UltraWinEditors
         private string maskInput_ = "";
         private string formatString_;
         private bool showing_;
+        private bool clicked_;
 
         protected NumericEditorBase() { TextAlign = HorizontalAlignment.Right; Nullable = false; }
 
@@ -217,7 +218,9 @@ namespace Infragistics.Win.UltraWinEditors
             if (!char.IsControl(c) && !char.IsDigit(c) && c != '-' && c != ',' && !(c == '.' && Decimals > 0)) e.Handled = true;
         }
 
-        protected override void EnterEditMode() { if (!ReadOnly) { Show(); SelectAll(); } }
+        protected override void EnterEditMode() { if (!ReadOnly) { Show(); SelectAll(); clicked_ = MouseButtons != MouseButtons.None; } }
+        /// <summary>The click that entered edit mode keeps the text selected (Mono puts the caret where it clicked).</summary>
+        protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
         protected override void ExitEditMode() { Show(); }
     }
 

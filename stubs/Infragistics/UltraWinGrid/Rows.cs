@@ -269,6 +269,8 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (Column.property_ == null) return unboundValue_;
                 if (Row.ListObject == null) return null;
+                // A row its table has just removed (shown until the view is rebuilt) has no value.
+                if (Row.ListObject is System.Data.DataRowView drv && !drv.IsNew && (drv.Row.RowState & (System.Data.DataRowState.Detached | System.Data.DataRowState.Deleted)) != 0) return null;
                 return Column.property_.GetValue(Row.ListObject);
             }
             set { SetValue(value, false); }
