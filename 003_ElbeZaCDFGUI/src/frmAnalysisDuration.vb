@@ -82,7 +82,7 @@ Public Class frmAnalysisDuration
         .DataSource = LifeStyleAnalyzerBO_.GetUniqueStatementDates
         .DisplayMember = "StatementDate"
         .ValueMember = "StatementDate"
-        .SelectedValue = dtMaxDate.ToString
+        .SelectedValue = dtMaxDate
       End With
     End If
 
