@@ -196,7 +196,7 @@ Public Class DefaultSettings
             Try
                 Res = PrefRegKey.GetValue("DefaultSyncCIS")
                 If Res Is Nothing Then
-                    PrefRegKey.SetValue("DefaultSyncCIS", DefaultSyncCIS_, RegistryValueKind.String)
+                    PrefRegKey.SetValue("DefaultSyncCIS", DefaultSyncCIS_.ToString, RegistryValueKind.String)
                 Else
                     DefaultSyncCIS_ = CInt(Res.ToString)
                 End If
@@ -267,7 +267,7 @@ Public Class DefaultSettings
             End Try
 
             Try
-                PrefRegKey.SetValue("DefaultSyncCIS", DefaultSyncCIS_, RegistryValueKind.String)
+                PrefRegKey.SetValue("DefaultSyncCIS", DefaultSyncCIS_.ToString, RegistryValueKind.String)
             Catch Ex As Exception
                 Response += "Error Saving Sync Divorce Financials Data with NJ's CIS Program value." & vbNewLine
             End Try
@@ -388,7 +388,7 @@ Public Class DefaultSettings
 
         Try
             PrefRegKey = GetPreferenceRegKey()
-            PrefRegKey.SetValue("DefaultSyncCIS", 0, RegistryValueKind.String)
+            PrefRegKey.SetValue("DefaultSyncCIS", "0", RegistryValueKind.String)
         Catch Ex As Exception
         End Try
     End Sub
