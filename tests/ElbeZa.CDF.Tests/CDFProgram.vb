@@ -68,3 +68,41 @@ Public Module Screens
         CType(Info.GetValue(Screen, Nothing), Button).PerformClick()
     End Sub
 End Module
+
+''' <summary>
+''' Answers the message boxes a job shows, in order (Cancel once the answers run out), and keeps
+''' what they said as "caption: text"; the job then runs without a user.
+''' </summary>
+Public Class MessageAnswers
+    Implements IDisposable
+
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly Answers_ As Queue(Of DialogResult)
+    Private ReadOnly Seen_ As New List(Of Form)
+    Private WithEvents Timer_ As New System.Windows.Forms.Timer With {.Interval = 100}
+
+    Public Sub New(ByVal ParamArray Answers() As DialogResult)
+        Answers_ = New Queue(Of DialogResult)(Answers)
+        Seen_.AddRange(System.Windows.Forms.Application.OpenForms.Cast(Of Form))
+        Timer_.Start()
+    End Sub
+
+    Private Sub Timer__Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_.Tick
+        For Each Box As Form In System.Windows.Forms.Application.OpenForms
+            Dim Text As Object = Box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Box)
+            If Seen_.Contains(Box) OrElse Text Is Nothing OrElse Not Box.Visible Then Continue For
+            Seen_.Add(Box)
+            Shown.Add(Box.Text & ": " & Text.ToString)
+            Dim Answer As DialogResult = If(Answers_.Count > 0, Answers_.Dequeue(), DialogResult.Cancel)
+            Box.BeginInvoke(New MethodInvoker(Sub()
+                                                  Box.DialogResult = Answer
+                                                  Box.Close()
+                                              End Sub))
+            Exit For
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer_.Stop()
+    End Sub
+End Class

@@ -13,10 +13,14 @@ Public Class SettingsAndLicenceTests
             Settings.SaveSettings()
             Assert.Equal("Jane Preparer", Manager.DefaultSettingsBO.Preparer)
             Assert.Equal("Trenton", Manager.DefaultSettingsBO.PrepCity)
+            Settings.DefaultSyncCIS = 0
+            Settings.SaveSettings()
+            Assert.Equal(0, Manager.DefaultSettingsBO.DefaultSyncCIS)
             Settings.Preparer = " "
             Assert.Equal("Preparer Name is required.", Assert.Throws(Of Exception)(Sub() Settings.ValidateData()).Message)
         Finally
             Settings.Preparer = Preparer
+            Settings.DefaultSyncCIS = 1
             Settings.SaveSettings()
         End Try
     End Sub
