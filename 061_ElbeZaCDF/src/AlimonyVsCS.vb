@@ -363,8 +363,10 @@ Public Class AlimonyVsCS
             .ImageAlign = ContentAlignment.MiddleLeft
             .Image = Registrar.Instance.GetImage("imgReports")
             .TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-            ' Under Mono an AutoSize button in a tool strip host keeps its default width.
-            .Size = .PreferredSize
+            ' Under Mono an AutoSize button in a tool strip host keeps its default width, measured
+            ' without the image and before the host gives it the tool strip's font.
+            .Font = ToolStripReport.Font
+            .Size = .PreferredSize + New Size(.Image.Width, 0)
         End With
         Dim cHost As New Windows.Forms.ToolStripControlHost(btnShowReport)
         cHost.AutoSize = True

@@ -94,7 +94,9 @@ Namespace Controls
                 ' Alpha 0 makes the button fully transparent, so the toolbar background shows
                 ' through.
                 .BackColor = Color.FromArgb(0, 255, 0, 0)
-                ' Under Mono an AutoSize button in a tool strip host keeps its default width.
+                ' Under Mono an AutoSize button in a tool strip host keeps its default width, measured
+                ' before the host gives it the tool strip's font.
+                .Font = ToolStripReport.Font
                 .Size = .PreferredSize
             End With
             ' A ToolStrip only holds ToolStripItems, so the Button is wrapped in a host item.
