@@ -16,6 +16,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private MaskMode dataMode_ = MaskMode.Raw;
         private Appearance appearance_;
         private readonly bool ready_;
+        private bool clicked_;
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
@@ -65,6 +66,11 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }
+
+        /// <summary>The click that enters the box selects its text (Mono puts the caret where it clicked, past the
+        /// entries, where nothing can be typed).</summary>
+        protected override void OnEnter(EventArgs e) { base.OnEnter(e); clicked_ = MouseButtons != MouseButtons.None; }
+        protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
 
         static MaskFormat ToFormat(MaskMode mode)
         {
