@@ -78,6 +78,7 @@ Public Class AppTests
         Recent.DropDownItems(Files(0)).PerformClick()
         Assert.Equal("R-1", App.Manager.GeneralInfoBO.CaseNo)
         Assert.Contains(Files(0), App.Form.Text)
+        Assert.Equal(New String() {Files(0), Other}, New DefaultSettings().GetRecentFileList())
         ' With four entries, the one opened moves to the top and the list stays four long.
         Recent.ListToolItems.Clear()
         For i As Integer = 0 To 3
@@ -88,6 +89,16 @@ Public Class AppTests
         Assert.Equal("R-4", App.Manager.GeneralInfoBO.CaseNo)
         Assert.Equal(New String() {Files(3), Files(0), Files(1), Files(2)}, New DefaultSettings().GetRecentFileList())
         App.Manager.CreateNew()
+    End Sub
+
+    <Fact>
+    Public Sub Open_ShowsTheOpenDialog_CancelLoadsNothing()
+        App.Manager.GeneralInfoBO.CaseNo = "O-1"
+        Dim Shown() As String = App.Click("Open", DialogResult.No, DialogResult.Cancel)
+        Assert.Equal(2, Shown.Length)
+        Assert.Equal("Save: Do you want to save changes?", Shown(0))
+        Assert.StartsWith("Open", Shown(1))
+        Assert.Equal("EzSupport-AZ (Untitled)", App.Form.Text)
     End Sub
 
     <Fact>
@@ -126,6 +137,9 @@ Public Class AppTests
         App.Manager.PrintBO.ChildSupportWS = True
         App.Manager.PrintBO.SupportWSAlerts = True
         App.Manager.PrintBO.TimeLog = True
+        App.Manager.PrintBO.InternalCaseNotes = True
+        App.Manager.AttorneyInfoBO.Notes = "Firm note"
+        App.Manager.OtherAttorneyBO.Notes = "Opposing note"
         Dim Preview As New ElbeZa.SupportAZ.Print.ucTextControl(App.Manager, App.Manager.PrintBO)
         Dim Shown As New ElbeZa.SupportAZ.Print.frmTextControl(Preview, App.Manager)
         Shown.Show()
@@ -136,6 +150,8 @@ Public Class AppTests
         Assert.Contains(Format(ws.WSCommon.CombindBasicSupportAmt, "$#,##0"), Text)
         Assert.Contains(Format(ws.Husband.GuidLineSupportAmt, "$#,##0"), Text)
         Assert.Contains("Support Worksheet Alerts", Text)
+        Assert.Contains("Firm note", Text)
+        Assert.Contains("Opposing note", Text)
         App.Manager.PrintBO.ChildSupportWS = False
         App.Manager.PrintBO.SupportWSAlerts = False
     End Sub
@@ -160,6 +176,65 @@ Public Class AppTests
         Assert.Equal(Environment.UserName, App.Manager.TimerBO.GetDataView()(Rows)("UserName"))
         Assert.True(App.MenuItem("Start").Enabled)
         Assert.Single(App.Click("Log", DialogResult.Cancel))
+    End Sub
+
+    <Fact>
+    Public Sub TimeLog_DeleteButton_RemovesTheEntryOfItsRow()
+        For Each Text As String In New String() {"first", "second"}
+            App.Manager.TimerBO.AddNew()("Description") = Text
+        Next
+        Using Log As New ElbeZa.SupportAZ.GUI.Forms.frmTimer
+            Log.Show()
+            Dim Grid As DataGridView = AllControls(Log).OfType(Of DataGridView).First()
+            Dim Row As Integer = Enumerable.Range(0, Grid.Rows.Count).First(Function(i) CStr(Grid.Rows(i).Cells("Description").Value) = "second")
+            ' A click on the row's delete button: the cell becomes current, then its button is pressed.
+            Grid.CurrentCell = Grid.Rows(Row).Cells("Delete")
+            Using Catcher As New DialogCatcher(DialogResult.Yes)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns("Delete").Index, Row)})
+                Assert.Equal(New String() {"Delete: Delete selected record. Continue?"}, Catcher.Shown.ToArray)
+            End Using
+        End Using
+        Dim Left As List(Of String) = App.Manager.TimerBO.GetDataView().Cast(Of DataRowView).Select(Function(r) CStr(r("Description"))).ToList
+        Assert.Contains("first", Left)
+        Assert.DoesNotContain("second", Left)
+    End Sub
+
+    <Fact>
+    Public Sub AssetsGrids_AddNewAndDelete_InTheirOwnGroup()
+        Dim Assets As Asset = App.Manager.AssetDebt.Assets
+        Dim Others As Integer = Assets.GetDataView(AssetGroup.StockBond).Count
+        Using Host As New Form
+            Dim Page As New ucAssets()
+            Host.Controls.Add(Page)
+            Host.Show()
+            Page.RefreshControl()
+            System.Windows.Forms.Application.DoEvents()
+            Dim Banks As ucAssetDebt = AllControls(Page).OfType(Of ucAssetDebt).First(Function(c) AllControls(c).OfType(Of ToolStrip).First().Items(0).Text.StartsWith("1."))
+            Dim Grid As DataGridView = AllControls(Banks).OfType(Of DataGridView).First()
+            Dim Count As Integer = Assets.GetDataView(AssetGroup.BankCD).Count
+            Assert.Equal(Count, Grid.Rows.Count)
+            ' Mono's PerformClick raises no ItemClicked: the tool strip is told of the click.
+            Dim Strip As ToolStrip = AllControls(Banks).OfType(Of ToolStrip).First()
+            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Strip, {New ToolStripItemClickedEventArgs(Strip.Items("Add"))})
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(Count + 1, Assets.GetDataView(AssetGroup.BankCD).Count)
+            Assert.Equal(Count + 1, Grid.Rows.Count)
+            Dim Bank As DataView = Assets.GetDataView(AssetGroup.BankCD)
+            Bank(0)("Description") = "Bank A"
+            Bank(1)("Description") = "Bank B"
+            Dim Row As Integer = Enumerable.Range(0, Grid.Rows.Count).First(Function(i) CStr(Grid.Rows(i).Cells("Description").Value) = "Bank B")
+            Grid.CurrentCell = Grid.Rows(Row).Cells("Delete")
+            Using Catcher As New DialogCatcher(DialogResult.Yes)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns("Delete").Index, Row)})
+                Assert.Equal(New String() {"Delete: Delete selected record. Continue?"}, Catcher.Shown.ToArray)
+            End Using
+        End Using
+        Dim Left As List(Of String) = Assets.GetDataView(AssetGroup.BankCD).Cast(Of DataRowView).Select(Function(r) CStr(r("Description"))).ToList
+        Assert.Contains("Bank A", Left)
+        Assert.DoesNotContain("Bank B", Left)
+        Assert.Equal(Others, Assets.GetDataView(AssetGroup.StockBond).Count)
     End Sub
 
     <Fact>
@@ -284,7 +359,7 @@ Public Class AppTests
             Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
             Assert.Equal(DialogResult.OK, Dialog.DialogResult)
         End Using
-        Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView().Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
+        Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView(DebtGroup.Debts).Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
     End Sub
     <Fact>
     Public Sub ParentingDaysButton_OvernightCalculator_OtherParentGetsTheRest()
