@@ -7,9 +7,13 @@ runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2
 export MONO_IOMAP=all LANG=en_US.UTF-8
 # One Mono process a test assembly: Mono's Windows Forms does not survive several in one process.
 rm -f bin/*.Tests.xml
+i=0
 for t in bin/*.Tests.dll; do
+  # A clean profile for each assembly: Mono keeps HKCU under $HOME/.mono/registry, and the
+  # single-instance lock files live in the temp folder (lower case: MONO_IOMAP folds path case).
+  i=$((i + 1)); profile="/tmp/elbezatests$$-$i"; rm -rf "$profile"; mkdir -p "$profile"
   # The results file decides: a process that hangs on its way out after the last test is ended.
-  timeout -k 10 300 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  HOME="$profile" TMPDIR="$profile" timeout -k 10 300 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
 done
 python3 - <<'PY'
 import glob, os, sys, xml.etree.ElementTree as E
