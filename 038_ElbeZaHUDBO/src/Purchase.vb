@@ -1233,6 +1233,7 @@ Public Class Purchase
         ' False until ReCreate1099/ReCreateReleaseTrack or the reader sets them.
         _1099sBO_ = New _1099s(Me)
         ReleaseTrackBO_ = New ReleaseTrack(Me)
+        If Manager.LoadedFileType = Constants.FileType.Refinance Then PrintBO_ = New PrintRef(Me) Else PrintBO_ = New PrintHUD(Me)
 
         ' New cases start without a ledger, 1099-S or release track, so Save skips those until
         ' they are created.
