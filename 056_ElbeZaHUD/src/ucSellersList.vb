@@ -139,8 +139,8 @@ Public Class ucSellersList
 
 #Region "Tab Operations"
     Private Sub SetSellerMenu()
-        ' With no tab selected, the menu keeps its current state.
-        If tabMain_.SelectedTab Is Nothing = False Then
+        ' With no tab selected (Mono's SelectedTab throws rather than answer Nothing when there is no tab), the menu keeps its current state.
+        If tabMain_.TabCount > 0 AndAlso tabMain_.SelectedTab Is Nothing = False Then
             Dim ConfirmationID As String = SellersListBO_(tabMain_.SelectedTab.Tag.ToString).ConfirmationID
             With ToolStripGrid_
                 ' A seller with a confirmation ID has already been submitted, so it cannot be

@@ -114,8 +114,8 @@ Public Class Constants
 		GFE = 3
 		SellerStatement = 4
 		A_Settlement = 5
-		e2010_GFE = 6
-		e2020_GFE = 7
+		e2010_GFE = Refinance	' the HUD-1A's title charges end at 1112
+		e2020_GFE = Purchase	' the HUD-1's at 1111
 		PDF = 8
 		HUD = Purchase
 		REO = 9

@@ -28,10 +28,11 @@ namespace TXTextControl
             get => Current.Name;
             set => tx_.SelectionFont = new Font(value, Current.Size, Current.Style);
         }
+        /// <summary>In twips (1/20 point), as the callers give it (165 = 8.25 pt).</summary>
         public int FontSize
         {
-            get => (int)Math.Round(Current.SizeInPoints);
-            set => tx_.SelectionFont = new Font(Current.FontFamily, value, Current.Style);
+            get => (int)Math.Round(Current.SizeInPoints * 20);
+            set => tx_.SelectionFont = new Font(Current.FontFamily, value / 20f, Current.Style);
         }
         public Color TextBackColor { get => tx_.SelectionBackColor; set => tx_.SelectionBackColor = value; }
 
@@ -201,7 +202,7 @@ namespace TXTextControl
             foreach (var f in FontFamily.Families) font_.Items.Add(f.Name);
             foreach (var s in new[] { 8, 9, 10, 11, 12, 14, 16, 18, 20, 24, 28, 36 }) size_.Items.Add(s.ToString());
             font_.SelectedIndexChanged += (s, e) => { if (TextControl != null) TextControl.Selection.FontName = font_.Text; };
-            size_.SelectedIndexChanged += (s, e) => { if (TextControl != null && int.TryParse(size_.Text, out int n)) TextControl.Selection.FontSize = n; };
+            size_.SelectedIndexChanged += (s, e) => { if (TextControl != null && int.TryParse(size_.Text, out int n)) TextControl.Selection.FontSize = n * 20; };
             Items.Add(font_); Items.Add(size_);
             Items.Add(StyleButton("B", FontStyle.Bold)); Items.Add(StyleButton("I", FontStyle.Italic)); Items.Add(StyleButton("U", FontStyle.Underline));
         }

@@ -1,0 +1,58 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports ElbeZa.HUD
+Imports ElbeZa.HUD.BO
+Imports Xunit
+
+''' <summary>
+''' File > Print Preview and the reports: the templates in Forms\ filled from the case, with the
+''' addendum for lines that do not fit the form.
+''' </summary>
+Public Class PrintTests
+
+    ''' <summary>The program finds its forms in its start-up folder, here the test runner's.</summary>
+    Public Sub New()
+        Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory, Startup As String = Application.StartupPath
+        If Path.GetFullPath(Bin).TrimEnd("/"c) = Path.GetFullPath(Startup).TrimEnd("/"c) Then Return
+        For Each Folder As String In New String() {"Forms", "Reports"}
+            Directory.CreateDirectory(Path.Combine(Startup, Folder))
+            For Each Form As String In Directory.GetFiles(Path.Combine(Bin, Folder))
+                File.Copy(Form, Path.Combine(Startup, Folder, Path.GetFileName(Form)), True)
+            Next
+        Next
+    End Sub
+
+    Private Shared Function Shown(ByVal ctrl As Control) As Form
+        Dim f As New Form With {.ShowInTaskbar = False}
+        f.Controls.Add(ctrl)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PreviewFillsTheFormAndPutsExtraLinesOnTheAddendum()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO
+                .Group100.Line1Amount = 300000
+                .Seller.Name1 = "Sam Seller"
+                For Each d As String In New String() {"Courier fee", "Wire fee", "Tax service"}
+                    .Group800.More.SaveToCache(New MoreLine With {.Description = d, .BorrowerAmt = 25})
+                Next
+            End With
+            Dim pv As New Print.ucPreview(t.Manager.PurchaseBO, PrintBase.PaperType.Letter, Constants.DataType.Actual)
+            Using f As Form = Shown(pv)
+                Dim text As String = pv.TxControl.Text
+                Assert.Contains("101. Contract sales price" & vbTab & "300,000.00", text)
+                Assert.Contains("Sam Seller", text)
+                Assert.Contains("Addendum to HUD-1", text)
+                Assert.Contains("Courier fee", text)
+                Assert.Contains("Wire fee", text)
+                Assert.Contains("814.Tax service", text)
+                Assert.Contains("Total" & vbTab & vbTab & "75.00", text)
+                Assert.DoesNotContain("More800Items", text)
+            End Using
+        End Using
+    End Sub
+End Class
