@@ -55,4 +55,37 @@ Public Class PrintTests
             End Using
         End Using
     End Sub
+
+    Private Shared Function Report(ByVal bo As Purchase, ByVal type As PrintBase.PrintType) As String
+        Dim uc As New Print.ucTextControl(bo, type)
+        Using f As Form = Shown(uc)
+            Return uc.Controls.OfType(Of TXTextControl.TextControl)().Single().Text
+        End Using
+    End Function
+
+    ''' <summary>The buyer's and seller's summary sheets and the lender worksheet of one case.</summary>
+    <Fact>
+    Public Sub SummarySheetsAndLenderWorksheetShowTheCaseFigures()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO
+                .Group100.Line1Amount = 300000
+                .Group200.Line2Amount = 240000
+                .Group800.Line4.BorrowerAmt = 400
+                .Group800.Line4.Net = True
+            End With
+            Dim buyer As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.SummaryBuyer)
+            Assert.Contains("Purchase Price" & vbTab & "300,000.00", buyer)
+            Assert.Contains("Appraisal fee" & vbTab & "400.00", buyer)
+            Assert.Contains("Totals" & vbTab & "300,400.00" & vbTab & "240,000.00", buyer)
+            Assert.Contains("Funds needed at closing" & vbTab & "60,400.00", buyer)
+            Dim seller As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.SummarySeller)
+            Assert.Contains("Funds disbursed at closing" & vbTab & "300,000.00", seller)
+            Assert.DoesNotContain("Appraisal fee", seller)
+            Dim lender As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.LenderWorksheet)
+            Assert.Contains("Loan amount" & vbTab & "240,000.00", lender)
+            Assert.Contains("Appraisal Fee to" & vbTab & "400.00", lender)
+            Assert.Contains("Amount to be funded" & vbTab & "239,600.00", lender)
+        End Using
+    End Sub
 End Class
