@@ -88,4 +88,32 @@ Public Class PrintTests
             Assert.Contains("Amount to be funded" & vbTab & "239,600.00", lender)
         End Using
     End Sub
+
+    ''' <summary>Itemizations: the chosen group with its items and total; a group not chosen is left out.</summary>
+    <Fact>
+    Public Sub ItemizationsPrintTheChosenGroupsOnly()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim misc As MiscItems = t.Manager.PurchaseBO.GroupMiscItems
+            For Each d As String In New String() {"Underwriting fee", "Processing fee"}
+                Dim row As DataRow = misc.AddNew(MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
+                row(MiscItems.colDescription) = d
+                row(MiscItems.colAmount) = 300
+            Next
+            misc.AddNew(MiscItems.GroupID.L802, MiscItems.ItemPartyID.Buyer)(MiscItems.colAmount) = 50
+            Dim chosen As New DataTable
+            chosen.Columns.Add("Select", GetType(Boolean))
+            chosen.Columns.Add("LineID", GetType(String))
+            chosen.Rows.Add(True, "801")
+            chosen.Rows.Add(False, "802")
+            Dim uc As New Print.ucCombMiscItems(t.Manager.PurchaseBO, chosen, HUDKey.clsMain.HUDModStatus.Demo_License)
+            Using f As Form = Shown(uc)
+                Dim text As String = DirectCast(uc, Print.IucTxControl).TxControl.Text
+                Assert.Contains("Underwriting fee", text)
+                Assert.Contains("Processing fee", text)
+                Assert.Contains(vbTab & vbTab & "600.00", text)
+                Assert.DoesNotContain("50.00", text)
+            End Using
+        End Using
+    End Sub
 End Class
