@@ -40,6 +40,8 @@ Public Class PrintTests
                 For Each d As String In New String() {"Courier fee", "Wire fee", "Tax service"}
                     .Group800.More.SaveToCache(New MoreLine With {.Description = d, .BorrowerAmt = 25})
                 Next
+                .Group800.More.Update()
+                Assert.Equal(75.0, .Group1400.BorrowerAmt)
             End With
             Dim pv As New Print.ucPreview(t.Manager.PurchaseBO, PrintBase.PaperType.Letter, Constants.DataType.Actual)
             Using f As Form = Shown(pv)
@@ -51,6 +53,7 @@ Public Class PrintTests
                 Assert.Contains("Wire fee", text)
                 Assert.Contains("814.Tax service", text)
                 Assert.Contains("Total" & vbTab & vbTab & "75.00", text)
+                Assert.Contains("1400. Total settlement charges" & vbTab & "75.00", text)
                 Assert.DoesNotContain("More800Items", text)
             End Using
         End Using
