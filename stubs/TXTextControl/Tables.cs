@@ -89,6 +89,9 @@ namespace TXTextControl
                 if (p < 0) return;
                 string v = (value ?? "").Replace("\r\n", " ").Replace('\n', ' ').Replace('\r', ' ').Replace('\t', ' ');
                 table_.Owner.ReplaceRange(p, n, v, table_);
+                // The input position goes to the end of the cell's new text, so that rows filled
+                // one by one (fill a row, add one below it, fill that) follow each other.
+                table_.Owner.Select(p + v.Length, 0);
             }
         }
         public TableCellFormat CellFormat
@@ -135,7 +138,7 @@ namespace TXTextControl
         public TableRow GetItem() => new TableRow(table_, table_.CurrentRow);
         public TableRow GetItem(int row) => new TableRow(table_, row);
 
-        /// <summary>Adds count empty rows before or after the row at the input position (or at the end); see below for the input position.</summary>
+        /// <summary>Adds count empty rows before or after the row at the input position (or at the end).</summary>
         public bool Add(TableAddPosition position, int count)
         {
             int row = position == TableAddPosition.Bottom ? table_.RowCount : table_.CurrentRow;
@@ -144,9 +147,6 @@ namespace TXTextControl
             string rows = string.Concat(Enumerable.Repeat(line, count));
             if (at >= table_.End && !table_.Owner.TextOf(table_).EndsWith("\n")) rows = "\n" + rows.Substring(0, rows.Length - 1);
             table_.Owner.ReplaceRange(at, 0, rows, table_);
-            // The input position moves into the first added row, so that rows filled one by one
-            // (fill the current row, add one below, fill it) follow each other.
-            if (position != TableAddPosition.Before) table_.Owner.Select(table_.LineStart(row + 1), 0);
             return true;
         }
 
