@@ -121,7 +121,9 @@ namespace TXTextControl
             {
                 base.ReadOnly = false;
                 base.Select(pos, len);
-                SelectedText = text;
+                // Mono replaces the text, then scrolls to the caret, which fails while the window's
+                // layout is not made yet (a maximized preview being loaded): the text is in by then.
+                try { SelectedText = text; } catch (IndexOutOfRangeException) { }
                 base.ReadOnly = ro;
                 // The input position stays where it was in the text around the change.
                 base.Select(selS >= pos + len ? selS + text.Length - len : Math.Min(selS, pos + text.Length), 0);
@@ -221,6 +223,8 @@ namespace TXTextControl
         public void Load(string path, StreamType type) => Load(path, type, null);
         public void Load(string path, StreamType type, LoadSettings settings)
         {
+            // No file name (the documents page clearing its viewer): an empty document.
+            if (string.IsNullOrEmpty(path)) { ResetContents(); return; }
             if (type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat) Load(File.ReadAllBytes(path), BinaryStreamType.InternalUnicodeFormat);
             else Load(File.ReadAllText(path, Encoding.Default), StringStreamType.RichTextFormat, settings);
         }
