@@ -119,4 +119,26 @@ Public Class PrintTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>The HUD-1A form: its title charges end at 1112, so extra lines go on as 1113, 1114.</summary>
+    <Fact>
+    Public Sub RefinancePreviewNumbersExtraTitleChargesAfterLine1112()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Refinance)
+            With t.Manager.PurchaseBO
+                For Each d As String In New String() {"Endorsement", "Courier"}
+                    .Group1100.More.SaveToCache(New MoreLine With {.Description = d, .BorrowerAmt = 40})
+                Next
+                .Group1100.More.Update()
+            End With
+            Dim pv As New Print.ucPreview(t.Manager.PurchaseBO, PrintBase.PaperType.Legal, Constants.DataType.Actual)
+            Using f As Form = Shown(pv)
+                Dim text As String = pv.TxControl.Text
+                Assert.Contains("Settlement Statement (HUD-1A)", text)
+                Assert.Contains("Addendum to HUD-1A", text)
+                Assert.Contains("1113.Endorsement", text)
+                Assert.Contains("1114.Courier", text)
+            End Using
+        End Using
+    End Sub
 End Class
