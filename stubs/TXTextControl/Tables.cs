@@ -89,6 +89,9 @@ namespace TXTextControl
                 if (p < 0) return;
                 string v = (value ?? "").Replace("\r\n", " ").Replace('\n', ' ').Replace('\r', ' ').Replace('\t', ' ');
                 table_.Owner.ReplaceRange(p, n, v, table_);
+                // The input position goes to the end of the cell's new text, so that rows filled
+                // one by one (fill a row, add one below it, fill that) follow each other.
+                table_.Owner.Select(p + v.Length, 0);
             }
         }
         public TableCellFormat CellFormat
