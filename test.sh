@@ -2,7 +2,7 @@
 # Builds ElbeZa.sln (and with it the databases) and runs every test project under Mono, inside Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build ElbeZa.sln -v quiet -nologo
+dotnet build ElbeZa.sln -v quiet -nologo -clp:ErrorsOnly
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all LANG=en_US.UTF-8
 # One Mono process a test assembly: Mono's Windows Forms does not survive several in one process.
