@@ -416,6 +416,7 @@ Public Class EzDocs
     End Sub
     Private Sub SelectNode(ByVal NodeKey As String)
         Dim larrNodes() As TreeNode = tvDocs_.Nodes.Find(NodeKey, True)
+        If larrNodes.Length = 0 Then larrNodes = tvDocs_.Nodes.Find(NodeKey.Replace("/", ""), True)
         If larrNodes.Length > 0 Then
             tvDocs_.SelectedNode = larrNodes(0)
 
@@ -586,7 +587,7 @@ Public Class EzDocs
 
         ' Template nodes are keyed by their full file path. SelectLastNode, AddNewTemplate and
         ' EditTemplate find them again by that key after a reload.
-        loNewNode = parentNode.Nodes.Add(TemplateFullPath, NodeText, imgRTF, imgRTF)
+        loNewNode = parentNode.Nodes.Add(TemplateFullPath.Replace("/", ""), NodeText, imgRTF, imgRTF)
         loNewNode.ToolTipText = loNewNode.FullPath()
         loTemplateNode = New TemplateNode(NodeText, loNewNode.FullPath(), TemplateFullPath, TempGrp)
         loNewNode.Tag = loTemplateNode
