@@ -17,8 +17,8 @@ Module Main
 
         With GetSubmitTypeList
 
-            ' ID is Int16, so every submission type value must fit in that range.
-            .Columns.Add("ID", Type.GetType("System.Int16"))
+            ' ID is Int32, the type of the seller's _1099sSubmitionType the combo binds to.
+            .Columns.Add("ID", Type.GetType("System.Int32"))
             .Columns.Add("Description", Type.GetType("System.String"))
 
             dr = .NewRow

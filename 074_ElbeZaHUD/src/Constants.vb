@@ -340,7 +340,7 @@ Public Class Constants
 		First = 1
 		Dual = 2
 		Purchase = First		'names the ledger uses
-		Bwer = Dual
+		Bwer = Purchase
 	End Enum
 
 

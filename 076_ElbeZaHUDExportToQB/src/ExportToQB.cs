@@ -357,9 +357,9 @@ namespace ElbeZa.HUD.ExportToQB
 			string strToPrint_ = "";
 			int endIndex_ = 0;
 
-			// LastIndexOf returns -1 when there is no backslash, so Substring(0) keeps the whole
+			// LastIndexOf returns -1 when there is no directory separator, so Substring(0) keeps the whole
 			// loaded name as the memo file name.
-			endIndex_ = parentBO_.LoadedFileName.LastIndexOf("\\");
+			endIndex_ = parentBO_.LoadedFileName.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
 			string file_ = parentBO_.LoadedFileName.Substring(endIndex_ + 1);
 			
 			foreach(DataRow row in dt.Rows)

@@ -19,8 +19,8 @@ Public Class ExportToQBTests
         Using t As New HudTestCase
             With t.Manager
                 .CreateNew(Constants.FileType.Purchase)
-                ' A Windows path, as the file dialogs give it (the memo takes the name after the last "\").
-                .SaveFile(t.Folder & "\Smith.hud", False, False)
+                ' A full path, as the file dialogs give it (the memo takes the file name alone).
+                .SaveFile(Path.Combine(t.Folder, "Smith.hud"), False, False)
                 .PurchaseBO.CreateLedger()
             End With
             Dim trans As DataTable = t.Manager.PurchaseBO.LedgerBO.Transactions.DataTable
