@@ -126,7 +126,7 @@ Public Class frmDefaultSettings
 
         With cboFilerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", Me.FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", Me.FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With mskFilerZip

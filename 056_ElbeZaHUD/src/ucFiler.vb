@@ -121,7 +121,7 @@ Public Class ucFiler
 
         With Me.cboFilerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With Me.mskFilerZip
