@@ -13,7 +13,7 @@ Public Class CaseManagementTests
     ''' The HUD data provider in the Registrar under its plugin ID, where the program's plugin list
     ''' puts it (the test runner's configuration names no plugin list, so it is added directly).
     ''' </summary>
-    Private Shared Sub RegisterProvider()
+    Friend Shared Sub RegisterProvider()
         Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
         plugins("ElbeZa.HUD.Data.DataProvider") = New ElbeZa.HUD.Data.DataProvider
     End Sub

@@ -146,4 +146,50 @@ Public Class S1099Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EditFilerBindsEveryEntryOfANewFilerAndSaveAsDefaultWritesThem()
+        CaseManagementTests.RegisterProvider()
+        ' The saved defaults, put back after; a default filer of this name only, so the tab opens.
+        Dim regKey As Func(Of Microsoft.Win32.RegistryKey) = Function() Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference\Filer")
+        Dim oldValues = regKey().GetValueNames().ToDictionary(Function(n) n, Function(n) regKey().GetValue(n))
+        Array.ForEach(regKey().GetValueNames(), Sub(n) regKey().DeleteValue(n))
+        regKey().SetValue("Name1", "Old Firm")
+        Using t As New HudTestCase, answers As New Dialogs
+            Dim s1099 As BO._1099s = NewCase(t, "")
+            Dim host As New Form
+            Dim tab As New HUD._1099s(t.Manager.PurchaseBO)
+            host.Controls.Add(tab)
+            host.Show()
+            Try
+                Dim fill As Action(Of Form) = Nothing
+                fill = Sub(f)
+                        ' The gross-proceeds notice may come first.
+                        If f.GetType().Name <> "frmDefaultSettings" Then answers.Enqueue(fill) : Dialogs.AllControls(f).OfType(Of Button)().First().PerformClick() : Return
+                        Dialogs.Find(Of TextBox)(f, "txtName1").Text = "New Firm"
+                        Dialogs.Find(Of Control)(f, "mskFedID").Text = "987654321"
+                        Dialogs.Find(Of ComboBox)(f, "cboFilerState").SelectedValue = "NY"
+                        Dialogs.Find(Of TextBox)(f, "txtFilerAddress").Text = "1 Main St"
+                        Dialogs.Find(Of TextBox)(f, "txtFilerCity").Text = "New York"
+                        Dialogs.Find(Of Control)(f, "mskFilerZip").Text = "10001"
+                        Dialogs.Find(Of CheckBox)(f, "chkSaveAsDefault").Checked = True
+                        Dialogs.Find(Of Button)(f, "btnOk").PerformClick()
+                        Dialogs.Find(Of Control)(f, "mskPhone").Text = "2125550100"
+                        Dialogs.Find(Of Button)(f, "btnOk").PerformClick()
+                    End Sub
+                answers.Enqueue(fill)
+                Dialogs.AllControls(tab).OfType(Of ToolStrip)().SelectMany(Function(ts) ts.Items.OfType(Of ToolStripItem)()).First(Function(i) i.Name = "tsEditFiler").PerformClick()
+                Assert.Contains("Filer Phone # is required.", answers.Text)
+                Assert.Equal({"New Firm", "987654321", "NY"}, {s1099.FilerBO.Name1, s1099.FilerBO.FedID, s1099.FilerBO.Address.State})
+                Dim saved As New BO.Default1099Settings
+                Assert.Equal({"New Firm", "987654321", "NY"}, {saved.Name1, saved.FedID, saved.Address.State})
+            Finally
+                Array.ForEach(regKey().GetValueNames(), Sub(n) regKey().DeleteValue(n))
+                For Each value In oldValues
+                    regKey().SetValue(value.Key, value.Value)
+                Next
+                host.Close()
+            End Try
+        End Using
+    End Sub
+
 End Class
