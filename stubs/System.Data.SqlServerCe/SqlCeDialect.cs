@@ -253,12 +253,12 @@ namespace System.Data.SqlServerCe
             if (!m.Success) return false;
             string table = m.Groups[1].Value, create;
             var indexes = new List<string>();
-            using (var r = Command(cn, "SELECT sql FROM sqlite_master WHERE type = 'table' AND name = " + Literal(table) + " COLLATE NOCASE").ExecuteReader())
+            using (var r = Command(cn, "SELECT sql FROM sqlite_master WHERE type = 'table' AND name = ? COLLATE NOCASE", table).ExecuteReader())
             {
                 if (!r.Read()) throw new SqlCeException("The specified table does not exist. [ " + table + " ]");
                 create = r.GetString(0);
             }
-            using (var r = Command(cn, "SELECT sql FROM sqlite_master WHERE type = 'index' AND sql IS NOT NULL AND tbl_name = " + Literal(table) + " COLLATE NOCASE").ExecuteReader())
+            using (var r = Command(cn, "SELECT sql FROM sqlite_master WHERE type = 'index' AND sql IS NOT NULL AND tbl_name = ? COLLATE NOCASE", table).ExecuteReader())
                 while (r.Read()) indexes.Add(r.GetString(0));
             var defs = Definitions(create);
             if (m.Groups["add"].Success) defs.Add("CONSTRAINT " + m.Groups["add"].Value.Trim());
@@ -309,10 +309,13 @@ namespace System.Data.SqlServerCe
             return list;
         }
 
-        private static string Literal(string value) { return "'" + value.Replace("'", "''") + "'"; }
-
         private static string Quote(string name) { return "\"" + name.Replace("\"", "\"\"") + "\""; }
 
-        private static SqliteCommand Command(SqliteConnection cn, string sql) { return new SqliteCommand(sql, cn); }
+        private static SqliteCommand Command(SqliteConnection cn, string sql, params object[] values)
+        {
+            var cmd = new SqliteCommand(sql, cn);
+            foreach (object v in values) cmd.Parameters.Add(new SqliteParameter { Value = v });
+            return cmd;
+        }
     }
 }
