@@ -2,6 +2,8 @@
 # Builds ElbeZa.sln (and with it the databases) and runs every test project under Mono, inside Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
+# One X server (Xvfb) for the whole run.
+if [ -z "${ELBEZA_TEST_X:-}" ]; then ELBEZA_TEST_X=1 exec xvfb-run -a "$0" "$@"; fi
 dotnet build ElbeZa.sln -v quiet -nologo -clp:ErrorsOnly
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all LANG=en_US.UTF-8
@@ -13,7 +15,7 @@ for t in bin/*.Tests.dll; do
   # single-instance lock files live in the temp folder (lower case: MONO_IOMAP folds path case).
   i=$((i + 1)); profile="/tmp/elbezatests$$-$i"; rm -rf "$profile"; mkdir -p "$profile"
   # The results file decides: a process that hangs on its way out after the last test is ended.
-  HOME="$profile" TMPDIR="$profile" timeout -k 10 300 xvfb-run -a mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  HOME="$profile" TMPDIR="$profile" timeout -k 10 300 mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
 done
 python3 - <<'PY'
 import glob, os, sys, xml.etree.ElementTree as E
