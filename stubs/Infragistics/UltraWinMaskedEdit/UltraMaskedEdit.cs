@@ -16,7 +16,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private MaskMode dataMode_ = MaskMode.Raw;
         private Appearance appearance_;
         private readonly bool ready_;
-        private bool clicked_;
+        private bool clicked_, setting_;
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
@@ -50,7 +50,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
-            if (!ready_ || Mask.Length == 0) return base.Text;
+            if (!ready_ || Mask.Length == 0 || setting_) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
             if (provider == null) return base.Text;
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
@@ -58,11 +58,12 @@ namespace Infragistics.Win.UltraWinMaskedEdit
             return provider.ToString(prompt, literals);
         }
 
-        /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way).</summary>
+        /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way; while Text is
+        /// set, the shown text, so Mono's text box does not take a full mask's new entries for the shown ones and skip them).</summary>
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { base.Text = value; }
+            set { setting_ = true; try { base.Text = value; } finally { setting_ = false; } }
         }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }
