@@ -22,20 +22,20 @@ Public Class ucStatementsInfo
 
     End Sub
 
-    ''' <summary>
-    ''' The provider is only resolved here, so MapScreenControls needs Load to have run first.
-    ''' </summary>
     Private Sub ucStatementsInfo_Load(sender As Object, e As EventArgs) Handles Me.Load
-
-        If moDataProvider_ Is Nothing Then
-            moDataProvider_ = CType(Registrar.Instance.GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
-        End If
 
         Call MapScreenControls()
 
     End Sub
 
+    ''' <summary>
+    ''' The provider is resolved on the first use (a refresh can come before Load, as when the tab is clicked).
+    ''' </summary>
     Private Sub MapScreenControls()
+
+        If moDataProvider_ Is Nothing Then
+            moDataProvider_ = CType(Registrar.Instance.GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
+        End If
 
         LifeStyleAnalyzerBO_ = moDataProvider_.CaseManager.LifeStyleAnalyzerBO
 

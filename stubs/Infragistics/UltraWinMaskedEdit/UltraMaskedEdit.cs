@@ -21,7 +21,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
         /// <summary>As with the control, the text the designer sets up (mask, prompt, text) raises no TextChanged before the box is shown.</summary>
-        protected override void OnTextChanged(EventArgs e) { if (IsHandleCreated) base.OnTextChanged(e); }
+        protected override void OnTextChanged(EventArgs e) { bool s = setting_; setting_ = false; if (IsHandleCreated) base.OnTextChanged(e); setting_ = s; }
 
         public EditAsType EditAs { get; set; }
         public MaskedEditTabNavigation TabNavigation { get; set; }
@@ -59,12 +59,19 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         }
 
         /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way; while Text is
-        /// set, the shown text, so Mono's text box does not take a full mask's new entries for the shown ones and skip them).</summary>
+        /// set or a key typed, the shown text, so Mono's text box does not take a full mask's new entries for the shown ones
+        /// and skip them; the handlers of TextChanged read the entries).</summary>
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { setting_ = true; try { base.Text = value; } finally { setting_ = false; } }
+            set { Shown(() => base.Text = value); }
         }
+
+        /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
+        protected override void OnKeyPress(KeyPressEventArgs e) { Shown(() => base.OnKeyPress(e)); }
+        protected override void OnKeyDown(KeyEventArgs e) { Shown(() => base.OnKeyDown(e)); }
+
+        void Shown(Action change) { bool s = setting_; setting_ = true; try { change(); } finally { setting_ = s; } }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }
 
