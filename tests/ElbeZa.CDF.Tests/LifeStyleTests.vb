@@ -42,4 +42,17 @@ Public Class LifeStyleTests
         Viewer.LoadLSAnalysisReport(#1/1/2010#, #12/31/2010#)
         Assert.NotEmpty(ReportTables(Viewer)(0).Rows)
     End Sub
+
+    <Fact>
+    Public Sub Tab_ClickedDirectly_ShowsTheScreenWithoutError()
+        Provider()
+        Dim Information As ElbeZa.Plugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.Information")
+        Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = CType(Information.GetType.GetField("container_", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Information), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+        Using Boxes As New MessageAnswers()
+            ' As the click on the tab does (the tab control's own selection).
+            Tabs.SelectedIndex = Tabs.TabPages.IndexOf(Tabs.Tabs("ElbeZa.CDF.LifeStyleAnalysis").TabPage)
+            Tabs.SelectedIndex = 0
+            Assert.Empty(Boxes.Shown)
+        End Using
+    End Sub
 End Class

@@ -29,6 +29,34 @@ Public Class TaxTests
     End Sub
 
     <Fact>
+    Public Sub CaseInformation_OvernightBoxesShowTheCaseAndTakeThreeDigits()
+        Dim Manager As CaseManager = NewCase()
+        Dim Screen As Form = ElbeZa.Registrar.Instance().Shell.ContainerForm
+        Dim Box As Func(Of String, MaskedTextBox) = Function(Name) CType(Screen.Controls.Find(Name, True)(0), MaskedTextBox)
+        Assert.Equal("365", Shown(Box("mskROverNights")))
+        Assert.Equal("365", Shown(Box("mskTotOverNights")))
+        ' Typing into NCP, as the user does: all three digits reach the box and the case.
+        Dim Ncp As MaskedTextBox = Box("mskPOverNights")
+        Ncp.SelectAll()
+        Dim KeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each Digit As Char In "100"
+            KeyPress.Invoke(Ncp, {New KeyPressEventArgs(Digit)})
+        Next
+        Assert.Equal("100", Shown(Ncp))
+        Assert.Equal(100, Manager.PayorOverNights)
+    End Sub
+
+    ''' <summary>The text a box shows (the text box's own text, not the entries its mask holds).</summary>
+    Private Shared Function Shown(ByVal Box As TextBoxBase) As String
+        Dim Getter As New Reflection.Emit.DynamicMethod("Shown", GetType(String), {GetType(TextBoxBase)}, GetType(TextBoxBase))
+        Dim IL As Reflection.Emit.ILGenerator = Getter.GetILGenerator
+        IL.Emit(Reflection.Emit.OpCodes.Ldarg_0)
+        IL.Emit(Reflection.Emit.OpCodes.Call, GetType(TextBoxBase).GetProperty("Text").GetGetMethod)
+        IL.Emit(Reflection.Emit.OpCodes.Ret)
+        Return CStr(Getter.Invoke(Nothing, {Box})).Trim
+    End Function
+
+    <Fact>
     Public Sub Income_ItemsPerParty_FederalAndStateGrossTotals()
         Dim Manager As CaseManager = NewCase()
         SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 30000)
