@@ -16,12 +16,12 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private MaskMode dataMode_ = MaskMode.Raw;
         private Appearance appearance_;
         private readonly bool ready_;
-        private bool clicked_;
+        private bool clicked_, setting_;
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
         /// <summary>As with the control, the text the designer sets up (mask, prompt, text) raises no TextChanged before the box is shown.</summary>
-        protected override void OnTextChanged(EventArgs e) { if (IsHandleCreated) base.OnTextChanged(e); }
+        protected override void OnTextChanged(EventArgs e) { bool s = setting_; setting_ = false; if (IsHandleCreated) base.OnTextChanged(e); setting_ = s; }
 
         public EditAsType EditAs { get; set; }
         public MaskedEditTabNavigation TabNavigation { get; set; }
@@ -50,7 +50,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
-            if (!ready_ || Mask.Length == 0) return base.Text;
+            if (!ready_ || Mask.Length == 0 || setting_) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
             if (provider == null) return base.Text;
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
@@ -58,12 +58,20 @@ namespace Infragistics.Win.UltraWinMaskedEdit
             return provider.ToString(prompt, literals);
         }
 
-        /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way).</summary>
+        /// <summary>The text in the form DataMode names (read from the mask, also while a change is under way; while Text is
+        /// set or a key typed, the shown text, so Mono's text box does not take a full mask's new entries for the shown ones
+        /// and skip them; the handlers of TextChanged read the entries).</summary>
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { base.Text = value; }
+            set { Shown(() => base.Text = value); }
         }
+
+        /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
+        protected override void OnKeyPress(KeyPressEventArgs e) { Shown(() => base.OnKeyPress(e)); }
+        protected override void OnKeyDown(KeyEventArgs e) { Shown(() => base.OnKeyDown(e)); }
+
+        void Shown(Action change) { bool s = setting_; setting_ = true; try { change(); } finally { setting_ = s; } }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (appearance_ != null) appearance_.ApplyTo(this); }
 
