@@ -120,6 +120,31 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>Set Off: lines given a responsible and a paying party, as the grid's party lists store them, print under their pair; a line without parties is left out.</summary>
+    <Fact>
+    Public Sub SetOffsPrintUnderTheirPartyPair()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim setOffs As SetOffs = t.Manager.PurchaseBO.GroupSetOffs
+            For Each line As Object() In New Object()() {New Object() {"Repair credit", 250, SetOffs.PartyID.Buyer, SetOffs.PartyID.Seller}, _
+                    New Object() {"Payoff fee", 100, SetOffs.PartyID.Seller, SetOffs.PartyID.Lender}, New Object() {"Unassigned", 40, Nothing, Nothing}}
+                Dim row As DataRow = setOffs.AddNew()
+                row(SetOffs.colDescription) = line(0)
+                row(SetOffs.colAmount) = line(1)
+                If line(2) IsNot Nothing Then row(SetOffs.colResponsiblePartyID) = CInt(line(2)) : row(SetOffs.colPayPartyID) = CInt(line(3))
+            Next
+            Dim uc As New Print.ucSetOffs(t.Manager.PurchaseBO)
+            Using f As Form = Shown(uc)
+                Dim text As String = DirectCast(uc, Print.IucTxControl).TxControl.Text
+                Dim repair As Integer = text.IndexOf("Repair credit"), payoff As Integer = text.IndexOf("Payoff fee")
+                Assert.InRange(repair, text.IndexOf("Borrower to seller"), text.IndexOf("Seller to lender"))
+                Assert.InRange(payoff, text.IndexOf("Seller to lender"), text.IndexOf("Lender to borrower"))
+                Assert.Contains("250.00", text)
+                Assert.DoesNotContain("Unassigned", text)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>The HUD-1A form: its title charges end at 1112, so extra lines go on as 1113, 1114.</summary>
     <Fact>
     Public Sub RefinancePreviewNumbersExtraTitleChargesAfterLine1112()
