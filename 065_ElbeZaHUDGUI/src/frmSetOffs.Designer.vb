@@ -81,7 +81,7 @@ Partial Class frmSetOffs
         '
         Me.lblBuyerSellerAmt.Location = New System.Drawing.Point(189, 300)
         Me.lblBuyerSellerAmt.Name = "lblBuyerSellerAmt"
-        Me.lblBuyerSellerAmt.Size = New System.Drawing.Size(100, 13)
+        Me.lblBuyerSellerAmt.Size = New System.Drawing.Size(100, 16)
         Me.lblBuyerSellerAmt.TabIndex = 2
         Me.lblBuyerSellerAmt.Text = "0.00"
         Me.lblBuyerSellerAmt.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -90,7 +90,7 @@ Partial Class frmSetOffs
         '
         Me.lblBuyerLenderAmt.Location = New System.Drawing.Point(189, 320)
         Me.lblBuyerLenderAmt.Name = "lblBuyerLenderAmt"
-        Me.lblBuyerLenderAmt.Size = New System.Drawing.Size(100, 13)
+        Me.lblBuyerLenderAmt.Size = New System.Drawing.Size(100, 16)
         Me.lblBuyerLenderAmt.TabIndex = 4
         Me.lblBuyerLenderAmt.Text = "0.00"
         Me.lblBuyerLenderAmt.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -109,7 +109,7 @@ Partial Class frmSetOffs
         '
         Me.lblSellerLenderAmt.Location = New System.Drawing.Point(189, 340)
         Me.lblSellerLenderAmt.Name = "lblSellerLenderAmt"
-        Me.lblSellerLenderAmt.Size = New System.Drawing.Size(100, 13)
+        Me.lblSellerLenderAmt.Size = New System.Drawing.Size(100, 16)
         Me.lblSellerLenderAmt.TabIndex = 6
         Me.lblSellerLenderAmt.Text = "0.00"
         Me.lblSellerLenderAmt.TextAlign = System.Drawing.ContentAlignment.TopRight
