@@ -87,9 +87,9 @@ Public Class Constants
 		Stream = NoTotal
 		CLOSING_COST_QUOTE = NoTotal
 		Bk = NoTotal
-		BlankForm = 7				'every field blank
+		BlankForm = BuyerOnly		'the seller's lines 500 and 600 blank
 		ClearAllData = BlankForm
-		UnderWriter = BlankForm
+		UnderWriter = NoTotal
 		Actual = All			'names the print screens use
 		BorrowerCopy = All
 		SellerCopy = SellerOnly
