@@ -343,7 +343,7 @@ Public Class ucHudDocsViewer
                 For Each strFolder As String In strFolders
                     ' The text is the last path segment, so "C:\T\Common\Deeds" gives "Deeds". The
                     ' node key stays the full path.
-                    strTemp = strFolder.Substring(strFolder.LastIndexOf("\") + 1)
+                    strTemp = IO.Path.GetFileName(strFolder)
                     folderNode = parentNode.Nodes.Add(strFolder, strTemp)
 
                     ' Find and add their sub-folders.
@@ -371,7 +371,7 @@ Public Class ucHudDocsViewer
 
         If (strFiles.Length > 0) Then
             For Each strFile As String In strFiles
-                strTemp = strFile.Substring(strFile.LastIndexOf("\") + 1)
+                strTemp = IO.Path.GetFileName(strFile)
                 ' Drops ".rtf" from the file name. "Deed.rtf" has length 8, and 8 minus 3 minus 1
                 ' leaves "Deed".
                 strTemp = strTemp.Substring(0, strTemp.Length - FileExt.Length - 1)

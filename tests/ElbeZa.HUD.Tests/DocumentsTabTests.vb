@@ -1,0 +1,53 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports ElbeZa.HUD
+Imports Microsoft.Win32
+Imports Xunit
+
+''' <summary>
+''' The Documents tab of the purchase screen: the templates of the user folder, merged with the case
+''' and kept with it.
+''' </summary>
+Public Class DocumentsTabTests
+
+    <Fact>
+    Public Sub UserTemplateIsListedByNameMergedWithTheCaseAndSavedWithIt()
+        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
+            Dim userFolder As String = Path.Combine(t.Folder, "HUD Templates")
+            Directory.CreateDirectory(userFolder)
+            File.WriteAllText(Path.Combine(userFolder, "Closing Letter.rtf"), "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard Dear {\field{\*\fldinst MERGEFIELD ""es|n:GSeller.Names|t:Txt|""}{\fldrslt Seller}},\par}")
+            Dim oldFolder As Object
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
+                oldFolder = key.GetValue("UserDocsTemplatePath")
+                key.SetValue("UserDocsTemplatePath", userFolder)
+            End Using
+            Try
+                PartyContactsTests.Register(t.Provider)
+                t.Manager.CreateNew(Constants.FileType.Purchase)
+                t.Manager.PurchaseBO.Seller.Name1 = "Sam Seller"
+                Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
+                Dim tabs As TabControl = Dialogs.Find(Of TabControl)(screen, "tabMain")
+                tabs.SelectedTab = tabs.TabPages(Constants.HudTabs.DOCUMENTS.ToString)
+                Application.DoEvents()
+
+                Dim tree As TreeView = Dialogs.Find(Of TreeView)(screen, "tvDocs_")
+                Dim template As TreeNode = tree.Nodes(1).Nodes.Cast(Of TreeNode)().Single()
+                Assert.Equal("Closing Letter", template.Text)
+                tree.SelectedNode = template
+                Application.DoEvents()
+                Dim viewer As TXTextControl.TextControl = Dialogs.Find(Of TXTextControl.TextControl)(screen, "txViewer_")
+                Assert.Contains("Dear Sam Seller,", viewer.Text)
+
+                Dim toolbar As ToolStrip = Dialogs.AllControls(screen).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Save") AndAlso s.Items.ContainsKey("SpellCheck"))
+                Dialogs.ClickItem(toolbar.Items("Save"))
+                Assert.Contains("saved with the case file", answers.Text)
+                Assert.Equal({"Closing Letter"}, tree.Nodes(2).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                Assert.Equal(1, t.Manager.PurchaseBO.Documents.Count())
+            Finally
+                Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
+                    If oldFolder Is Nothing Then key.DeleteValue("UserDocsTemplatePath", False) Else key.SetValue("UserDocsTemplatePath", oldFolder)
+                End Using
+            End Try
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,66 @@
+Imports System.Windows.Forms
+Imports ElbeZa.HUD
+Imports Xunit
+
+''' <summary>
+''' The party list buttons of HUD-1 page 1: the contact list of the case database, and the chosen
+''' contact copied into the party.
+''' </summary>
+Public Class PartyContactsTests
+
+    ''' <summary>The provider in the Registrar under its plugin ID, where the screens look it up.</summary>
+    Friend Shared Sub Register(ByVal provider As ElbeZa.HUD.Data.DataProvider)
+        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins("ElbeZa.HUD.Data.DataProvider") = provider
+    End Sub
+
+    ''' <summary>The purchase screen as the HUD page builds it for the case of the provider.</summary>
+    Friend Shared Function ShowPurchaseScreen(ByVal host As Form) As GUI.Controls.HUD1
+        Dim screen As New GUI.Controls.HUD1 With {.Dock = DockStyle.Fill}
+        host.Controls.Add(screen)
+        host.Show()
+        screen.RefreshControl()
+        Application.DoEvents()
+        Return screen
+    End Function
+
+    <Fact>
+    Public Sub SellerListFillsTheSellerWithTheChosenContact()
+        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
+            Register(t.Provider)
+            Dim categories = t.Provider.GetCategoryBO()
+            Dim sellers As Guid = Guid.NewGuid()
+            categories.DataTable.Rows.Add(sellers, "Sellers")
+            categories.Update()
+            Dim contacts = t.Provider.GetContactBO(Guid.Empty)
+            For Each c As String() In {New String() {"Sam Seller", "Seller Homes LLC", "12 Elm St", "Hartford", "CT", "06103"}, New String() {"Ann Owner", "", "4 Oak Ave", "Albany", "NY", "12207"}}
+                Dim row As DataRow = contacts.DataTable.NewRow()
+                row("CategoryID") = sellers
+                row("ContactName") = c(0) : row("CompanyName") = c(1) : row("Address1") = c(2) : row("City") = c(3) : row("StateID") = c(4) : row("Zip") = c(5)
+                contacts.DataTable.Rows.Add(row)
+                contacts.Update(CType(row("ContactID"), Guid))
+            Next
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim screen = ShowPurchaseScreen(host)
+
+            Dim listed As New List(Of String)
+            Dim chooseAnn As Action(Of Form) =
+                Sub(f)
+                    Dim grid = Dialogs.AllControls(f).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First()
+                    listed.AddRange(grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells("ContactName").Value)))
+                    grid.ActiveRow = grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("ContactName").Value) = "Ann Owner")
+                    Dialogs.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "&OK").PerformClick()
+                End Sub
+            answers.Enqueue(chooseAnn)
+            Dialogs.Find(Of Button)(screen, "btnSellerList").PerformClick()
+            Assert.Equal("Contacts: ", answers.Text)
+            Assert.Equal({"Ann Owner", "Sam Seller"}, listed.OrderBy(Function(n) n))
+            With t.Manager.PurchaseBO.Seller
+                Assert.Equal("Ann Owner", .Name1)
+                Assert.Equal("4 Oak Ave", .Address.Address1)
+                Assert.Equal("Albany", .Address.City)
+            End With
+            Assert.Equal("Ann Owner", Dialogs.Find(Of Control)(screen, "txtSellerNAme1").Text)
+        End Using
+    End Sub
+End Class
