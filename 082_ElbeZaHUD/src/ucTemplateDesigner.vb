@@ -350,7 +350,7 @@ Public Class ucTemplateDesigner
             Else
                 lPath = UserTeplateLocation_ & "\"
             End If
-            lPath &= TemplateName_.Substring(TemplateName_.LastIndexOf("\") + 1)
+            lPath &= IO.Path.GetFileName(TemplateName_)
             lFileName = GetFileName(lPath)
         End If
 

@@ -50,4 +50,27 @@ Public Class DocumentsTabTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>Edit on a template outside the user folder: the designer offers its file name in the user folder and saves it there.</summary>
+    <Fact>
+    Public Sub DesignerSavesABaseTemplateIntoTheUserFolder()
+        Using t As New HudTestCase
+            Dim userFolder As String = Path.Combine(t.Folder, "HUD Templates"), systemFolder As String = Path.Combine(t.Folder, "Common")
+            Directory.CreateDirectory(userFolder)
+            Directory.CreateDirectory(systemFolder)
+            File.WriteAllText(Path.Combine(systemFolder, "Deed.rtf"), "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard Deed of sale\par}")
+            PartyContactsTests.Register(t.Provider)
+            Dim designer As New frmTemplateDesigner(Path.Combine(systemFolder, "Deed.rtf"), userFolder)
+            Dim saveAndClose As Action(Of Form) =
+                Sub(f)
+                    Dialogs.AllControls(f).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = "tsSave_").PerformClick()
+                    f.Close()
+                End Sub
+            Using answers As New Dialogs(saveAndClose, "Save")
+                designer.ShowDialog()
+            End Using
+            Assert.Equal(Path.Combine(userFolder, "Deed.rtf"), Path.GetFullPath(designer.NewTemplateName))
+            Assert.Contains("Deed of sale", File.ReadAllText(Path.Combine(userFolder, "Deed.rtf")))
+        End Using
+    End Sub
 End Class
