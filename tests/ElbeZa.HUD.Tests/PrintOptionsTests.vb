@@ -23,7 +23,7 @@ Public Class PrintOptionsTests
             f.Show()
             Application.DoEvents()
             For Each fld As TXTextControl.ApplicationField In pv.TxControl.ApplicationFields
-                If fld.Parameters(0).EndsWith("Amt") Then result(fld.Parameters(0)) = fld.Text.Trim
+                If fld.Parameters(0).Contains("Amt") Then result(fld.Parameters(0)) = fld.Text.Trim
             Next
         End Using
         Return result
@@ -56,6 +56,25 @@ Public Class PrintOptionsTests
             Dim noTotal = Figures(t.Manager.PurchaseBO, Constants.DataType.WithoutTotal)
             Assert.All({"G100.L20.Amt", "G200.L20.Amt", "G300.L3.Amt", "G400.L20.Amt", "G500.L20.Amt", "G600.L3.Amt"}, Sub(k) Assert.Equal("", noTotal(k)))
             Assert.Equal({"300,000.00", "240,000.00", "300,000.00", "150,000.00", "400.00", "300.00"}, {"G100.L1.Amt", "G200.L2.Amt", "G400.L1.Amt", "G500.L4.Amt", "G800.L4.BAmt", "G800.L4.SAmt"}.Select(Function(k) noTotal(k)))
+        End Using
+    End Sub
+
+    ''' <summary>The HUD-1A's net settlement (lines 1600-1604) with its figures, and blank without totals.</summary>
+    <Fact>
+    Public Sub RefinanceWithoutTotalBlanksTheNetSettlement()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Refinance)
+            With t.Manager.PurchaseBO
+                .Group1600.LoanAmount = 200000
+                .Group1600.BorrowerPaidAmount = 5000
+                .Group800.Line4.BorrowerAmt = 400
+            End With
+            Dim netSettlement As String() = {"G1600.L0.LoanAmt", "G1600.L0.AmtFromB", "G1600.L0.AmtToB"}
+            Dim all = Figures(t.Manager.PurchaseBO, Constants.DataType.AllData)
+            Assert.Equal({"200,000.00", "5,000.00", "204,600.00"}, netSettlement.Select(Function(k) all(k)))
+            Dim noTotal = Figures(t.Manager.PurchaseBO, Constants.DataType.WithoutTotal)
+            Assert.All(netSettlement, Sub(k) Assert.Equal("", noTotal(k)))
+            Assert.Equal("400.00", noTotal("G800.L4.BAmt"))
         End Using
     End Sub
 End Class
