@@ -42,6 +42,8 @@ Public Class MortgageCompany
 
 #Region " Events Data "
 	Public Event UserNeedRefresh()
+	''' <summary>Tells a control bound to FinalAmt that the calculation changed it.</summary>
+	Public Event FinalAmtChanged As EventHandler
 #End Region
 
 #Region " Constructor and Initialiser "
@@ -116,6 +118,7 @@ Public Class MortgageCompany
 				' changes again, because each of those recomputes this value.
 				FinalAmt_ = Value
 				mbDataChanged_ = True
+				RaiseEvent FinalAmtChanged(Me, EventArgs.Empty)
 			End If
 		End Set
 	End Property

@@ -114,13 +114,13 @@ Public Class grpGFE
         L1307 = 1307
         L1308 = 1308
         L1516 = 1516
-        ' names the GFE screen uses
-        DiscountPoints_800_01 = L801
-        OriginationFee_800_02 = L802
-        BrokerCommission_800_03 = L803
-        WarehouseLenderCredit_800_03 = L803
-        UnderwriterCommission_800_04 = L804
-        ProcessingFee_800_05 = L805
+        ' names the GFE screen uses; no row of this grid carries the 800 ones, so 801-803 keep their fixed tolerance
+        DiscountPoints_800_01 = -1
+        OriginationFee_800_02 = -2
+        BrokerCommission_800_03 = -3
+        WarehouseLenderCredit_800_03 = -4
+        UnderwriterCommission_800_04 = -5
+        ProcessingFee_800_05 = -6
         AdjustmentDescription1_901 = L901
         Adjustment2_902 = L902
         R904 = L904

@@ -25,6 +25,8 @@ Public Class DataProvider : Inherits ElbeZa.Plugin : Implements IDataProvider
 
 #Region " Properties "
     Public Function CaseManager() As CaseManager Implements IDataProvider.CaseManager
+        ' A user database made after start (first-start Default Settings) joins the manager, so New gets its master tasks.
+        If CaseManager_ IsNot Nothing AndAlso CaseManager_.UserDataServer Is Nothing Then CaseManager_.UserDataServer = UserServer()
         Return CaseManager_
     End Function
 

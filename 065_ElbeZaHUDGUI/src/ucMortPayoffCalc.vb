@@ -42,24 +42,25 @@ Public Class ucMortPayoffCalc
         End With
 
         ' Only Checked is bound to the record. The picker's date is copied by hand in the Format
-        ' and Parse handlers, keyed on that flag.
+        ' and Parse handlers, keyed on that flag. A picker has no CheckedChanged event, so these
+        ' bindings write when the picker is left (validation).
         With dtpMortPayOffReqDt
             .DataBindings.Clear()
             ' Assigning a new Binding to this WithEvents field moves the Format and Parse handlers
             ' onto it.
-            dtMortReqDtCheckBinder = New Binding("Checked", MortCompanyBO_, "RequestDateExists", False, DataSourceUpdateMode.OnPropertyChanged)
+            dtMortReqDtCheckBinder = New Binding("Checked", MortCompanyBO_, "RequestDateExists", False, DataSourceUpdateMode.OnValidation)
             .DataBindings.Add(dtMortReqDtCheckBinder)
         End With
 
         With dtpMortPayOffGoodThruDt
             .DataBindings.Clear()
-            dtMortGoodThruDtCheckBinder = New Binding("Checked", MortCompanyBO_, "GoodthroughDateExists", False, DataSourceUpdateMode.OnPropertyChanged)
+            dtMortGoodThruDtCheckBinder = New Binding("Checked", MortCompanyBO_, "GoodthroughDateExists", False, DataSourceUpdateMode.OnValidation)
             .DataBindings.Add(dtMortGoodThruDtCheckBinder)
         End With
 
         With dtpPaymentReceiptDt
             .DataBindings.Clear()
-            dtPaymentReceiptDtCheckBinder = New Binding("Checked", MortCompanyBO_, "PaymentReceiptDateExists", False, DataSourceUpdateMode.OnPropertyChanged)
+            dtPaymentReceiptDtCheckBinder = New Binding("Checked", MortCompanyBO_, "PaymentReceiptDateExists", False, DataSourceUpdateMode.OnValidation)
             .DataBindings.Add(dtPaymentReceiptDtCheckBinder)
         End With
 
