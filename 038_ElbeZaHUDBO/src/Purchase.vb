@@ -101,7 +101,7 @@ Public Class Purchase
 #Region "Private Methods"
 
     Private UnlimitedCharAllowed_ As Boolean
-    Private CaseNotes_ As String
+    Private CaseNotes_ As String = ""
     Private PrintBO_ As PrintBase
 
 #End Region

@@ -249,6 +249,8 @@ Public Class frmLinkedDocsDetail
                 ' txtLocation is read-only, so this is the only way to change the path, and the
                 ' TextChanged it raises marks the data as changed.
                 txtLocation.Text = .FileName
+                ' The box never takes focus, so its binding is written here rather than on leaving it.
+                txtLocation.DataBindings("Text").WriteValue()
             End If
         End With
     End Sub
