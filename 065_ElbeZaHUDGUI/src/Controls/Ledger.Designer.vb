@@ -220,7 +220,7 @@ Partial Class Ledger
         Me.lblPAddress2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblPAddress2.Location = New System.Drawing.Point(5, 41)
         Me.lblPAddress2.Name = "lblPAddress2"
-        Me.lblPAddress2.Size = New System.Drawing.Size(318, 13)
+        Me.lblPAddress2.Size = New System.Drawing.Size(318, 16)
         Me.lblPAddress2.TabIndex = 6
         '
         'lblPZip
@@ -230,7 +230,7 @@ Partial Class Ledger
         Me.lblPZip.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblPZip.Location = New System.Drawing.Point(246, 62)
         Me.lblPZip.Name = "lblPZip"
-        Me.lblPZip.Size = New System.Drawing.Size(77, 13)
+        Me.lblPZip.Size = New System.Drawing.Size(77, 16)
         Me.lblPZip.TabIndex = 5
         '
         'lblPState
@@ -240,7 +240,7 @@ Partial Class Ledger
         Me.lblPState.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblPState.Location = New System.Drawing.Point(207, 62)
         Me.lblPState.Name = "lblPState"
-        Me.lblPState.Size = New System.Drawing.Size(33, 13)
+        Me.lblPState.Size = New System.Drawing.Size(33, 16)
         Me.lblPState.TabIndex = 4
         '
         'lblPCity
@@ -251,7 +251,7 @@ Partial Class Ledger
         Me.lblPCity.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblPCity.Location = New System.Drawing.Point(5, 62)
         Me.lblPCity.Name = "lblPCity"
-        Me.lblPCity.Size = New System.Drawing.Size(196, 13)
+        Me.lblPCity.Size = New System.Drawing.Size(196, 16)
         Me.lblPCity.TabIndex = 3
         '
         'lblPAddress1
@@ -262,7 +262,7 @@ Partial Class Ledger
         Me.lblPAddress1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblPAddress1.Location = New System.Drawing.Point(5, 21)
         Me.lblPAddress1.Name = "lblPAddress1"
-        Me.lblPAddress1.Size = New System.Drawing.Size(318, 13)
+        Me.lblPAddress1.Size = New System.Drawing.Size(318, 16)
         Me.lblPAddress1.TabIndex = 2
         '
         'Label5
@@ -329,7 +329,7 @@ Partial Class Ledger
         Me.lblCurrDiffAmt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblCurrDiffAmt.Location = New System.Drawing.Point(120, 62)
         Me.lblCurrDiffAmt.Name = "lblCurrDiffAmt"
-        Me.lblCurrDiffAmt.Size = New System.Drawing.Size(96, 13)
+        Me.lblCurrDiffAmt.Size = New System.Drawing.Size(96, 16)
         Me.lblCurrDiffAmt.TabIndex = 11
         Me.lblCurrDiffAmt.Text = "0"
         Me.lblCurrDiffAmt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -384,7 +384,7 @@ Partial Class Ledger
         Me.lblCurrPayCnt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblCurrPayCnt.Location = New System.Drawing.Point(2, 41)
         Me.lblCurrPayCnt.Name = "lblCurrPayCnt"
-        Me.lblCurrPayCnt.Size = New System.Drawing.Size(40, 13)
+        Me.lblCurrPayCnt.Size = New System.Drawing.Size(40, 16)
         Me.lblCurrPayCnt.TabIndex = 9
         Me.lblCurrPayCnt.Text = "0"
         Me.lblCurrPayCnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -397,7 +397,7 @@ Partial Class Ledger
         Me.lblCurrPayAmt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblCurrPayAmt.Location = New System.Drawing.Point(120, 41)
         Me.lblCurrPayAmt.Name = "lblCurrPayAmt"
-        Me.lblCurrPayAmt.Size = New System.Drawing.Size(96, 13)
+        Me.lblCurrPayAmt.Size = New System.Drawing.Size(96, 16)
         Me.lblCurrPayAmt.TabIndex = 8
         Me.lblCurrPayAmt.Text = "0"
         Me.lblCurrPayAmt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -419,7 +419,7 @@ Partial Class Ledger
         Me.lblCurrDepCnt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblCurrDepCnt.Location = New System.Drawing.Point(2, 21)
         Me.lblCurrDepCnt.Name = "lblCurrDepCnt"
-        Me.lblCurrDepCnt.Size = New System.Drawing.Size(40, 13)
+        Me.lblCurrDepCnt.Size = New System.Drawing.Size(40, 16)
         Me.lblCurrDepCnt.TabIndex = 6
         Me.lblCurrDepCnt.Text = "0"
         Me.lblCurrDepCnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -432,7 +432,7 @@ Partial Class Ledger
         Me.lblCurrDepAmt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblCurrDepAmt.Location = New System.Drawing.Point(120, 21)
         Me.lblCurrDepAmt.Name = "lblCurrDepAmt"
-        Me.lblCurrDepAmt.Size = New System.Drawing.Size(96, 13)
+        Me.lblCurrDepAmt.Size = New System.Drawing.Size(96, 16)
         Me.lblCurrDepAmt.TabIndex = 5
         Me.lblCurrDepAmt.Text = "0"
         Me.lblCurrDepAmt.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -1,6 +1,7 @@
 // Stand-in for the Infragistics WinForms controls v6.2: UltraMaskedEdit, a masked text box (on the Windows Forms
 // MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share.
 using System;
+using System.Linq;
 using System.Text;
 using System.Windows.Forms;
 
@@ -26,6 +27,13 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public EditAsType EditAs { get; set; }
         public MaskedEditTabNavigation TabNavigation { get; set; }
         public MaskMode DisplayMode { get; set; }
+
+        /// <summary>As with the control, a null prompt character shows empty places blank (the text box refuses '\0').</summary>
+        public new char PromptChar
+        {
+            get { return base.PromptChar; }
+            set { base.PromptChar = value == '\0' ? ' ' : value; }
+        }
 
         /// <summary>The mask in the control's own syntax (9 # n digits, A a letters or digits, &amp; C any character).</summary>
         public string InputMask
@@ -53,6 +61,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
             if (!ready_ || Mask.Length == 0 || setting_) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
             if (provider == null) return base.Text;
+            if (Numeric) return NumberText(provider.ToString(false, true));
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
             bool literals = mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars;
             return provider.ToString(prompt, literals);
@@ -64,11 +73,36 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { Shown(() => base.Text = value); }
+            set { Shown(() => base.Text = Numeric ? Places(value) : value); }
+        }
+
+        /// <summary>A number or currency with decimal places: as with the control, its text is the number ("250.50"), the
+        /// whole part shown right-aligned before the decimal point, and a typed point goes on to the decimal places.</summary>
+        bool Numeric { get { return (EditAs == EditAsType.Currency || EditAs == EditAsType.Number) && Mask.Contains("."); } }
+
+        static string NumberText(string shown)
+        {
+            string[] parts = shown.Replace(" ", "").Replace(",", "").Split('.');
+            string whole = parts[0], places = parts.Length > 1 ? parts[1] : "";
+            return whole.Length + places.Length == 0 ? "" : (whole.Length == 0 ? "0" : whole) + (places.Length == 0 ? "" : "." + places);
+        }
+
+        string Places(string value)
+        {
+            if (string.IsNullOrEmpty(value)) return value;
+            System.Globalization.NumberFormatInfo nfi = System.Globalization.CultureInfo.CurrentCulture.NumberFormat;
+            string[] parts = value.Replace(nfi.CurrencySymbol, "").Replace(nfi.NumberGroupSeparator, "").Trim().Split('.');
+            int wholePlaces = Mask.Substring(0, Mask.IndexOf('.')).Count(c => c == '9');
+            if (parts.Length > 2 || parts[0].Length > wholePlaces) return value;
+            return parts[0].PadLeft(wholePlaces) + (parts.Length > 1 ? "." + parts[1] : "");
         }
 
         /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
-        protected override void OnKeyPress(KeyPressEventArgs e) { Shown(() => base.OnKeyPress(e)); }
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (Numeric && e.KeyChar == '.') { SelectionStart = Mask.IndexOf('.') + 1; SelectionLength = 0; e.Handled = true; return; }
+            Shown(() => base.OnKeyPress(e));
+        }
         protected override void OnKeyDown(KeyEventArgs e) { Shown(() => base.OnKeyDown(e)); }
 
         void Shown(Action change) { bool s = setting_; setting_ = true; try { change(); } finally { setting_ = s; } }
