@@ -226,7 +226,7 @@ Public Class frmEditTemplate
                    "For your firm specific customized template design, please contact Brightline Systems."
             MessageBox.Show(sMsg)
 
-            txTextControl_.EditMode = TXTextControl.EditMode.ReadAndSelect
+            txTextControl_.EditMode = TXTextControl.EditMode.Edit
             bbTop_.Visible = True
             txTextControl_.ButtonBar = bbTop_
 
