@@ -1,8 +1,10 @@
 // Stand-in for the Infragistics WinForms controls v6.2: UltraMaskedEdit, a masked text box (on the Windows Forms
-// MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share.
+// MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share. A number mask (n digits with
+// ',' and '.', e.g. "{LOC}n,nnn,nnn.nn") holds a number, shown right-aligned in the mask's groups and decimals.
 using System;
-using System.Linq;
+using System.Globalization;
 using System.Text;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinMaskedEdit
@@ -18,6 +20,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private Appearance appearance_;
         private readonly bool ready_;
         private bool clicked_, setting_;
+        private int decimals_ = -1;
+        private bool groups_;
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
@@ -39,7 +43,16 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public string InputMask
         {
             get { return inputMask_; }
-            set { inputMask_ = value ?? ""; string t = Text; Mask = ToMask(inputMask_); Text = t; }
+            set
+            {
+                inputMask_ = value ?? ""; string t = Text;
+                string m = inputMask_.Replace("{LOC}", "");
+                bool number = Regex.IsMatch(m, @"^-?n[n,]*(\.n+)?$") && m.IndexOfAny(new[] { ',', '.' }) >= 0;
+                decimals_ = !number ? -1 : m.Contains(".") ? m.Length - m.IndexOf('.') - 1 : 0;
+                groups_ = m.Contains(",");
+                Mask = number ? "" : ToMask(inputMask_); Text = t;
+                if (number) TextAlign = HorizontalAlignment.Right;
+            }
         }
 
         /// <summary>What Text (and so a binding) holds: the bare entries, or with literals and/or prompt characters.</summary>
@@ -58,10 +71,11 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
-            if (!ready_ || Mask.Length == 0 || setting_) return base.Text;
+            if (!ready_ || setting_) return base.Text;
+            if (decimals_ >= 0) return Number(base.Text, groups_ && mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars);
+            if (Mask.Length == 0) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
             if (provider == null) return base.Text;
-            if (Numeric) return NumberText(provider.ToString(false, true));
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
             bool literals = mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars;
             return provider.ToString(prompt, literals);
@@ -73,36 +87,35 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { Shown(() => base.Text = Numeric ? Places(value) : value); }
+            set
+            {
+                // A number is shown in the mask's form; not while it is typed, where the bound value comes back.
+                if (decimals_ >= 0 && Focused && Number(value, false) == Number(base.Text, false)) return;
+                Shown(() => base.Text = decimals_ >= 0 ? Number(value, groups_) : value);
+            }
         }
 
-        /// <summary>A number or currency with decimal places: as with the control, its text is the number ("250.50"), the
-        /// whole part shown right-aligned before the decimal point, and a typed point goes on to the decimal places.</summary>
-        bool Numeric { get { return (EditAs == EditAsType.Currency || EditAs == EditAsType.Number) && Mask.Contains("."); } }
-
-        static string NumberText(string shown)
+        /// <summary>The number in a text in the mask's decimals, with or without its group separators; blank if none.</summary>
+        string Number(string text, bool groups)
         {
-            string[] parts = shown.Replace(" ", "").Replace(",", "").Split('.');
-            string whole = parts[0], places = parts.Length > 1 ? parts[1] : "";
-            return whole.Length + places.Length == 0 ? "" : (whole.Length == 0 ? "0" : whole) + (places.Length == 0 ? "" : "." + places);
+            NumberFormatInfo nfi = CultureInfo.CurrentCulture.NumberFormat;
+            decimal d;
+            string t = (text ?? "").Replace(nfi.NumberGroupSeparator, "").Replace(PromptChar.ToString(), "").Trim();
+            if (!decimal.TryParse(t, NumberStyles.Number, CultureInfo.CurrentCulture, out d)) return "";
+            string digits = decimals_ > 0 ? "." + new string('0', decimals_) : "";
+            return d.ToString((groups ? "#,##0" : "0") + digits, CultureInfo.CurrentCulture);
         }
 
-        string Places(string value)
-        {
-            if (string.IsNullOrEmpty(value)) return value;
-            System.Globalization.NumberFormatInfo nfi = System.Globalization.CultureInfo.CurrentCulture.NumberFormat;
-            string[] parts = value.Replace(nfi.CurrencySymbol, "").Replace(nfi.NumberGroupSeparator, "").Trim().Split('.');
-            int wholePlaces = Mask.Substring(0, Mask.IndexOf('.')).Count(c => c == '9');
-            if (parts.Length > 2 || parts[0].Length > wholePlaces) return value;
-            return parts[0].PadLeft(wholePlaces) + (parts.Length > 1 ? "." + parts[1] : "");
-        }
-
-        /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
+        /// <summary>A number box takes digits, its separators and a sign, and shows the number in its form once left.</summary>
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
-            if (Numeric && e.KeyChar == '.') { SelectionStart = Mask.IndexOf('.') + 1; SelectionLength = 0; e.Handled = true; return; }
+            char c = e.KeyChar;
+            if (decimals_ >= 0 && !char.IsControl(c) && !char.IsDigit(c) && c != ',' && !(c == '.' && decimals_ > 0) && !(c == '-' && inputMask_.Contains("-"))) e.Handled = true;
             Shown(() => base.OnKeyPress(e));
         }
+        protected override void OnLeave(EventArgs e) { base.OnLeave(e); if (decimals_ >= 0) Shown(() => base.Text = Number(base.Text, groups_)); }
+
+        /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
         protected override void OnKeyDown(KeyEventArgs e) { Shown(() => base.OnKeyDown(e)); }
 
         void Shown(Action change) { bool s = setting_; setting_ = true; try { change(); } finally { setting_ = s; } }
