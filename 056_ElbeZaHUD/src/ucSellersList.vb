@@ -120,6 +120,10 @@ Public Class ucSellersList
 
         Try
             mbClearingTabs = True
+            ' Nothing selected first: removing a page that holds the focus hands it to the tab
+            ' control, which would read a selected page of the emptied list and leave the next
+            ' first page hidden (blank until the tab is re-entered).
+            tabMain_.SelectedIndex = -1
             tabMain_.TabPages.Clear()
         Catch ex As Exception
             ' do nothing

@@ -92,7 +92,10 @@ Public Class ucTracksList
     Private Sub RefreshTabs()
         Dim TabNum As Int32 = 0
         Try
-            ' A failure while clearing the tabs is ignored and the rebuild continues.
+            ' A failure while clearing the tabs is ignored and the rebuild continues. Nothing is
+            ' selected first, as in the sellers list: a removed page holding the focus would leave
+            ' the next first page hidden.
+            Me.tabMain_.SelectedIndex = -1
             Me.tabMain_.TabPages.Clear()
         Catch ex As Exception
 
