@@ -1221,6 +1221,15 @@ Public Class Purchase
         StateChg_ = New StateCharges(Me)
 
         grpGFE_ = New grpGFE(Me)
+        ' The HUD lines tell the GFE compare grid which of its rows to bring up to date.
+        AddHandler grp800_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp900_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp1000_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp1100_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp1200_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp1300_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
+        AddHandler grp800_.GFEGroupNeedRefresh, AddressOf grpGFE_.RefreshGroupData
+        AddHandler grp900_.GFEGroupNeedRefresh, AddressOf grpGFE_.RefreshGroupData
         grpManualGFE_ = New grpManualGFE(Me)
         grpLoanTerm_ = New grpLoanTerm(Me)
         grpSetOffs_ = New SetOffs(Me)

@@ -1,0 +1,237 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports ElbeZa.HUD
+Imports ElbeZa.HUD.BO
+Imports ElbeZa.HUD.GUI
+Imports Xunit
+
+''' <summary>
+''' The case tabs and dialogs of the HUD page: itemizations, line 201, P.O.C. footnote, set off and
+''' font setting kept in the case; the GFE comparison and its tolerances; the lines 504/505 payoff
+''' calculator; tasks, linked documents, notes and the task report of the Tasks/Docs tab.
+''' </summary>
+Public Class CaseTabsTests
+
+    ''' <summary>The test's data provider in the Registrar under its plugin ID, as the plugin list puts it.</summary>
+    Private Shared Sub Register(ByVal t As HudTestCase)
+        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
+    End Sub
+
+    Private Shared Function Shown(ByVal ctrl As Control) As Form
+        Dim f As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1000, 700)}
+        ctrl.Dock = DockStyle.Fill
+        f.Controls.Add(ctrl)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True).First(), T)
+    End Function
+
+    Private Shared Function SavedAndOpened(ByVal t As HudTestCase, ByVal name As String) As Purchase
+        Dim file As String = Path.Combine(t.Folder, name)
+        t.Manager.SaveFile(file, False, False)
+        t.Manager.CreateNew(Constants.FileType.Purchase)
+        t.Manager.LoadFile(file)
+        Return t.Manager.PurchaseBO
+    End Function
+
+    <Fact>
+    Public Sub ItemizationsLine201PocFootnoteSetOffAndFontSettingAreKeptInTheCase()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO
+                Dim item As DataRow = .GroupMiscItems.AddNew(MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
+                item(MiscItems.colDescription) = "Underwriting fee"
+                item(MiscItems.colAmount) = 300
+                .Group200.Retained701Amount = 1500
+                .Group200.AmountToTrust = 700
+                .Group1400.POCBuyer = True
+                Dim setOff As DataRow = .GroupSetOffs.AddNew()
+                setOff(SetOffs.colDescription) = "Repair credit"
+                setOff(SetOffs.colAmount) = 250
+                setOff(SetOffs.colResponsiblePartyID) = CInt(SetOffs.PartyID.Buyer)
+                setOff(SetOffs.colPayPartyID) = CInt(SetOffs.PartyID.Seller)
+            End With
+            Using font As New frmFontSetting(t.Manager.PurchaseBO)
+                font.Show()
+                Find(Of CheckBox)(font, "chkUnlimitedChar").Checked = True
+                Find(Of Button)(font, "btnOK").PerformClick()
+            End Using
+
+            With SavedAndOpened(t, "Items.hud")
+                Dim items As System.Data.DataView = .GroupMiscItems.GetDataView(MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
+                Assert.Equal("Underwriting fee", items(0)(MiscItems.colDescription))
+                Assert.Equal(300.0, CDbl(items(0)(MiscItems.colAmount)))
+                Assert.Equal(1500.0, .Group200.Retained701Amount)
+                Assert.Equal(700.0, .Group200.AmountToTrust)
+                Assert.True(.Group1400.POCBuyer)
+                Assert.False(.Group1400.POCLender)
+                Dim offs As DataTable = .GroupSetOffs.DataTable
+                Assert.Equal(1, offs.Rows.Count)
+                Assert.Equal("Repair credit", offs.Rows(0)(SetOffs.colDescription))
+                Assert.Equal(CInt(SetOffs.PartyID.Seller), CInt(offs.Rows(0)(SetOffs.colPayPartyID)))
+                Assert.True(.UnlimitedCharAllowed)
+            End With
+        End Using
+    End Sub
+
+    Private Shared Function GfeRow(ByVal bo As Purchase, ByVal tag As grpGFE.FixedRowTag) As DataRow
+        Return bo.GroupGFE.GFEDS.Tables("GFE").Select(grpGFE.ColRowTag & " = '" & tag.ToString & "'").Single()
+    End Function
+
+    ''' <summary>
+    ''' The GFE tab shows each line in its bucket with its tolerance; the ten-percent bucket is over
+    ''' only when the HUD-1 charges pass the GFE by more than ten percent.
+    ''' </summary>
+    <Fact>
+    Public Sub GfeTabComparesHudChargesWithTheGfeByTolerance()
+        Using t As New HudTestCase
+            Register(t)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            Dim gfe As New ucGFE(bo)
+            gfe.RefreshControl()
+            Using f As Form = Shown(gfe)
+                Dim grid As DataGridView = gfe.Controls.OfType(Of Control).SelectMany(Function(c) c.Controls.OfType(Of DataGridView)()).Concat(gfe.Controls.OfType(Of DataGridView)()).FirstOrDefault()
+                If grid Is Nothing Then grid = CType(Find(Of Control)(gfe, "PnlGrid_").Controls.OfType(Of DataGridView)().First(), DataGridView)
+                Dim shown801 As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) "#801".Equals(c.FormattedValue)))
+                Assert.Contains("0% Tolerance", shown801.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue)))
+            End Using
+
+            GfeRow(bo, grpGFE.FixedRowTag.L1201)(grpGFE.colGFEAmount) = 1000
+            bo.Group1200.Line1.BorrowerAmt = 1100
+            Assert.Equal(1100.0, CDbl(GfeRow(bo, grpGFE.FixedRowTag.L1201)(grpGFE.colHUDAmount)))
+            Assert.Equal("10.00%", bo.GroupGFE.TenToleranceDifferencePercent)
+            Assert.False(bo.GroupGFE.IsTenTolerancePercentOver)
+            bo.Group1200.Line1.BorrowerAmt = 1100.1
+            Assert.Equal("100.10", bo.GroupGFE.TenToleranceDifferenceAmt)
+            Assert.True(bo.GroupGFE.IsTenTolerancePercentOver)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A line given another tolerance moves to that bucket; ten-percent charges without a GFE
+    ''' figure have no percentage but are over.
+    ''' </summary>
+    <Fact>
+    Public Sub ToleranceChoosesTheBucketAndChargesWithoutAGfeFigureAreOver()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            Dim row As DataRow = GfeRow(bo, grpGFE.FixedRowTag.L1001)
+            Assert.Equal(CInt(grpGFE.GfeTolCategoryType.NoTol), CInt(row(grpGFE.colTolCatID)))
+            row(grpGFE.colToleranceID) = grpGFE.ToleranceType.TenPercent
+            Assert.Equal(CInt(grpGFE.GfeTolCategoryType.TenPctTol), CInt(row(grpGFE.colTolCatID)))
+            row(grpGFE.colToleranceID) = grpGFE.ToleranceType.ZeroPercent
+            Assert.Equal(CInt(grpGFE.GfeTolCategoryType.ZeroPctTol), CInt(row(grpGFE.colTolCatID)))
+
+            bo.Group1200.Line1.BorrowerAmt = 500
+            Assert.Equal("", bo.GroupGFE.TenToleranceDifferencePercent)
+            Assert.True(bo.GroupGFE.IsTenTolerancePercentOver)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Line 504's calculator: statement amount plus per diem for each day from good-through to
+    ''' receipt, shown as it is typed; OK posts it to line 504.
+    ''' </summary>
+    <Fact>
+    Public Sub PayoffCalculatorAddsPerDiemInterestAndPostsToLine504()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            With bo.CaseMortgageCompany1
+                .PerDiem = 12.5
+                .GoodthroughDate = "03/01/2026"
+                .PaymentReceiptDate = "03/05/2026"
+            End With
+            Using calc As New GUI.Forms.frmMorPayoffCalc(bo, bo.CaseMortgageCompany1)
+                calc.Show()
+                Application.DoEvents()
+                Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(calc, "uceMortStmtAmt").Value = 100000
+                Assert.Equal(100050.0, CDbl(Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(calc, "uceFinalAmount").Value))
+                calc.Controls.OfType(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Button)()).First(Function(b) b.Text = "OK").PerformClick()
+            End Using
+            Assert.Equal(100050.0, bo.Group500.Line4.Amount)
+            Assert.Equal(0.0, bo.Group500.Line5.Amount)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Interest needs both dates and never runs backwards; the second company's payoff goes to
+    ''' line 505.
+    ''' </summary>
+    <Fact>
+    Public Sub PayoffInterestNeedsBothDatesInOrderAndTheSecondCompanyPostsToLine505()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            With bo.CaseMortgageCompany2
+                .StmtAmt = 50000
+                .PerDiem = 10
+                .GoodthroughDate = "03/05/2026"
+                Assert.Equal(50000.0, .FinalAmt)
+                .PaymentReceiptDate = "03/01/2026"
+                Assert.Equal(50000.0, .FinalAmt)
+                .PaymentReceiptDate = "03/08/2026"
+                Assert.Equal(50030.0, .FinalAmt)
+            End With
+            Using calc As New GUI.Forms.frmMorPayoffCalc(bo, bo.CaseMortgageCompany2)
+                calc.Show()
+                calc.AcceptButton.PerformClick()
+            End Using
+            Assert.Equal(50030.0, bo.Group500.Line5.Amount)
+            Assert.Equal(0.0, bo.Group500.Line4.Amount)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Tasks/Docs: a task added with the Tasks tab's Add, a linked document and the case notes are
+    ''' kept in the case, and the task report lists the tasks.
+    ''' </summary>
+    <Fact>
+    Public Sub TasksLinkedDocumentsAndNotesAreKeptAndTheTaskReportListsTheTasks()
+        Using t As New HudTestCase
+            Register(t)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            Dim docsTasks As New ucDocsTasks(bo)
+            Using f As Form = Shown(docsTasks)
+                Dim tasks As TaskListGrid = docsTasks.Controls.Find("tbTasks_", True).First().Controls.OfType(Of TaskListGrid)().First()
+                Dim strip As ToolStrip = tasks.Controls.Find("pnlTasks_", True).First().Controls.OfType(Of ToolStrip)().First()
+                GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(strip, {New ToolStripItemClickedEventArgs(strip.Items("Add"))})
+                Dim tabs As TabControl = Find(Of TabControl)(docsTasks, "tbMain_")
+                tabs.SelectedTab = Find(Of TabPage)(docsTasks, "tbCaseNotes_")
+                Application.DoEvents()
+                Assert.Equal(4, bo.GroupTasks.GetDataView().Count)
+                Dim added As DataRow = bo.GroupTasks.GetDataTable().Rows.Cast(Of DataRow)().Single(Function(r) r("Description").ToString() = "")
+                added("Description") = "Order survey"
+            End Using
+            Dim doc As DataRow = bo.GroupLinkedDocs.AddNew(Constants.CaseType.HUD)
+            doc("Name") = "Deed"
+            doc("Path") = Path.Combine(t.Folder, "deed.pdf")
+            bo.GroupLinkedDocs.Update()
+            bo.CaseNotes = "Call the lender"
+
+            With SavedAndOpened(t, "Tasks.hud")
+                Assert.Contains("Order survey", .GroupTasks.GetDataTable().Rows.Cast(Of DataRow)().Select(Function(r) r("Description").ToString()))
+                Assert.Equal(4, .GroupTasks.GetDataView().Count)
+                Dim docs As System.Data.DataView = .GroupLinkedDocs.GetDataView()
+                Assert.Equal("Deed", docs(0)("Name"))
+                Assert.Equal(Path.Combine(t.Folder, "deed.pdf"), docs(0)("Path"))
+                Assert.Equal("Call the lender", .CaseNotes)
+                Dim report As New Print.ucTextControl(.GroupTasks.GetDataTable(), PrintBase.PrintType.TaskList)
+                Using f As Form = Shown(report)
+                    Dim text As String = report.Controls.OfType(Of TXTextControl.TextControl)().Single().Text
+                    Assert.Contains("Order title search", text)
+                    Assert.Contains("Order survey", text)
+                End Using
+            End With
+        End Using
+    End Sub
+
+End Class
