@@ -127,7 +127,10 @@ Public Class frmMiscItems
     ' Runs before the view is fetched, so any rows it adds are already in the view.
     ItemsBO_.AddEmptyRows(GrpNum_, LineFor_)
 
-    ItemsDataBinder_.DataSource = ItemsBO_.GetDataView(GrpNum_, LineFor_)
+    Dim View As System.Data.DataView = ItemsBO_.GetDataView(GrpNum_, LineFor_)
+    ' The binder hands its own filter to the view it is given, so it takes the view's.
+    ItemsDataBinder_.Filter = View.RowFilter
+    ItemsDataBinder_.DataSource = View
     ' Clearing the source first makes the grid rebind to the same BindingSource. InitializeLayout
     ' then runs again and rebuilds the Delete column and the hidden columns.
     grdItems_.DataSource = Nothing

@@ -192,7 +192,10 @@ Public Class ucManualGfeTolGrid
             moDataProvider_ = Registrar.Instance().GetPlugin("ElbeZa.HUD.Data.DataProvider")
         End If
 
-        GFEDataBinder_.DataSource = ParentBO_.GroupManualGFE.GetDataView(Tolerance_)
+        Dim View As System.Data.DataView = ParentBO_.GroupManualGFE.GetDataView(Tolerance_)
+        ' The binder hands its own filter to the view it is given, so it takes the view's.
+        GFEDataBinder_.Filter = View.RowFilter
+        GFEDataBinder_.DataSource = View
 
 
         'hook to the data source

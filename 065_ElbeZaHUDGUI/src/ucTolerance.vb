@@ -217,7 +217,10 @@ Public Class ucTolerance
             moDataProvider_ = Registrar.Instance.GetPlugin("ElbeZa.HUD.Data.DataProvider")
         End If
 
-        GFEDataBinder_.DataSource = Me.ParentBO_.GroupGFE.GetDataView(Tolerance_)
+        Dim View As System.Data.DataView = Me.ParentBO_.GroupGFE.GetDataView(Tolerance_)
+        ' The binder hands its own filter to the view it is given, so it takes the view's.
+        GFEDataBinder_.Filter = View.RowFilter
+        GFEDataBinder_.DataSource = View
         ' Clearing the source first makes the grid rebind even though the same BindingSource
         ' object is reassigned, so InitializeLayout and InitializeRow run again for the new data
         ' view.

@@ -18,6 +18,13 @@ Partial Public Class HUD1
         grpLoanTerm_.Height = 220
         tbGFE.Controls.Add(tabGFE_)
         tbGFE.Controls.Add(grpLoanTerm_)
+        ' The label whose click shows the manual GFE box, with the box, above the GFE tabs.
+        Dim GfePrintOpt As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 26}
+        lblGfePrintOpt_.Text = "GFE print option"
+        lblGfePrintOpt_.AutoSize = True
+        chkManualGfe_.Text = "Manual GFE"
+        GfePrintOpt.Controls.AddRange(New Control() {lblGfePrintOpt_, chkManualGfe_})
+        tbGFE.Controls.Add(GfePrintOpt)
         ScreenBuilder.LayoutSections(Me, HUDPage1, HUDPage2, 700)
         Controls.Add(tabMain)
         ' The handlers written without a Handles clause.

@@ -17,6 +17,13 @@ Partial Public Class HUD1A
         grpLoanTerm_.Height = 220
         tbGFE.Controls.Add(tabGFE_)
         tbGFE.Controls.Add(grpLoanTerm_)
+        ' The label whose click shows the manual GFE box, with the box, above the GFE tabs.
+        Dim GfePrintOpt As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 26}
+        lblGfePrintOpt_.Text = "GFE print option"
+        lblGfePrintOpt_.AutoSize = True
+        chkManualGfe_.Text = "Manual GFE"
+        GfePrintOpt.Controls.AddRange(New Control() {lblGfePrintOpt_, chkManualGfe_})
+        tbGFE.Controls.Add(GfePrintOpt)
         ScreenBuilder.LayoutSections(Me, tbPage1, tbPage1, Integer.MaxValue)
         Controls.Add(tabMain_)
         ' The handlers written without a Handles clause.
