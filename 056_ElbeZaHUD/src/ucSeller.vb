@@ -125,7 +125,7 @@ Public Class ucSeller
         '------Address State
         With cboSellerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", SellerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", SellerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
         '------Address Zip code
         With mskSellerZip

@@ -89,8 +89,8 @@ Public Class ucTransInfo
 
         With Me.cboPropState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", TransBO_.Address, _
-                                              "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", TransBO_.Address, _
+                                              "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With Me.mskPropZip

@@ -1,0 +1,126 @@
+Imports System.IO
+Imports ElbeZa.HUD
+Imports ElbeZa.HUD.BO
+Imports Microsoft.Win32
+Imports Xunit
+
+''' <summary>
+''' The 1099-S tab's jobs as the HUD program joins them: the tab of the purchase screen (065 HUD1),
+''' the 056 control on the case's 1099-S, its previews (026) and the filing service stand-in.
+''' </summary>
+Public Class S1099JobTests
+
+    Private Const FILER_KEY As String = "Software\ValdaLor\HUD\Preference\Filer"
+
+    ''' <summary>
+    ''' Runs the job with only this default filer name saved (none: Nothing), the saved defaults put
+    ''' back after; the program's forms folder beside its start-up folder, here the test runner's.
+    ''' </summary>
+    Private Shared Sub WithDefaultFiler(ByVal name As String, ByVal job As Action)
+        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Forms"))
+        For Each form As String In Directory.GetFiles(Path.Combine(bin, "Forms"))
+            File.Copy(form, Path.Combine(Application.StartupPath, "Forms", Path.GetFileName(form)), True)
+        Next
+        ' Opened anew each time: saving the defaults replaces the key.
+        Dim key As Func(Of RegistryKey) = Function() Registry.CurrentUser.CreateSubKey(FILER_KEY)
+        Dim old = key().GetValueNames().ToDictionary(Function(n) n, Function(n) key().GetValue(n))
+        Array.ForEach(key().GetValueNames(), Sub(n) key().DeleteValue(n))
+        If name IsNot Nothing Then key().SetValue("Name1", name)
+        Try
+            job()
+        Finally
+            Array.ForEach(key().GetValueNames(), Sub(n) key().DeleteValue(n))
+            For Each value In old
+                key().SetValue(value.Key, value.Value)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>A purchase whose 1099-S was prepared from the HUD data, with its filer.</summary>
+    Private Shared Function NewCase(ByVal t As HudTestCase, ByVal filerTaxID As String) As BO._1099s
+        t.Manager.CreateNew(Constants.FileType.Purchase)
+        With t.Manager.PurchaseBO
+            .Seller.Name1 = "Ann Seller"
+            .Group100.Line1Amount = 300000
+            .ReCreate1099()
+        End With
+        Dim s1099 As BO._1099s = t.Manager.PurchaseBO._1099sBO
+        With s1099.FilerBO
+            .Name1 = "Title Firm"
+            .FedIDType = Constants.TaxIdType.EIN
+            .FedID = filerTaxID
+        End With
+        Return s1099
+    End Function
+
+    ''' <summary>The 1099-S tab on a window, as the purchase screen hosts it.</summary>
+    Private Shared Function ShowTab(ByVal t As HudTestCase) As HUD._1099s
+        Dim host As New Form
+        Dim tab As New HUD._1099s(t.Manager.PurchaseBO) With {.Dock = DockStyle.Fill}
+        host.Controls.Add(tab)
+        host.Show()
+        Application.DoEvents()
+        Return tab
+    End Function
+
+    Private Shared Function Item(ByVal owner As Control, ByVal name As String) As ToolStripItem
+        Return Dialogs.AllControls(owner).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).First(Function(i) i.Name = name)
+    End Function
+
+    ''' <summary>An answer that keeps the preview's text and closes it.</summary>
+    Private Shared Function ReadPreview(ByVal text As List(Of String)) As Action(Of Form)
+        Return Sub(f)
+                   text.Add(Dialogs.AllControls(f).OfType(Of TXTextControl.TextControl)().Single().Text)
+                   f.Close()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub FirstOpenWarnsThenImportsTheSellersAndAsksForTheFiler()
+        WithDefaultFiler(Nothing, Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+                plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
+                t.Manager.CreateNew(Constants.FileType.Purchase)
+                t.Manager.PurchaseBO.Seller.Name1 = "Ann Seller"
+                Dim host As New Form
+                Dim screen As New GUI.Controls.HUD1 With {.Dock = DockStyle.Fill}
+                host.Controls.Add(screen)
+                host.Show()
+                Dim tabs As TabControl = Dialogs.Find(Of TabControl)(screen, "tabMain")
+                Dim page As TabPage = tabs.TabPages(Constants.HudTabs.Forms1099.ToString())
+
+                answers.Enqueue("Cancel")
+                tabs.SelectedTab = page
+                Assert.Contains("Once 1099 is prepared", answers.Text)
+                Assert.NotSame(page, tabs.SelectedTab)
+                Assert.False(t.Manager.PurchaseBO.Is1099Exist)
+
+                Dim filer As Action(Of Form) = Sub(f)
+                                                   Dialogs.Find(Of TextBox)(f, "txtName1").Text = "New Firm"
+                                                   Dim idType As ComboBox = Dialogs.Find(Of ComboBox)(f, "cboFedIDType")
+                                                   idType.SelectedValue = CInt(Constants.TaxIdType.EIN)
+                                                   GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(idType, {EventArgs.Empty})
+                                                   Dialogs.Find(Of Control)(f, "mskFedID").Text = "987654321"
+                                                   Dialogs.Find(Of ComboBox)(f, "cboFilerState").SelectedValue = "NJ"
+                                                   Dialogs.Find(Of TextBox)(f, "txtFilerAddress").Text = "1 Main St"
+                                                   Dialogs.Find(Of TextBox)(f, "txtFilerCity").Text = "Newark"
+                                                   Dialogs.Find(Of Control)(f, "mskFilerZip").Text = "07102"
+                                                   Dialogs.Find(Of Control)(f, "mskPhone").Text = "2125550100"
+                                                   Dialogs.Find(Of Button)(f, "btnOk").PerformClick()
+                                               End Sub
+                answers.Enqueue("OK", filer)
+                tabs.SelectedTab = page
+                Application.DoEvents()
+                Assert.Same(page, tabs.SelectedTab)
+                Assert.True(t.Manager.PurchaseBO.Is1099Exist)
+                Assert.StartsWith("Filer Information", answers.Seen(2))
+                Assert.Equal("New Firm", t.Manager.PurchaseBO._1099sBO.FilerBO.Name1)
+                Assert.Equal("Ann Seller", Dialogs.Find(Of TextBox)(page, "txtName1").Text)
+                host.Close()
+            End Using
+        End Sub)
+    End Sub
+
+End Class
