@@ -54,8 +54,15 @@ Public Class S1099JobTests
         Return s1099
     End Function
 
+    ''' <summary>The case's data provider in the Registrar under its plugin ID, as the program's plugin list puts it.</summary>
+    Private Shared Sub Register(ByVal t As HudTestCase)
+        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
+    End Sub
+
     ''' <summary>The 1099-S tab on a window, as the purchase screen hosts it.</summary>
     Private Shared Function ShowTab(ByVal t As HudTestCase) As HUD._1099s
+        Register(t)
         Dim host As New Form
         Dim tab As New HUD._1099s(t.Manager.PurchaseBO) With {.Dock = DockStyle.Fill}
         host.Controls.Add(tab)
@@ -80,8 +87,7 @@ Public Class S1099JobTests
     Public Sub FirstOpenWarnsThenImportsTheSellersAndAsksForTheFiler()
         WithDefaultFiler(Nothing, Sub()
             Using t As New HudTestCase, answers As New Dialogs
-                Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
-                plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
+                Register(t)
                 t.Manager.CreateNew(Constants.FileType.Purchase)
                 t.Manager.PurchaseBO.Seller.Name1 = "Ann Seller"
                 Dim host As New Form
@@ -119,6 +125,138 @@ Public Class S1099JobTests
                 Assert.Equal("New Firm", t.Manager.PurchaseBO._1099sBO.FilerBO.Name1)
                 Assert.Equal("Ann Seller", Dialogs.Find(Of TextBox)(page, "txtName1").Text)
                 host.Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditsAreKeptAfterSaveAndOpenAndNewGrossProceedsGiveANotice()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                Dim s1099 As BO._1099s = NewCase(t, "123456789")
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dialogs.Find(Of TextBox)(tab, "txtFileNum").Text = "F-100"
+                Dialogs.Find(Of TextBox)(tab, "txtName1").Text = "Ann B. Seller"
+                Dialogs.Find(Of TextBox)(tab, "txtSellerCity").Text = "Newark"
+
+                ' The amount goes to the case when the box is left, or when the tab saves to the cache.
+                Dialogs.Find(Of Control)(tab, "mskGrossProceed").Text = "250000.00"
+                CType(tab, I1099sControl).SaveToCache()
+                Assert.Contains("Seller's Gross Allocations updated", answers.Text)
+                Assert.Equal(250000.0, s1099.SellersList(0).GrossAllocation)
+
+                Dim file As String = Path.Combine(t.Folder, "Seller.hud")
+                t.Manager.SaveFile(file, False, False)
+                t.Manager.CreateNew(Constants.FileType.Purchase)
+                t.Manager.LoadFile(file)
+                With t.Manager.PurchaseBO._1099sBO
+                    Assert.Equal({"F-100", "Ann B. Seller", "Newark"}, {.TransInfo.FileNum, .SellersList(0).Name1, .SellersList(0).Address.City})
+                    Assert.Equal(250000.0, .TransInfo.GrossProceed)
+                End With
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReImportAsksThenRebuildsTheSellersFromTheHudData()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                NewCase(t, "123456789")
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dialogs.Find(Of TextBox)(tab, "txtName1").Text = "Someone Else"
+
+                answers.Enqueue("No")
+                Item(tab, "tsReImport").PerformClick()
+                Assert.Equal("Someone Else", t.Manager.PurchaseBO._1099sBO.SellersList(0).Name1)
+
+                answers.Enqueue("Yes")
+                Item(tab, "tsReImport").PerformClick()
+                Assert.Contains("original HUD file data will be imported", answers.Seen(1))
+                Assert.Equal("Ann Seller", t.Manager.PurchaseBO._1099sBO.SellersList(0).Name1)
+                Assert.Equal("Ann Seller", Dialogs.Find(Of TextBox)(tab, "txtName1").Text)
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SubstituteFormWarnsOfMissingDataThenPreviewsTheSelectedSeller()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                Dim s1099 As BO._1099s = NewCase(t, "123456789")
+                Dim second As Seller = s1099.SellersList.Add()
+                second.Name1 = "Bob Seller" : second.TaxID = "987654321"
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dialogs.Find(Of TabControl)(tab, "tabMain_").SelectedIndex = 1
+
+                Dim preview As New List(Of String)
+                answers.Enqueue("OK", ReadPreview(preview))
+                Dialogs.ClickItem(Item(tab, "PrintSubstitute"))
+                Assert.StartsWith("Warning", answers.Seen(0))
+                Assert.Contains("is missing", answers.Seen(0))
+                Assert.Contains("Bob Seller", preview.Single())
+                Assert.Contains("987654321", preview.Single())
+                Assert.DoesNotContain("Ann Seller", preview.Single())
+                Assert.Contains("Title Firm", preview.Single())
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SubmissionReportListsTheFilersSubmissionsOrSaysThereAreNoneInTheRange()
+        Services.Start()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                Dim s1099 As BO._1099s = NewCase(t, Services.NewTaxID())
+                With s1099.TransInfo
+                    .FileNum = "F-200"
+                    .ClosingDate = Today.ToShortDateString
+                End With
+                s1099.SellersList(0).TaxID = "123456789"
+                Dim submit As New frmSubmit1099s(s1099, s1099.SellersList(0).TransID)
+                submit.Show()
+                Dialogs.Find(Of TextBox)(submit, "txtPwd").Text = "secret1"
+                Dialogs.Find(Of CheckBox)(submit, "chkSigned").Checked = True
+                Dialogs.Find(Of Button)(submit, "btnSubmit").PerformClick()
+                Assert.True(submit.Is1099sSuccessful, answers.Text)
+                submit.Close()
+
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dim report As New List(Of String)
+                Dim dates As Func(Of Date, Action(Of Form)) = Function(upTo) Sub(f)
+                                                                                 ' The dialog's boxes have no names: tax ID, password; from, to.
+                                                                                 f.Controls.OfType(Of TextBox)()(1).Text = "secret1"
+                                                                                 f.Controls.OfType(Of DateTimePicker)()(0).Value = upTo.AddYears(-1)
+                                                                                 f.Controls.OfType(Of DateTimePicker)()(1).Value = upTo
+                                                                                 f.AcceptButton.PerformClick()
+                                                                             End Sub
+                answers.Enqueue(dates(Today), ReadPreview(report))
+                Dialogs.ClickItem(Item(tab, "SubmissionReport"))
+                Assert.Contains("Title Firm", report.Single())
+                Assert.Contains("F-200", report.Single())
+                Assert.Contains("Ann Seller", report.Single())
+                Assert.Contains("300,000.00", report.Single())
+
+                answers.Enqueue(dates(Today.AddYears(-2)))
+                Dialogs.ClickItem(Item(tab, "SubmissionReport"))
+                Assert.Contains("No 1099-S submission found between", answers.Seen.Last())
+                Assert.Single(report)
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpManualThatCannotBeOpenedGivesAMessage()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                NewCase(t, "123456789")
+                Dim tab As HUD._1099s = ShowTab(t)
+                Item(tab, "Help").PerformClick()
+                Assert.StartsWith("Error", answers.Text)
+                tab.FindForm().Close()
             End Using
         End Sub)
     End Sub
