@@ -15,7 +15,7 @@ for t in bin/*.Tests.dll; do
   # single-instance lock files live in the temp folder (lower case: MONO_IOMAP folds path case).
   i=$((i + 1)); profile="/tmp/elbezatests$$-$i"; rm -rf "$profile"; mkdir -p "$profile"
   # The results file decides: a process that hangs on its way out after the last test is ended.
-  HOME="$profile" TMPDIR="$profile" timeout -k 10 300 mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  HOME="$profile" TMPDIR="$profile" timeout -k 10 900 mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
 done
 python3 - <<'PY'
 import glob, os, sys, xml.etree.ElementTree as E

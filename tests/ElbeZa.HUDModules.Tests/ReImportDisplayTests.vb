@@ -28,10 +28,11 @@ Public Class ReImportDisplayTests
 
     <Fact>
     Public Sub ReImported1099SShowsItsSellerPage()
-        Dim filer As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference\Filer")
-        Dim oldName As Object = filer.GetValue("Name1")
+        ' Opened anew at each use: Mono drops a key's handle when another key of its path closes.
+        Dim filer As Func(Of Microsoft.Win32.RegistryKey) = Function() Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference\Filer")
+        Dim oldName As Object = filer().GetValue("Name1")
         ' A default filer, so the tab opens without the filer dialog.
-        filer.SetValue("Name1", "Title Firm")
+        filer().SetValue("Name1", "Title Firm")
         Try
             Using t As New HudTestCase
                 t.Manager.CreateNew(Constants.FileType.Purchase)
@@ -42,7 +43,7 @@ Public Class ReImportDisplayTests
                 page.FindForm().Close()
             End Using
         Finally
-            If oldName Is Nothing Then filer.DeleteValue("Name1", False) Else filer.SetValue("Name1", oldName)
+            If oldName Is Nothing Then filer().DeleteValue("Name1", False) Else filer().SetValue("Name1", oldName)
         End Try
     End Sub
 
