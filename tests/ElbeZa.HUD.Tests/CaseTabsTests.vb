@@ -47,6 +47,7 @@ Public Class CaseTabsTests
                 Dim item As DataRow = .GroupMiscItems.AddNew(MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
                 item(MiscItems.colDescription) = "Underwriting fee"
                 item(MiscItems.colAmount) = 300
+                .GroupMiscItems.AddNew(MiscItems.GroupID.L802, MiscItems.ItemPartyID.Buyer)(MiscItems.colDescription) = "Rate lock"
                 .Group200.Retained701Amount = 1500
                 .Group200.AmountToTrust = 700
                 .Group1400.POCBuyer = True
@@ -56,6 +57,13 @@ Public Class CaseTabsTests
                 setOff(SetOffs.colResponsiblePartyID) = CInt(SetOffs.PartyID.Buyer)
                 setOff(SetOffs.colPayPartyID) = CInt(SetOffs.PartyID.Seller)
             End With
+            Using items As New frmMiscItems(t.Manager.PurchaseBO, MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
+                items.Show()
+                Application.DoEvents()
+                Dim shownItems As String() = AllControls(items).OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue))).ToArray()
+                Assert.Contains("Underwriting fee", shownItems)
+                Assert.DoesNotContain("Rate lock", shownItems)
+            End Using
             Using font As New frmFontSetting(t.Manager.PurchaseBO)
                 font.Show()
                 Find(Of CheckBox)(font, "chkUnlimitedChar").Checked = True
@@ -134,6 +142,61 @@ Public Class CaseTabsTests
             Assert.True(bo.GroupGFE.IsTenTolerancePercentOver)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Manual GFE: each bucket's grid holds its own lines and its figures are compared as in the
+    ''' automatic grid; they, the loan terms and the GFE figures are kept in the case; the
+    ''' simplified GFE's worksheet lists the compared lines.
+    ''' </summary>
+    <Fact>
+    Public Sub ManualGfeAndLoanTermsAreKeptAndTheWorksheetListsTheLines()
+        Using t As New HudTestCase
+            Register(t)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            Dim manual As New ucGFEManual(bo)
+            manual.RefreshControl()
+            Using f As Form = Shown(manual)
+                Dim grid As DataGridView = Find(Of Control)(manual, "pnlZeroTol_").Controls.Find("grdGFE_", True).OfType(Of DataGridView)().FirstOrDefault()
+                If grid Is Nothing Then grid = AllControls(Find(Of Control)(manual, "pnlZeroTol_")).OfType(Of DataGridView)().First()
+                Dim zeroLines As String() = grid.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue))).ToArray()
+                Assert.Contains("Transfer taxes", zeroLines)
+                Assert.DoesNotContain("Government recording charges", zeroLines)
+            End Using
+            Dim recording As DataRowView = bo.GroupManualGFE.GetDataView(grpManualGFE.ManualGfeTolType.TenPctTol)(0)
+            recording(grpManualGFE.colGFEAmount) = 1000
+            recording(grpManualGFE.colHUDAmount) = 1200
+            Assert.True(bo.GroupManualGFE.IsTenTolerancePercentOver)
+            With bo.GroupLoanTerm.Amount
+                .InitLoanAmount = 240000
+                .LoanTerm = "30"
+            End With
+            GfeRow(bo, grpGFE.FixedRowTag.L801)(grpGFE.colGFEAmount) = 900
+            bo.Group800.Line1Amount = 900
+
+            With SavedAndOpened(t, "Gfe.hud")
+                Assert.Equal(1000.0, CDbl(.GroupManualGFE.GetDataView(grpManualGFE.ManualGfeTolType.TenPctTol)(0)(grpManualGFE.colGFEAmount)))
+                Assert.Equal(240000.0, .GroupLoanTerm.Amount.InitLoanAmount)
+                Assert.Equal("30", .GroupLoanTerm.Amount.LoanTerm)
+                Assert.Equal(900.0, CDbl(GfeRow(t.Manager.PurchaseBO, grpGFE.FixedRowTag.L801)(grpGFE.colGFEAmount)))
+                Dim worksheet As New Print.ucHudGfe(t.Manager.PurchaseBO, HUDKey.clsMain.HUDModStatus.Demo_License)
+                Using f As Form = Shown(worksheet)
+                    Dim text As String = DirectCast(worksheet, Print.IucTxControl).TxControl.Text
+                    Assert.Contains("Our origination charge", text)
+                    Assert.Contains("900.00", text)
+                End Using
+            End With
+        End Using
+    End Sub
+
+    Private Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grand As Control In AllControls(child)
+                Yield grand
+            Next
+        Next
+    End Function
 
     ''' <summary>
     ''' Line 504's calculator: statement amount plus per diem for each day from good-through to
