@@ -198,6 +198,25 @@ Public Class CaseTabsTests
         Next
     End Function
 
+    ''' <summary>Case Info: the case details entered on the tab are kept in the case.</summary>
+    <Fact>
+    Public Sub CaseDetailsEnteredOnTheCaseInfoTabAreKeptInTheCase()
+        Using t As New HudTestCase
+            Register(t)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim info As New ucCaseInfo(t.Manager.PurchaseBO)
+            info.RefreshControl()
+            Using f As Form = Shown(info)
+                Find(Of TextBox)(info, "txtFileTitle").Text = "Smith purchase"
+                Find(Of ComboBox)(info, "cboTransType").SelectedValue = CInt(Constants.CaseTransType.Sale)
+            End Using
+            With SavedAndOpened(t, "Info.hud")
+                Assert.Equal("Smith purchase", .GroupB.FileTitle)
+                Assert.Equal(CInt(Constants.CaseTransType.Sale), .GroupB.TransactionType)
+            End With
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Line 504's calculator: statement amount plus per diem for each day from good-through to
     ''' receipt, shown as it is typed; OK posts it to line 504.
