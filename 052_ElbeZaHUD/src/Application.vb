@@ -1060,9 +1060,9 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
 
         Select Case CaseType
             Case Constants.FileType.Purchase
-                CaseTypeStr = Constants.FileType.Purchase.ToString
+                CaseTypeStr = c_Purchase
             Case Constants.FileType.Refinance
-                CaseTypeStr = Constants.FileType.Refinance.ToString
+                CaseTypeStr = c_Ref
             Case Else
                 Throw New Exception("Invalid file type.")
         End Select
