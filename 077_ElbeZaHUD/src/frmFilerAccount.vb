@@ -110,7 +110,7 @@ Public Class frmFilerAccount
 
         With cboFilerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", FilerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With mskFilerZip
@@ -220,8 +220,7 @@ Public Class frmFilerAccount
 
     ''' <summary>
     ''' The mask follows the tax ID type. For example, 123456789 shows as 123-45-6789 for SSN and
-    ''' 12-3456789 for FEIN. Other types get nine bare digits. mskFedID includes literals in its
-    ''' data, so the bound FedID carries these dashes.
+    ''' 12-3456789 for FEIN. Other types get nine bare digits. The bound FedID holds the digits only.
     ''' </summary>
     Private Sub SetFedIDMask()
         Dim lMask As String = "999999999"
