@@ -12,7 +12,7 @@ Public Class DocumentsTabTests
 
     <Fact>
     Public Sub UserTemplateIsListedByNameMergedWithTheCaseAndSavedWithIt()
-        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
             Dim userFolder As String = Path.Combine(t.Folder, "HUD Templates")
             Directory.CreateDirectory(userFolder)
             File.WriteAllText(Path.Combine(userFolder, "Closing Letter.rtf"), "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard Dear {\field{\*\fldinst MERGEFIELD ""es|n:GSeller.Names|t:Txt|""}{\fldrslt Seller}},\par}")
@@ -22,7 +22,6 @@ Public Class DocumentsTabTests
                 key.SetValue("UserDocsTemplatePath", userFolder)
             End Using
             Try
-                PartyContactsTests.Register(t.Provider)
                 t.Manager.CreateNew(Constants.FileType.Purchase)
                 t.Manager.PurchaseBO.Seller.Name1 = "Sam Seller"
                 Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
@@ -54,12 +53,11 @@ Public Class DocumentsTabTests
     ''' <summary>Edit on a template outside the user folder: the designer offers its file name in the user folder and saves it there.</summary>
     <Fact>
     Public Sub DesignerSavesABaseTemplateIntoTheUserFolder()
-        Using t As New HudTestCase
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
             Dim userFolder As String = Path.Combine(t.Folder, "HUD Templates"), systemFolder As String = Path.Combine(t.Folder, "Common")
             Directory.CreateDirectory(userFolder)
             Directory.CreateDirectory(systemFolder)
             File.WriteAllText(Path.Combine(systemFolder, "Deed.rtf"), "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard Deed of sale\par}")
-            PartyContactsTests.Register(t.Provider)
             Dim designer As New frmTemplateDesigner(Path.Combine(systemFolder, "Deed.rtf"), userFolder)
             Dim saveAndClose As Action(Of Form) =
                 Sub(f)

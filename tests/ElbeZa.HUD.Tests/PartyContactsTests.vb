@@ -8,12 +8,6 @@ Imports Xunit
 ''' </summary>
 Public Class PartyContactsTests
 
-    ''' <summary>The provider in the Registrar under its plugin ID, where the screens look it up.</summary>
-    Friend Shared Sub Register(ByVal provider As ElbeZa.HUD.Data.DataProvider)
-        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
-        plugins("ElbeZa.HUD.Data.DataProvider") = provider
-    End Sub
-
     ''' <summary>The purchase screen as the HUD page builds it for the case of the provider.</summary>
     Friend Shared Function ShowPurchaseScreen(ByVal host As Form) As GUI.Controls.HUD1
         Dim screen As New GUI.Controls.HUD1 With {.Dock = DockStyle.Fill}
@@ -26,8 +20,7 @@ Public Class PartyContactsTests
 
     <Fact>
     Public Sub SellerListFillsTheSellerWithTheChosenContact()
-        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
-            Register(t.Provider)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
             Dim categories = t.Provider.GetCategoryBO()
             Dim sellers As Guid = Guid.NewGuid()
             categories.DataTable.Rows.Add(sellers, "Sellers")
@@ -62,5 +55,27 @@ Public Class PartyContactsTests
             End With
             Assert.Equal("Ann Owner", Dialogs.Find(Of Control)(screen, "txtSellerNAme1").Text)
         End Using
+    End Sub
+End Class
+
+''' <summary>
+''' A test's provider in the Registrar under its plugin ID, where the screens look it up; the
+''' provider there before (the started program's) is put back after.
+''' </summary>
+Friend Class RegisteredProvider
+    Implements IDisposable
+
+    Private Const ID As String = "ElbeZa.HUD.Data.DataProvider"
+    Private ReadOnly plugins_ As Dictionary(Of String, ElbeZa.Plugin)
+    Private ReadOnly before_ As ElbeZa.Plugin
+
+    Public Sub New(ByVal provider As ElbeZa.HUD.Data.DataProvider)
+        plugins_ = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
+        plugins_.TryGetValue(ID, before_)
+        plugins_(ID) = provider
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If before_ Is Nothing Then plugins_.Remove(ID) Else plugins_(ID) = before_
     End Sub
 End Class
