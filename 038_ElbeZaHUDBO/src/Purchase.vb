@@ -1229,8 +1229,10 @@ Public Class Purchase
         grpTasks_ = New grpTasks(Me)
         grpLinkedDocs_ = New grpLinkedDocs(Me)
         grpLenderItems_ = New LenderItems(Me)
-        ' The file reader fills these when a file holds them; Is1099Exist and IsReleaseTrackExist stay
-        ' False until ReCreate1099/ReCreateReleaseTrack or the reader sets them.
+        ' The file reader fills these when a file holds them; IsLedgerExist, Is1099Exist and
+        ' IsReleaseTrackExist stay False until CreateLedger/ReCreate1099/ReCreateReleaseTrack or the
+        ' reader sets them.
+        LedgerBO_ = New Ledger(Me)
         _1099sBO_ = New _1099s(Me)
         ReleaseTrackBO_ = New ReleaseTrack(Me)
         If Manager.LoadedFileType = Constants.FileType.Refinance Then PrintBO_ = New PrintRef(Me) Else PrintBO_ = New PrintHUD(Me)

@@ -142,6 +142,7 @@ Public Class TransDetail
             MainBinderSource.DataSource = TransBO.DataTable
             If IsNewTransaction Then
                 MainBinderSource.AddNew()
+                MainBinderSource.Position = MainBinderSource.Count - 1 ' the new row (Mono's AddNew stays on the current one)
                 If Combine Then
                     With CType(MainBinderSource.Current, System.Data.DataRowView).Row
                         .Item("payee") = NewCheckInfo.PayeeName
@@ -319,6 +320,7 @@ Public Class TransDetail
         ' Save & New adds a blank row even when nothing was saved.
         If NewAfterSave Then
             MainBinderSource.AddNew()
+            MainBinderSource.Position = MainBinderSource.Count - 1 ' the new row (Mono's AddNew stays on the current one)
             SetUnbindDataControl()
         End If
     End Sub

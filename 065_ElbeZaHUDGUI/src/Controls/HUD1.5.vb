@@ -27,10 +27,10 @@ Namespace Controls
         Public Sub RefreshControl() Implements ElbeZa.HUD.GUI.IHudRefControl.RefreshControl
             '' Remap all the items on screen
 
-            ' The first page is selected before remapping, so the new case's ledger control is not
-            ' loaded on a shown Ledger tab before its ledger is made; the event is raised after.
-            Me.tabMain.SelectedTab = Me.HUDPage1
             MapScreenControls()
+            ' The first page is selected after remapping, and the event is raised afterwards, so
+            ' listeners see the HUD1 tab with the new data already in place.
+            Me.tabMain.SelectedTab = Me.HUDPage1
             RaiseEvent OnTabChange(Constants.HudTabs.HUD1.ToString)
         End Sub
 

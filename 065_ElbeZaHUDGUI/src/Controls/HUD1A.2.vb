@@ -7,12 +7,11 @@ Partial Public Class HUD1A
 
     Public Sub RefreshControl() Implements IHudRefControl.RefreshControl
 
-        ' reset the on page tab to the first one (before the remap: a shown Ledger tab would load
-        ' the new case's ledger control before its ledger is made)
-        tabMain_.SelectedTab = tbPage1
-
         ' Refresh every control in this tab.
         MapScreenControls()
+
+        ' reset the on page tab to the first one
+        tabMain_.SelectedTab = tbPage1
 
         ' Listeners always get the HUD1 tab name here, matching the reset to tbPage1 just above.
         RaiseEvent OnTabChange(Constants.RefTabs.HUD1.ToString)

@@ -109,9 +109,8 @@ Public Class Ledger
             Cursor.Current = Cursors.WaitCursor
 
             ' The data is shown before the licence check, so an unlicensed user still sees the
-            ' ledger and only gets a warning. Mono also loads the control of a new case on a hidden
-            ' tab, before the case has a ledger: the Selected handler of the tab shows it then.
-            If ParentBO_.LedgerBO IsNot Nothing Then RefreshMe()
+            ' ledger and only gets a warning.
+            RefreshMe()
 
             HUDLic_ = New HUDKey.clsMain
             ' The stored status later gates check printing and is passed to the statement preview.

@@ -1,0 +1,148 @@
+Imports System.IO
+Imports ElbeZa.HUD
+Imports ElbeZa.HUD.BO
+Imports Xunit
+
+''' <summary>
+''' The Ledger tab of the purchase page: its tool strip, the transaction, split and sub-account
+''' dialogs, and the ledger rules they rest on.
+''' </summary>
+Public Class LedgerTabTests
+
+    ''' <summary>A new purchase with the ledger tab shown (the ledger prompt and the demo warning answered).</summary>
+    Private Shared Function OpenLedger(ByVal Bo As Purchase) As GUI.Controls.Ledger
+        Using Answers As New Dialogs()
+            ClickMenu("mnuPage1")
+            ClickMenu("mnuLedger")
+        End Using
+        Return Dialogs.AllControls(Page()).OfType(Of GUI.Controls.Ledger)().Single()
+    End Function
+
+    Private Shared Function Strip(ByVal Ledger As Control) As ToolStrip
+        Return Dialogs.AllControls(Ledger).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Split Check"))
+    End Function
+
+    ''' <summary>Fills the transaction dialog as a user types it, then Save &amp; Close.</summary>
+    Private Shared Function Fill(ByVal Payee As String, ByVal Amount As String) As Action(Of Form)
+        Return Sub(f)
+                   If Payee IsNot Nothing Then
+                       Dialogs.Find(Of TextBox)(f, "txtPayee").Text = Payee
+                       Dialogs.Find(Of TextBox)(f, "txtPayee").DataBindings("Text").WriteValue()
+                   End If
+                   Dialogs.Find(Of Control)(f, "mskAmt").Text = Amount
+                   Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub LedgerTabAddsEditsRemovesReImportsAndRefusesChecksAndTrustExportInDemo()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Dim Trans As Transactions = Bo.LedgerBO.Transactions
+        Dim Imported As Integer = Trans.DataTable.Rows.Count
+        Using Answers As New Dialogs(Fill("Title Co", "250.50"), Fill("Tax Office", "1,200.75"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+        End Using
+        Assert.Equal(Imported + 2, Trans.DataTable.Rows.Count)
+        Assert.Equal(2, Trans.NumOfPayments)
+        Assert.Equal(1451.25, Trans.TotalPaymentsAmount)
+        Assert.Equal("(1,451.25)", Dialogs.Find(Of Label)(Ledger, "lblCurrDiffAmt").Text)
+
+        ' Edit the row chosen in the grid, then remove it.
+        Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = Dialogs.AllControls(Ledger).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+        Grid.ActiveRow = Grid.Rows(1)
+        Dim First As DataRow = Trans.DataTable.Rows.Find(Grid.Rows(1).Cells("transId").Value)
+        Using Answers As New Dialogs(Fill(Nothing, "99.10"))
+            Dialogs.ClickItem(Strip(Ledger).Items("Edit"))
+        End Using
+        Assert.Equal(99.1, CDbl(First("amount")))
+        Using Answers As New Dialogs("Yes")
+            Dialogs.ClickItem(Strip(Ledger).Items("Remove"))
+        End Using
+        Assert.Equal(Imported + 1, Trans.DataTable.Rows.Count)
+
+        ' Checks to print are picked, but the demo install prints none and exports nothing.
+        Dialogs.Find(Of Button)(Ledger, "btnSelectAll").PerformClick()
+        Assert.True(Strip(Ledger).Items("Print Check").Enabled)
+        Using Answers As New Dialogs("OK", "OK")
+            Dialogs.ClickItem(Strip(Ledger).Items("Print Check"))
+            CType(Dialogs.AllControls(Ledger).OfType(Of MenuStrip)().Single().Items(0), ToolStripMenuItem).DropDownItems("ExportToTrustToolStripMenuItem").PerformClick()
+            Assert.Equal(2, Answers.Seen.Count)
+            Assert.Contains("Ledger module is not licensed", Answers.Seen(0))
+            Assert.Contains("Export to trust module is not licensed", Answers.Seen(1))
+        End Using
+
+        ' Re-import: the ledger made again from the case.
+        Using Answers As New Dialogs("Yes")
+            Dialogs.ClickItem(Strip(Ledger).Items("Re-Import Ledger"))
+        End Using
+        Assert.Equal(Imported, Bo.LedgerBO.Transactions.DataTable.Rows.Count)
+    End Sub
+
+    Private Shared Function Pick(ByVal Ledger As Control) As ToolStrip
+        Dialogs.Find(Of Button)(Ledger, "btnSelectAll").PerformClick()
+        Return Strip(Ledger)
+    End Function
+
+    <Fact>
+    Public Sub SubAccountNumberIsSavedWithTheFile()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Dialogs.Find(Of TextBox)(f, "txtSubAcctNo").Text = "SA-1001"
+                                                             Dialogs.Find(Of Button)(f, "btnSave").PerformClick()
+                                                         End Sub))
+            Dialogs.Find(Of Button)(Ledger, "btnSubAcctNo").PerformClick()
+        End Using
+        Assert.Equal("SA-1001", Dialogs.Find(Of Control)(Ledger, "lblCurrSubAcct").Text)
+        ' Saved as the program saves behind the demo check, then opened again.
+        Dim File As String = Path.Combine(Path.GetTempPath(), "ezledger" & Guid.NewGuid().ToString("N") & ".hud")
+        Provider().CaseManager.SaveFile(File, False, False)
+        NewPurchase()
+        Provider().CaseManager.LoadFile(File)
+        Assert.Equal("SA-1001", Provider().CaseManager.PurchaseBO.LedgerBO.SubAccountNum)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The ledger rules: a transaction is kept only with an amount above zero, a payee and, for a
+''' check, a numeric check number; counts and totals follow the kept rows by type.
+''' </summary>
+Public Class LedgerRuleTests
+
+    Private Shared Sub Add(ByVal Trans As Transactions, ByVal Type As Constants.TransType, ByVal Amount As Object, ByVal Payee As Object, ByVal RefNum As Object)
+        Dim Row As DataRow = Trans.DataTable.NewRow()
+        Row("transType") = Type : Row("amount") = Amount : Row("payee") = Payee : Row("refNum") = RefNum
+        Trans.DataTable.Rows.Add(Row)
+    End Sub
+
+    <Fact>
+    Public Sub TransactionsAreCheckedBeforeTheyAreKeptAndTotalledByType()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            t.Manager.PurchaseBO.CreateLedger()
+            Dim Trans As Transactions = t.Manager.PurchaseBO.LedgerBO.Transactions
+            For Each Wrong As Object() In {New Object() {DBNull.Value, "Bank", DBNull.Value, "Transaction amount can not be blank."},
+                                            New Object() {0.0, "Bank", DBNull.Value, "Invalid transaction amount."},
+                                            New Object() {10.0, DBNull.Value, DBNull.Value, "Payee/Payor can not be blank."},
+                                            New Object() {10.0, "Bank", "12A", "Check # must be numeric."}}
+                Add(Trans, Constants.TransType.Payment, Wrong(0), Wrong(1), Wrong(2))
+                Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() Trans.SaveToCache(Nothing))
+                Assert.Equal(CStr(Wrong(3)), ex.Message)
+                ' The refused row stays pending, the totals as they were.
+                Assert.Equal(0, Trans.NumOfPayments)
+                Trans.CancelChanges()
+            Next
+            Add(Trans, Constants.TransType.Deposit, 1500.0, "John Buyer", DBNull.Value)
+            Add(Trans, Constants.TransType.Payment, 10.006, "Bank", "1001")
+            Add(Trans, Constants.TransType.Payment, 250.0, "Title Co", DBNull.Value)
+            Trans.SaveToCache(Nothing)
+            Assert.Equal({1, 2}, {Trans.NumOfDeposits, Trans.NumOfPayments})
+            Assert.Equal(260.01, Trans.TotalPaymentsAmount)
+            Assert.Equal(1239.99, Trans.Difference, 2)
+        End Using
+    End Sub
+
+End Class
