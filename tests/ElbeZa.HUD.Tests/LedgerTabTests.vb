@@ -86,6 +86,24 @@ Public Class LedgerTabTests
     End Function
 
     <Fact>
+    Public Sub CombineMakesOneCheckOfTheSumToTheirPayee()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Using Answers As New Dialogs(Fill("Title Co", "100.00"), Fill("Title Co", "50.25"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+        End Using
+        ' Combine: the two checks to print become one check to their payee.
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f) Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()))
+            Dialogs.ClickItem(Pick(Ledger).Items("Combine"))
+        End Using
+        Dim Rows As DataRowCollection = Bo.LedgerBO.Transactions.DataTable.Rows
+        Assert.Equal(1, Rows.Count)
+        Assert.Equal({"Title Co", "150.25"}, {CStr(Rows(0)("payee")), CDbl(Rows(0)("amount")).ToString("0.00")})
+        Assert.Equal(150.25, Bo.LedgerBO.Transactions.TotalPaymentsAmount)
+    End Sub
+
+    <Fact>
     Public Sub SubAccountNumberIsSavedWithTheFile()
         Dim Bo As Purchase = NewPurchase()
         Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)

@@ -1,0 +1,33 @@
+Imports ElbeZa.HUD.BO
+Imports Xunit
+
+''' <summary>
+''' A "More" button of the HUD-1 page: the lines entered in its dialog are carried into the
+''' section's total and the cash at settlement.
+''' </summary>
+Public Class MoreLinesTests
+
+    <Fact>
+    Public Sub MoreLinesOfSection200AreCarriedIntoItsTotalAndTheCash()
+        Dim Bo As Purchase = NewPurchase()
+        Bo.Group100.Line1Amount = 300000
+        Dim Line As Func(Of String, Double, Action(Of Form)) =
+            Function(Description, Amount) Sub(f)
+                                              Dialogs.Find(Of TextBox)(f, "txtDesc").Text = Description
+                                              Dialogs.Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(f, "uceAmt").Value = Amount
+                                              Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
+                                          End Sub
+        Dim More As Action(Of Form) = Sub(f)
+                                          Dim Items As ToolStripItemCollection = Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items
+                                          Dialogs.ClickItem(Items("New"))
+                                          Dialogs.ClickItem(Items("New"))
+                                          Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
+                                      End Sub
+        Using Answers As New Dialogs(More, Line("Repair credit", 1500), Line("Tax credit", 250.5))
+            Dialogs.Find(Of Button)(Page(), "btn200More").PerformClick()
+        End Using
+        Assert.Equal(1750.5, Bo.Group200.Line20Amount)
+        Assert.Equal(298249.5, Bo.Group300.Line303Amount)
+    End Sub
+
+End Class
