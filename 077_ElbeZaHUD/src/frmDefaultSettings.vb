@@ -109,7 +109,7 @@ Public Class frmDefaultSettings
         End With
         With cboFilerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", FilerBO_.Address, "State", isBound, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", FilerBO_.Address, "State", isBound, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
         With mskFilerZip
             .DataBindings.Clear()

@@ -145,7 +145,7 @@ Public Class ucOrderInfo
 
         With cboPropState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", OrderBO_.PropertyAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", OrderBO_.PropertyAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With mskPropZip
@@ -167,7 +167,7 @@ Public Class ucOrderInfo
 
         With cboSellerState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", OrderBO_.SellerForwardAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", OrderBO_.SellerForwardAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With mskSellerZip

@@ -91,7 +91,7 @@ Public Class ucTrack
 
         With Me.cboPayoffState
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", TrackBO_.LienHolderAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", TrackBO_.LienHolderAddress, "State", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = ""})
         End With
 
         With Me.mskPayoffZip
@@ -166,7 +166,7 @@ Public Class ucTrack
 
         With Me.cboLenderFundDisburseType
             .DataBindings.Clear()
-            .DataBindings.Add("SelectedValue", TrackBO_, "FundToLenderViaID", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add(New Binding("SelectedValue", TrackBO_, "FundToLenderViaID", False, DataSourceUpdateMode.OnPropertyChanged) With {.DataSourceNullValue = 0})
         End With
 
         With Me.txtAddInfoNotes

@@ -243,6 +243,11 @@ namespace TXTextControl
         {
             string data = type == StreamType.InternalUnicodeFormat || type == StreamType.BinaryFormat
                 ? RtfFormat.FromBinary(File.ReadAllBytes(path)) : File.ReadAllText(path, Encoding.Default);
+            Append(data, StringStreamType.RichTextFormat, loadSettings, settings);
+        }
+        /// <summary>Appends a document given as RTF text (the release-tracking letters join their parts so).</summary>
+        public void Append(string data, StringStreamType type, LoadSettings loadSettings, AppendSettings settings)
+        {
             if ((settings & (AppendSettings.StartWithNewParagraph | AppendSettings.InsertPageBreak)) != 0 && TextLength > 0)
                 ReplaceRange(TextLength, 0, (settings & AppendSettings.InsertPageBreak) != 0 ? "\n\f" : "\n", null);
             Insert(TextLength, data, loadSettings, false);
