@@ -1,7 +1,10 @@
 // Stand-in for the Infragistics WinForms controls v6.2: UltraMaskedEdit, a masked text box (on the Windows Forms
-// MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share.
+// MaskedTextBox) whose Text follows DataMode, with the mask enumerations the editors share. A number mask (n digits with
+// ',' and '.', e.g. "{LOC}n,nnn,nnn.nn") holds a number, shown right-aligned in the mask's groups and decimals.
 using System;
+using System.Globalization;
 using System.Text;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinMaskedEdit
@@ -17,6 +20,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         private Appearance appearance_;
         private readonly bool ready_;
         private bool clicked_, setting_;
+        private int decimals_ = -1;
+        private bool groups_;
 
         public UltraMaskedEdit() { ResetOnSpace = false; TextMaskFormat = MaskFormat.ExcludePromptAndLiterals; ready_ = true; }
 
@@ -27,11 +32,27 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public MaskedEditTabNavigation TabNavigation { get; set; }
         public MaskMode DisplayMode { get; set; }
 
+        /// <summary>As with the control, a null prompt character shows empty places blank (the text box refuses '\0').</summary>
+        public new char PromptChar
+        {
+            get { return base.PromptChar; }
+            set { base.PromptChar = value == '\0' ? ' ' : value; }
+        }
+
         /// <summary>The mask in the control's own syntax (9 # n digits, A a letters or digits, &amp; C any character).</summary>
         public string InputMask
         {
             get { return inputMask_; }
-            set { inputMask_ = value ?? ""; string t = Text; Mask = ToMask(inputMask_); Text = t; }
+            set
+            {
+                inputMask_ = value ?? ""; string t = Text;
+                string m = inputMask_.Replace("{LOC}", "");
+                bool number = Regex.IsMatch(m, @"^-?n[n,]*(\.n+)?$") && m.IndexOfAny(new[] { ',', '.' }) >= 0;
+                decimals_ = !number ? -1 : m.Contains(".") ? m.Length - m.IndexOf('.') - 1 : 0;
+                groups_ = m.Contains(",");
+                Mask = number ? "" : ToMask(inputMask_); Text = t;
+                if (number) TextAlign = HorizontalAlignment.Right;
+            }
         }
 
         /// <summary>What Text (and so a binding) holds: the bare entries, or with literals and/or prompt characters.</summary>
@@ -50,7 +71,9 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The text in the given form, whatever the DataMode.</summary>
         public string GetText(MaskMode mode)
         {
-            if (!ready_ || Mask.Length == 0 || setting_) return base.Text;
+            if (!ready_ || setting_) return base.Text;
+            if (decimals_ >= 0) return Number(base.Text, groups_ && mode != MaskMode.Raw && mode != MaskMode.IncludePromptChars);
+            if (Mask.Length == 0) return base.Text;
             System.ComponentModel.MaskedTextProvider provider = MaskedTextProvider;
             if (provider == null) return base.Text;
             bool prompt = mode == MaskMode.IncludePromptChars || mode == MaskMode.IncludeBoth;
@@ -64,11 +87,35 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public override string Text
         {
             get { return GetText(dataMode_); }
-            set { Shown(() => base.Text = value); }
+            set
+            {
+                // A number is shown in the mask's form; not while it is typed, where the bound value comes back.
+                if (decimals_ >= 0 && Focused && Number(value, false) == Number(base.Text, false)) return;
+                Shown(() => base.Text = decimals_ >= 0 ? Number(value, groups_) : value);
+            }
         }
 
+        /// <summary>The number in a text in the mask's decimals, with or without its group separators; blank if none.</summary>
+        string Number(string text, bool groups)
+        {
+            NumberFormatInfo nfi = CultureInfo.CurrentCulture.NumberFormat;
+            decimal d;
+            string t = (text ?? "").Replace(nfi.NumberGroupSeparator, "").Replace(PromptChar.ToString(), "").Trim();
+            if (!decimal.TryParse(t, NumberStyles.Number, CultureInfo.CurrentCulture, out d)) return "";
+            string digits = decimals_ > 0 ? "." + new string('0', decimals_) : "";
+            return d.ToString((groups ? "#,##0" : "0") + digits, CultureInfo.CurrentCulture);
+        }
+
+        /// <summary>A number box takes digits, its separators and a sign, and shows the number in its form once left.</summary>
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            char c = e.KeyChar;
+            if (decimals_ >= 0 && !char.IsControl(c) && !char.IsDigit(c) && c != ',' && !(c == '.' && decimals_ > 0) && !(c == '-' && inputMask_.Contains("-"))) e.Handled = true;
+            Shown(() => base.OnKeyPress(e));
+        }
+        protected override void OnLeave(EventArgs e) { base.OnLeave(e); if (decimals_ >= 0) Shown(() => base.Text = Number(base.Text, groups_)); }
+
         /// <summary>Typed and deleted entries reach the shown text likewise.</summary>
-        protected override void OnKeyPress(KeyPressEventArgs e) { Shown(() => base.OnKeyPress(e)); }
         protected override void OnKeyDown(KeyEventArgs e) { Shown(() => base.OnKeyDown(e)); }
 
         void Shown(Action change) { bool s = setting_; setting_ = true; try { change(); } finally { setting_ = s; } }
