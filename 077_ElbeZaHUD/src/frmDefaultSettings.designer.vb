@@ -65,7 +65,7 @@ Partial Class frmDefaultSettings
         Appearance1.BackColor = System.Drawing.Color.PaleGoldenrod
         Appearance1.FontData.BoldAsString = "False"
         Me.mskFilerZip.Appearance = Appearance1
-        Me.mskFilerZip.DataMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
+        Me.mskFilerZip.DataMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.Raw
         Me.mskFilerZip.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.String
         Me.mskFilerZip.InputMask = "99999-9999"
         Me.mskFilerZip.Location = New System.Drawing.Point(408, 125)
@@ -111,7 +111,7 @@ Partial Class frmDefaultSettings
         Appearance2.BackColor = System.Drawing.Color.PaleGoldenrod
         Appearance2.FontData.BoldAsString = "False"
         Me.mskFedID.Appearance = Appearance2
-        Me.mskFedID.DataMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
+        Me.mskFedID.DataMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.Raw
         Me.mskFedID.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.String
         Me.mskFedID.InputMask = "999999999"
         Me.mskFedID.Location = New System.Drawing.Point(98, 151)

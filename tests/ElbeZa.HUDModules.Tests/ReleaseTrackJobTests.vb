@@ -205,6 +205,28 @@ Public Class ReleaseTrackJobTests
     End Sub
 
     <Fact>
+    Public Sub EditFilerKeepsTheDigitsOfTaxIDAndZipThatTheSubmitChecks()
+        Using t As New HudTestCase, program As New Program(t), answers As New Dialogs
+            Dim p As Purchase = NewCase(t)
+            p.ReCreateReleaseTrack()
+            Dim tab As ElbeZa.HUD.ReleaseTrack = ShowTab(p)
+            answers.Enqueue(New Action(Of Form)(
+                Sub(f)
+                    Dim type As ComboBox = Dialogs.Find(Of ComboBox)(f, "cboFedIDType")
+                    type.SelectedValue = CInt(Constants.TaxIdType.EIN)
+                    GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(type, {EventArgs.Empty})
+                    Dialogs.Find(Of Control)(f, "mskFedID").Text = "123456789"
+                    Dialogs.Find(Of Control)(f, "mskFilerZip").Text = "07102"
+                    Dialogs.Find(Of CheckBox)(f, "chkSaveAsDefault").Checked = False
+                    Dialogs.Find(Of Button)(f, "btnOk").PerformClick()
+                End Sub))
+            Item(tab, "tsEditFiler_").PerformClick()
+            Assert.Equal({"123456789", "07102"}, {p.ReleaseTrackBO.FilerBO.FedID, p.ReleaseTrackBO.FilerBO.Address.Zip})
+            tab.FindForm().Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SubmitRefusesAWrongPasswordThenGivesNumbersAndTheLetters()
         Services.Start()
         Using t As New HudTestCase, program As New Program(t), answers As New Dialogs
