@@ -5,7 +5,9 @@ cd "$(dirname "$0")"
 # One X server (Xvfb) for the whole run.
 if [ -z "${ELBEZA_TEST_X:-}" ]; then ELBEZA_TEST_X=1 exec xvfb-run -a "$0" "$@"; fi
 dotnet build ElbeZa.sln -v quiet -nologo -clp:ErrorsOnly
-runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# A copy of the runner of this checkout's own: the programs' start-up folder is the runner's.
+rm -rf bin/xunit; cp -r "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48 bin/xunit
+runner=bin/xunit/xunit.console.exe
 export MONO_IOMAP=all LANG=en_US.UTF-8
 # One Mono process a test assembly: Mono's Windows Forms does not survive several in one process.
 rm -f bin/*.Tests.xml
