@@ -12,12 +12,6 @@ Imports Xunit
 ''' </summary>
 Public Class CaseTabsTests
 
-    ''' <summary>The test's data provider in the Registrar under its plugin ID, as the plugin list puts it.</summary>
-    Private Shared Sub Register(ByVal t As HudTestCase)
-        Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
-        plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
-    End Sub
-
     Private Shared Function Shown(ByVal ctrl As Control) As Form
         Dim f As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1000, 700)}
         ctrl.Dock = DockStyle.Fill
@@ -97,8 +91,7 @@ Public Class CaseTabsTests
     ''' </summary>
     <Fact>
     Public Sub GfeTabComparesHudChargesWithTheGfeByTolerance()
-        Using t As New HudTestCase
-            Register(t)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim bo As Purchase = t.Manager.PurchaseBO
             Dim gfe As New ucGFE(bo)
@@ -150,8 +143,7 @@ Public Class CaseTabsTests
     ''' </summary>
     <Fact>
     Public Sub ManualGfeAndLoanTermsAreKeptAndTheWorksheetListsTheLines()
-        Using t As New HudTestCase
-            Register(t)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim bo As Purchase = t.Manager.PurchaseBO
             Dim manual As New ucGFEManual(bo)
@@ -201,8 +193,7 @@ Public Class CaseTabsTests
     ''' <summary>Case Info: the case details entered on the tab are kept in the case.</summary>
     <Fact>
     Public Sub CaseDetailsEnteredOnTheCaseInfoTabAreKeptInTheCase()
-        Using t As New HudTestCase
-            Register(t)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim info As New ucCaseInfo(t.Manager.PurchaseBO)
             info.RefreshControl()
@@ -277,8 +268,7 @@ Public Class CaseTabsTests
     ''' </summary>
     <Fact>
     Public Sub TasksLinkedDocumentsAndNotesAreKeptAndTheTaskReportListsTheTasks()
-        Using t As New HudTestCase
-            Register(t)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim bo As Purchase = t.Manager.PurchaseBO
             Dim docsTasks As New ucDocsTasks(bo)
