@@ -319,7 +319,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var grid = Row.Band.Layout.grid_;
                 if (grid != null && IsInEditMode && grid.EditingControl != null) return grid.EditingControl.Text;
                 // A check box being clicked has no editing control: the edited state is in the cell.
-                if (grid != null && IsActiveCell && grid.IsCurrentCellDirty && grid.CurrentCell is System.Windows.Forms.DataGridViewCheckBoxCell box)
+                if (grid != null && IsActiveCell && (grid.IsCurrentCellDirty || grid.IsCurrentCellInEditMode) && grid.CurrentCell is System.Windows.Forms.DataGridViewCheckBoxCell box)
                     return Convert.ToString(box.EditingCellFormattedValue);
                 return ValueText;
             }
