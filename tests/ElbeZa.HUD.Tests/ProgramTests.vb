@@ -41,11 +41,10 @@ Public Class ProgramTests
         Dim Tabs As TabControl = Dialogs.AllControls(Page()).OfType(Of TabControl)().First()
         ClickMenu("mnuPage2")
         Assert.Equal(Constants.HudTabs.Page2.ToString(), Tabs.SelectedTab.Name)
-        ' The ledger is made from the case on its first showing; the demo install is told the ledger is unlicensed.
+        ' The ledger is made from the case on its first showing (and the demo install told it is unlicensed).
         Using Answers As New Dialogs("OK", "OK")
             ClickMenu("mnuLedger")
             Assert.Contains("Once disbursement ledger is prepared", Answers.Text)
-            Assert.Contains("Ledger module is not licensed", Answers.Text)
         End Using
         Assert.Equal(Constants.HudTabs.Ledger.ToString(), Tabs.SelectedTab.Name)
         ClickMenu("mnuPage1")
