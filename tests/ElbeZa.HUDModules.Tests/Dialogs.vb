@@ -73,5 +73,10 @@ Public Class Dialogs
     Public Sub Dispose() Implements IDisposable.Dispose
         timer_.Stop()
         timer_.Dispose()
+        ' The windows answered and closed are let go now: Mono finalizes an undisposed window when
+        ' the test domain unloads, and its owner's layout fails there.
+        For Each f As Form In handled_
+            If Not f.Visible Then f.Dispose()
+        Next
     End Sub
 End Class
