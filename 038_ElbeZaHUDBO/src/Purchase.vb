@@ -1230,6 +1230,29 @@ Public Class Purchase
         AddHandler grp1300_.GFENeedRefresh, AddressOf grpGFE_.RefreshRowData
         AddHandler grp800_.GFEGroupNeedRefresh, AddressOf grpGFE_.RefreshGroupData
         AddHandler grp900_.GFEGroupNeedRefresh, AddressOf grpGFE_.RefreshGroupData
+        ' The charges of sections 700-1300 reach line 1400, and from there lines 120 and 520; the
+        ' totals of 100/200 and 400/500 reach the cash lines 303 and 603; line 203 reaches 503.
+        AddHandler grp700_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp800_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp900_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp1000_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp1100_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp1200_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp1300_.BorrowerAmountChanged, AddressOf grp1400_.OnBorrowerAmountChange
+        AddHandler grp700_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp800_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp900_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp1000_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp1100_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp1200_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp1300_.SellerAmountChanged, AddressOf grp1400_.OnSellerAmountChange
+        AddHandler grp1400_.BorrowerAmountChanged, AddressOf grp100_.OnBorrowerAmountChange
+        AddHandler grp1400_.SellerAmountChanged, AddressOf grp500_.OnSellerAmountChange
+        AddHandler grp100_.UserNeedRefresh, AddressOf grp300_.OnLine120or220Change
+        AddHandler grp200_.UserNeedRefresh, AddressOf grp300_.OnLine120or220Change
+        AddHandler grp400_.UserNeedRefresh, AddressOf grp600_.OnLine120or220Change
+        AddHandler grp500_.UserNeedRefresh, AddressOf grp600_.OnLine120or220Change
+        AddHandler grp200_.ExistingLoanAmtChanged, AddressOf grp500_.OnExistingLoanAmtChange
         grpManualGFE_ = New grpManualGFE(Me)
         grpLoanTerm_ = New grpLoanTerm(Me)
         grpSetOffs_ = New SetOffs(Me)

@@ -103,6 +103,7 @@ namespace Infragistics.Win.UltraWinEditors
         private string formatString_;
         private bool showing_;
         private bool clicked_;
+        private bool editing_;
 
         protected NumericEditorBase() { TextAlign = HorizontalAlignment.Right; Nullable = false; }
 
@@ -182,7 +183,8 @@ namespace Infragistics.Win.UltraWinEditors
         {
             bool changed = !Equals(v, value_);
             value_ = v;
-            if (show) Show();
+            // An unchanged value bound again while the user types in the box leaves the text and caret.
+            if (show && (changed || !editing_)) Show();
             if (changed) RaiseValueChanged();
         }
 
@@ -193,7 +195,7 @@ namespace Infragistics.Win.UltraWinEditors
             try
             {
                 if (value_ == null) Text = "";
-                else if (Focused) Text = Convert.ToDecimal(value_).ToString(Decimals > 0 ? "0." + new string('0', Decimals) : "0", CultureInfo.CurrentCulture);
+                else if (editing_) Text = Convert.ToDecimal(value_).ToString(Decimals > 0 ? "0." + new string('0', Decimals) : "0", CultureInfo.CurrentCulture);
                 else
                 {
                     string f = string.IsNullOrEmpty(formatString_) ? DefaultFormat : formatString_;
@@ -218,10 +220,11 @@ namespace Infragistics.Win.UltraWinEditors
             if (!char.IsControl(c) && !char.IsDigit(c) && c != '-' && c != ',' && !(c == '.' && Decimals > 0)) e.Handled = true;
         }
 
-        protected override void EnterEditMode() { if (!ReadOnly) { Show(); SelectAll(); clicked_ = MouseButtons != MouseButtons.None; } }
+        // Edit mode is the editor's own state: Mono raises Enter before the box has the focus and Leave while it still has it.
+        protected override void EnterEditMode() { if (!ReadOnly) { editing_ = true; Show(); SelectAll(); clicked_ = MouseButtons != MouseButtons.None; } }
         /// <summary>The click that entered edit mode keeps the text selected (Mono puts the caret where it clicked).</summary>
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
-        protected override void ExitEditMode() { Show(); }
+        protected override void ExitEditMode() { editing_ = false; Show(); }
     }
 
     public class UltraNumericEditor : NumericEditorBase
