@@ -27,12 +27,27 @@ Friend Module ScreenBuilder
             Dim Name As String = Field.Name.TrimStart("_"c)
             Dim Created As Control = CType(Activator.CreateInstance(FieldType), Control)
             Created.Name = Name
+            ' The screens bind a picker's Checked to its date's Exists flag and write the date, a short
+            ' date, as that binding parses. A picker has no CheckedChanged, so the binding writes when
+            ' the picker is left, as Windows Forms does on validation.
+            If TypeOf Created Is DateTimePicker Then
+                CType(Created, DateTimePicker).ShowCheckBox = True
+                CType(Created, DateTimePicker).Format = DateTimePickerFormat.Short
+                AddHandler Created.Validated, AddressOf WriteBindings
+            End If
             Dim WithEventsProperty As PropertyInfo = Screen.GetType().GetProperty(Name, Flags)
             If WithEventsProperty IsNot Nothing AndAlso WithEventsProperty.CanWrite Then
                 WithEventsProperty.SetValue(Screen, Created, Nothing)
             Else
                 Field.SetValue(Screen, Created)
             End If
+        Next
+    End Sub
+
+    ''' <summary>Writes the bindings of the control left to the objects they bind.</summary>
+    Private Sub WriteBindings(ByVal sender As Object, ByVal e As EventArgs)
+        For Each Bound As Binding In CType(sender, Control).DataBindings.Cast(Of Binding)().ToList()
+            Bound.WriteValue()
         Next
     End Sub
 

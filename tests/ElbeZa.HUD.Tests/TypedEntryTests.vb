@@ -40,5 +40,32 @@ Public Class TypedEntryTests
             Assert.Equal("$1,500.00", shown("uce303Amt"))
         End Using
     End Sub
+    ''' <summary>
+    ''' A proration date ticked and picked on line 510, then left for the next box, is in the case
+    ''' saved, and the reopened case shows it.
+    ''' </summary>
+    <Fact>
+    Public Sub DatePickedOnLine510IsSavedAndShownAgain()
+        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
+            PartyContactsTests.Register(t.Provider)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
+            Dim picker As DateTimePicker = Dialogs.Find(Of DateTimePicker)(screen, "dtp510From")
+            Assert.True(picker.Focus())
+            picker.Checked = True
+            picker.Value = New Date(2026, 3, 15)
+            Type(Dialogs.Find(Of Control)(screen, "txt510Desc"), "")
+            Dim file As String = IO.Path.Combine(t.Folder, "Dates.hud")
+            t.Manager.SaveFile(file, False, False)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            screen.RefreshControl()
+            Assert.False(picker.Checked)
+            t.Manager.LoadFile(file)
+            screen.RefreshControl()
+            Assert.True(t.Manager.PurchaseBO.Group500.Line10.FromDateExists)
+            Assert.True(picker.Checked)
+            Assert.Equal(New Date(2026, 3, 15), picker.Value.Date)
+        End Using
+    End Sub
 
 End Class
