@@ -44,6 +44,17 @@ Friend Module ScreenBuilder
         Next
     End Sub
 
+    ''' <summary>
+    ''' The designer-made case controls bind their pickers as the screens do: each picker writes its
+    ''' bindings when left.
+    ''' </summary>
+    Friend Sub WritePickersWhenLeft(ByVal Parent As Control)
+        For Each Child As Control In Parent.Controls
+            If TypeOf Child Is DateTimePicker Then AddHandler Child.Validated, AddressOf WriteBindings
+            WritePickersWhenLeft(Child)
+        Next
+    End Sub
+
     ''' <summary>Writes the bindings of the control left to the objects they bind.</summary>
     Private Sub WriteBindings(ByVal sender As Object, ByVal e As EventArgs)
         For Each Bound As Binding In CType(sender, Control).DataBindings.Cast(Of Binding)().ToList()

@@ -30,6 +30,7 @@ Partial Public Class ucCaseInfo
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ScreenBuilder.WritePickersWhenLeft(Me)
 
         'Add any initialization after the InitializeComponent() call.
         ParentBO_ = Parent

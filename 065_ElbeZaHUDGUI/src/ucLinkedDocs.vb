@@ -174,6 +174,8 @@ Public Class ucLinkedDocs
         Label.Image = Registrar.Instance.GetImage("imgSearch")
 
         ToolStripSrchText = New ToolStripTextBox
+        ' Mono sizes a tool-strip text box by its empty text (no width); 100 is its usual width.
+        ToolStripSrchText.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
 
         SearchButton = LinkedDocsToolStrip_.Items.Add(SrchFind, Registrar.Instance().GetImage("imgFind"))
         SearchButton.Name = SrchFind

@@ -42,6 +42,7 @@ Public Class ucLoanTerm
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ScreenBuilder.WritePickersWhenLeft(Me)
 
         'Add any initialization after the InitializeComponent() call
         ParentBO_ = Parent

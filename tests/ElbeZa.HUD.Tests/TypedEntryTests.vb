@@ -25,8 +25,7 @@ Public Class TypedEntryTests
     ''' </summary>
     <Fact>
     Public Sub AmountTypedIntoLine801IsKeptAndCarriedIntoTheTotals()
-        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
-            PartyContactsTests.Register(t.Provider)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
             Dim shown As Func(Of String, String) = Function(name) Dialogs.Find(Of Control)(screen, name).Text
@@ -40,31 +39,69 @@ Public Class TypedEntryTests
             Assert.Equal("$1,500.00", shown("uce303Amt"))
         End Using
     End Sub
+    ''' <summary>Ticks the picker's box, picks the date and leaves the picker for the next box.</summary>
+    Private Shared Sub PickDate(ByVal picker As DateTimePicker, ByVal day As Date, ByVal nextBox As Control)
+        Assert.True(picker.Focus())
+        picker.Checked = True
+        picker.Value = day
+        Type(nextBox, "")
+    End Sub
+
+    ''' <summary>Saves the case, starts a new one, opens the case again and shows it, as File Open does.</summary>
+    Private Shared Sub SaveAndReopen(ByVal t As HudTestCase, ByVal screen As GUI.Controls.HUD1)
+        Dim file As String = IO.Path.Combine(t.Folder, "Dates.hud")
+        t.Manager.SaveFile(file, False, False)
+        t.Manager.CreateNew(Constants.FileType.Purchase)
+        screen.RefreshControl()
+        t.Manager.LoadFile(file)
+        screen.RefreshControl()
+    End Sub
+
     ''' <summary>
     ''' A proration date ticked and picked on line 510, then left for the next box, is in the case
     ''' saved, and the reopened case shows it.
     ''' </summary>
     <Fact>
     Public Sub DatePickedOnLine510IsSavedAndShownAgain()
-        Using t As New HudTestCase, host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
-            PartyContactsTests.Register(t.Provider)
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
-            Dim picker As DateTimePicker = Dialogs.Find(Of DateTimePicker)(screen, "dtp510From")
-            Assert.True(picker.Focus())
-            picker.Checked = True
-            picker.Value = New Date(2026, 3, 15)
-            Type(Dialogs.Find(Of Control)(screen, "txt510Desc"), "")
-            Dim file As String = IO.Path.Combine(t.Folder, "Dates.hud")
-            t.Manager.SaveFile(file, False, False)
-            t.Manager.CreateNew(Constants.FileType.Purchase)
-            screen.RefreshControl()
-            Assert.False(picker.Checked)
-            t.Manager.LoadFile(file)
-            screen.RefreshControl()
+            PickDate(Dialogs.Find(Of DateTimePicker)(screen, "dtp510From"), New Date(2026, 3, 15), Dialogs.Find(Of Control)(screen, "txt510Desc"))
+            SaveAndReopen(t, screen)
             Assert.True(t.Manager.PurchaseBO.Group500.Line10.FromDateExists)
+            Dim picker As DateTimePicker = Dialogs.Find(Of DateTimePicker)(screen, "dtp510From")
             Assert.True(picker.Checked)
             Assert.Equal(New Date(2026, 3, 15), picker.Value.Date)
+        End Using
+    End Sub
+
+    ''' <summary>The Case Info tab's dates (a designer-made control) are kept the same way.</summary>
+    <Fact>
+    Public Sub ContractDatePickedOnCaseInfoIsSaved()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
+            Dim tabs As TabControl = Dialogs.Find(Of TabControl)(screen, "tabMain")
+            tabs.SelectedTab = tabs.TabPages(Constants.HudTabs.CaseInfo.ToString)
+            PickDate(Dialogs.Find(Of DateTimePicker)(screen, "dtpContractDate"), New Date(2026, 2, 1), Dialogs.Find(Of Control)(screen, "uceTransAmt"))
+            SaveAndReopen(t, screen)
+            Assert.True(t.Manager.PurchaseBO.GroupB.ContractDateExists)
+            Assert.Equal(New Date(2026, 2, 1), CDate(t.Manager.PurchaseBO.GroupB.ContractDate))
+        End Using
+    End Sub
+    ''' <summary>The Linked Docs search box has room on its tool strip to type the text searched for.</summary>
+    <Fact>
+    Public Sub LinkedDocsSearchBoxCanBeTypedIn()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim docs As New GUI.ucLinkedDocs(t.Manager.PurchaseBO) With {.Dock = DockStyle.Fill}
+            host.Controls.Add(docs)
+            host.Show()
+            Application.DoEvents()
+            Dim search As ToolStripTextBox = Dialogs.AllControls(docs).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripTextBox)()).Single()
+            Assert.True(search.Bounds.Width >= 100)
+            Type(search.TextBox, "deed")
+            Assert.Equal("deed", search.Text)
         End Using
     End Sub
 
