@@ -129,9 +129,11 @@ Public Class CISPages
     Protected Overrides Sub RefreshScreen()
         If Tabs_ Is Nothing Then
             Tabs_ = New CISPagesTabs With {.Dock = DockStyle.Fill}
+            ' Its parts are made in its Load, once shown: the first refresh waits for that.
+            AddHandler Tabs_.Load, Sub() Tabs_.RefreshControl()
             Widget_.Controls.Add(Tabs_)
         End If
-        Tabs_.RefreshControl()
+        If Tabs_.Created Then Tabs_.RefreshControl()
     End Sub
 
     Protected Overrides Sub SelectTab(ByVal TabName As String)
