@@ -11,6 +11,8 @@ Public Class StartTests
         Assert.Equal(400, Data.GetDbVersion)
         Assert.Equal(5, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Information").Childs.Count)
         Assert.False(Data.CaseManager.IsDirty)
+        ' A first click on the CIS Pages tab starts its page, as the Information plugin does.
+        Assert.Equal(0, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.CISPages").StartPlugin(Nothing))
 
         ' File > Exit with a change: the save prompt answered with Cancel keeps the program.
         Data.CaseManager.GroupAttorney.DocketNo = "FM-01-1"
