@@ -54,7 +54,7 @@ Public Class CaseTabsTests
             Using items As New frmMiscItems(t.Manager.PurchaseBO, MiscItems.GroupID.L801, MiscItems.ItemPartyID.Buyer)
                 items.Show()
                 Application.DoEvents()
-                Dim shownItems As String() = AllControls(items).OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue))).ToArray()
+                Dim shownItems As String() = Dialogs.AllControls(items).OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue))).ToArray()
                 Assert.Contains("Underwriting fee", shownItems)
                 Assert.DoesNotContain("Rate lock", shownItems)
             End Using
@@ -150,7 +150,7 @@ Public Class CaseTabsTests
             manual.RefreshControl()
             Using f As Form = Shown(manual)
                 Dim grid As DataGridView = Find(Of Control)(manual, "pnlZeroTol_").Controls.Find("grdGFE_", True).OfType(Of DataGridView)().FirstOrDefault()
-                If grid Is Nothing Then grid = AllControls(Find(Of Control)(manual, "pnlZeroTol_")).OfType(Of DataGridView)().First()
+                If grid Is Nothing Then grid = Dialogs.AllControls(Find(Of Control)(manual, "pnlZeroTol_")).OfType(Of DataGridView)().First()
                 Dim zeroLines As String() = grid.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue))).ToArray()
                 Assert.Contains("Transfer taxes", zeroLines)
                 Assert.DoesNotContain("Government recording charges", zeroLines)
@@ -180,15 +180,6 @@ Public Class CaseTabsTests
             End With
         End Using
     End Sub
-
-    Private Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        For Each child As Control In c.Controls
-            Yield child
-            For Each grand As Control In AllControls(child)
-                Yield grand
-            Next
-        Next
-    End Function
 
     ''' <summary>Case Info: the case details entered on the tab are kept in the case.</summary>
     <Fact>
