@@ -30,6 +30,7 @@ Public Class LedgerTabTests
                        Dialogs.Find(Of TextBox)(f, "txtPayee").DataBindings("Text").WriteValue()
                    End If
                    Dialogs.Find(Of Control)(f, "mskAmt").Text = Amount
+                   Dialogs.Find(Of Control)(f, "mskAmt").DataBindings("Text").WriteValue()
                    Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()
                End Sub
     End Function
@@ -101,6 +102,34 @@ Public Class LedgerTabTests
         Assert.Equal(1, Rows.Count)
         Assert.Equal({"Title Co", "150.25"}, {CStr(Rows(0)("payee")), CDbl(Rows(0)("amount")).ToString("0.00")})
         Assert.Equal(150.25, Bo.LedgerBO.Transactions.TotalPaymentsAmount)
+    End Sub
+
+    <Fact>
+    Public Sub SplitCheckSavesTheChecksWhenTheyAddUpToTheOriginal()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Using Answers As New Dialogs(Fill("Title Co", "300.00"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+        End Using
+        ' The copy of the check made 100.00, a new check of 200.00: OK only once they add up.
+        Dim OkAfter As New List(Of Boolean)
+        Dim Split As Action(Of Form) =
+            Sub(f)
+                Dim Ok As Button = Dialogs.Find(Of Button)(f, "btnOK")
+                Dim Items As ToolStripItemCollection = Dialogs.AllControls(f).OfType(Of ToolStrip)().Single().Items
+                Dialogs.ClickItem(Items("Edit"))
+                OkAfter.Add(Ok.Enabled)
+                Dialogs.ClickItem(Items("New"))
+                OkAfter.Add(Ok.Enabled)
+                Ok.PerformClick()
+            End Sub
+        Using Answers As New Dialogs(Split, Fill(Nothing, "100.00"), Fill("Bank", "200.00"))
+            Dialogs.ClickItem(Pick(Ledger).Items("Split Check"))
+        End Using
+        Assert.Equal({False, True}, OkAfter)
+        Dim Rows As DataRow() = Bo.LedgerBO.Transactions.DataTable.Select("", "amount")
+        Assert.Equal({"Title Co 100.00", "Bank 200.00"}, Rows.Select(Function(r) r("payee").ToString() & " " & CDbl(r("amount")).ToString("0.00")))
+        Assert.Equal("2", Dialogs.Find(Of Label)(Ledger, "lblCurrPayCnt").Text)
     End Sub
 
     <Fact>

@@ -478,6 +478,8 @@ Public Class Ledger
                     frmSplitCheck.Init(ParentBO_, CType(row_.Cells("transId").Value, Guid))
                 End If
             Next
+            ' The split checks replace the original in the ledger: the summary is read again.
+            RefreshMe()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
