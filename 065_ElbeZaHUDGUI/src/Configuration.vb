@@ -367,6 +367,14 @@ Public Class Configuration
         txtDescription.Text = String.Empty
     End Sub
 
+    ''' <summary>
+    ''' Mono's drop-down list raises no TextChanged when an item is chosen, so the choice is
+    ''' written to the Text binding here.
+    ''' </summary>
+    Private Sub cboDefaultFileType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDefaultFileType.SelectedIndexChanged
+        If cboDefaultFileType.DataBindings("Text") IsNot Nothing Then cboDefaultFileType.DataBindings("Text").WriteValue()
+    End Sub
+
     Private Sub cboCheckType_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCheckType.Enter
         txtDescription.Text = "Select the default check print type."
     End Sub

@@ -102,14 +102,16 @@ Public Class Constants
 	''' <summary>
 	''' FileType, RTOrderType and CaseType (HUD = 1, REF = 2) share the numbers 1 and 2 for purchase
 	''' and refinance; CaseTransType does not. No member is 0, so an unassigned FileType variable
-	''' holds 0 and matches neither.
+	''' holds 0 and matches neither. ToString of a number with several names gives the one
+	''' Mono's sorted search finds (the third of 1, the second of 2): the order keeps Purchase and
+	''' Refinance, the names that settings and messages print.
 	''' </summary>
 	Public Enum FileType 'Type of Open File PurchaseType=1 RefinanceType =2
-		Purchase = 1
-		Refinance = 2
 		Refi = Refinance
+		Refinance = 2
 		HUDCase = Purchase
 		HUD_1 = Purchase
+		Purchase = 1
 		HUD_1A = Refinance
 		GFE = 3
 		SellerStatement = 4
