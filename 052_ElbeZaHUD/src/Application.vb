@@ -257,7 +257,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
                 If DirectCast(settings.SettlementAgent, grpParty).Name1.Trim.Length = 0 Then
                     ShowFirmSettings(True, Constants.DefSettingsTabs.tbSettlement)
                     Dim fType As Constants.FileType = Constants.FileType.Purchase
-                    If settings.DefaultFileType = Constants.FileType.Refinance.ToString Then
+                    If moDataProvider_.CaseManager.DefaultSettingsBO.DefaultFileType = Constants.FileType.Refinance.ToString Then
                         fType = Constants.FileType.Refinance
                     End If
 
