@@ -1253,6 +1253,13 @@ Public Class Purchase
         AddHandler grp400_.UserNeedRefresh, AddressOf grp600_.OnLine120or220Change
         AddHandler grp500_.UserNeedRefresh, AddressOf grp600_.OnLine120or220Change
         AddHandler grp200_.ExistingLoanAmtChanged, AddressOf grp500_.OnExistingLoanAmtChange
+        ' The contract sales price (101) reaches line 401 (and so 420, 601, 603), the assessed
+        ' value, the brokerage sale price and line 1205; personal property (102) reaches 402.
+        AddHandler grp100_.SalesPriceChanged, AddressOf grp400_.OnSalesPriceChange
+        AddHandler grp100_.SalesPriceChanged, AddressOf grpProperty_.OnSalesPriceChange
+        AddHandler grp100_.SalesPriceChanged, AddressOf grp700_.OnSalesPriceChange
+        AddHandler grp100_.SalesPriceChanged, AddressOf StateChg_.OnSalesPriceChange
+        AddHandler grp100_.PersonalPropertyAmtChanged, AddressOf grp400_.OnPersonalPropertyAmtChange
         grpManualGFE_ = New grpManualGFE(Me)
         grpLoanTerm_ = New grpLoanTerm(Me)
         grpSetOffs_ = New SetOffs(Me)

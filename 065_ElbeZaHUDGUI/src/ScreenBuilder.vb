@@ -174,6 +174,7 @@ Friend Module ScreenBuilder
         If TypeOf Item Is TextBoxBase OrElse TypeOf Item Is ComboBox Then Return 200
         If TypeOf Item Is NumericUpDown Then Return 50
         If TypeOf Item Is Button Then Return 70
+        If TypeOf Item Is Label Then Return 160
         Return 110
     End Function
 
