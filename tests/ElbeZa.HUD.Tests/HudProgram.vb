@@ -20,22 +20,25 @@ Public Module HudProgram
             Using Agent As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference\SettlementAgent")
                 If CStr(Agent.GetValue("Name", "")).Trim.Length = 0 Then Agent.SetValue("Name", "Ann Agent")
             End Using
-            ' The program finds its state-charges database and forms in its start-up folder, here the test runner's.
-            Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory, Startup As String = System.Windows.Forms.Application.StartupPath
-            If Path.GetFullPath(Bin).TrimEnd("/"c) <> Path.GetFullPath(Startup).TrimEnd("/"c) Then
-                File.Copy(Path.Combine(Bin, "EHSC.ehd"), Path.Combine(Startup, "EHSC.ehd"), True)
-                For Each Folder As String In New String() {"Forms", "Reports"}
-                    Directory.CreateDirectory(Path.Combine(Startup, Folder))
-                    For Each Form As String In Directory.GetFiles(Path.Combine(Bin, Folder))
-                        File.Copy(Form, Path.Combine(Startup, Folder, Path.GetFileName(Form)), True)
-                    Next
-                Next
-            End If
+            CopyForms()
             Services.Start()
             Assert.True(ElbeZa.Registrar.Instance().Start())
         End If
         Return CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.HUD.Data.DataProvider"), ElbeZa.HUD.Data.IDataProvider)
     End Function
+
+    ''' <summary>The program finds its state-charges database and forms in its start-up folder, here the test runner's.</summary>
+    Public Sub CopyForms()
+        Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory, Startup As String = System.Windows.Forms.Application.StartupPath
+        If Path.GetFullPath(Bin).TrimEnd("/"c) = Path.GetFullPath(Startup).TrimEnd("/"c) Then Return
+        File.Copy(Path.Combine(Bin, "EHSC.ehd"), Path.Combine(Startup, "EHSC.ehd"), True)
+        For Each Folder As String In New String() {"Forms", "Reports"}
+            Directory.CreateDirectory(Path.Combine(Startup, Folder))
+            For Each Form As String In Directory.GetFiles(Path.Combine(Bin, Folder))
+                File.Copy(Form, Path.Combine(Startup, Folder, Path.GetFileName(Form)), True)
+            Next
+        Next
+    End Sub
 
     Public Function Shell() As Form
         Provider()

@@ -10,16 +10,8 @@ Imports Xunit
 ''' </summary>
 Public Class PrintTests
 
-    ''' <summary>The program finds its forms in its start-up folder, here the test runner's.</summary>
     Public Sub New()
-        Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory, Startup As String = Application.StartupPath
-        If Path.GetFullPath(Bin).TrimEnd("/"c) = Path.GetFullPath(Startup).TrimEnd("/"c) Then Return
-        For Each Folder As String In New String() {"Forms", "Reports"}
-            Directory.CreateDirectory(Path.Combine(Startup, Folder))
-            For Each Form As String In Directory.GetFiles(Path.Combine(Bin, Folder))
-                File.Copy(Form, Path.Combine(Startup, Folder, Path.GetFileName(Form)), True)
-            Next
-        Next
+        CopyForms()
     End Sub
 
     Private Shared Function Shown(ByVal ctrl As Control) As Form

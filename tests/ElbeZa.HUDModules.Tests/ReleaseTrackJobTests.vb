@@ -51,18 +51,7 @@ Public Class ReleaseTrackJobTests
         Dim p As Purchase = NewCase(t)
         p.ReCreateReleaseTrack()
         Dim rt As BO.ReleaseTrack = p.ReleaseTrackBO
-        With rt.FilerBO
-            .Company = "Title Firm"
-            .ContactName = "Jane Agent"
-            .Phone = "555-0100"
-            .Email = "jane@title.example"
-            .Address.StreetAddress = "1 Main St"
-            .Address.City = "Newark"
-            .Address.State = "NJ"
-            .Address.Zip = "07102"
-            .FedIDType = Constants.TaxIdType.EIN
-            .FedID = taxID
-        End With
+        ReleaseTrackTests.FillFiler(rt.FilerBO, taxID)
         For Each lien As Track In rt.TracksList
             lien.LienDate = Today.AddYears(-5).ToShortDateString
             lien.PayoffDate = Today.ToShortDateString

@@ -8,16 +8,9 @@ Imports Xunit
 ''' </summary>
 Public Class ReleaseTrackTests
 
-    ''' <summary>A saved purchase with its imported order, a filer and one lien.</summary>
-    Private Shared Function NewOrder(ByVal t As HudTestCase, ByVal taxID As String) As BO.ReleaseTrack
-        With t.Manager
-            .CreateNew(Constants.FileType.Purchase)
-            .PurchaseBO.Borrower.Name1 = "John Buyer"
-            .PurchaseBO.ReCreateReleaseTrack()
-            .SaveFile(Path.Combine(t.Folder, "Order.hud"), False, False)
-        End With
-        Dim rt As BO.ReleaseTrack = t.Manager.PurchaseBO.ReleaseTrackBO
-        With rt.FilerBO
+    ''' <summary>A filer with a federal employer ID, as the filer dialog fills it.</summary>
+    Friend Shared Sub FillFiler(ByVal Filer As ReleaseFiler, ByVal taxID As String)
+        With Filer
             .Company = "Title Firm"
             .ContactName = "Jane Agent"
             .Phone = "555-0100"
@@ -29,6 +22,18 @@ Public Class ReleaseTrackTests
             .FedIDType = Constants.TaxIdType.EIN
             .FedID = taxID
         End With
+    End Sub
+
+    ''' <summary>A saved purchase with its imported order, a filer and one lien.</summary>
+    Private Shared Function NewOrder(ByVal t As HudTestCase, ByVal taxID As String) As BO.ReleaseTrack
+        With t.Manager
+            .CreateNew(Constants.FileType.Purchase)
+            .PurchaseBO.Borrower.Name1 = "John Buyer"
+            .PurchaseBO.ReCreateReleaseTrack()
+            .SaveFile(Path.Combine(t.Folder, "Order.hud"), False, False)
+        End With
+        Dim rt As BO.ReleaseTrack = t.Manager.PurchaseBO.ReleaseTrackBO
+        FillFiler(rt.FilerBO, taxID)
         With rt.TracksList(0)
             .PayoffEntity = "First Bank"
             .LoanNum = "L-1"
