@@ -9,17 +9,12 @@ Imports Xunit
 ''' </summary>
 Public Class LedgerStatementTests
 
-    ''' <summary>A new purchase with the ledger tab shown (the ledger prompt and the demo warning answered).</summary>
     Private Shared Function OpenLedger() As GUI.Controls.Ledger
-        Using Answers As New Dialogs()
-            ClickMenu("mnuPage1")
-            ClickMenu("mnuLedger")
-        End Using
-        Return Dialogs.AllControls(Page()).OfType(Of GUI.Controls.Ledger)().Single()
+        Return LedgerTabTests.OpenLedger(Nothing)
     End Function
 
     Private Shared Function Item(ByVal Ledger As Control, ByVal Name As String) As ToolStripItem
-        Return Dialogs.AllControls(Ledger).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Split Check")).Items(Name)
+        Return LedgerTabTests.Strip(Ledger).Items(Name)
     End Function
 
     ''' <summary>The transaction dialog filled as a user types it (a deposit or a check), then Save &amp; Close.</summary>

@@ -10,7 +10,7 @@ Imports Xunit
 Public Class LedgerTabTests
 
     ''' <summary>A new purchase with the ledger tab shown (the ledger prompt and the demo warning answered).</summary>
-    Private Shared Function OpenLedger(ByVal Bo As Purchase) As GUI.Controls.Ledger
+    Friend Shared Function OpenLedger(ByVal Bo As Purchase) As GUI.Controls.Ledger
         Using Answers As New Dialogs()
             ClickMenu("mnuPage1")
             ClickMenu("mnuLedger")
@@ -18,7 +18,7 @@ Public Class LedgerTabTests
         Return Dialogs.AllControls(Page()).OfType(Of GUI.Controls.Ledger)().Single()
     End Function
 
-    Private Shared Function Strip(ByVal Ledger As Control) As ToolStrip
+    Friend Shared Function Strip(ByVal Ledger As Control) As ToolStrip
         Return Dialogs.AllControls(Ledger).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Split Check"))
     End Function
 
