@@ -209,13 +209,15 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean AllowRowSummaries { get; set; }
         public object Tag { get; set; }
 
-        /// <summary>Text of a value as a cell of this column shows it: the value list's display text, else Format.</summary>
+        /// <summary>Text of a value as a cell of this column shows it: the value list's display text, else Format, else a Date column's short date.</summary>
         internal string FormatValue(object value)
         {
             if (value == null || value is DBNull) return NullText ?? "";
             string text = ValueListText(ValueList, value);
             if (text != null) return text;
             if (!string.IsNullOrEmpty(Format) && value is IFormattable f) return f.ToString(Format, null);
+            // A Date column's editor shows the date alone, as a DateTime column shows date and time.
+            if (value is DateTime d && Style == ColumnStyle.Date) return d.ToShortDateString();
             return value.ToString();
         }
 
