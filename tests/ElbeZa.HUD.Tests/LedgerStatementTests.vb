@@ -93,18 +93,7 @@ Public Class LedgerStatementTests
     <Fact>
     Public Sub PayeeButtonFillsTheTransactionFromTheChosenContact()
         Dim Bo As Purchase = NewPurchase()
-        Dim Categories As Category = Provider().GetCategoryBO()
-        Dim TitleCos As Guid = Guid.NewGuid()
-        Categories.DataTable.Rows.Add(TitleCos, "Title companies")
-        Categories.Update()
-        Dim Contacts As Contact = Provider().GetContactBO(Guid.Empty)
-        For Each c As String() In {New String() {"Tina Title", "Title Co LLC", "9 Court St", "Albany", "NY", "12207"}, New String() {"", "Abstract Inc", "1 Elm St", "Troy", "NY", "12180"}}
-            Dim Row As DataRow = Contacts.DataTable.NewRow()
-            Row("CategoryID") = TitleCos
-            Row("ContactName") = c(0) : Row("CompanyName") = c(1) : Row("Address1") = c(2) : Row("City") = c(3) : Row("StateID") = c(4) : Row("Zip") = c(5)
-            Contacts.DataTable.Rows.Add(Row)
-            Contacts.Update(CType(Row("ContactID"), Guid))
-        Next
+        PartyContactsTests.AddContacts(Provider(), "Title companies", {New String() {"Tina Title", "Title Co LLC", "9 Court St", "Albany", "NY", "12207"}, New String() {"", "Abstract Inc", "1 Elm St", "Troy", "NY", "12180"}})
         Dim Ledger As GUI.Controls.Ledger = OpenLedger()
 
         ' In the transaction dialog the payee button lists the contacts; the company without a

@@ -18,21 +18,26 @@ Public Class PartyContactsTests
         Return screen
     End Function
 
+    ''' <summary>Contacts (name, company, address, city, state, zip) saved in a new category of the case database.</summary>
+    Friend Shared Sub AddContacts(ByVal Provider As ElbeZa.HUD.Data.IDataProvider, ByVal Category As String, ByVal People As String()())
+        Dim categories = Provider.GetCategoryBO()
+        Dim id As Guid = Guid.NewGuid()
+        categories.DataTable.Rows.Add(id, Category)
+        categories.Update()
+        Dim contacts = Provider.GetContactBO(Guid.Empty)
+        For Each c As String() In People
+            Dim row As DataRow = contacts.DataTable.NewRow()
+            row("CategoryID") = id
+            row("ContactName") = c(0) : row("CompanyName") = c(1) : row("Address1") = c(2) : row("City") = c(3) : row("StateID") = c(4) : row("Zip") = c(5)
+            contacts.DataTable.Rows.Add(row)
+            contacts.Update(CType(row("ContactID"), Guid))
+        Next
+    End Sub
+
     <Fact>
     Public Sub SellerListFillsTheSellerWithTheChosenContact()
         Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False}, answers As New Dialogs
-            Dim categories = t.Provider.GetCategoryBO()
-            Dim sellers As Guid = Guid.NewGuid()
-            categories.DataTable.Rows.Add(sellers, "Sellers")
-            categories.Update()
-            Dim contacts = t.Provider.GetContactBO(Guid.Empty)
-            For Each c As String() In {New String() {"Sam Seller", "Seller Homes LLC", "12 Elm St", "Hartford", "CT", "06103"}, New String() {"Ann Owner", "", "4 Oak Ave", "Albany", "NY", "12207"}}
-                Dim row As DataRow = contacts.DataTable.NewRow()
-                row("CategoryID") = sellers
-                row("ContactName") = c(0) : row("CompanyName") = c(1) : row("Address1") = c(2) : row("City") = c(3) : row("StateID") = c(4) : row("Zip") = c(5)
-                contacts.DataTable.Rows.Add(row)
-                contacts.Update(CType(row("ContactID"), Guid))
-            Next
+            AddContacts(t.Provider, "Sellers", {New String() {"Sam Seller", "Seller Homes LLC", "12 Elm St", "Hartford", "CT", "06103"}, New String() {"Ann Owner", "", "4 Oak Ave", "Albany", "NY", "12207"}})
             t.Manager.CreateNew(Constants.FileType.Purchase)
             Dim screen = ShowPurchaseScreen(host)
 
