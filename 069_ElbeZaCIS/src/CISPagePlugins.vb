@@ -47,7 +47,11 @@ Public MustInherit Class CISPagePlugin
         Return 0
     End Function
 
-    ''' <summary>The first start fills the navigator and checks its first item.</summary>
+    ''' <summary>
+    ''' The first start fills the navigator and checks its first item. A later start rebinds the
+    ''' screen to the case as it is now (a value typed on another page), as CisAttachments does; the
+    ''' worksheet list keeps its tabs.
+    ''' </summary>
     Public Overrides Function StartPlugin(ByVal data As Object) As Integer
         If moDataProvider_ Is Nothing Then
             moDataProvider_ = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
@@ -57,6 +61,8 @@ Public MustInherit Class CISPagePlugin
                 ExpBarNav_.Groups("Main").Items.Add(Row(0).ToString, Row("Description").ToString)
             Next
             If ExpBarNav_.Groups("Main").Items.Count > 0 Then ExpBarNav_.Groups("Main").Items(0).Checked = True
+        ElseIf Not TypeOf Me Is WorksheetsPage Then
+            RefreshPlugin(Nothing)
         End If
         Return 0
     End Function
