@@ -5,7 +5,7 @@ Imports Xunit
 Public Class StartTests
 
     <Fact>
-    Public Sub StartShowsABlankCaseAndExitWithChangesCanBeCancelled()
+    Public Sub StartShowsABlankCaseTheCaseNameReachesPartAAndExitWithChangesCanBeCancelled()
         Assert.True(ElbeZa.Registrar.Instance().Start())
         Dim Data As IDataProvider = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
         Assert.Equal(400, Data.GetDbVersion)
@@ -13,6 +13,14 @@ Public Class StartTests
         Assert.False(Data.CaseManager.IsDirty)
         ' A first click on the CIS Pages tab starts its page, as the Information plugin does.
         Assert.Equal(0, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.CISPages").StartPlugin(Nothing))
+
+        ' A case name typed on Case Info shows on Part A each time CIS Pages is shown again.
+        For Each Name As String In New String() {"Smith v Smith", "Jones v Jones"}
+            Dim CaseInfoName As TextBox = CaseNameBox("ElbeZa.CIS.CaseInfoPage")
+            CaseInfoName.Text = Name
+            CaseInfoName.DataBindings("Text").WriteValue()
+            Assert.Equal(Name, CaseNameBox("ElbeZa.CIS.CISPages").Text)
+        Next
 
         ' File > Exit with a change: the save prompt answered with Cancel keeps the program.
         Data.CaseManager.GroupAttorney.DocketNo = "FM-01-1"
@@ -28,5 +36,13 @@ Public Class StartTests
         Assert.Equal(-1, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Application").StopPlugin(Nothing))
         Assert.Equal("FM-01-1", Data.CaseManager.GroupAttorney.DocketNo)
     End Sub
+
+    ''' <summary>Shows the page by its View menu entry and returns its Case Name box.</summary>
+    Private Shared Function CaseNameBox(ByVal PageID As String) As TextBox
+        Dim View As ToolStripMenuItem = ElbeZa.Registrar.Instance().Shell.ContainerForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text.Replace("&", "") = "View")
+        View.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Name = PageID).PerformClick()
+        System.Windows.Forms.Application.DoEvents()
+        Return CType(ElbeZa.Registrar.Instance().GetPlugin(PageID).GetWidget().Controls.Find("txtFileNoCaseName", True)(0), TextBox)
+    End Function
 
 End Class
