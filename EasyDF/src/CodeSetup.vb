@@ -35,24 +35,18 @@ Public Class CodeSetup
         End Get
     End Property
 
-    ''' <summary>Asks the activation service for the setup code of a product ID: owner, serial, key.</summary>
-    Friend Shared Function DownloadCode(ByVal ProductID As String) As String()
-        Dim Answer As String = New Net.WebClient().DownloadString(My.Settings.EasyDF_wsPCA_ActivateCode & _
-                                                                  "/DownloadCode?ProductID=" & Uri.EscapeDataString(ProductID) & "&ProductLine=DF")
-        Dim Parts() As String = Answer.Split(ControlChars.Lf)
-        If Parts.Length < 4 OrElse Parts(0).Trim.ToUpper <> "A" Then Throw New Exception("This Product ID has already been used or is invalid.")
-        Return New String() {Parts(1).Trim, Parts(2).Trim, Parts(3).Trim}
-    End Function
-
-    ''' <summary>Activates with the code of a product ID (also a renewal code); saves it when the service gives one.</summary>
+    ''' <summary>Activates with the code of a product ID (also a renewal code); saves it when the service gives one with status A.</summary>
     Public Function ImportSetupCode(ByVal ProductID As String) As Boolean
-        Dim Code() As String
+        Dim Code As CISKey.wsPCA.ProductCode
+        ' Any service error, its refusal among them, is replaced by one generic message, as 081 does.
         Try
-            Code = DownloadCode(ProductID)
-        Catch ex As Net.WebException
+            Code = clsMain.ActivationService().DownloadCode(ProductID, CISKey.wsPCA.ValdaLorProductLine.EDF)
+        Catch ex As Exception
             Throw New Exception("Unsuccessful. Either web connection not present or product ID is inactive.")
         End Try
-        Call New clsMain().SaveSetupCode(ProductID, Code(0), Code(1), Code(2))
+        If Code Is Nothing Then Return False
+        If Code.Status Is Nothing OrElse Code.Status.Trim.ToUpper <> "A" Then Throw New Exception("This Product ID has already been used or is invalid.")
+        Call New clsMain().SaveSetupCode(ProductID, Code.OwnerName, Code.SerialNum, Code.ProductKey)
         mbNeedCallerRefresh = True
         Return True
     End Function

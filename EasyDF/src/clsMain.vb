@@ -13,6 +13,9 @@ Public Class clsMain
         DFSync = 2
     End Enum
 
+    ''' <summary>The revision of this install, which the product update service compares with its latest.</summary>
+    Public Const cCURRENT_REVISION_NUM As Integer = 1
+
     Public Event OnUpdatePathFound(ByVal Message As String, ByVal Path As String)
     Public Event OnHardUpdateKey(ByVal Path As String)
 
@@ -46,7 +49,7 @@ Public Class clsMain
             Dim ProdID As String = "", Owner As String = "", Serial As String = "", Key As String = ""
             GetSetupCodeInfo(ProdID, Owner, Serial, Key)
             IsRenewalBfrExpired = True
-            Return CodeSetup.DownloadCode(ProdID)(0)
+            Return ActivationService().GetRenewalCode(ProdID, CISKey.wsPCA.ValdaLorProductLine.EDF)
         End If
         Return ""
     End Function
@@ -57,13 +60,20 @@ Public Class clsMain
     ''' </summary>
     Public Function GetProductUpdatePath() As String
         If Not IsPracticeValid(EDFModules.DFLiteCIS, "", "") Then Return ""
-        Dim Answer As String = New Net.WebClient().DownloadString(My.Settings.EasyDF_wsProductUpdate_ProductUpdate & "/GetLatestUpdate?app=DF")
-        Dim Parts() As String = Answer.Split(ControlChars.Lf)
-        If Parts.Length > 1 AndAlso Parts(1).Trim.Length > 0 Then
-            RaiseEvent OnUpdatePathFound(Parts(0).Trim, Parts(1).Trim)
-            Return Parts(1).Trim
-        End If
-        Return ""
+        Dim Version As CISKey.wsProductUpdate.VersionStructure = UpdateService().GetLatestUpdate(CISKey.wsProductUpdate.ValdaLorAppCode.EDF200, cCURRENT_REVISION_NUM)
+        If Not Version.NewVersionAvailable Then Return ""
+        RaiseEvent OnUpdatePathFound(Version.PLClientMsg, Version.PLUpdatePath)
+        Return Version.PLUpdatePath
+    End Function
+
+    ''' <summary>The activation service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Friend Shared Function ActivationService() As CISKey.wsPCA.ActivateCode
+        Return New CISKey.wsPCA.ActivateCode With {.Url = My.Settings.EasyDF_wsPCA_ActivateCode}
+    End Function
+
+    ''' <summary>The product update service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Private Shared Function UpdateService() As CISKey.wsProductUpdate.ProductUpdate
+        Return New CISKey.wsProductUpdate.ProductUpdate With {.Url = My.Settings.EasyDF_wsProductUpdate_ProductUpdate}
     End Function
 
     ''' <summary>Raises OnHardUpdateKey with the update path; any failure stops it here.</summary>

@@ -13,6 +13,9 @@ Public Class clsMain
         CIS = 3
     End Enum
 
+    ''' <summary>The revision of this install, which the product update service compares with its latest.</summary>
+    Public Const cCURRENT_REVISION_NUM As Integer = 1
+
     Public Event OnUpdatePathFound(ByVal Message As String, ByVal Path As String)
     Public Event OnHardUpdateKey(ByVal Path As String)
 
@@ -58,7 +61,7 @@ Public Class clsMain
             Dim ProdID As String = "", Owner As String = "", Serial As String = "", Key As String = ""
             GetSetupCodeInfo(ProdID, Owner, Serial, Key)
             Try
-                Return CodeSetup.DownloadCode(ProdID)(0)
+                Return ActivationService().GetRenewalCode(ProdID, CISKey.wsPCA.ValdaLorProductLine.EzSupAZ)
             Catch ex As Exception
                 ErrorOccured = True
             End Try
@@ -72,21 +75,27 @@ Public Class clsMain
     ''' </summary>
     Public Function GetProductUpdatePath() As String
         If Not IsPracticeValid(EZSupAZModules.Real_Estate, "", "", False) Then Return ""
-        Dim Answer As String = New Net.WebClient().DownloadString(My.Settings.EzSupportAZKey_wsProductUpdate_ProductUpdate & "/GetLatestUpdate?app=SupportAZ")
-        Dim Parts() As String = Answer.Split(ControlChars.Lf)
-        If Parts.Length > 1 AndAlso Parts(1).Trim.Length > 0 Then
-            RaiseEvent OnUpdatePathFound(Parts(0).Trim, Parts(1).Trim)
-            Return Parts(1).Trim
-        End If
-        Return ""
+        Dim Version As CISKey.wsProductUpdate.VersionStructure = UpdateService().GetLatestUpdate(CISKey.wsProductUpdate.ValdaLorAppCode.EzSupAZ200, cCURRENT_REVISION_NUM)
+        If Not Version.NewVersionAvailable Then Return ""
+        RaiseEvent OnUpdatePathFound(Version.PLClientMsg, Version.PLUpdatePath)
+        Return Version.PLUpdatePath
     End Function
 
-    ''' <summary>Raises OnHardUpdateKey with an update the service marks as required; only a licensed install asks.</summary>
+    ''' <summary>Raises OnHardUpdateKey with the latest update, as 081 takes it; only a licensed install asks.</summary>
     Public Sub SetHardUpdateKeyIfExsits()
-        If Not IsPracticeValid(EZSupAZModules.Real_Estate, "", "", False) Then Return
-        Dim Path As String = New Net.WebClient().DownloadString(My.Settings.EzSupportAZKey_wsProductUpdate_ProductUpdate & "/GetHardUpdate?app=SupportAZ").Trim
+        Dim Path As String = GetProductUpdatePath()
         If Path.Length > 0 Then RaiseEvent OnHardUpdateKey(Path)
     End Sub
+
+    ''' <summary>The activation service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Friend Shared Function ActivationService() As CISKey.wsPCA.ActivateCode
+        Return New CISKey.wsPCA.ActivateCode With {.Url = My.Settings.EzSupportAZKey_wsPCA_ActivateCode}
+    End Function
+
+    ''' <summary>The product update service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Private Shared Function UpdateService() As CISKey.wsProductUpdate.ProductUpdate
+        Return New CISKey.wsProductUpdate.ProductUpdate With {.Url = My.Settings.EzSupportAZKey_wsProductUpdate_ProductUpdate}
+    End Function
 
     Friend Sub GetSetupCodeInfo(ByRef ProdID As String, ByRef Owner As String, ByRef Serial As String, ByRef Key As String)
         If Not File.Exists(LicenceFile) Then Return

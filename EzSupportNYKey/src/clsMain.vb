@@ -13,6 +13,9 @@ Public Class clsMain
         SupportNY = 1
     End Enum
 
+    ''' <summary>The revision of this install, which the product update service compares with its latest.</summary>
+    Public Const cCURRENT_REVISION_NUM As Integer = 1
+
     Public Event OnUpdatePathFound(ByVal Message As String, ByVal Path As String)
 
     ''' <summary>
@@ -50,7 +53,7 @@ Public Class clsMain
             Dim ProdID As String = "", Owner As String = "", Serial As String = "", Key As String = ""
             GetSetupCodeInfo(ProdID, Owner, Serial, Key)
             Try
-                Return CodeSetup.DownloadCode(ProdID)(0)
+                Return ActivationService().GetRenewalCode(ProdID, CISKey.wsPCA.ValdaLorProductLine.EzSupNY)
             Catch ex As Exception
                 ErrorOccured = True
             End Try
@@ -64,19 +67,25 @@ Public Class clsMain
     ''' </summary>
     Public Function GetProductUpdatePath() As String
         If Not IsPracticeValid(EZSupNYModules.SupportNY) Then Return ""
-        Dim Answer As String = New Net.WebClient().DownloadString(My.Settings.EzSupportNYKey_wsProductUpdate_ProductUpdate & "/GetLatestUpdate?app=SupportNY")
-        Dim Parts() As String = Answer.Split(ControlChars.Lf)
-        If Parts.Length > 1 AndAlso Parts(1).Trim.Length > 0 Then
-            RaiseEvent OnUpdatePathFound(Parts(0).Trim, Parts(1).Trim)
-            Return Parts(1).Trim
-        End If
-        Return ""
+        Dim Version As CISKey.wsProductUpdate.VersionStructure = UpdateService().GetLatestUpdate(CISKey.wsProductUpdate.ValdaLorAppCode.EzSupNY200, cCURRENT_REVISION_NUM)
+        If Not Version.NewVersionAvailable Then Return ""
+        RaiseEvent OnUpdatePathFound(Version.PLClientMsg, Version.PLUpdatePath)
+        Return Version.PLUpdatePath
     End Function
 
-    ''' <summary>The path of an update the service marks as required; only a licensed install asks.</summary>
+    ''' <summary>The path of an update to install on the next start: the latest update, as 081 takes it; only a licensed install asks.</summary>
     Public Function GetHardUpdatePath() As String
-        If Not IsPracticeValid(EZSupNYModules.SupportNY) Then Return ""
-        Return New Net.WebClient().DownloadString(My.Settings.EzSupportNYKey_wsProductUpdate_ProductUpdate & "/GetHardUpdate?app=SupportNY").Trim
+        Return GetProductUpdatePath()
+    End Function
+
+    ''' <summary>The activation service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Friend Shared Function ActivationService() As CISKey.wsPCA.ActivateCode
+        Return New CISKey.wsPCA.ActivateCode With {.Url = My.Settings.EzSupportNYKey_wsPCA_ActivateCode}
+    End Function
+
+    ''' <summary>The product update service through 081's SOAP proxy, at this library's own URL setting.</summary>
+    Private Shared Function UpdateService() As CISKey.wsProductUpdate.ProductUpdate
+        Return New CISKey.wsProductUpdate.ProductUpdate With {.Url = My.Settings.EzSupportNYKey_wsProductUpdate_ProductUpdate}
     End Function
 
     Friend Sub GetSetupCodeInfo(ByRef ProdID As String, ByRef Owner As String, ByRef Serial As String, ByRef Key As String)

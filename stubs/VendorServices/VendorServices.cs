@@ -3,9 +3,9 @@
 //   latest versions in VendorServices.versions.xml, in the SOAP namespace of the request (each proxy has
 //   its own), so "Download Update" compares the installed revision with it.
 // - Product-code activation (DownloadCode, GetClientID, GetRenewalCode) is a licence server: it always
-//   refuses with a SOAP fault. No key is made here.
+//   refuses with a SOAP fault, and says so on its console ("DownloadCode EDF: refused"). No key is made here.
 // - 1099-S filing and release tracking: FilingServices.cs.
-// Start: mono bin/VendorServices.exe [port]   (default 8573, the port in the URL settings of 079/081/036)
+// Start: mono bin/VendorServices.exe [port]   (default 8573, the port in the URL settings of 079/081/036 and the product key libraries)
 using System;
 using System.Data;
 using System.IO;
@@ -99,6 +99,7 @@ namespace VendorServices
                 case "DownloadCode":
                 case "GetClientID":
                 case "GetRenewalCode":
+                    Console.WriteLine(op + " " + arg("Product") + ": refused");
                     throw new InvalidOperationException("Activation refused: this installation runs unlicensed.");
                 default:
                     result = FilingServices.Operation(call);

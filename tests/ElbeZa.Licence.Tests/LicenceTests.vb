@@ -23,6 +23,18 @@ Public Class VendorServicesFixture
         If listener_ IsNot Nothing Then listener_.Stop()
     End Sub
 
+    ''' <summary>What the replacement writes on its console while Run runs (its log of the calls it answered).</summary>
+    Public Shared Function ServiceLog(ByVal Run As Action) As String
+        Dim Log As New StringWriter, Was As TextWriter = Console.Out
+        Console.SetOut(Log)
+        Try
+            Run()
+        Finally
+            Console.SetOut(Was)
+        End Try
+        Return Log.ToString
+    End Function
+
     ''' <summary>Writes a licence file in the layout clsMain reads, or removes it when Xml is Nothing.</summary>
     Public Shared Sub SetLicenceFile(ByVal FileName As String, ByVal Xml As String)
         Directory.CreateDirectory(LicFolder)
@@ -134,5 +146,59 @@ Public Class CisLicenceTests
         Assert.Equal(1, table.Rows.Count)
         Assert.Equal("NJ", table.Rows(0)("StateID"))
         Assert.Equal(2, CInt(table.Rows(0)("VersionNum")))
+    End Sub
+End Class
+
+''' <summary>
+''' The product key libraries activate through 081's SOAP proxies: the product ID reaches the
+''' service's DownloadCode under the product's line, whose refusal the product reports as HUD and
+''' CIS do; the install stays a demo and nothing is stored. (They stand here, where no program is
+''' started: under Mono, a SOAP proxy made in a test domain hands its configuration to System.Web,
+''' and a Registrar started after it no longer finds its PluginList setting.)
+''' </summary>
+<Collection("Licence")>
+Public Class ProductKeyActivationTests
+
+    ''' <summary>The product's activation call: the service logs DownloadCode under Line, the product reports its refusal.</summary>
+    Private Shared Sub AssertRefused(ByVal Line As String, ByVal Import As Func(Of Boolean))
+        Dim ex As Exception = Nothing
+        Assert.Contains("DownloadCode " & Line & ": refused", VendorServicesFixture.ServiceLog(Sub() ex = Assert.Throws(Of Exception)(Function() Import())))
+        Assert.Equal("Unsuccessful. Either web connection not present or product ID is inactive.", ex.Message)
+    End Sub
+
+    <Fact>
+    Public Sub SupportNYActivationReachesTheServiceAndIsRefused()
+        Using setup As New EzSupportNYKey.CodeSetup
+            AssertRefused("EzSupNY", Function() setup.ImportSetupCode("AB12C"))
+            Assert.False(setup.NeedRefresh)
+        End Using
+        Dim text As String = "", err As String = ""
+        Assert.False(New EzSupportNYKey.clsMain().IsPracticeValid(EzSupportNYKey.clsMain.EZSupNYModules.SupportNY, text, err))
+        Assert.Equal("Demo Version.", text)
+        Assert.Equal("", err)
+    End Sub
+
+    <Fact>
+    Public Sub SupportAZActivationReachesTheServiceAndIsRefused()
+        Using setup As New EzSupportAZKey.CodeSetup
+            AssertRefused("EzSupAZ", Function() setup.ImportSetupCode("AB12C"))
+            Assert.False(setup.NeedRefresh)
+        End Using
+        Dim text As String = "", err As String = ""
+        Assert.False(New EzSupportAZKey.clsMain().IsPracticeValid(EzSupportAZKey.clsMain.EZSupAZModules.Real_Estate, text, err, False))
+        Assert.Equal("Demo Version.", text)
+        Assert.Equal("", err)
+    End Sub
+
+    <Fact>
+    Public Sub CDFActivationReachesTheServiceAndIsRefused()
+        Using setup As New EasyDF.CodeSetup
+            AssertRefused("EDF", Function() setup.ImportSetupCode("AB12C"))
+            Assert.False(setup.NeedRefresh)
+        End Using
+        Dim text As String = "", err As String = ""
+        Assert.False(New EasyDF.clsMain().IsPracticeValid(EasyDF.clsMain.EDFModules.DFLiteCIS, text, err))
+        Assert.Equal("Demo Version.", text)
+        Assert.Equal("", err)
     End Sub
 End Class

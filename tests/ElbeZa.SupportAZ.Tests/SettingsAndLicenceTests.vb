@@ -43,7 +43,7 @@ Public Class SettingsAndLicenceTests
     End Sub
 
     <Fact>
-    Public Sub Activate_ShortIdRefused_ServiceRefuses_CodeByHandIsInvalid()
+    Public Sub Activate_ShortIdRefused_CodeByHandIsInvalid()
         Dim Setup As New EzSupportAZKey.CodeSetup
         Setup.Show()
         Dim Boxes() As TextBox = Setup.Controls.OfType(Of TextBox)().ToArray
@@ -53,9 +53,7 @@ Public Class SettingsAndLicenceTests
             Buttons.First(Function(b) b.Text = "Activate").PerformClick()
             Assert.Equal(New String() {"EzSupport-AZ Activation: Invalid product ID entered."}, Catcher.Shown.ToArray)
         End Using
-        ' No activation service answers here: the code is refused and nothing is stored.
-        Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Function() Setup.ImportSetupCode("12345"))
-        Assert.StartsWith("Unsuccessful.", ex.Message)
+        ' The service's refusal is tested in ElbeZa.Licence.Tests, where no program is started.
         Assert.False(Setup.NeedRefresh)
         Boxes(0).Text = "12345" : Boxes(1).Text = "Jane Lawyer" : Boxes(2).Text = "0123-4567" : Boxes(3).Text = "ABCD-EFGH"
         Buttons.First(Function(b) b.Text = "Save").PerformClick()

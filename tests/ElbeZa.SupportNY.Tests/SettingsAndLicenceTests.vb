@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' Tools > Default Settings and Email Setup, File > SupportNYlite > E-Mail, and the licence of this
-''' unlicensed install: demo saves, activation, updates.
+''' unlicensed install: demo saves, updates (activation: ElbeZa.Licence.Tests).
 ''' </summary>
 Public Class SettingsAndLicenceTests
 
@@ -133,13 +133,5 @@ Public Class SettingsAndLicenceTests
         Finally
             Registry.CurrentUser.DeleteSubKeyTree("Software\ValdaLor\EzSupport\NY\Setup")
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub Activation_IsRefused_NothingStored()
-        Dim Setup As New EzSupportNYKey.CodeSetup
-        Assert.ThrowsAny(Of Exception)(Function() Setup.ImportSetupCode("12345"))
-        Assert.False(Setup.NeedRefresh)
-        Assert.Null(Registry.CurrentUser.OpenSubKey("Software\ValdaLor\EzSupport\NY\Setup"))
     End Sub
 End Class

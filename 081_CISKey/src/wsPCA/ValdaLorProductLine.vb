@@ -24,6 +24,11 @@ Namespace wsPCA
         EDF
 
         ETB
+
+        ''' <summary>The EzSupport lines, named as their product-update app codes EzSupAZ200 and EzSupNY200.</summary>
+        EzSupAZ
+
+        EzSupNY
     End Enum
 
 End Namespace
