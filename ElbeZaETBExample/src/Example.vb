@@ -52,12 +52,13 @@ Module Example
 
     ''' <summary>
     ''' Two banks, two clients (one with an address and phone) with a matter each, a timekeeper
-    ''' with a default rate, an invoice part paid from the operating bank, a trust deposit and
-    ''' three billable time cards in one week.
+    ''' with a default rate, an invoice part paid from the operating bank, a trust deposit, three
+    ''' billable time cards in one week and one the week before for each client (Baker's, whole,
+    ''' sums first: the client IDs are fixed so).
     ''' </summary>
     Private Sub AddSampleData(ByVal server As IDataServer)
         Dim operating As Guid = Guid.NewGuid(), trust As Guid = Guid.NewGuid(), tk As Guid = Guid.NewGuid()
-        Dim acme As Guid = Guid.NewGuid(), baker As Guid = Guid.NewGuid(), m1 As Guid = Guid.NewGuid(), m2 As Guid = Guid.NewGuid()
+        Dim acme As New Guid("6f1e0b2a-3c4d-4e5f-8a9b-0000000000a2"), baker As New Guid("6f1e0b2a-3c4d-4e5f-8a9b-0000000000a1"), m1 As Guid = Guid.NewGuid(), m2 As Guid = Guid.NewGuid()
         Dim inv As Guid = Guid.NewGuid(), pay As Guid = Guid.NewGuid()
         AddRow(server, "Bank", "BankID", operating, "BankName", "First Bank", "AccountName", "Operating", "TrustAcctFlag", False)
         AddRow(server, "Bank", "BankID", trust, "BankName", "First Bank", "AccountName", "Trust", "TrustAcctFlag", True)
@@ -76,6 +77,10 @@ Module Example
             AddRow(server, "TimeExpenseCard", "TimeExpenseCardID", Guid.NewGuid(), "ClientID", acme, "MatterID", m1, "TimeKeeperID", tk, "TimeExpenseDate", New Date(2026, 12, day), _
                    "TaskExpDesc", "Review", "CardTypeID", 1, "BillingStatusID", 1, "CardStatusID", 1, "Rate_Price", 200, "BilledHrs", 1, "BilledMins", minutes, "Total", Math.Round(200 * (60 + minutes) / 60, 2))
             If minutes <> 25 Then day += 1
+        Next
+        For Each card As Object() In New Object()() {New Object() {acme, m1, 9, 430}, New Object() {baker, m2, 0, 400}}
+            AddRow(server, "TimeExpenseCard", "TimeExpenseCardID", Guid.NewGuid(), "ClientID", card(0), "MatterID", card(1), "TimeKeeperID", tk, "TimeExpenseDate", #12/3/2026#, _
+                   "TaskExpDesc", "Review", "CardTypeID", 1, "BillingStatusID", 1, "CardStatusID", 1, "Rate_Price", 200, "BilledHrs", 2, "BilledMins", card(2), "Total", card(3))
         Next
     End Sub
 

@@ -18,7 +18,7 @@ namespace System.Data.SqlServerCe
         public int ExecuteNonQuery()
         {
             try { return SqlCeDialect.AlterTable(connection_.Inner, inner_.CommandText) ? 0 : inner_.ExecuteNonQuery(); }
-            catch (SqliteException ex) { throw SqlCeException.From(ex, connection_, inner_.CommandText); }
+            catch (SqliteException ex) { throw SqlCeException.From(ex, connection_, inner_); }
         }
 
         public void Dispose() { inner_.Dispose(); }

@@ -82,7 +82,7 @@ Friend Module EtbDb
                "CardTypeID", type, "CardStatusID", status, "BillingStatusID", billing, "BilledHrs", hrs, "BilledMins", mins, "Qty", If(type = 2, 3, 0), "Rate_Price", 150, "Total", total, "InvoiceID", If(invoice, DBNull.Value))
     End Sub
 
-    Private Sub Trans(ByVal server As IDataServer, ByVal id As Guid, ByVal bank As Guid, ByVal matter As Guid, ByVal type As Integer, ByVal day As Date, ByVal amount As Double, ByVal refNo As String, ByVal slipID As Object, ByVal linked As Object)
+    Friend Sub Trans(ByVal server As IDataServer, ByVal id As Guid, ByVal bank As Guid, ByVal matter As Guid, ByVal type As Integer, ByVal day As Date, ByVal amount As Double, ByVal refNo As String, ByVal slipID As Object, ByVal linked As Object)
         AddRow(server, "Transactions", "TransactionsID", id, "BankID", bank, "MatterID", matter, "TransactionTypeID", type, "StatusID", 2, "TransDate", day, "Amount", amount,
                "RefNo", If(refNo, DBNull.Value), "Payee", "Payee " & amount, "DepositSlipID", If(slipID, DBNull.Value), "LinkedTransID", If(linked, DBNull.Value))
     End Sub

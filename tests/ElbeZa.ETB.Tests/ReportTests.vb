@@ -32,6 +32,14 @@ Public Class ReportTests
         Assert.Equal(New String() {"Acme lease"}, withBalance.Select().Select(Function(r) r("MatterName").ToString()).ToArray())
     End Sub
 
+    ''' <summary>A sum whose first matter is whole (Acme's 400) keeps the cents of the matters after it.</summary>
+    <Fact>
+    Public Sub OperatingBalanceKeepsItsCentsAfterAWholeFirstMatter()
+        Dim server As IDataServer = EtbDb.Upgraded()
+        EtbDb.Trans(server, Guid.NewGuid(), EtbDb.OpBank, EtbDb.BakerEstate, 1, #12/12/2026#, 1413.33, "R-3", Nothing, Nothing)
+        Assert.Equal(1413.33, CDbl(Matter(New MatterVw(server, ActiveFilterOptions.All).DataTable, "Baker estate")("MatterOPBal")), 2)
+    End Sub
+
     <Fact>
     Public Sub TransactionReportsKeepToTheDateRange()
         Dim server As IDataServer = EtbDb.Upgraded()

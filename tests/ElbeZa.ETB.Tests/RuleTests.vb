@@ -95,6 +95,14 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub CardWithAnUnknownFlagIsRefusedUnderTheFlagsForeignKey()
+        Dim server As IDataServer = EtbDb.Upgraded()
+        Dim ex = Assert.Throws(Of System.Data.SqlServerCe.SqlCeException)(Sub() AddRow(server, "TimeExpenseCard", "TimeExpenseCardID", Guid.NewGuid(), "ClientID", EtbDb.Acme, "MatterID", EtbDb.AcmeLease,
+                                                                                     "TimeKeeperID", EtbDb.Jane, "TimeExpenseDate", #12/12/2026#, "FlagTypeID", 9))
+        Assert.EndsWith("[ Foreign key constraint name = FlagType_TimeExpenseCard ]", ex.Message)
+    End Sub
+
+    <Fact>
     Public Sub EnglishDateLiteralsCompareAsDates()
         Dim server As IDataServer = EtbDb.WithData()
         Assert.Equal(3, CInt(Scalar(server, "Select count(*) from Transactions Where TransDate BETWEEN '12/9/2026' AND '12/10/2026 11:59:59 PM'")))
