@@ -80,6 +80,18 @@ Public Class ScreenTests
         Assert.Same(Data.CaseManager.FinancesIncome.SalaryOrWage.GetDataView.Table, CType(Grid.Rows(0).ListObject, DataRowView).Row.Table)
     End Sub
 
+    ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>
+    <Fact>
+    Public Sub AmountTickedTBD_ShowsUnknown()
+        Dim Amount As New ElbeZa.SupportNY.CalcAmountCtl.ucCalcAmount
+        Shown(Amount)
+        Amount.MapScreenControls(CaseFixture.NewCase().FinancesExpense.HousingExp.Rent.Amount)
+        Dim Tbd As CheckBox = Amount.Controls.OfType(Of CheckBox).First
+        Tbd.Focus()
+        Tbd.Checked = True
+        Assert.Equal("Unknown", Amount.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor).First.Text)
+    End Sub
+
     ''' <summary>Case Info, General: the pick lists show the case's Attorney For and Plaintiff Is.</summary>
     <Fact>
     Public Sub GeneralPage_PickListsShowTheCasesChoice()

@@ -1,6 +1,6 @@
 // Stand-in for the Infragistics WinForms controls v6.2: the text editors (UltraTextEditor, UltraNumericEditor,
 // UltraCurrencyEditor) on the Windows Forms TextBox. The numeric ones hold a Value, parse what is typed (each
-// change raises ValueChanged) and show it through FormatString outside edit mode.
+// change raises ValueChanged) and show it through FormatString outside edit mode, or NullText while it is empty.
 using System;
 using System.ComponentModel;
 using System.Globalization;
@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinEditors
     public abstract class TextEditorControlBase : TextBox, ISupportInitialize
     {
         private Appearance appearance_;
+        private string nullText_;
 
         public event EventHandler AfterEnterEditMode;
         public event EventHandler AfterExitEditMode;
@@ -40,7 +41,8 @@ namespace Infragistics.Win.UltraWinEditors
         public MaskedEditTabNavigation TabNavigation { get; set; }
         public char PromptChar { get; set; }
         public bool AlwaysInEditMode { get; set; }
-        public string NullText { get; set; }
+        /// <summary>The text shown for an empty value outside edit mode (the numeric editors show it).</summary>
+        public string NullText { get { return nullText_; } set { nullText_ = value; OnNullTextChanged(); } }
 
         public Appearance Appearance
         {
@@ -87,6 +89,7 @@ namespace Infragistics.Win.UltraWinEditors
         protected virtual void ExitEditMode() { }
         protected void RaiseValueChanged() { if (ValueChanged != null) ValueChanged(this, EventArgs.Empty); OnValueChanged(EventArgs.Empty); }
         protected virtual void OnValueChanged(EventArgs e) { }
+        protected virtual void OnNullTextChanged() { }
     }
 
     public class UltraTextEditor : TextEditorControlBase
@@ -188,13 +191,13 @@ namespace Infragistics.Win.UltraWinEditors
             if (changed) RaiseValueChanged();
         }
 
-        /// <summary>Shows the value: plain while edited, through FormatString otherwise.</summary>
+        /// <summary>Shows the value: plain while edited, through FormatString otherwise; no value as NullText outside edit mode.</summary>
         void Show()
         {
             showing_ = true;
             try
             {
-                if (value_ == null) Text = "";
+                if (value_ == null) Text = editing_ ? "" : NullText ?? "";
                 else if (editing_) Text = Convert.ToDecimal(value_).ToString(Decimals > 0 ? "0." + new string('0', Decimals) : "0", CultureInfo.CurrentCulture);
                 else
                 {
@@ -225,6 +228,7 @@ namespace Infragistics.Win.UltraWinEditors
         /// <summary>The click that entered edit mode keeps the text selected (Mono puts the caret where it clicked).</summary>
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
         protected override void ExitEditMode() { editing_ = false; Show(); }
+        protected override void OnNullTextChanged() { Show(); }
     }
 
     public class UltraNumericEditor : NumericEditorBase
