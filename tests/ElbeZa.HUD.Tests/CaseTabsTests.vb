@@ -12,6 +12,11 @@ Imports Xunit
 ''' </summary>
 Public Class CaseTabsTests
 
+    ''' <summary>The worksheet and task reports read their templates from the start-up folder, as PrintTests do.</summary>
+    Public Sub New()
+        CopyForms()
+    End Sub
+
     Private Shared Function Shown(ByVal ctrl As Control) As Form
         Dim f As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1000, 700)}
         ctrl.Dock = DockStyle.Fill
