@@ -17,6 +17,9 @@ Public Class ucCalcAmount
 #End Region
 
     Public Sub New()
+        ' The control has its size before its anchored children are placed, so the Calc button
+        ' keeps to the right edge.
+        Size = New Size(103, 21)
         uneAmount.Nullable = True
         uneAmount.FormatString = "#,##0"
         uneAmount.MaskInput = "-nnnnnnnnnn"
@@ -27,7 +30,6 @@ Public Class ucCalcAmount
         btnCalc.Image = My.Resources.Main.imgBlank
         chkTBD.Visible = False
         Controls.AddRange(New Control() {uneAmount, btnCalc, chkTBD})
-        Size = New Size(103, 21)
     End Sub
 
     Public Property ShowCalc() As Boolean
