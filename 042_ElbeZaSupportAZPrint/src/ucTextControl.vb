@@ -373,9 +373,9 @@ Partial Public Class ucTextControl
     LoadSettings.ApplicationFieldTypeNames = New String() {"MERGEFIELD", "PRINTDATE"}
 
     ' Append adds to the end of the document, so templates appear in the order LoadTemplates calls
-    ' them. Only MERGEFIELD and PRINTDATE fields become ApplicationFields, and MergeFields
-    ' dispatches on their first parameter.
-    txTextControl_.Append(TemplateName, strmType, LoadSettings, AppendSettings.MergeFormattingAllText)
+    ' them, each on a new page. Only MERGEFIELD and PRINTDATE fields become ApplicationFields,
+    ' and MergeFields dispatches on their first parameter.
+    txTextControl_.Append(TemplateName, strmType, LoadSettings, AppendSettings.MergeFormattingAllText Or AppendSettings.InsertPageBreak)
 
   End Sub
 #End Region
