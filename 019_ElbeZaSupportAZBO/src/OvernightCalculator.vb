@@ -2,7 +2,8 @@ Imports System.Xml
 
 ''' <summary>
 ''' Holds a parent's visit schedule and the yearly overnights derived from each entry. Every
-''' accepted change marks the owning case dirty through the case manager.
+''' accepted change marks the owning case dirty through the case manager, and a changed entry
+''' raises UserNeedRefresh so a screen shows the new annual totals.
 ''' </summary>
 Public Class OvernightCalculator
     Private Manager_ As CaseManager
@@ -50,6 +51,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.Weekly3to5hr, Value) Then
                     MarkDirty = True
                     Weekly3to5hr_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set
@@ -64,6 +66,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.Weekly6to11hr, Value) Then
                     MarkDirty = True
                     Weekly6to11hr_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set
@@ -78,6 +81,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.Weekly12to24hr, Value) Then
                     MarkDirty = True
                     Weekly12to24hr_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set
@@ -92,6 +96,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.BiWeeklyfulldays, Value) Then
                     MarkDirty = True
                     BiWeeklyFullDays_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set
@@ -106,6 +111,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.MonthlyFullDays, Value) Then
                     MarkDirty = True
                     MonthlyFullDays_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set
@@ -120,6 +126,7 @@ Public Class OvernightCalculator
                 If CalculateAnnualOvernights(Common.OvernightType.AdditionalAnnulaDays, Value) Then
                     MarkDirty = True
                     AdditionalAnnulaDays_ = Value
+                    RaiseEvent UserNeedRefresh()
                 End If
             End If
         End Set

@@ -27,6 +27,7 @@ Public Class CaseInfo
 
     Public Sub New(ByVal WorksheetBO As Worksheet)
         InitializeComponent()
+        ReadBindingsOnNotify(txtCostodialParentIs)
         ' Resolved before the combo loads, which read their lists from the provider.
         If moDataProvider_ Is Nothing Then
             moDataProvider_ = Registrar.Instance.GetPlugin("ElbeZa.SupportAZ.Data.DataProvider")

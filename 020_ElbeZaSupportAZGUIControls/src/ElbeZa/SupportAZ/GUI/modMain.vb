@@ -83,5 +83,26 @@ Module modMain
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Windows Forms reads a binding again when its object notifies the change of the bound
+    ''' property (INotifyPropertyChanged); Mono's binding does not. Each binding later added to
+    ''' these controls is read again on that notice, while it is still the control's binding.
+    ''' </summary>
+    Friend Sub ReadBindingsOnNotify(ByVal ParamArray Ctrls() As Control)
+        For Each Ctrl As Control In Ctrls
+            Dim Owner As Control = Ctrl
+            AddHandler Ctrl.DataBindings.CollectionChanged, _
+                Sub(sender As Object, e As System.ComponentModel.CollectionChangeEventArgs)
+                    Dim Bound As Binding = TryCast(e.Element, Binding)
+                    Dim Source As System.ComponentModel.INotifyPropertyChanged = If(Bound Is Nothing, Nothing, TryCast(Bound.DataSource, System.ComponentModel.INotifyPropertyChanged))
+                    If e.Action <> System.ComponentModel.CollectionChangeAction.Add OrElse Source Is Nothing Then Return
+                    AddHandler Source.PropertyChanged, _
+                        Sub(o As Object, pe As System.ComponentModel.PropertyChangedEventArgs)
+                            If pe.PropertyName = Bound.BindingMemberInfo.BindingField AndAlso Owner.DataBindings(Bound.PropertyName) Is Bound Then Bound.ReadValue()
+                        End Sub
+                End Sub
+        Next
+    End Sub
 End Module
 End Namespace
