@@ -90,10 +90,10 @@ Public Class DefaultSettings
             Return DefaultDocumentFolder_
         End Get
         Set(ByVal Value As String)
-            ' Unlike the other setters, this marks the object dirty on every assignment, even when
-            ' the value is the same.
-            DefaultDocumentFolder_ = Value
-            MarkDirty = True
+            If DefaultDocumentFolder_ <> Value Then
+                DefaultDocumentFolder_ = Value
+                MarkDirty = True
+            End If
         End Set
     End Property
     Public Property AttName() As String

@@ -240,6 +240,9 @@ Namespace Global.ElbeZa.SupportAZ.GUI
             AddField(Firm, 9, "Address", DefBO_.Address, "Address1", New TextBox)
             AddField(Firm, 10, "City", DefBO_.Address, "City", New TextBox)
             AddField(Firm, 11, "State / Zip", DefBO_.Address, "State", New TextBox With {.Width = 40})
+            Dim Zip As New TextBox With {.Location = New Point(180, 10 + 11 * 26), .Width = 80}
+            Zip.DataBindings.Add("Text", DefBO_.Address, "Zip", False, DataSourceUpdateMode.OnValidation)
+            Firm.Controls.Add(Zip)
             With DefBO_.EmailSettings
                 AddField(Local, 0, "SMTP Server", DefBO_.EmailSettings, "SMTPServer", New TextBox)
                 AddField(Local, 1, "Sender Name", DefBO_.EmailSettings, "SenderName", New TextBox)
