@@ -124,7 +124,7 @@ Public Class AppTests
         Assert.Equal("E-1", App.Manager.GeneralInfoBO.CaseNo)
     End Sub
     <Fact>
-    Public Sub Print_NoFormTicked_AsksForOne_PreviewMergesTheChosenForms()
+    Public Sub Print_NoFormTicked_AsksForOne_PreviewMergesTheChosenForms_LinesInScreenOrder_EachFormOnANewPage()
         Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 100)
         App.Manager.GeneralInfoBO.CaseNo = "P-1"
         Using Options As New ElbeZa.SupportAZ.Print.frmPrintOptions
@@ -152,6 +152,17 @@ Public Class AppTests
         Assert.Contains("Support Worksheet Alerts", Text)
         Assert.Contains("Firm note", Text)
         Assert.Contains("Opposing note", Text)
+        ' Each line's caption with its own figures, in the screen's order.
+        Dim Lines As List(Of String) = Text.Split(ChrW(10)).Select(Function(l) System.Text.RegularExpressions.Regex.Replace(l, "[\s\f]+", " ").Trim()).ToList
+        Dim Row As Func(Of String, Integer, Integer, String) = Function(Caption, f, m) Caption & " " & Format(f, "$#,##0") & " " & Format(m, "$#,##0")
+        Dim Expected() As String = {"3. Basic child support obligation " & Format(ws.WSCommon.CombindBasicSupportAmt, "$#,##0"), _
+            Row("8. Adjustments subtotal", ws.Husband.AdjSubTotal, ws.Wife.AdjSubTotal), Row("9. Preliminary support amount", ws.Husband.PreliminarySupportAmount, ws.Wife.PreliminarySupportAmount), _
+            Row("10. Equal share support amount", ws.Husband.EqlShareSupAmt, ws.Wife.EqlShareSupAmt), Row("11. Support amount", ws.Husband.GuidLineSupportAmt, ws.Wife.GuidLineSupportAmt), _
+            "12a. Self-support reserve amount " & Format(ws.WSCommon.SelfSupportReserveAmt, "$#,##0"), Row("13. Child support to be ordered", ws.Husband.SupportToBeOrder, ws.Wife.SupportToBeOrder)}
+        Assert.Equal(Expected, Lines.Where(Function(l) Expected.Any(Function(x) l.StartsWith(x.Split(" "c)(0) & " "))).ToArray)
+        For Each Title As String In New String() {"Time Log", "Support Worksheet Alerts", "Internal Case Notes"}
+            Assert.Contains(ChrW(12) & Title, Text)
+        Next
         App.Manager.PrintBO.ChildSupportWS = False
         App.Manager.PrintBO.SupportWSAlerts = False
     End Sub
@@ -253,9 +264,20 @@ Public Class AppTests
     End Sub
 
     <Fact>
-    Public Sub DefaultSettings_FromTheToolsMenu_SavesTheFirm()
-        Assert.Contains("Default Settings: frmDefaultSettings", App.Click("Default Settings", DialogResult.Cancel, DialogResult.No))
+    Public Sub DefaultSettings_FromTheToolsMenu_UnchangedClosesWithoutAsking_ZipOnTheStateRowIsSaved()
+        Assert.Equal(New String() {"Default Settings: frmDefaultSettings"}, App.Click("Default Settings", DialogResult.Cancel))
         Assert.Equal("Jane Lawyer", New DefaultSettings().AttName)
+        Using Dialog As New ElbeZa.SupportAZ.GUI.frmDefaultSettings(False, DefSettingsTabs.No_Local)
+            Dialog.Show()
+            Dim Boxes As List(Of TextBox) = AllControls(Dialog).OfType(Of TextBox).Where(Function(t) t.DataBindings("Text") IsNot Nothing).ToList
+            Dim State As TextBox = Boxes.First(Function(t) t.DataBindings("Text").BindingMemberInfo.BindingField = "State")
+            Dim Zip As TextBox = Boxes.First(Function(t) t.DataBindings("Text").BindingMemberInfo.BindingField = "Zip")
+            Assert.Equal(State.Top, Zip.Top)
+            Assert.True(Zip.Left > State.Right)
+            Zip.Text = "85201"
+            Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&Save").PerformClick()
+        End Using
+        Assert.Equal("85201", New DefaultSettings().Address.Zip)
     End Sub
 
     <Fact>
@@ -327,19 +349,25 @@ Public Class AppTests
     End Sub
 
     <Fact>
-    Public Sub CalcButton_PeriodicAmountsGiveTheMonthlyAmount()
+    Public Sub CalcButton_AtTheRightEdgeOfTheAmount_PeriodicAmountsGiveTheMonthlyAmount()
         Dim Amount As SupportAZCalcAmount = App.Manager.DefaultWorkSheet.Husband.Income.Salaries_Wages_Commissions
         Amount.Weekly.Amount = 100
         Amount.Annually.Amount = 1200
-        Dim Ctl As New ElbeZa.SupportAZ.CalcAmountCtl.ucCalcAmount
-        Ctl.MapScreenControls(Amount)
+        App.MenuItem("ElbeZa.SupportAZ.ChildSupportWorksheets").PerformClick()
+        Tabs("Income").SelectedTab = Tabs("Income").TabPages.Cast(Of TabPage).First(Function(p) p.Text = "Income")
+        Dim Amounts As List(Of ElbeZa.SupportAZ.CalcAmountCtl.ucCalcAmount) = AllControls(App.Form).OfType(Of ElbeZa.SupportAZ.CalcAmountCtl.ucCalcAmount).Where(Function(c) c.Visible).ToList
+        Assert.NotEmpty(Amounts)
+        ' The mouse at the right edge of each amount reaches its Calc button.
+        Assert.All(Amounts, Sub(c) Assert.IsType(Of Button)(c.GetChildAtPoint(New Point(c.Width - 3, 10))))
+        Dim Ctl As Control = Amounts.First(Function(c) c.Name = "uccSalaries_F")
         Using Catcher As New DialogCatcher(DialogResult.OK)
-            Ctl.Controls.OfType(Of Button).First().PerformClick()
+            DirectCast(Ctl.GetChildAtPoint(New Point(Ctl.Width - 3, 10)), Button).PerformClick()
             Assert.Equal(New String() {"Calc: frmCalcAmount"}, Catcher.Shown.ToArray)
         End Using
         ' 100 a week is 434.81 a month, 1,200 a year 100.
         Assert.Equal(535L, Amount.GetAmount)
         Assert.Equal(535, App.Manager.DefaultWorkSheet.Husband.GrossIncome)
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
     End Sub
 
     <Fact>
@@ -376,6 +404,37 @@ Public Class AppTests
         End Using
         Assert.Equal(52, ws.Husband.NumOfOverNights)
         Assert.Equal(365 - 52, ws.Wife.NumOfOverNights)
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetLabelsAndTableBoxes_FollowTheWorksheet_OvernightTotalsFollowTheEntries()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 5000, 3000, 0)
+        Using Host As New Form
+            Dim Basic As New ElbeZa.SupportAZ.GUI.Controls.CaseInfo(ws), Main As New MainWorksheet(ws)
+            Host.Controls.AddRange(New Control() {Basic, Main})
+            Host.Show()
+            Basic.IsControlActive = True
+            Main.IsControlActive = True
+            Using Dialog As New ElbeZa.SupportAZ.GUI.Forms.frmOvernight(ws.Husband)
+                Dialog.Show()
+                ' Three full days a week (156 nights) and 44 more, each written as its box is left.
+                For Each Entry As String() In {New String() {"uneWeekly12to24hr", "3"}, New String() {"uneAddAnnual", "44"}}
+                    Dim Box As Control = Dialog.Controls.Find(Entry(0), True)(0)
+                    Box.Text = Entry(1)
+                    Box.DataBindings("Text").WriteValue()
+                Next
+                Assert.Equal("156", Dialog.Controls.Find("uneWeekly12to24Total", True)(0).Text)
+                Assert.Equal("200", Dialog.Controls.Find("uneTotal", True)(0).Text)
+                DirectCast(Dialog.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            End Using
+            Assert.Equal("Father", Basic.Controls.Find("txtCostodialParentIs", True)(0).Text)
+            Assert.Equal("Father", Main.Controls.Find("txtCostodialparentis", True)(0).Text)
+            Assert.Equal("165", Main.Controls.Find("lblNCPOvernight", True)(0).Text)
+            Dim TableA As CheckBox = DirectCast(Main.Controls.Find("chkTableA", True)(0), CheckBox)
+            DirectCast(Main.Controls.Find("chkTableB", True)(0), CheckBox).Checked = True
+            Assert.True(ws.WSCommon.PTTableBFlag)
+            Assert.False(TableA.Checked)
+        End Using
     End Sub
 
     <Fact>
