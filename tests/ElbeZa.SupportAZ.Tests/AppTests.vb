@@ -367,6 +367,7 @@ Public Class AppTests
         ' 100 a week is 434.81 a month, 1,200 a year 100.
         Assert.Equal(535L, Amount.GetAmount)
         Assert.Equal(535, App.Manager.DefaultWorkSheet.Husband.GrossIncome)
+        ' The tests after start on Case Info (a new case shown on the worksheet page is marked changed).
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
     End Sub
 
