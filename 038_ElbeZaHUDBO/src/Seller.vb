@@ -30,6 +30,14 @@ Public Class Seller
     Public ParentList As SellersList
 
     ''' <summary>
+    ''' Raised when the amount or the percent is worked out from the other, so the box bound to it
+    ''' shows the new value (a binding hears its property's Changed event) and does not write its
+    ''' old one back.
+    ''' </summary>
+    Public Event GrossAllocationChanged As EventHandler
+    Public Event GrossAllocationPctChanged As EventHandler
+
+    ''' <summary>
     ''' A new seller's ID comes from the caller. SellersList.AddNew passes a new GUID.
     ''' </summary>
     Friend Sub New(ByVal ID As String, ByVal s1099BO As _1099s, ByVal Parent As Purchase)
@@ -194,6 +202,7 @@ Public Class Seller
         ' The result is rounded to two decimals and converted back to Double. For example, an
         ' allocation of 50000 against proceeds of 200000 gives 25.00.
         GrossAllocationPct_ = Format((GrossAllocation / s1099BO_.TransInfo.GrossProceed) * 100, "0.00")
+        RaiseEvent GrossAllocationPctChanged(Me, EventArgs.Empty)
     End Sub
     Friend Sub CalcGrossAllocation()
         If ParentBO_.Manager.LoadingData Then
@@ -202,6 +211,7 @@ Public Class Seller
         ' For example, 33.333 percent of 200000 gives 66666.00. This does not check
         ' CanModifyMe and does not mark the record dirty.
         GrossAllocation_ = Format((s1099BO_.TransInfo.GrossProceed * GrossAllocationPct / 100), "0.00")
+        RaiseEvent GrossAllocationChanged(Me, EventArgs.Empty)
     End Sub
     Private Sub Address__BeforeDataChange(ByRef CanChange As Boolean) Handles Address_.BeforeDataChange
         ' Changes to the address are refused under the same rule as the seller's own fields.
