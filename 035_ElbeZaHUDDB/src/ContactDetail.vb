@@ -46,10 +46,10 @@ Partial Class ContactDetail
             MainBinderSource = New BindingSource
         End If
         MainBinderSource.DataSource = ContactBO_.DataTable
-        ' Guid.Empty starts a new contact row; any other ID moves to the row whose ContactID
-        ' matches.
+        ' Guid.Empty starts a new contact row and shows it (Mono's AddNew leaves the position on
+        ' the first row); any other ID moves to the row whose ContactID matches.
         If ContactID = Guid.Empty Then
-            MainBinderSource.AddNew()
+            MainBinderSource.Position = MainBinderSource.IndexOf(MainBinderSource.AddNew())
         Else
             MainBinderSource.Position = MainBinderSource.Find("ContactID", ContactID)
         End If
