@@ -394,7 +394,7 @@ namespace ElbeZa.HUD.ExportToQB
                 return bindingSource;
             }
 
-            string sTrustAccounts = strFile.Substring(istartPosition, strFile.Length - istartPosition - sBeginString.Length);
+            string sTrustAccounts = strFile.Substring(istartPosition);
             sTrustAccounts.Trim();
             int iNextLine;
             iNextLine = sTrustAccounts.IndexOf('!');
