@@ -66,6 +66,9 @@ Public Class ucSellersList
     Private Sub InitSellersToolStrip()
 
         ToolStripGrid_ = New ToolStrip
+        ' Mono raises the click of an item in the overflow on the overflow's drop-down only, so it
+        ' is handled there too, like a visible item.
+        AddHandler ToolStripGrid_.OverflowButton.DropDown.ItemClicked, AddressOf ToolStripGrid__ItemClicked
         With ToolStripGrid_.Items
 
             .Clear()
