@@ -117,6 +117,60 @@ Public Class CaseManagementTests
     End Sub
 
     <Fact>
+    Public Sub AddContactBesideAnotherOpensBlankCancelsCleanlyAndLabelsPrintBoth()
+        Using t As New HudTestCase, answers As New Dialogs()
+            RegisterProvider()
+            HudProgram.CopyForms()
+            Dim lenders As Guid = Guid.NewGuid()
+            Dim categories As BO.Category = t.Provider.GetCategoryBO()
+            categories.DataTable.Rows.Add(lenders, "Lenders")
+            categories.Update()
+            Dim contacts As BO.Contact = t.Provider.GetContactBO(Guid.Empty)
+            Dim first As DataRow = contacts.DataTable.NewRow()
+            first("ContactName") = "Ann Lender" : first("CategoryID") = lenders
+            contacts.DataTable.Rows.Add(first)
+            contacts.Update(CType(first("ContactID"), Guid))
+
+            Dim host As New Form
+            Dim grid As New ContactGrid
+            host.Controls.Add(grid)
+            host.Show()
+            Dim items As ToolStripItemCollection = All(grid).OfType(Of ToolStrip)().First().Items
+            Dim shown As String = Nothing
+            Dim cancel As Action(Of Form) = Sub(f)
+                                                shown = Dialogs.Find(Of TextBox)(f, "txtName").Text
+                                                Click(f, "Cancel")
+                                            End Sub
+            answers.Enqueue(cancel)
+            Dialogs.ClickItem(items("New"))
+            Assert.Equal("", shown)
+            Dim fill As Action(Of Form) =
+                Sub(f)
+                    Dim company As TextBox = Dialogs.Find(Of TextBox)(f, "txtCompany")
+                    company.Text = "Second Bank"
+                    company.DataBindings("Text").WriteValue()
+                    Dim category As ComboBox = Dialogs.Find(Of ComboBox)(f, "cboCategory")
+                    category.SelectedValue = lenders
+                    category.DataBindings("SelectedValue").WriteValue()
+                    Click(f, "Save")
+                End Sub
+            answers.Enqueue(fill)
+            Dialogs.ClickItem(items("New"))
+            Assert.DoesNotContain("Invalid", answers.Text)
+            Dim saved As DataTable = t.Provider.GetContactBO(lenders).DataTable
+            Assert.Equal(2, saved.Rows.Count)
+            Assert.Equal({1, 1}, {saved.Select("ContactName = 'Ann Lender'").Length, saved.Select("CompanyName = 'Second Bank'").Length})
+
+            Dim labels As New List(Of String)
+            answers.Enqueue(S1099JobTests.ReadPreview(labels))
+            Dialogs.ClickItem(items("PrintLabels"))
+            Assert.Contains("Ann Lender", labels.Single())
+            Assert.Contains("Second Bank", labels.Single())
+            host.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MasterTasksAddedAndRemovedAreSavedAndNewFilesGetThem()
         Using t As New HudTestCase, answers As New Dialogs
             RegisterProvider()
@@ -174,6 +228,16 @@ Public Class CaseManagementTests
             Assert.Equal(1, rows())
             Dialogs.ClickItem(strip.Items("Clear"))
             Assert.Equal(2, rows())
+
+            ' The preview takes its other fields from the open case, as in the program.
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            S1099JobTests.Register(t)
+            HudProgram.CopyForms()
+            Dim report As New List(Of String)
+            answers.Enqueue(S1099JobTests.ReadPreview(report))
+            Dialogs.ClickItem(strip.Items("Print"))
+            Assert.Contains("John Smith", report.Single())
+            Assert.Contains("Trenton", report.Single())
 
             answers.Enqueue("Yes")
             Dialogs.ClickItem(strip.Items("Remove"))

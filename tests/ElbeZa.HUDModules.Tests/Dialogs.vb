@@ -51,9 +51,12 @@ Public Class Dialogs
         Next
     End Sub
 
-    ''' <summary>A click on a tool-strip item as the mouse gives it: the strip's ItemClicked.</summary>
+    ''' <summary>
+    ''' A click on a tool-strip item as the mouse gives it: the ItemClicked of the strip it shows on
+    ''' (Mono raises an item in the overflow on the overflow's drop-down only).
+    ''' </summary>
     Public Shared Sub ClickItem(ByVal item As ToolStripItem)
-        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.Owner, {New ToolStripItemClickedEventArgs(item)})
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(If(item.IsOnOverflow, item.GetCurrentParent(), item.Owner), {New ToolStripItemClickedEventArgs(item)})
     End Sub
 
     ''' <summary>The control of that name on a window (the designers' fields are Friend).</summary>

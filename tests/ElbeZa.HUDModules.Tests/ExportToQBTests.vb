@@ -54,15 +54,20 @@ Public Class ExportToQBTests
     End Sub
 
     <Fact>
-    Public Sub ExportStaysOffUntilBothAccountsAreChosenFromTheChartOfAccounts()
+    Public Sub ExportStaysOffUntilBothAccountsAreChosenFromTheChartOfAccountsAndClassesListed()
         Using t As New HudTestCase, answers As New Dialogs
             t.Manager.CreateNew(Constants.FileType.Purchase)
             t.Manager.PurchaseBO.CreateLedger()
             Dim frm As New frmQBAccount(New ExportToQB(t.Manager.PurchaseBO))
             frm.Show()
-            Dim accounts As BindingSource = CType(Invoke(frm, "ParseFile", "!ACCNT" & vbTab & "NAME" & vbTab & "ACCNTTYPE" & vbLf &
-                "ACCNT" & vbTab & "Trust Checking" & vbTab & "BANK" & vbLf & "ACCNT" & vbTab & "Client Funds" & vbTab & "OCLIAB" & vbLf, "!ACCNT", "ACCNT"), BindingSource)
+            ' Lists as QuickBooks exports them: its file header, then the list's header and rows, CRLF.
+            Dim header As String = "!HDR" & vbTab & "PROD" & vbTab & "VER" & vbCrLf & "HDR" & vbTab & "QuickBooks Pro" & vbTab & "Version 20.0D" & vbCrLf
+            Dim accounts As BindingSource = CType(Invoke(frm, "ParseFile", header & "!ACCNT" & vbTab & "NAME" & vbTab & "REFNUM" & vbTab & "ACCNTTYPE" & vbCrLf &
+                "ACCNT" & vbTab & "Trust Checking" & vbTab & "1" & vbTab & "BANK" & vbCrLf & "ACCNT" & vbTab & "Client Funds" & vbTab & "2" & vbTab & "OCLIAB" & vbCrLf, "!ACCNT", "ACCNT"), BindingSource)
             Assert.Equal({"Trust Checking", "Client Funds"}, accounts.Cast(Of String)())
+            Dim classes As BindingSource = CType(Invoke(frm, "ParseFile", header & "!CLASS" & vbTab & "NAME" & vbTab & "HIDDEN" & vbCrLf &
+                "CLASS" & vbTab & "Closings" & vbTab & "N" & vbCrLf & "CLASS" & vbTab & "Refinance" & vbTab & "N" & vbCrLf, "!CLASS", "CLASS"), BindingSource)
+            Assert.Equal({"Closings", "Refinance"}, classes.Cast(Of String)())
             Dim trust As ComboBox = Dialogs.Find(Of ComboBox)(frm, "cboTrustAssetAccount")
             Dim liability As ComboBox = Dialogs.Find(Of ComboBox)(frm, "cboLiabilityAccount")
             trust.Items.AddRange(accounts.Cast(Of Object).ToArray())

@@ -17,11 +17,7 @@ Public Class S1099JobTests
     ''' back after; the program's forms folder beside its start-up folder, here the test runner's.
     ''' </summary>
     Private Shared Sub WithDefaultFiler(ByVal name As String, ByVal job As Action)
-        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
-        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Forms"))
-        For Each form As String In Directory.GetFiles(Path.Combine(bin, "Forms"))
-            File.Copy(form, Path.Combine(Application.StartupPath, "Forms", Path.GetFileName(form)), True)
-        Next
+        HudProgram.CopyForms()
         ' Opened anew each time: saving the defaults replaces the key.
         Dim key As Func(Of RegistryKey) = Function() Registry.CurrentUser.CreateSubKey(FILER_KEY)
         Dim old = key().GetValueNames().ToDictionary(Function(n) n, Function(n) key().GetValue(n))
@@ -55,7 +51,7 @@ Public Class S1099JobTests
     End Function
 
     ''' <summary>The case's data provider in the Registrar under its plugin ID, as the program's plugin list puts it.</summary>
-    Private Shared Sub Register(ByVal t As HudTestCase)
+    Friend Shared Sub Register(ByVal t As HudTestCase)
         Dim plugins = CType(GetType(ElbeZa.Registrar).GetField("plugins_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ElbeZa.Registrar.Instance()), Dictionary(Of String, ElbeZa.Plugin))
         plugins("ElbeZa.HUD.Data.DataProvider") = t.Provider
     End Sub
@@ -76,7 +72,7 @@ Public Class S1099JobTests
     End Function
 
     ''' <summary>An answer that keeps the preview's text and closes it.</summary>
-    Private Shared Function ReadPreview(ByVal text As List(Of String)) As Action(Of Form)
+    Friend Shared Function ReadPreview(ByVal text As List(Of String)) As Action(Of Form)
         Return Sub(f)
                    text.Add(Dialogs.AllControls(f).OfType(Of TXTextControl.TextControl)().Single().Text)
                    f.Close()
@@ -153,6 +149,41 @@ Public Class S1099JobTests
                     Assert.Equal({"F-100", "Ann B. Seller", "Newark"}, {.TransInfo.FileNum, .SellersList(0).Name1, .SellersList(0).Address.City})
                     Assert.Equal(250000.0, .TransInfo.GrossProceed)
                 End With
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddedSellersTypedAmountIsKeptAndThePercentFollowsIt()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs
+                Dim s1099 As BO._1099s = NewCase(t, "123456789")
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dialogs.ClickItem(Item(tab, "Add"))
+                Dim page As TabPage = Dialogs.Find(Of TabControl)(tab, "tabMain_").SelectedTab
+                Dialogs.Find(Of Control)(page, "mskGrossAllocation").Text = "150000.00"
+                ' Print and Submit save the tab to the cache first: every box writes its value.
+                CType(tab, I1099sControl).SaveToCache()
+                Assert.Equal({150000.0, 50.0}, {s1099.SellersList(1).GrossAllocation, s1099.SellersList(1).GrossAllocationPct})
+                Assert.Equal("50.00", Dialogs.Find(Of Control)(page, "mskGrossPct").Text)
+                tab.FindForm().Close()
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteInTheToolbarOverflowRemovesTheSeller()
+        WithDefaultFiler("Title Firm", Sub()
+            Using t As New HudTestCase, answers As New Dialogs("Yes")
+                Dim s1099 As BO._1099s = NewCase(t, "123456789")
+                s1099.SellersList.Add()
+                Dim tab As HUD._1099s = ShowTab(t)
+                Dim delete As ToolStripItem = Item(tab, "Delete")
+                Assert.True(delete.IsOnOverflow)
+                Dialogs.ClickItem(delete)
+                Assert.Contains("Delete selected Seller information", answers.Text)
+                Assert.Equal(1, s1099.SellersList.Count)
                 tab.FindForm().Close()
             End Using
         End Sub)
