@@ -138,6 +138,8 @@ Public Class EzDocs
     End Function
 
     Public Overrides Sub RefreshPlugin(ByVal data As Object)
+        ' Not yet started: its first start loads the tree of the case as it is then.
+        If moDataProvider_ Is Nothing Then Exit Sub
         Manager_ = moDataProvider_.CaseManager
         ' The UI is built on the first refresh, when the case manager is known. The viewer is
         ' built first because every node load touches its tool strip.

@@ -86,6 +86,8 @@ Public Class CisAttachments
 
 #Region "RefreshPlugin"
     Public Overrides Sub RefreshPlugin(ByVal data As Object)
+        ' Not yet started: its first start loads the sheet of the case as it is then.
+        If SelectedExpBarItem_ Is Nothing Then Exit Sub
         Try
             RefreshDetail()
         Catch ex As Exception
