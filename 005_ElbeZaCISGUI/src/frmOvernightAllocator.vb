@@ -77,7 +77,10 @@ Public Class frmOvernightAllocator
             CaseManager_ = moDataProvider_.CaseManager
         End If
         ChildrenBO_ = CaseManager_.PartA.Children
-        ChildrenDataBinder_.DataSource = CaseManager_.PartA.Children.GetDataView(Party_)
+        ' Mono's BindingSource puts its own Filter on the view it is given: it takes the view's.
+        Dim ChildrenView As DataView = CaseManager_.PartA.Children.GetDataView(Party_)
+        ChildrenDataBinder_.Filter = ChildrenView.RowFilter
+        ChildrenDataBinder_.DataSource = ChildrenView
         grdChildren_.DataSource = ChildrenDataBinder_
 
     End Sub

@@ -123,8 +123,11 @@ Public Class ucChildren
         ' the current Children object.
         ChildrenBO_ = CaseManager_.PartA.Children
         ' The view is fetched again on every refresh, so the grid reflects adds and deletes made
-        ' since the last bind.
-        ChildrenDataBinder_.DataSource = CaseManager_.PartA.Children.GetDataView(Party_)
+        ' since the last bind. The binder takes the view's filter: Mono's BindingSource puts its
+        ' own Filter on the view it is given.
+        Dim ChildrenView As DataView = CaseManager_.PartA.Children.GetDataView(Party_)
+        ChildrenDataBinder_.Filter = ChildrenView.RowFilter
+        ChildrenDataBinder_.DataSource = ChildrenView
         grdChildren_.DataSource = ChildrenDataBinder_
     End Sub
 
