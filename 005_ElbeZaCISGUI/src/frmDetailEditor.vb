@@ -4,7 +4,7 @@ Imports ElbeZa.CIS.Data
 
 ''' <summary>
 ''' An OK/Cancel dialog that edits a business object field by field: a text box for each
-''' writable text or number, a check box for each flag, an amount box for each amount, and a
+''' writable text or number (an amount typed Object too, as it may stay empty), a check box for each flag, an amount box for each amount, and a
 ''' captioned group for each part object (address, coverage, check amounts). The detail and
 ''' calculator dialogs of the CIS screens derive from it.
 ''' </summary>
@@ -63,7 +63,7 @@ Public Class frmDetailEditor
                 Dim chk As New CheckBox With {.Text = prop.Name, .AutoSize = True}
                 chk.DataBindings.Add("Checked", Obj, prop.Name, False, DataSourceUpdateMode.OnPropertyChanged)
                 pnlFields_.Controls.Add(chk)
-            ElseIf (t Is GetType(String) OrElse t.IsPrimitive OrElse t Is GetType(Decimal)) AndAlso prop.CanWrite AndAlso Not prop.Name.EndsWith("ID") Then
+            ElseIf (t Is GetType(String) OrElse t.IsPrimitive OrElse t Is GetType(Decimal) OrElse t Is GetType(Object)) AndAlso prop.CanWrite AndAlso Not prop.Name.EndsWith("ID") Then
                 Dim txt As New TextBox With {.Width = 300}
                 txt.DataBindings.Add("Text", Obj, prop.Name, True, DataSourceUpdateMode.OnValidation)
                 AddRow(prop.Name, txt)
