@@ -306,6 +306,9 @@ Public Class frmPrintOptions
 
     PrintBO_.CISPages = Checked
 
+    'refresh
+    MapCISPagesControls()
+
   End Sub
 
   ''' <summary>
@@ -408,6 +411,7 @@ Public Class frmPrintOptions
       PrintBO_.CISAttachments = False
       PrintBO_.HE = False
       PrintBO_.ALD = False
+      RefreshCISPagesGroup(sender)
 
     End If
 
@@ -431,6 +435,7 @@ Public Class frmPrintOptions
       PrintBO_.CISPages = False
       PrintBO_.HE = False
       PrintBO_.ALD = False
+      RefreshCISPagesGroup(sender)
 
     End If
 
@@ -454,6 +459,7 @@ Public Class frmPrintOptions
       PrintBO_.CISAttachments = False
       PrintBO_.CISPages = False
       PrintBO_.ALD = False
+      RefreshCISPagesGroup(sender)
 
     End If
 
@@ -477,8 +483,20 @@ Public Class frmPrintOptions
       PrintBO_.CISAttachments = False
       PrintBO_.CISPages = False
       PrintBO_.HE = False
+      RefreshCISPagesGroup(sender)
 
     End If
+
+  End Sub
+
+  ''' <summary>
+  ''' Shows the CIS pages flags again after a tick in their group. The ticked box's binding writes
+  ''' its flag only after this handler, so it is written first.
+  ''' </summary>
+  Private Sub RefreshCISPagesGroup(ByVal sender As Object)
+
+    DirectCast(sender, CheckBox).DataBindings("Checked").WriteValue()
+    MapCISPagesControls()
 
   End Sub
 
