@@ -708,7 +708,7 @@ Partial Public Class ucTextControl
                         .GetItem(StartRowNum, 2).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "TitleID")
                         .GetItem(StartRowNum, 3).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Details")
                         .GetItem(StartRowNum, 4).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "CurrentValue")
-                        .GetItem(StartRowNum, 5).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Est")
+                        .GetItem(StartRowNum, 5).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "est")
                         .GetItem(StartRowNum, 6).Text = Manager_.EndNotes.GetIndexValue(dv(I)("AssetLiabilityID").ToString)
                         .GetItem(StartRowNum, 7).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Exempt")
                         .GetItem(StartRowNum, 8).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "EvalDate")
@@ -717,7 +717,7 @@ Partial Public Class ucTextControl
                         .GetItem(StartRowNum, 2).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "TitleID")
                         .GetItem(StartRowNum, 3).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Details")
                         .GetItem(StartRowNum, 4).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "CurrentValue")
-                        .GetItem(StartRowNum, 5).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Est")
+                        .GetItem(StartRowNum, 5).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "est")
                         .GetItem(StartRowNum, 6).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "Exempt")
                         .GetItem(StartRowNum, 7).Text = Manager_.PartE.Assets.GetFieldData(dv(I), "EvalDate")
                     End If
@@ -843,7 +843,7 @@ Partial Public Class ucTextControl
                         .GetItem(StartRowNum, 4).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "Details")
                         .GetItem(StartRowNum, 5).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "CurrentValue")
                         .GetItem(StartRowNum, 6).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "TotalOwed")
-                        .GetItem(StartRowNum, 7).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "Est")
+                        .GetItem(StartRowNum, 7).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "est")
                         .GetItem(StartRowNum, 8).Text = Manager_.EndNotes.GetIndexValue(dv(I)("AssetLiabilityID").ToString)
                         .GetItem(StartRowNum, 9).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "EvalDate")
                     Else
@@ -853,7 +853,7 @@ Partial Public Class ucTextControl
                         .GetItem(StartRowNum, 4).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "Details")
                         .GetItem(StartRowNum, 5).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "CurrentValue")
                         .GetItem(StartRowNum, 6).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "TotalOwed")
-                        .GetItem(StartRowNum, 7).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "Est")
+                        .GetItem(StartRowNum, 7).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "est")
                         .GetItem(StartRowNum, 8).Text = Manager_.PartE.Liabilities.GetFieldData(dv(I), "EvalDate")
                     End If
                     rowAdded = True
