@@ -523,14 +523,14 @@ Partial Public Class PartC1ToC4
     ''' <summary>Part C1's tax allocation in an OK/Cancel dialog; OK applies the changes.</summary>
     Private Sub btnTaxAllocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTaxAllocation.Click
         Dim Ctrl As New ucTaxAllocation(PartC1_BO_.TaxAllocation)
-        Using frm As New Form With {.Text = "Income Tax Allocation", .StartPosition = FormStartPosition.CenterParent, .MinimizeBox = False, .MaximizeBox = False}
+        Using frm As New Form With {.Text = "Income Tax Allocation", .StartPosition = FormStartPosition.CenterScreen, .MinimizeBox = False, .MaximizeBox = False}
             Dim pnlButtons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .FlowDirection = FlowDirection.RightToLeft, .Height = 34}
             Dim btnCancel As New Button With {.Text = "Cancel", .DialogResult = DialogResult.Cancel}
             Dim btnOK As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
             pnlButtons.Controls.AddRange(New Control() {btnCancel, btnOK})
             frm.Controls.Add(Ctrl)
             frm.Controls.Add(pnlButtons)
-            ' No higher than the screen leaves room for: the allocation scrolls in the rest.
+            ' Centred on the screen, no higher than it leaves room for: the allocation scrolls in the rest.
             frm.ClientSize = New Size(Ctrl.Width + SystemInformation.VerticalScrollBarWidth, Math.Min(Ctrl.Height + pnlButtons.Height, Screen.FromControl(Me).WorkingArea.Height - 100))
             Ctrl.Dock = DockStyle.Fill
             frm.AcceptButton = btnOK
