@@ -4,7 +4,8 @@ Imports ElbeZa.Data
 Imports Xunit
 
 ''' <summary>
-''' File > Print: the merge fields of the templates in Forms\ filled from the case.
+''' File > Print: the merge fields of the templates in Forms\ filled from the case, and the
+''' preview of the chosen forms.
 ''' </summary>
 Public Class PrintTests
 
@@ -24,6 +25,50 @@ Public Class PrintTests
         Assert.Equal("FM-07-555", cm.PrintBO.GetFieldData("Attorney.DocketNo"))
         Assert.Equal("$41,000", cm.PrintBO.GetFieldData("PartC1.EarnedIncome.Yours"))
         Assert.Contains("Attorney.DocketNo", File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "Forms", "CIS.rtf")))
+    End Sub
+
+    ''' <summary>The text of the preview of the forms ticked in the case's print object.</summary>
+    Private Shared Function Preview(ByVal cm As CaseManager) As String
+        CISProgram.Provider()
+        Dim Merged As New ElbeZa.CIS.Print.ucTextControl(cm, cm.PrintBO)
+        Using Shown As New ElbeZa.CIS.Print.frmTextControl(Merged, cm)
+            Shown.Show()
+            Return Dialogs.AllControls(Merged).OfType(Of TXTextControl.TextControl)().Single().Text
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub CaseNotesTimeLogAndAlertsPrintTheCase()
+        Dim cm As CaseManager = NewCase()
+        cm.PartA.Notes = "Client calls on Fridays"
+        Dim Entry As DataRow = cm.TimerBO.AddNew()
+        Entry("Date") = New Date(2026, 3, 2)
+        Entry("TimeSpent") = 1.5
+        Entry("Description") = "First meeting"
+        cm.PrintBO.CaseNotes = True
+        cm.PrintBO.TimeLog = True
+        cm.PrintBO.WSWarnings = True
+        Dim Text As String = Preview(cm)
+        Assert.Contains("Client calls on Fridays", Text)
+        Assert.Contains("First meeting", Text)
+        Assert.Contains("Total hours: 1.50", Text)
+        Assert.Contains("1." & vbTab & cm.DefaultWorkSheet.WarningBO.WarningDT.Rows(0)("Description").ToString(), Text.Replace(vbLf, ""))
+    End Sub
+
+    <Fact>
+    Public Sub TaxAllocationAndCaseInformationStatementPrintTheirFigures()
+        Dim cm As CaseManager = NewCase()
+        cm.PartC.PartC1.TaxAllocation.MedicareWages.Yours.Amount = 43210
+        cm.PrintBO.IncomeTaxAllocation = True
+        Assert.Contains("$43,210", Preview(cm))
+        cm.PrintBO.IncomeTaxAllocation = False
+        Dim Asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.RealProperty)
+        Asset("Description") = "Marital home"
+        Asset("CurrentValue") = 300000
+        cm.PrintBO.CISPages = True
+        Dim Text As String = Preview(cm)
+        Assert.Contains("Marital home", Text)
+        Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
 End Class

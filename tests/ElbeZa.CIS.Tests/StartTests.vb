@@ -6,7 +6,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsABlankCaseTheCaseNameReachesPartAAndExitWithChangesCanBeCancelled()
-        Assert.True(ElbeZa.Registrar.Instance().Start())
+        CISProgram.Provider()
         Dim Data As IDataProvider = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Data.DataProvider"), IDataProvider)
         Assert.Equal(400, Data.GetDbVersion)
         Assert.Equal(5, ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CIS.Information").Childs.Count)
@@ -39,10 +39,7 @@ Public Class StartTests
 
     ''' <summary>Shows the page by its View menu entry and returns its Case Name box.</summary>
     Private Shared Function CaseNameBox(ByVal PageID As String) As TextBox
-        Dim View As ToolStripMenuItem = ElbeZa.Registrar.Instance().Shell.ContainerForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).First(Function(m) m.Text.Replace("&", "") = "View")
-        View.DropDownItems.OfType(Of ToolStripItem).First(Function(i) i.Name = PageID).PerformClick()
-        System.Windows.Forms.Application.DoEvents()
-        Return CType(ElbeZa.Registrar.Instance().GetPlugin(PageID).GetWidget().Controls.Find("txtFileNoCaseName", True)(0), TextBox)
+        Return CType(CISProgram.ShowPage(PageID).Controls.Find("txtFileNoCaseName", True)(0), TextBox)
     End Function
 
 End Class

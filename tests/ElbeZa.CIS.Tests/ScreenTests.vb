@@ -1,0 +1,108 @@
+Imports System.IO
+Imports ElbeZa.CIS.BO
+Imports ElbeZa.CIS.GUI
+Imports Xunit
+
+''' <summary>
+''' The running program's File menu, Case Info children, detail dialogs, Part C's tax allocation
+''' and the print options, as a user works them.
+''' </summary>
+Public Class ScreenTests
+
+    ''' <summary>Types the file name into the file dialog and presses Open.</summary>
+    Private Shared Function PickFile(ByVal FileName As String) As Action(Of Form)
+        Return Sub(f)
+                   Dialogs.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                   Dialogs.AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub NewAndOpenRightAfterTheStartRefuseANonCaseFileAndOpenACase()
+        Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
+        Dim CaseFile As String = Path.Combine(Path.GetTempPath(), "cis-open-" & Guid.NewGuid().ToString("N") & ".cis")
+        Dim NotACase As String = Path.Combine(Path.GetTempPath(), "cis-text-" & Guid.NewGuid().ToString("N") & ".cis")
+        Data.CaseManager.GroupAttorney.DocketNo = "FM-20-1"
+        Data.CaseManager.SaveFile(CaseFile)
+        File.WriteAllText(NotACase, "just some text")
+        Using Answers As New Dialogs()
+            CISProgram.ClickFile("mnuNewCase")
+            Assert.Empty(Answers.Seen)
+            Assert.Equal("", Data.CaseManager.GroupAttorney.DocketNo)
+            Answers.Enqueue(PickFile(NotACase), "OK")
+            CISProgram.ClickFile("mnuOpen")
+            Assert.Equal(2, Answers.Seen.Count)
+            Assert.EndsWith("This is not a XML Format CIS file", Answers.Seen(1))
+            Answers.Enqueue(PickFile(CaseFile))
+            CISProgram.ClickFile("mnuOpen")
+            Assert.Equal(3, Answers.Seen.Count)
+        End Using
+        Assert.Equal("FM-20-1", Data.CaseManager.GroupAttorney.DocketNo)
+    End Sub
+
+    <Fact>
+    Public Sub EachChildrenListShowsOnlyItsOwnChildren()
+        Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
+        Data.CaseManager.PartA.Children.AddNew(ChildParty.ThisParty)("FName") = "Anna"
+        Using Shown As New Form
+            For Each Party As ChildParty In New ChildParty() {ChildParty.ThisParty, ChildParty.OtherParty}
+                Dim List As New Controls.ucChildren(Party)
+                Shown.Controls.Add(List)
+                List.RefreshControl()
+            Next
+            Shown.Show()
+            Assert.Equal({1, 0}, Shown.Controls.Cast(Of Control).Select(Function(List) Dialogs.AllControls(List).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single().Rows.Count))
+        End Using
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
+    Public Sub LifeInsuranceFaceAmountIsTypedInItsBox()
+        Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
+        Using Dialog As New frmLifeInsurance(New LifeInsuranceDetail)
+            Dialog.init(False)
+            Dialog.Show()
+            Dim Row As Control = Dialogs.AllControls(Dialog).OfType(Of Label)().First(Function(l) l.Text = "FaceAmount").Parent
+            Row.Controls.OfType(Of TextBox)().Single().Text = "250000"
+            Dialog.AcceptButton.PerformClick()
+        End Using
+        Assert.Equal(250000D, CDec(Data.CaseManager.InsuranceCertification.InsCoverage.LifeIns.GetDataView()(0)("FaceAmount")))
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
+    Public Sub TaxAllocationDialogFitsTheScreen()
+        Dim Pages As Controls.CISPagesTabs = CType(CISProgram.ShowPage("ElbeZa.CIS.CISPages").Controls(0), Controls.CISPagesTabs)
+        Pages.SelectTab("tabPartC1ToC4_")
+        System.Windows.Forms.Application.DoEvents()
+        Dim Button As Button = CType(Pages.Controls.Find("btnTaxAllocation", True)(0), Button)
+        Dim Shown As Rectangle
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Shown = f.Bounds
+                                                             f.Close()
+                                                         End Sub))
+            Button.PerformClick()
+        End Using
+        Assert.True(Screen.PrimaryScreen.WorkingArea.Contains(Shown), Shown.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub PrintOptionsBoxesShowThePrintFlagsAfterEachTick()
+        Dim PrintBO As ElbeZa.CIS.BO.Print = CISProgram.Provider().CaseManager.PrintBO
+        Using Options As New ElbeZa.CIS.Print.frmPrintOptions
+            Options.Show()
+            Dim Box As Func(Of String, CheckBox) = Function(Name) Dialogs.Find(Of CheckBox)(Options, Name)
+            Box("chkCISMainPages").Checked = True
+            Box("chkCaseNotes").Checked = True
+            Assert.Equal({False, True}, {Box("chkCISMainPages").Checked, Box("chkCaseNotes").Checked})
+            Assert.Equal({False, True}, {PrintBO.CISPages, PrintBO.CaseNotes})
+            ' Within the Case Information Statement group too.
+            Box("chkHE").Checked = True
+            Box("chkCISMainPages").Checked = True
+            Assert.Equal({False, True}, {Box("chkHE").Checked, Box("chkCISMainPages").Checked})
+            Assert.Equal({False, True}, {PrintBO.HE, PrintBO.CISPages})
+        End Using
+        PrintBO.CISPages = False
+    End Sub
+
+End Class
