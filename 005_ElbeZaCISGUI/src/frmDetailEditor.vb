@@ -4,7 +4,7 @@ Imports ElbeZa.CIS.Data
 
 ''' <summary>
 ''' An OK/Cancel dialog that edits a business object field by field: a text box for each
-''' writable text or number (an amount typed Object too, as it may stay empty), a check box for each flag, an amount box for each amount, and a
+''' writable text or number, a check box for each flag, an amount box for each amount, and a
 ''' captioned group for each part object (address, coverage, check amounts). The detail and
 ''' calculator dialogs of the CIS screens derive from it.
 ''' </summary>
