@@ -5,7 +5,7 @@ using System.Drawing;
 
 namespace ElbeZa
 {
-	public class Shell
+	public class Shell : IMessageFilter
 	{
 		private static Shell shell_;
 	
@@ -27,6 +27,19 @@ namespace ElbeZa
 			main_ = new Container();
 			
 			InitLayout();
+			Application.AddMessageFilter(this);
+		}
+
+		/// <summary>
+		/// Under Mono a key pressed while no control has the focus (after a dialog closed, or when
+		/// the focused control was removed) reaches no window: the shell's window takes it, so its
+		/// menu shortcuts work while it has the focus.
+		/// </summary>
+		public bool PreFilterMessage(ref Message m)
+		{
+			if ((m.Msg != 0x100 && m.Msg != 0x104) || m.HWnd != IntPtr.Zero || !main_.CanFocus) return false;
+			m.HWnd = main_.Handle;
+			return main_.PreProcessMessage(ref m);
 		}
 
 		private void InitLayout()

@@ -56,6 +56,24 @@ Public Class FrameworkTests
     End Sub
 
     <Fact>
+    Public Sub MenuShortcutWorksWhileNoControlHasTheFocus()
+        StartWith(0)
+        Dim form As Form = ElbeZa.Registrar.Instance().Shell.ContainerForm
+        Dim clicks As Integer = 0
+        Dim item As New ToolStripMenuItem("New") With {.ShortcutKeys = Keys.Control Or Keys.N}
+        AddHandler item.Click, Sub() clicks += 1
+        Dim strip As New MenuStrip
+        strip.Items.Add(New ToolStripMenuItem("File", Nothing, item))
+        form.Controls.Add(strip)
+        ' Mono's message loop hands a key pressed while no control has the focus to no window.
+        Dim key As Message = Message.Create(IntPtr.Zero, &H100, New IntPtr(Keys.Control Or Keys.N), IntPtr.Zero)
+        Assert.True(System.Windows.Forms.Application.FilterMessage(key))
+        form.Controls.Remove(strip)
+        strip.Dispose()
+        Assert.Equal(1, clicks)
+    End Sub
+
+    <Fact>
     Public Sub SecondInstanceOfTheSameNameIsRefused()
         Dim name As String = "elbeza_test_" & Guid.NewGuid().ToString("N")
         Assert.True(ElbeZa.Utility.isFirstInstance(name))
