@@ -403,7 +403,7 @@ Public Class CaseManager
     ''' The case setters set this only on a real change, so assigning the same value leaves the case
     ''' clean.
     ''' </summary>
-    Friend WriteOnly Property MarkDirty() As Boolean
+    Public WriteOnly Property MarkDirty() As Boolean
         Set(ByVal value As Boolean)
             mbDataChanged = value
         End Set

@@ -42,12 +42,13 @@ Public Class ReportViewer
 
     ''' <summary>
     ''' The five-case scenarios (report 2: alimony and child support, 3: receiver's budget). The
-    ''' scenarios write into data items 45 and 60; the case gets its values back.
+    ''' scenarios write into data items 45 and 60; the case gets its values and dirty flag back.
     ''' </summary>
     Public Sub AlimonyChildPayCaseReport(ByVal ChildSupport As AliCSPaymentReport.PaymentCase, ByVal Alimony As AliCSPaymentReport.PaymentCase, ByVal ReportID As CDFEnum.AliVsCSReport)
         Dim Caption As String = CDFEnum.AlimonyChildSupportPaymentReportCaption
         If ReportID = CDFEnum.AliVsCSReport.AlimonyReceiverBasedPaymentScenarios Then Caption = CDFEnum.ReceiverAlimonyReportCaption
         Dim Kept As List(Of Object()) = KeepScenarioItems()
+        Dim Dirty As Boolean = CaseManager_.IsDirty
         Try
             With CaseManager_.AliCSPayemtReportBO
                 .LoadData(ChildSupport, Alimony, ReportID)
@@ -55,16 +56,18 @@ Public Class ReportViewer
             End With
         Finally
             RestoreScenarioItems(Kept)
+            CaseManager_.MarkDirty = Dirty
         End Try
     End Sub
 
     ''' <summary>
     ''' The trade-off table over the steps from the alimony From to To amount; data items 45 and 60
-    ''' get their values back.
+    ''' get their values back, the case its dirty flag.
     ''' </summary>
     Public Sub AliCSTradeoffReport(ByVal ChildSupport As AliCSTradeoffReport.UserCase, ByVal Alimony As AliCSTradeoffReport.UserCase, ByVal Steps As Integer, _
                                    ByVal FixedChildSupport As Boolean, ByVal AliFromAmt As Double, ByVal AliToAmt As Double)
         Dim Kept As List(Of Object()) = KeepScenarioItems()
+        Dim Dirty As Boolean = CaseManager_.IsDirty
         Try
             With CaseManager_.AliCSTradeoffReportBO
                 .LoadData(ChildSupport, Alimony, Steps, FixedChildSupport, AliFromAmt, AliToAmt)
@@ -72,6 +75,7 @@ Public Class ReportViewer
             End With
         Finally
             RestoreScenarioItems(Kept)
+            CaseManager_.MarkDirty = Dirty
         End Try
     End Sub
 

@@ -59,6 +59,19 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ScenariosAndTradeOff_GeneratedOnABlankCase_CaseStaysUnchanged()
+        Dim Manager As CaseManager = NewCase()
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim TradeOff As New ucAlimonyChildSupportTradeoffParamGrid
+        Using Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+            Viewer.AlimonyChildPayCaseReport(Grid.ChildSupportData, Grid.AlimonyData, CDFEnum.AliVsCSReport.A_CS_PaySummary)
+            Assert.False(Manager.IsDirty)
+            Viewer.AliCSTradeoffReport(TradeOff.ChildSupportData, TradeOff.AlimonyData, 5, False, 0, 25000)
+            Assert.False(Manager.IsDirty)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReceiverBudget_ScenarioConvergesOnTheBudget()
         Dim Manager As CaseManager = CaseWithChildren()
         Dim Before() As Double = Items45And60(Manager)
