@@ -40,8 +40,8 @@ Public Class DefaultSettings
             Return Preparer_
         End Get
         Set(ByVal Value As String)
+            If Preparer_ <> Value Then DataChanged = True
             Preparer_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -50,8 +50,8 @@ Public Class DefaultSettings
             Return PrepAddress_
         End Get
         Set(ByVal Value As String)
+            If PrepAddress_ <> Value Then DataChanged = True
             PrepAddress_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -60,8 +60,8 @@ Public Class DefaultSettings
             Return PrepCity_
         End Get
         Set(ByVal Value As String)
+            If PrepCity_ <> Value Then DataChanged = True
             PrepCity_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -70,8 +70,8 @@ Public Class DefaultSettings
             Return PrepState_
         End Get
         Set(ByVal Value As String)
+            If PrepState_ <> Value Then DataChanged = True
             PrepState_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -80,8 +80,8 @@ Public Class DefaultSettings
             Return PrepZip_
         End Get
         Set(ByVal Value As String)
+            If PrepZip_ <> Value Then DataChanged = True
             PrepZip_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -90,8 +90,8 @@ Public Class DefaultSettings
             Return DefaultFillingState_
         End Get
         Set(ByVal Value As String)
+            If DefaultFillingState_ <> Value Then DataChanged = True
             DefaultFillingState_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -100,8 +100,8 @@ Public Class DefaultSettings
             Return DefaultDocumentFolder_
         End Get
         Set(ByVal Value As String)
+            If DefaultDocumentFolder_ <> Value Then DataChanged = True
             DefaultDocumentFolder_ = Value
-            DataChanged = True
         End Set
     End Property
 
@@ -110,8 +110,8 @@ Public Class DefaultSettings
             Return DefaultSyncCIS_
         End Get
         Set(ByVal Value As Integer)
+            If DefaultSyncCIS_ <> Value Then DataChanged = True
             DefaultSyncCIS_ = Value
-            DataChanged = True
         End Set
     End Property
 

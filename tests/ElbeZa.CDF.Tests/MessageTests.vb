@@ -28,6 +28,22 @@ Public Class MessageTests
     End Sub
 
     <Fact>
+    Public Sub DefaultSettingsClose_AsksOnceAndOnlyAfterAChange()
+        Provider()
+        Using Dlg As New ElbeZa.CDF.GUI.Forms.DefaultSetting(False)
+            Dlg.Show()
+            Assert.Empty(Run(Sub() Click(Dlg, "btnClose")))
+        End Using
+        Using Dlg As New ElbeZa.CDF.GUI.Forms.DefaultSetting(False)
+            Dlg.Show()
+            Dlg.Controls.Find("txtPrepCity", True)(0).Text = "Camden"
+            Dlg.Controls.Find("txtPrepCity", True)(0).DataBindings("Text").WriteValue()
+            Assert.Equal({"Save: Do you want to save changes?"}, Run(Sub() Click(Dlg, "btnClose"), DialogResult.No))
+            Assert.True(Dlg.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RecentFile_Missing_SaidAndDroppedFromTheList()
         NewCase()
         Dim Settings As DefaultSettings = Provider().CaseManager.DefaultSettingsBO

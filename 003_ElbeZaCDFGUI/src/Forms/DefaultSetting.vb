@@ -179,7 +179,7 @@ Public Class DefaultSetting
     Private Sub frmDefaultSettings_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim bCancel As Boolean = False
         Try
-            If mbOkToXout_ Then
+            If mbOkToXout_ AndAlso Not mbOkToClose_ Then
                 AskForSaveChanges(bCancel)
                 If bCancel Then
                     e.Cancel = bCancel
