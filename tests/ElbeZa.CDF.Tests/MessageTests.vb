@@ -83,7 +83,10 @@ Public Class MessageTests
             Dlg.Controls.Find("txtPayee", True)(0).Text = "Grocer"
             CType(Dlg.Controls.Find("cboCategory", True)(0), ComboBox).SelectedIndex = 1
             Assert.Equal({"Invalid: Transaction amount can not be blank."}, Run(Sub() Click(Dlg, "btnSaveNew"), DialogResult.OK))
-            CType(Dlg.Controls.Find("uceAmount", True)(0), Infragistics.Win.UltraWinEditors.UltraCurrencyEditor).Value = 125.5D
+            Dim Amount As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor = CType(Dlg.Controls.Find("uceAmount", True)(0), Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)
+            Amount.Value = 125.5D
+            ' Disabled behind the message it showed its amount white on white; enabled again, it shows it.
+            Assert.NotEqual(Amount.BackColor.ToArgb, Amount.ForeColor.ToArgb)
             Assert.Empty(Run(Sub() Click(Dlg, "btnSaveNew")))
         End Using
         Assert.Equal(125.5, CDbl(Assert.Single(Lsa.GetTransactionView(Statement.ToString).Cast(Of DataRowView))(LifeStyleAnalyzer.colAmount)))

@@ -37,13 +37,29 @@ Public Class TaxTests
         Assert.Equal("365", Shown(Box("mskTotOverNights")))
         ' Typing into NCP, as the user does: all three digits reach the box and the case.
         Dim Ncp As MaskedTextBox = Box("mskPOverNights")
-        Ncp.SelectAll()
-        Dim KeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        For Each Digit As Char In "100"
-            KeyPress.Invoke(Ncp, {New KeyPressEventArgs(Digit)})
-        Next
+        TypeInto(Ncp, "100")
         Assert.Equal("100", Shown(Ncp))
         Assert.Equal(100, Manager.PayorOverNights)
+    End Sub
+
+    <Fact>
+    Public Sub CaseInformation_ClearedChildrenCountShowsEmptyAndIsNoChildren()
+        Dim Manager As CaseManager = NewCase()
+        Dim Box As MaskedTextBox = CType(ElbeZa.Registrar.Instance().Shell.ContainerForm.Controls.Find("mskNumChildrenBelow12", True)(0), MaskedTextBox)
+        TypeInto(Box, "2")
+        Assert.Equal(2, Manager.NumChildrenBelow12)
+        TypeInto(Box, ControlChars.Back)
+        Assert.Equal("", Shown(Box))
+        Assert.Equal(0, Manager.NumChildrenBelow12)
+    End Sub
+
+    ''' <summary>Types into a box as the user does (the click that enters it selects its text).</summary>
+    Private Shared Sub TypeInto(ByVal Box As MaskedTextBox, ByVal Keys As String)
+        Box.SelectAll()
+        Dim KeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each Key As Char In Keys
+            KeyPress.Invoke(Box, {New KeyPressEventArgs(Key)})
+        Next
     End Sub
 
     ''' <summary>The text a box shows (the text box's own text, not the entries its mask holds).</summary>

@@ -493,27 +493,27 @@ Public Class CaseInfo
             .DataBindings.Clear()
             ' The designer mask gives two digit places. The overnight fields below allow three,
             ' for example 365.
-            .DataBindings.Add("Text", CaseDataBinder_, "NumChildrenBelow12", False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler .DataBindings.Add("Text", CaseDataBinder_, "NumChildrenBelow12", False, DataSourceUpdateMode.OnPropertyChanged).Parse, AddressOf Count_Parse
         End With
 
         With mskChildrenBetween12And17
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CaseDataBinder_, "ChildrenBetween12And17", False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler .DataBindings.Add("Text", CaseDataBinder_, "ChildrenBetween12And17", False, DataSourceUpdateMode.OnPropertyChanged).Parse, AddressOf Count_Parse
         End With
 
         With mskPOverNights
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CaseDataBinder_, "PayorOverNights", False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler .DataBindings.Add("Text", CaseDataBinder_, "PayorOverNights", False, DataSourceUpdateMode.OnPropertyChanged).Parse, AddressOf Count_Parse
         End With
 
         With mskROverNights
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CaseDataBinder_, "ReceiverOverNights", False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler .DataBindings.Add("Text", CaseDataBinder_, "ReceiverOverNights", False, DataSourceUpdateMode.OnPropertyChanged).Parse, AddressOf Count_Parse
         End With
 
         With mskTotOverNights
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CaseDataBinder_, "TotalOverNights", False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler .DataBindings.Add("Text", CaseDataBinder_, "TotalOverNights", False, DataSourceUpdateMode.OnPropertyChanged).Parse, AddressOf Count_Parse
         End With
 
         With ucePHealthExp
@@ -578,6 +578,14 @@ Public Class CaseInfo
         If optShared.Checked Then
             CaseManager_.WorkSheetType = CDFEnum.WorkSheetType.SharedCustody
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A cleared count (children, overnights) is 0 for the case; the box stays as typed (the empty
+    ''' text is no Int32).
+    ''' </summary>
+    Private Sub Count_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        If CStr(e.Value) = "" Then e.Value = 0
     End Sub
 
     ''' <summary>

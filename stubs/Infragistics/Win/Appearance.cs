@@ -63,14 +63,17 @@ namespace Infragistics.Win
         /// <summary>An Image, or an index/key into the owner's image list.</summary>
         public object Image { get; set; }
 
-        /// <summary>Carries colours and font onto a control (the disabled colours while it is disabled).</summary>
+        /// <summary>Carries colours and font onto a control (the disabled colours while it is disabled; enabled
+        /// again without colours of its own, it gets its default ones back).</summary>
         internal void ApplyTo(Control control)
         {
             if (control == null) return;
             Color back = !control.Enabled && !BackColorDisabled.IsEmpty ? BackColorDisabled : BackColor;
             Color fore = !control.Enabled && !ForeColorDisabled.IsEmpty ? ForeColorDisabled : ForeColor;
             if (!back.IsEmpty) { try { control.BackColor = back; } catch (ArgumentException) { } }
+            else if (control.BackColor == BackColorDisabled) control.ResetBackColor();
             if (!fore.IsEmpty) control.ForeColor = fore;
+            else if (control.ForeColor == ForeColorDisabled) control.ResetForeColor();
             Font font = FontData.ToFont(control.Font);
             if (!ReferenceEquals(font, control.Font)) control.Font = font;
         }
