@@ -484,6 +484,7 @@ Public Class ucLifeStyleAnalysis
             With lForm
                 .Init(lTransID)
                 .ShowDialog()
+                .Dispose()
             End With
         End If
     End Sub
@@ -505,6 +506,7 @@ Public Class ucLifeStyleAnalysis
                     With lForm
                         .Init(lTransID)
                         .ShowDialog()
+                        .Dispose()
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -547,6 +549,7 @@ Public Class ucLifeStyleAnalysis
                             OnImportExport(CDFEnum.ImportExport.ExportLSA)
                             MessageBox.Show("Data Successfully Transferred.")
                         End If
+                        .Dispose()
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
@@ -583,6 +586,7 @@ Public Class ucLifeStyleAnalysis
                     lRptViewer.LoadLSPrintStatReport(lAccountNameID, lStatementID, lAccountName, lAccountTypeID)
                     Dim Frm As New GUI.frmRptViewer(lRptViewer)
                     Frm.ShowDialog()
+                    Frm.Dispose()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 End Try
@@ -614,7 +618,9 @@ Public Class ucLifeStyleAnalysis
                             lRptViewer.LoadLSAnalysisReport(lFromDate, lToDate)
                             Dim Frm As New GUI.frmRptViewer(lRptViewer)
                             Frm.ShowDialog()
+                            Frm.Dispose()
                         End If
+                        .Dispose()
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)

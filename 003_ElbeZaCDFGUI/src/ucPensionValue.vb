@@ -225,6 +225,7 @@ Public Class ucPensionValue
             psData = Me.PensionValueBO_.GetAuditTrailData()
             Dim frmDisplayText As New GUI.Forms.frmTextDisplay("Audit Trail", psData)
             frmDisplayText.ShowDialog()
+            frmDisplayText.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

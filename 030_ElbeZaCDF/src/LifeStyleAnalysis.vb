@@ -474,6 +474,7 @@ Public Class LifeStyleAnalysis
 
                                 FrmCompany.ShowDialog()
                                 NeedRefresh = FrmCompany.clientReferesh
+                                FrmCompany.Dispose()
                             End If
                         Case LifeStyleTreeLevel.AccountNameLevel
 
@@ -488,6 +489,7 @@ Public Class LifeStyleAnalysis
 
                                 FrmCompany.ShowDialog()
                                 NeedRefresh = FrmCompany.clientReferesh
+                                FrmCompany.Dispose()
                             Else
                                 Dim FrmStatement As frmStatement
 
@@ -505,6 +507,7 @@ Public Class LifeStyleAnalysis
                                 End If
                                 FrmStatement.ShowDialog()
                                 NeedRefresh = FrmStatement.clientReferesh
+                                FrmStatement.Dispose()
                                 'End Statement Enter/Edit Form
                             End If
                         Case LifeStyleTreeLevel.StatementLevel
@@ -523,6 +526,7 @@ Public Class LifeStyleAnalysis
                                 End If
                                 FrmStatement.ShowDialog()
                                 NeedRefresh = FrmStatement.clientReferesh
+                                FrmStatement.Dispose()
                             End If
                     End Select
                 Catch ex As Exception

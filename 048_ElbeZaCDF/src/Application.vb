@@ -408,6 +408,7 @@ Partial Public Class Application
                     With Dlg
                         .Parent_ = Me
                         .ShowDialog()
+                        .Dispose()
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -472,6 +473,7 @@ Partial Public Class Application
             ' call back into OnActivate.
             GetRegistrationInfo(False)
         End If
+        ActivationCode.Dispose()
     End Sub
 
     ''' <summary>
@@ -564,6 +566,7 @@ Partial Public Class Application
             If obj.CallerNeedRefresh Then
                 RefreshCurrentPlugin()
             End If
+            obj.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -795,9 +798,11 @@ Partial Public Class Application
             .InitialDirectory = moDataProvider_.CaseManager.DefaultSettingsBO.DefaultDocumentFolder
             .Filter = "cis files (*.cis)|*.cis"
             If .ShowDialog <> DialogResult.OK Then
+                .Dispose()
                 Return ""
             End If
             ReturnFileName = .FileName
+            .Dispose()
         End With
 
         Return ReturnFileName
@@ -820,9 +825,11 @@ Partial Public Class Application
             .Filter = "cis files (*.cis)|*.cis"
             .FileName = ExistingFileName
             If .ShowDialog <> DialogResult.OK Then
+                .Dispose()
                 Return ""
             End If
             ReturnFileName = .FileName
+            .Dispose()
         End With
 
         Return ReturnFileName

@@ -343,7 +343,8 @@ Public Class AlimonyVsCS
             AliVsCSView_.PanelGrid.Controls.Add(ToolStripReport)
         End If
         With ToolStripReport
-            ' Removes the host of the previous button before a new one is made.
+            ' Removes the host of the previous button, disposed, before a new one is made.
+            If btnShowReport IsNot Nothing Then btnShowReport.Dispose()
             .Items.Clear()
             .Visible = True
         End With

@@ -72,6 +72,22 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ReportPages_TheGenerateButtonTheyReplaceIsDisposed()
+        NewCase()
+        Dim Plugin As ElbeZa.Plugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.AlimonyVsCS")
+        Dim Member As Func(Of String, Object) = Function(Name) Plugin.GetType.GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Plugin, Nothing)
+        Dim Nav As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member("ExpBarNav_"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+        Try
+            Nav.Groups("Report").Items("2").Checked = True
+            Dim First As Button = CType(Member("btnShowReport"), Button)
+            Nav.Groups("Report").Items("3").Checked = True
+            Assert.True(First.IsDisposed)
+        Finally
+            Nav.Groups("Main").Items("1").Checked = True
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReceiverBudget_ScenarioConvergesOnTheBudget()
         Dim Manager As CaseManager = CaseWithChildren()
         Dim Before() As Double = Items45And60(Manager)

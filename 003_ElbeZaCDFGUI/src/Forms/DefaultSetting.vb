@@ -210,6 +210,7 @@ Public Class DefaultSetting
                 ' This is set directly because the text binding would only update on validation.
                 SettingBO_.DefaultDocumentFolder = .SelectedPath
             End If
+            .Dispose()
         End With
 
     End Sub

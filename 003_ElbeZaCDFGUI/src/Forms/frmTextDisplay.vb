@@ -64,6 +64,7 @@ Public Class frmTextDisplay
         End With
 
         Result = Dialog_.ShowDialog()
+        Dialog_.Dispose()
 
         'Print only if the dialog was OK-ed
         If Result = Windows.Forms.DialogResult.OK Then
