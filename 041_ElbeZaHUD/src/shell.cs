@@ -33,11 +33,12 @@ namespace ElbeZa
 		/// <summary>
 		/// Under Mono a key pressed while no control has the focus (after a dialog closed, or when
 		/// the focused control was removed) reaches no window: the shell's window takes it, so its
-		/// menu shortcuts work while it has the focus.
+		/// menu shortcuts work while it has the focus (not while a dialog is shown).
 		/// </summary>
 		public bool PreFilterMessage(ref Message m)
 		{
 			if ((m.Msg != 0x100 && m.Msg != 0x104) || m.HWnd != IntPtr.Zero || !main_.CanFocus) return false;
+			foreach (Form form in Application.OpenForms) if (form.Modal) return false;
 			m.HWnd = main_.Handle;
 			return main_.PreProcessMessage(ref m);
 		}

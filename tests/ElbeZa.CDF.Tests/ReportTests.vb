@@ -78,12 +78,17 @@ Public Class ReportTests
         Dim Member As Func(Of String, Object) = Function(Name) Plugin.GetType.GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Plugin, Nothing)
         Dim Nav As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member("ExpBarNav_"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
         Try
-            Nav.Groups("Report").Items("2").Checked = True
+            Nav.Groups("Report").Items("1").Checked = True
             Dim First As Button = CType(Member("btnShowReport"), Button)
-            Nav.Groups("Report").Items("3").Checked = True
+            Nav.Groups("Report").Items("4").Checked = True
             Assert.True(First.IsDisposed)
         Finally
+            ' Case Information again, for the tests that type into it (its item stayed checked); the
+            ' last button is disposed, so its tool strip host has none to dispose when Mono unloads
+            ' the test domain (README, Known limits under Mono).
+            Nav.Groups("Main").Items("1").Checked = False
             Nav.Groups("Main").Items("1").Checked = True
+            CType(Member("btnShowReport"), Button).Dispose()
         End Try
     End Sub
 
