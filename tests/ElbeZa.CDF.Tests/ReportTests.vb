@@ -59,6 +59,40 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ScenariosAndTradeOff_GeneratedOnABlankCase_CaseStaysUnchanged()
+        Dim Manager As CaseManager = NewCase()
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim TradeOff As New ucAlimonyChildSupportTradeoffParamGrid
+        Using Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+            Viewer.AlimonyChildPayCaseReport(Grid.ChildSupportData, Grid.AlimonyData, CDFEnum.AliVsCSReport.A_CS_PaySummary)
+            Assert.False(Manager.IsDirty)
+            Viewer.AliCSTradeoffReport(TradeOff.ChildSupportData, TradeOff.AlimonyData, 5, False, 0, 25000)
+            Assert.False(Manager.IsDirty)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReportPages_TheGenerateButtonTheyReplaceIsDisposed()
+        NewCase()
+        Dim Plugin As ElbeZa.Plugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.AlimonyVsCS")
+        Dim Member As Func(Of String, Object) = Function(Name) Plugin.GetType.GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Plugin, Nothing)
+        Dim Nav As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member("ExpBarNav_"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+        Try
+            Nav.Groups("Report").Items("1").Checked = True
+            Dim First As Button = CType(Member("btnShowReport"), Button)
+            Nav.Groups("Report").Items("4").Checked = True
+            Assert.True(First.IsDisposed)
+        Finally
+            ' Case Information again, for the tests that type into it (its item stayed checked); the
+            ' last button is disposed, so its tool strip host has none to dispose when Mono unloads
+            ' the test domain (README, Known limits under Mono).
+            Nav.Groups("Main").Items("1").Checked = False
+            Nav.Groups("Main").Items("1").Checked = True
+            CType(Member("btnShowReport"), Button).Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReceiverBudget_ScenarioConvergesOnTheBudget()
         Dim Manager As CaseManager = CaseWithChildren()
         Dim Before() As Double = Items45And60(Manager)
