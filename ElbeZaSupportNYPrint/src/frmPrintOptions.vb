@@ -36,6 +36,7 @@ Public Class frmPrintOptions
         For i As Integer = 0 To Documents_.Length - 1
             Dim chk As New CheckBox With {.Name = "chk" & Documents_(i)(0), .Text = Documents_(i)(1), .AutoSize = True, .Location = New Point(15, 12 + i * 26)}
             chk.DataBindings.Add("Checked", PrintBO_, Documents_(i)(0), False, DataSourceUpdateMode.OnPropertyChanged)
+            AddHandler chk.CheckedChanged, AddressOf chk_CheckedChanged
             Controls.Add(chk)
         Next
         btnPreview.Text = "Pre&view" : btnPreview.SetBounds(150, ClientSize.Height - 40, 95, 27)
@@ -60,6 +61,17 @@ Public Class frmPrintOptions
         Finally
             If frmPrintControl IsNot Nothing Then frmPrintControl.Close()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A tick is written to the case's print flags, where choosing a document clears the others:
+    ''' every box then shows its flag again.
+    ''' </summary>
+    Private Sub chk_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, CheckBox).DataBindings(0).WriteValue()
+        For Each chk As CheckBox In Controls.OfType(Of CheckBox)()
+            chk.DataBindings(0).ReadValue()
+        Next
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click

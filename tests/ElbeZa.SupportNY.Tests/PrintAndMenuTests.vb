@@ -16,6 +16,7 @@ Public Class PrintAndMenuTests
         Assert.Contains("Child Support Worksheet", Text)
         Assert.Contains("777/2011", Text)
         Assert.Contains("$15,000", Text)
+        Assert.Contains("Child care share (N)", Text)
         ' The worksheet is printed on its own; choosing it clears the other documents.
         Assert.DoesNotContain("Time Log", Text)
     End Sub

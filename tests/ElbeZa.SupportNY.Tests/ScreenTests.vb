@@ -38,6 +38,19 @@ Public Class ScreenTests
         Dialog.Close()
     End Sub
 
+    ''' <summary>File > Print: one document is ticked at a time, as the case's print flags hold it.</summary>
+    <Fact>
+    Public Sub PrintOptions_ShowTheOneDocumentChosen()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Options As New ElbeZa.SupportNY.Print.frmPrintOptions
+        Options.Show()
+        CType(Options.Controls("chkChildSupportWS"), CheckBox).Checked = True
+        CType(Options.Controls("chkStatementOfNetWorth"), CheckBox).Checked = True
+        Assert.False(CType(Options.Controls("chkChildSupportWS"), CheckBox).Checked)
+        Assert.True(Manager.PrintBO.StatementOfNetWorth)
+        Options.Close()
+    End Sub
+
     ''' <summary>A page as the program shows it: on a form with a window.</summary>
     Private Shared Function Shown(ByVal Page As Control) As Control
         Dim Host As New Form
