@@ -19,13 +19,18 @@ Public Class ucConfiguration
         AddField(Me, 4, "City", DefBO_.Address, "City")
         AddField(Me, 5, "State", DefBO_.Address, "State")
         AddField(Me, 6, "Zip", DefBO_.Address, "Zip")
-        AddField(Me, 0, "Phone", DefBO_, "Phone", Nothing, 1)
-        AddField(Me, 1, "Fax", DefBO_, "Fax", Nothing, 1)
-        AddField(Me, 2, "E-Mail", DefBO_, "AttEmail", Nothing, 1)
-        AddField(Me, 3, "Web Site", DefBO_, "WebSite", Nothing, 1)
-        AddField(Me, 4, "Attorney County", DefBO_, "AttCounty", Nothing, 1)
-        AddField(Me, 5, "Default County", DefBO_, "DefaultCounty", Nothing, 1)
-        AddField(Me, 6, "Paralegal", DefBO_, "Paralegal", Nothing, 1)
-        AddField(Me, 8, "Default Document Folder", DefBO_, "DefaultDocumentFolder").Width = 500
+        AddField(Me, 7, "Phone", DefBO_, "Phone")
+        AddField(Me, 8, "Fax", DefBO_, "Fax")
+        AddField(Me, 9, "E-Mail", DefBO_, "AttEmail")
+        AddField(Me, 10, "Web Site", DefBO_, "WebSite")
+        AddField(Me, 11, "Attorney County", DefBO_, "AttCounty")
+        AddField(Me, 12, "Default County", DefBO_, "DefaultCounty")
+        AddField(Me, 13, "Paralegal", DefBO_, "Paralegal")
+        With AddField(Me, 15, "Default Document Folder", DefBO_, "DefaultDocumentFolder")
+            .Width = 315
+            ' Written as it is typed: Mono validates every field when the dialog closes, and the
+            ' folder's setter marks the settings changed even for the value they hold.
+            .DataBindings(0).DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
+        End With
     End Sub
 End Class

@@ -79,6 +79,39 @@ Public Class SettingsAndLicenceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Tools > Default Settings: Save closes without the save prompt (Mono validates every field as the
+    ''' dialog closes); a changed field makes Close ask, and Cancel keeps the dialog open.
+    ''' </summary>
+    <Fact>
+    Public Sub DefaultSettings_SavedClosesWithoutPrompt_ChangedAsks()
+        Dim Prompts As Integer = 0
+        Dim Answer As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler Answer.Tick, Sub()
+                                    For Each Box As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Text = "Save").ToList()
+                                        Prompts += 1
+                                        Box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Cancel").PerformClick()
+                                    Next
+                                End Sub
+        Dim Saved As New ElbeZa.SupportNY.GUI.frmDefaultSettings(False, DefSettingsTabs.tbConfig)
+        Saved.Show()
+        CType(Saved.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        Assert.Equal(0, Prompts)
+        Assert.False(Saved.Visible)
+        Dim Changed As New ElbeZa.SupportNY.GUI.frmDefaultSettings(False, DefSettingsTabs.tbConfig)
+        Changed.Show()
+        Changed.Controls.Find("tbConfig", True)(0).Controls(0).Controls.OfType(Of TextBox).First().Text = "B. Counsel"
+        CType(Changed.Controls.Find("btnClose", True)(0), Button).PerformClick()
+        For i As Integer = 1 To 20
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+        Answer.Stop()
+        Assert.Equal(1, Prompts)
+        Assert.True(Changed.Visible)
+        Changed.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EmailForm_ReachesTheSmtpServer_BadToAddressRefused()
         Dim Server As New SmtpListener
