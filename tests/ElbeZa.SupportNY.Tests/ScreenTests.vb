@@ -38,6 +38,28 @@ Public Class ScreenTests
         Dialog.Close()
     End Sub
 
+    ''' <summary>Finances > Assets, Show All: an asset's values show in the grid under its whole category name.</summary>
+    <Fact>
+    Public Sub AssetsGrid_ItemRowShowsItsValues()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Dialog As New ElbeZa.SupportNY.GUI.frmAsset(Manager)
+        Dialog.init(AssetGroup.Cash, Guid.Empty)
+        Dialog.Show()
+        Dialog.Controls.OfType(Of TextBox).ToList()(6).Text = "750"
+        Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucAssets
+        Shown(Page)
+        Page.RefreshControl()
+        Dim Grid As UltraGrid = Page.Controls.Find("pnlMainGrid", True)(0).Controls.OfType(Of UltraGrid).First
+        Grid.Rows(0).Activate()
+        Grid.Rows.ExpandAll(True)
+        System.Windows.Forms.Application.DoEvents()
+        Dim View As DataGridView = Grid
+        Dim Value As DataGridViewCell = View.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) CStr(c.FormattedValue) = "750")
+        Assert.InRange(View.GetCellDisplayRectangle(Value.ColumnIndex, 1, False).Right, 1, View.ClientSize.Width)
+        Assert.Equal("(a) Cash", View.Rows(0).Cells(View.ColumnCount - 1).FormattedValue)
+    End Sub
+
     ''' <summary>File > Print: one document is ticked at a time, as the case's print flags hold it.</summary>
     <Fact>
     Public Sub PrintOptions_ShowTheOneDocumentChosen()
