@@ -63,6 +63,11 @@ Public Module modMain
         ' Added first, so a pick list holds its items before the bound value selects one.
         Parent.Controls.Add(Ctrl)
         Ctrl.DataBindings.Add(Prop, DataSource, Member, False, DataSourceUpdateMode.OnValidation)
+        ' Text the value cannot take is given up for the bound value, as .NET's binding gives it up:
+        ' Mono keeps it and holds the focus there, so the window took no more clicks.
+        AddHandler Ctrl.Validating, Sub(sender As Object, e As System.ComponentModel.CancelEventArgs)
+                                        If e.Cancel Then Ctrl.DataBindings(0).ReadValue() : e.Cancel = False
+                                    End Sub
         Return Ctrl
     End Function
 

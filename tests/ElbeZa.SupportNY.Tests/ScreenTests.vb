@@ -73,6 +73,22 @@ Public Class ScreenTests
         Options.Close()
     End Sub
 
+    ''' <summary>Tools > Timer > Stop: hours the log cannot take are given up, so a click on Description reaches it.</summary>
+    <Fact>
+    Public Sub TimeSpent_HoursItCannotTakeAreGivenUp_DescriptionTakesTheClick()
+        Provider()
+        Dim Dialog As New ElbeZa.SupportNY.GUI.Forms.frmTimerDetail
+        Dialog.init(0.5)
+        Dialog.Show()
+        Dim Boxes As List(Of TextBox) = Dialog.Controls.OfType(Of TextBox).ToList
+        Boxes(2).Select()
+        Boxes(2).Text = "1.5 hrs"
+        Boxes(3).Select()
+        Assert.Same(Boxes(3), Dialog.ActiveControl)
+        Assert.Equal("0.5", Boxes(2).Text)
+        Dialog.Close()
+    End Sub
+
     ''' <summary>A page as the program shows it: on a form with a window.</summary>
     Private Shared Function Shown(ByVal Page As Control) As Control
         Dim Host As New Form
