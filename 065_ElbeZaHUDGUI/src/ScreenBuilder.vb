@@ -56,7 +56,7 @@ Friend Module ScreenBuilder
     End Sub
 
     ''' <summary>Writes the bindings of the control left to the objects they bind.</summary>
-    Private Sub WriteBindings(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub WriteBindings(ByVal sender As Object, ByVal e As EventArgs)
         For Each Bound As Binding In CType(sender, Control).DataBindings.Cast(Of Binding)().ToList()
             Bound.WriteValue()
         Next

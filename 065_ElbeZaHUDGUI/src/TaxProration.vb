@@ -160,6 +160,18 @@ Public Class TaxProration
         End If
     End Sub
 
+    ''' <summary>
+    ''' An entry left writes its bindings, as the HUD-1 pages' pickers do (Mono writes a picker's
+    ''' Checked binding only on CheckedChanged, which a picker lacks). The boxes the business object
+    ''' derives from the entries then show its values again: nothing tells their bindings of a change.
+    ''' </summary>
+    Private Sub Entry_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles dtpStDt_.Validated, dtpCloseDt_.Validated, cboTaxPeriod.Validated, uceTaxDays.Validated, uceDueTaxAmt.Validated, uceSellerAmt.Validated, chkInclude_.Validated
+        ScreenBuilder.WriteBindings(sender, e)
+        For Each Derived As Binding In New Control() {dtpStDt_, uceTaxDays, uceSellerRespoDays, uceDiemAmt, uceUnderOverAmt, lblUnderOverPaid}.SelectMany(Function(c) c.DataBindings.Cast(Of Binding)())
+            Derived.ReadValue()
+        Next
+    End Sub
+
     Private Sub btnApply__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply_.Click
         RaiseEvent OnApplyChanges()
     End Sub

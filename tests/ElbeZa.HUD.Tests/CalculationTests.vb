@@ -93,4 +93,35 @@ Public Class CalculationTests
         Assert.Equal("Under-Paid", tax.BalanceText)
     End Sub
 
+    ''' <summary>
+    ''' Tools, Tax Proration, as the issue's user fills the city tab: an annual tax of 3650 from 1/1
+    ''' with closing on 12/15, 1000 paid by the seller. The picked dates reach the proration, the
+    ''' dialog shows the seller's days, per diem and under-paid balance, and Apply puts them on the HUD-1.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxProrationDialogShowsThePickedDatesProrationAndAppliesItToTheHud1()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Shown As New List(Of String)
+        Dim City As Action(Of Form) =
+            Sub(f)
+                Dim Tab As Control = Dialogs.AllControls(f).OfType(Of GUI.TaxProration)().First()
+                Dim Find As Func(Of String, Control) = Function(Name) Dialogs.Find(Of Control)(Tab, Name)
+                TypedEntryTests.PickDate(CType(Find("dtpStDt_"), DateTimePicker), New Date(2026, 1, 1), Find("dtpCloseDt_"))
+                TypedEntryTests.PickDate(CType(Find("dtpCloseDt_"), DateTimePicker), New Date(2026, 12, 15), Find("uceDueTaxAmt"))
+                TypedEntryTests.Type(Find("uceDueTaxAmt"), "3650")
+                TypedEntryTests.Type(Find("uceSellerAmt"), "1000")
+                TypedEntryTests.Type(Find("txtPayTo"), "")
+                Shown.AddRange({"uceTaxDays", "uceSellerRespoDays", "uceDiemAmt", "uceUnderOverAmt", "lblUnderOverPaid"}.Select(Function(Name) Find(Name).Text))
+                CType(Find("btnApply_"), Button).PerformClick()
+                Dialogs.Find(Of Button)(f, "btnClose").PerformClick()
+            End Sub
+        Using Answers As New Dialogs(City)
+            ClickMenu("mnuPage1")
+            ClickMenu("Tax Proration")
+        End Using
+        Assert.Equal({"365", "349", "10.00000", "2,490.00", "Under-Paid"}, Shown)
+        Assert.Equal(2490.0, Bo.Group200.Line10.Amount)
+        Assert.Equal({"$2,490.00", "Seller Owes 349 days"}, {Dialogs.Find(Of Control)(Page(), "uce210Amt").Text, Dialogs.Find(Of Control)(Page(), "txt219Desc").Text})
+    End Sub
+
 End Class

@@ -10,7 +10,7 @@ Imports Xunit
 Public Class TypedEntryTests
 
     ''' <summary>Types into the box as the keyboard does: it takes the focus, then one character message a key.</summary>
-    Private Shared Sub Type(ByVal box As Control, ByVal keys As String)
+    Friend Shared Sub Type(ByVal box As Control, ByVal keys As String)
         Assert.True(box.Focus())
         Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         For Each key As Char In keys
@@ -40,7 +40,7 @@ Public Class TypedEntryTests
         End Using
     End Sub
     ''' <summary>Ticks the picker's box, picks the date and leaves the picker for the next box.</summary>
-    Private Shared Sub PickDate(ByVal picker As DateTimePicker, ByVal day As Date, ByVal nextBox As Control)
+    Friend Shared Sub PickDate(ByVal picker As DateTimePicker, ByVal day As Date, ByVal nextBox As Control)
         Assert.True(picker.Focus())
         picker.Checked = True
         picker.Value = day
