@@ -343,9 +343,11 @@ Public Class TransDetail
         With CType(MainBinderSource.Current, System.Data.DataRowView)
             If Not String.IsNullOrEmpty(e.Value) Then
                 ' The parsed text is rounded to two decimals and also written straight into the
-                ' row. For example, -7.456 becomes 7.46. Empty text is passed through unchanged.
+                ' row. For example, -7.456 becomes 7.46. Empty text leaves the row's amount as it is.
                 e.Value = Format(Math.Abs(CDbl(e.Value)), "0.00")
                 .Item("amount") = Format(Math.Abs(CDbl(e.Value)), "0.00")
+            Else
+                e.Value = .Item("amount")
             End If
         End With
     End Sub

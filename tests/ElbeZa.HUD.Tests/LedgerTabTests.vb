@@ -81,6 +81,29 @@ Public Class LedgerTabTests
         Assert.Equal(Imported, Bo.LedgerBO.Transactions.DataTable.Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' Add Transaction, then Save &amp; Close with nothing typed: the blank row is dropped and the
+    ''' dialog closes; typing after it edits no saved entry (the loan proceeds deposit stays).
+    ''' </summary>
+    <Fact>
+    Public Sub BlankNewTransactionSavedAndClosedIsDroppedAndEditsNoSavedEntry()
+        Dim Bo As Purchase = NewPurchase()
+        Bo.Group200.Line2Amount = 240000
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Dim Entries As Func(Of String()) = Function() Bo.LedgerBO.Transactions.DataTable.Rows.Cast(Of DataRow)().Select(Function(r) r("payee").ToString() & " " & r("amount").ToString()).ToArray()
+        Dim Saved As String() = Entries()
+        Dim StayedOpen As Boolean
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()
+                                                             StayedOpen = f.Visible
+                                                             If StayedOpen Then Fill("City Water", "125")(f)
+                                                         End Sub))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+        End Using
+        Assert.False(StayedOpen)
+        Assert.Equal(Saved, Entries())
+    End Sub
+
     Private Shared Function Pick(ByVal Ledger As Control) As ToolStrip
         Dialogs.Find(Of Button)(Ledger, "btnSelectAll").PerformClick()
         Return Strip(Ledger)
