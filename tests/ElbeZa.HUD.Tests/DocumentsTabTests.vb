@@ -71,4 +71,23 @@ Public Class DocumentsTabTests
             Assert.Contains("Deed of sale", File.ReadAllText(Path.Combine(userFolder, "Deed.rtf")))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The HUD system templates shipped in Templates\Common: the started program's Documents tab
+    ''' lists them under System Templates, Common and merges one with the case.
+    ''' </summary>
+    <Fact>
+    Public Sub SystemTemplatesOfCommonAreListedAndMergedWithTheCase()
+        NewPurchase().Borrower.Name1 = "Bob Buyer"
+        Using answers As New Dialogs
+            Dim tabs As TabControl = Dialogs.Find(Of TabControl)(Page(), "tabMain")
+            tabs.SelectedTab = tabs.TabPages(Constants.HudTabs.DOCUMENTS.ToString)
+            Application.DoEvents()
+        End Using
+        Dim common As TreeNode = Dialogs.Find(Of TreeView)(Page(), "tvDocs_").Nodes(0).Nodes(0)
+        Assert.Equal({"Closing Letter", "Lender Cover Letter"}, common.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).OrderBy(Function(n) n))
+        common.TreeView.SelectedNode = common.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Closing Letter")
+        Application.DoEvents()
+        Assert.Contains("Dear Bob Buyer,", Dialogs.Find(Of TXTextControl.TextControl)(Page(), "txViewer_").Text)
+    End Sub
 End Class

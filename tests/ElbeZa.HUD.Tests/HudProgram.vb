@@ -27,12 +27,12 @@ Public Module HudProgram
         Return CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.HUD.Data.DataProvider"), ElbeZa.HUD.Data.IDataProvider)
     End Function
 
-    ''' <summary>The program finds its state-charges database and forms in its start-up folder, here the test runner's.</summary>
+    ''' <summary>The program finds its state-charges database, forms and system templates in its start-up folder, here the test runner's.</summary>
     Public Sub CopyForms()
         Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory, Startup As String = System.Windows.Forms.Application.StartupPath
         If Path.GetFullPath(Bin).TrimEnd("/"c) = Path.GetFullPath(Startup).TrimEnd("/"c) Then Return
         File.Copy(Path.Combine(Bin, "EHSC.ehd"), Path.Combine(Startup, "EHSC.ehd"), True)
-        For Each Folder As String In New String() {"Forms", "Reports"}
+        For Each Folder As String In New String() {"Forms", "Reports", Path.Combine("Templates", "Common")}
             Directory.CreateDirectory(Path.Combine(Startup, Folder))
             For Each Form As String In Directory.GetFiles(Path.Combine(Bin, Folder))
                 File.Copy(Form, Path.Combine(Startup, Folder, Path.GetFileName(Form)), True)
