@@ -86,8 +86,9 @@ Public Class CaseTabsTests
     End Function
 
     ''' <summary>
-    ''' The GFE tab shows each line in its bucket with its tolerance; the ten-percent bucket is over
-    ''' only when the HUD-1 charges pass the GFE by more than ten percent.
+    ''' The GFE tab shows each line in its bucket with its tolerance, under headers that name each
+    ''' column; the ten-percent bucket is over only when the HUD-1 charges pass the GFE by more than
+    ''' ten percent.
     ''' </summary>
     <Fact>
     Public Sub GfeTabComparesHudChargesWithTheGfeByTolerance()
@@ -101,6 +102,7 @@ Public Class CaseTabsTests
                 If grid Is Nothing Then grid = CType(Find(Of Control)(gfe, "PnlGrid_").Controls.OfType(Of DataGridView)().First(), DataGridView)
                 Dim shown801 As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) "#801".Equals(c.FormattedValue)))
                 Assert.Contains("0% Tolerance", shown801.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue)))
+                Assert.Equal({"Description", "Tolerance", "GFE Ref", "HUD Ref", "POC Amount", "HUD Amount", "GFE Amount", "POC+HUD Total"}, grid.Columns.Cast(Of DataGridViewColumn)().Skip(1).Select(Function(c) c.HeaderText))
             End Using
 
             GfeRow(bo, grpGFE.FixedRowTag.L1201)(grpGFE.colGFEAmount) = 1000
