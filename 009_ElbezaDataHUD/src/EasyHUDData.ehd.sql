@@ -48,6 +48,9 @@ CREATE TABLE Contact (
     Notes ntext,
     CONSTRAINT Contacts_Category FOREIGN KEY (CategoryID) REFERENCES Category (CategoryID)
 );
+-- Two contact categories to start with: a contact is saved only in a category.
+INSERT INTO Category (CategoryID, Description) VALUES ('c3d4e5f6-0001-4000-8000-000000000001', 'Lenders');
+INSERT INTO Category (CategoryID, Description) VALUES ('c3d4e5f6-0002-4000-8000-000000000002', 'Title Companies');
 
 CREATE TABLE CaseLog (
     CaseLogID uniqueidentifier NOT NULL PRIMARY KEY,

@@ -109,7 +109,7 @@ Public Class HudCaseDatabaseTests
         Dim ex As Exception = Assert.Throws(Of Exception)(Sub() categories.Update())
         Assert.Contains("One or more Contact", ex.Message)
         Assert.Equal(DataRowState.Unchanged, cat.RowState)
-        Assert.Equal(1, provider.GetCategoryView().DataTable.Rows.Count)
+        Assert.Equal(3, provider.GetCategoryView().DataTable.Rows.Count)
     End Sub
 
     <Fact>
@@ -145,11 +145,11 @@ Public Class HudCaseDatabaseTests
         mine.Update()
 
         Dim theirs As Category = provider.GetCategoryBO()
-        theirs.DataTable.Rows(0)("Description") = "Land surveyors"
+        theirs.DataTable.Rows.Find(cat("CategoryID"))("Description") = "Land surveyors"
         theirs.Update()
         cat("Description") = "Appraisers"
         Assert.Throws(Of DBConcurrencyException)(Sub() mine.Update())
-        Assert.Equal("Land surveyors", provider.GetCategoryView().DataTable.Rows(0)("Description"))
+        Assert.Equal("Land surveyors", provider.GetCategoryView().GetCategoryDescription(cat("CategoryID").ToString()))
     End Sub
 
     <Fact>

@@ -61,6 +61,27 @@ Public Class PartyContactsTests
             Assert.Equal("Ann Owner", Dialogs.Find(Of Control)(screen, "txtSellerNAme1").Text)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A new user's case database ships two contact categories, so a contact can be saved in one at
+    ''' once: Tools, Case Management lists them under Contact.
+    ''' </summary>
+    <Fact>
+    Public Sub NewUserDatabaseListsTwoContactCategoriesInCaseManagement()
+        Provider()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
+            Dim listed As String() = Nothing
+            Dim read As Action(Of Form) =
+                Sub(f)
+                    listed = Dialogs.AllControls(f).OfType(Of TreeView)().First().Nodes(1).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+                    f.Close()
+                End Sub
+            Using answers As New Dialogs(read)
+                ClickMenu("Case Management")
+            End Using
+            Assert.Equal({"Lenders", "Title Companies"}, listed)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>

@@ -31,9 +31,6 @@ Public Class CaseManagementTests
     Public Sub TreeListsCaseTypesCategoriesAndTaskListsOrSaysTheDatabaseIsMissing()
         Using t As New HudTestCase, answers As New Dialogs
             RegisterProvider()
-            Dim category = t.Provider.GetCategoryBO()
-            category.DataTable.Rows.Add(Guid.NewGuid(), "Lenders")
-            category.Update()
 
             Dim frm As New frmCaseManagement
             frm.Show()
@@ -42,7 +39,7 @@ Public Class CaseManagementTests
             Dim tv As TreeView = All(frm).OfType(Of TreeView)().First()
             Assert.Equal({"Case Log", "Contact", "Purchase Task List", "Refinance Task List"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             Assert.Equal({"Purchase", "Refinance"}, tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-            Assert.Equal({"Lenders"}, tv.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+            Assert.Equal({"Lenders", "Title Companies"}, tv.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             frm.Close()
 
             Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
@@ -69,7 +66,7 @@ Public Class CaseManagementTests
             Dim categories As BO.Category = t.Provider.GetCategoryBO()
             Dim edit As New EditCategory(categories)
             edit.Show()
-            All(edit).OfType(Of TextBox)().First().Text = "Lenders"
+            All(edit).OfType(Of TextBox)().First().Text = "Surveyors"
             Click(edit, "Add")
             Assert.True(edit.CallerNeedRefresh)
             Dim lenders As Guid = CType(t.Provider.GetCategoryBO().DataTable.Rows(0)("CategoryID"), Guid)
@@ -111,7 +108,7 @@ Public Class CaseManagementTests
             answers.Enqueue("Yes")
             Click(edit, "Delete")
             Assert.Contains("One or more Contact exist(s) for this Category", answers.Text)
-            Assert.Equal(1, t.Provider.GetCategoryBO().DataTable.Rows.Count)
+            Assert.Equal(3, t.Provider.GetCategoryBO().DataTable.Rows.Count)
             edit.Close()
         End Using
     End Sub
