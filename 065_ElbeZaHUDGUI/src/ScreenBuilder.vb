@@ -72,6 +72,19 @@ Friend Module ScreenBuilder
             If Page.Text.Length = 0 Then Page.Text = Page.Name
             Page.Name = CStr(PagesAndNames(I + 1))
             Page.AutoScroll = True
+            ' Mono shows a scrolled page again at its top, its scroll range laid out from the scrolled
+            ' place (the vertical bar was lost): a page hidden keeps its place and goes to its top, and
+            ' shown again lays out there and goes back to its place.
+            Dim Kept As Point = Point.Empty
+            AddHandler Page.VisibleChanged, Sub(sender, e)
+                                                If Not Page.Visible Then
+                                                    Kept = New Point(-Page.AutoScrollPosition.X, -Page.AutoScrollPosition.Y)
+                                                    Page.AutoScrollPosition = Point.Empty
+                                                Else
+                                                    Page.PerformLayout()
+                                                    Page.AutoScrollPosition = Kept
+                                                End If
+                                            End Sub
             Tabs.TabPages.Add(Page)
         Next
         Tabs.Dock = DockStyle.Fill
@@ -79,7 +92,9 @@ Friend Module ScreenBuilder
 
     ''' <summary>
     ''' Lays the section and party group boxes and their controls out on the pages: sections below
-    ''' FirstPage2Line on Page1 (after the party groups), the others on Page2.
+    ''' FirstPage2Line on Page1 (after the party groups), the others on Page2. A row's caption is its
+    ''' line number and a section's its number, never a control's name; the designer's LabelNNN
+    ''' labels (their texts are lost) name no line.
     ''' </summary>
     Friend Sub LayoutSections(ByVal Screen As Control, ByVal Page1 As Control, ByVal Page2 As Control, ByVal FirstPage2Line As Integer)
         Dim Groups As New SortedDictionary(Of String, GroupBox)(StringComparer.OrdinalIgnoreCase)
@@ -89,7 +104,7 @@ Friend Module ScreenBuilder
             If Item Is Nothing OrElse Item.Parent IsNot Nothing OrElse TypeOf Item Is TabControl OrElse TypeOf Item Is TabPage Then Continue For
             If TypeOf Item Is GroupBox AndAlso Item.Name.StartsWith("grp", StringComparison.OrdinalIgnoreCase) Then
                 Groups(Item.Name) = CType(Item, GroupBox)
-            ElseIf Not (TypeOf Item Is Label AndAlso Not LineNumber.IsMatch(Item.Name)) AndAlso Not (TypeOf Item Is Panel) Then
+            ElseIf Not (TypeOf Item Is Label AndAlso (Not LineNumber.IsMatch(Item.Name) OrElse Item.Name.StartsWith("Label"))) AndAlso Not (TypeOf Item Is Panel) Then
                 Loose.Add(Item)
             End If
         Next
@@ -118,7 +133,7 @@ Friend Module ScreenBuilder
             Dim OnPage2 As Boolean = GroupOrder(Group.Name) >= FirstPage2Line
             Dim Page As Control = If(OnPage2, Page2, Page1)
             If Page Is Nothing Then Continue For
-            If Group.Text.Length = 0 Then Group.Text = Group.Name.Substring(3).TrimEnd("_"c)
+            If Group.Text.Length = 0 Then Group.Text = LineNumber.Match(Group.Name).Value
             Dim Width As Integer = 300, Y As Integer = 20
             If Rows.ContainsKey(Group) Then
                 For Each Line As KeyValuePair(Of Integer, List(Of Control)) In Rows(Group)
@@ -128,9 +143,6 @@ Friend Module ScreenBuilder
                         If Line.Key <> 0 AndAlso X = 8 Then
                             Group.Controls.Add(New Label With {.Text = CStr(Line.Key) & ".", .Location = New Point(X, Y + 3), .Width = 40})
                             X += 44
-                        ElseIf Line.Key = 0 Then
-                            Group.Controls.Add(New Label With {.Text = Caption(Item.Name), .Location = New Point(X, Y + 3), .Width = 110})
-                            X += 114
                         End If
                         Item.Location = New Point(X, Y)
                         Item.Width = ItemWidth(Item)

@@ -51,6 +51,32 @@ Public Class ProgramTests
         Assert.Equal(Constants.HudTabs.Page1.ToString(), Tabs.SelectedTab.Name)
     End Sub
 
+    ''' <summary>
+    ''' HUD-1 page 2 scrolled to its end keeps its place and its vertical scroll bar after a tab switch;
+    ''' the captions of the pages' rows and sections are line numbers or the code's texts, never a
+    ''' control's name (the party rows showed "SellerNAme1", "GroupBox2", "hj").
+    ''' </summary>
+    <Fact>
+    Public Sub Page2KeepsItsScrollPlaceAfterATabSwitchAndNoCaptionIsAControlName()
+        NewPurchase()
+        ClickMenu("mnuPage2")
+        Dim Pages As TabControl = Dialogs.AllControls(Page()).OfType(Of TabControl)().First()
+        Dim Page2 As TabPage = Pages.SelectedTab
+        Page2.AutoScrollPosition = New Point(0, 5000)
+        Dim Place As Point = Page2.AutoScrollPosition
+        ' A user's clicks, the window's messages handled between them.
+        For Each Key As String In {"mnuPage1", "mnuPage2"}
+            ClickMenu(Key)
+            Application.DoEvents()
+        Next
+        Assert.True(Page2.VerticalScroll.Visible)
+        Assert.True(Place.Y < 0)
+        Assert.Equal(Place, Page2.AutoScrollPosition)
+        Dim Names As String() = Dialogs.AllControls(Page()).Select(Function(c) c.Name).ToArray()
+        Dim Captions As String() = Dialogs.AllControls(Pages.TabPages(0)).Concat(Dialogs.AllControls(Page2)).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is GroupBox).Select(Function(c) c.Text).ToArray()
+        Assert.Empty(Captions.Where(Function(t) t.Length > 0 AndAlso Not IsNumeric(t) AndAlso Names.Any(Function(n) n.EndsWith(t))))
+    End Sub
+
     <Fact>
     Public Sub ActivateIsRefusedAndTheInstallStaysDemo()
         Provider()
