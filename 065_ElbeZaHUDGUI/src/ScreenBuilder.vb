@@ -63,13 +63,14 @@ Friend Module ScreenBuilder
     End Sub
 
     ''' <summary>
-    ''' Puts the pages on the tab control, named as the screen's code looks them up.
+    ''' Puts the pages on the tab control, named as the screen's code looks them up; a page without
+    ''' a text is captioned in words from its declared name (tbReleaseTrack: Release Track).
     ''' </summary>
     Friend Sub AddPages(ByVal Tabs As TabControl, ByVal ParamArray PagesAndNames() As Object)
         For I As Integer = 0 To PagesAndNames.Length - 2 Step 2
             Dim Page As TabPage = CType(PagesAndNames(I), TabPage)
             If Page Is Nothing Then Continue For
-            If Page.Text.Length = 0 Then Page.Text = Page.Name
+            If Page.Text.Length = 0 Then Page.Text = Regex.Replace(Caption(Page.Name), "(?<=[a-z])(?=[A-Z0-9])|(?<=[A-Z])(?=[A-Z][a-z])", " ")
             Page.Name = CStr(PagesAndNames(I + 1))
             Page.AutoScroll = True
             ' Mono shows a scrolled page again at its top, its scroll range laid out from the scrolled

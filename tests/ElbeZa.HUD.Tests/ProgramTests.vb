@@ -75,6 +75,7 @@ Public Class ProgramTests
         Dim Names As String() = Dialogs.AllControls(Page()).Select(Function(c) c.Name).ToArray()
         Dim Captions As String() = Dialogs.AllControls(Pages.TabPages(0)).Concat(Dialogs.AllControls(Page2)).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is GroupBox).Select(Function(c) c.Text).ToArray()
         Assert.Empty(Captions.Where(Function(t) t.Length > 0 AndAlso Not IsNumeric(t) AndAlso Names.Any(Function(n) n.EndsWith(t))))
+        Assert.Equal({"HUD Page 1", "HUD Page 2", "GFE", "Ledger", "1099s", "Release Track", "Case Info", "Tasks Docs", "Docs"}, Pages.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
     End Sub
 
     <Fact>
