@@ -17,7 +17,12 @@ for t in bin/*.Tests.dll; do
   # single-instance lock files live in the temp folder (lower case: MONO_IOMAP folds path case).
   i=$((i + 1)); profile="/tmp/elbezatests$$-$i"; rm -rf "$profile"; mkdir -p "$profile"
   # The results file decides: a process that hangs on its way out after the last test is ended.
-  HOME="$profile" TMPDIR="$profile" timeout -k 10 900 mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  # Mono itself (libgdiplus) now and then dies natively and writes no results: such a run is tried once more.
+  for try in 1 2; do
+    [ -f "bin/$(basename "$t" .dll).xml" ] && break
+    rm -rf "$profile"; mkdir -p "$profile"
+    HOME="$profile" TMPDIR="$profile" timeout -k 10 900 mono "$runner" "$t" -parallel none -noshadow -xml "bin/$(basename "$t" .dll).xml" || true
+  done
 done
 python3 - <<'PY'
 import glob, os, sys, xml.etree.ElementTree as E
