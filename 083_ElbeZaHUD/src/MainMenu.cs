@@ -103,7 +103,8 @@ namespace ElbeZa.HUD
 
 		private void strip_ItemClicked(object sender, ToolStripItemClickedEventArgs e)
 		{
-			Raise(e.ClickedItem.Name);
+			// A split button raises its key from its button part only; its arrow opens the entries.
+			if (!(e.ClickedItem is ToolStripSplitButton)) Raise(e.ClickedItem.Name);
 		}
 
 		private ToolStripMenuItem NewEntry(string key, string displayText, string imgId)
@@ -164,7 +165,7 @@ namespace ElbeZa.HUD
 			parent.DropDownItems.Add(item);
 			if (addToolbarItem) AddButton(key, displayText.Replace("&", ""), imgId, displayText.Replace("&", ""));
 			// The entries of a popup menu with a toolbar button open from that button too.
-			ToolStripDropDownButton popup = toolStrip_.Items[parentKey] as ToolStripDropDownButton;
+			ToolStripDropDownItem popup = toolStrip_.Items[parentKey] as ToolStripDropDownItem;
 			if (popup != null)
 			{
 				ToolStripMenuItem copy = NewEntry(key, displayText, imgId);
@@ -181,16 +182,17 @@ namespace ElbeZa.HUD
 		}
 
 		/// <summary>
-		/// A popup menu; addToolbarItem also gives it a drop-down button at toolbarIndex of the
-		/// main toolbar, which offers the same entries.
+		/// A popup menu; addToolbarItem also gives it a split button at toolbarIndex of the main
+		/// toolbar: its button part raises the key, its arrow offers the same entries.
 		/// </summary>
 		public bool AddPopupSubMenu(string parentKey, string key, string displayText, string imgId, bool addToolbarItem, int toolbarIndex)
 		{
 			AddPopupSubMenu(parentKey, key, displayText, imgId);
 			if (addToolbarItem)
 			{
-				ToolStripDropDownButton button = new ToolStripDropDownButton(displayText.Replace("&", ""), Registrar.Instance().GetImage(imgId));
+				ToolStripSplitButton button = new ToolStripSplitButton(displayText.Replace("&", ""), Registrar.Instance().GetImage(imgId));
 				button.Name = key;
+				button.ButtonClick += delegate { Raise(key); };
 				button.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText;
 				toolStrip_.Items.Insert(Math.Min(toolbarIndex, toolStrip_.Items.Count), button);
 			}

@@ -95,4 +95,20 @@ Public Class ProgramTests
         Assert.Equal("John Smith", Provider().CaseManager.PurchaseBO.Borrower.Name1)
     End Sub
 
+    <Fact>
+    Public Sub ToolbarNewAsksToSaveOnceFromAnEntryOfItsArrowAndOnceFromItsButton()
+        NewPurchase().Borrower.Name1 = "John Smith"
+        Dim NewButton As ToolStripDropDownItem = Shell().Controls.OfType(Of ToolStrip)().First(Function(t) t.Name = "MainToolbar").Items("NewCase")
+        Using Answers As New Dialogs("Cancel", "Cancel")
+            ' The mouse on the arrow raises the toolbar's ItemClicked; the entry then asks.
+            Dialogs.ClickItem(NewButton)
+            NewButton.DropDownItems("NewPurchase").PerformClick()
+            Assert.Equal(1, Answers.Seen.Count)
+            DirectCast(NewButton, ToolStripSplitButton).PerformButtonClick()
+            Assert.Equal(2, Answers.Seen.Count)
+            Assert.All(Answers.Seen, Sub(s) Assert.Contains("Do you want to save changes?", s))
+        End Using
+        Assert.Equal("John Smith", Provider().CaseManager.PurchaseBO.Borrower.Name1)
+    End Sub
+
 End Class
