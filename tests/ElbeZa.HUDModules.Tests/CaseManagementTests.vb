@@ -203,6 +203,13 @@ Public Class CaseManagementTests
             Dim log As BO.CaseLog = t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All)
             log.AddEdit(Path.Combine(t.Folder, "Smith.hud"), Constants.CaseType.HUD, "John Smith", "", "Ann Seller", "", "me", "F-1", "", "", "", "Newark", "NJ", "")
             log.AddEdit(Path.Combine(t.Folder, "Jones.ref"), Constants.CaseType.REF, "Bob Jones", "", "", "", "me", "F-2", "", "", "", "Trenton", "NJ", "")
+            Dim smith As Guid = t.Provider.GetCaseLogID(Path.Combine(t.Folder, "Smith.hud"))
+            Dim tasks As BO.CaseLogTaskList = t.Provider.GetCaseLogTaskListBO(smith)
+            Dim task As DataRow = tasks.DataTable.NewRow()
+            task("CaseLogID") = smith
+            task("Description") = "Order title search"
+            tasks.DataTable.Rows.Add(task)
+            tasks.Update()
 
             Dim host As New Form
             Dim grid As New CaseLogGrid
@@ -238,6 +245,13 @@ Public Class CaseManagementTests
             Dialogs.ClickItem(strip.Items("Print"))
             Assert.Contains("John Smith", report.Single())
             Assert.Contains("Trenton", report.Single())
+            ' Smith's tasks print under its case log's buyer and file number.
+            cases.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("BuyerName1").Value) = "John Smith").Activate()
+            answers.Enqueue(S1099JobTests.ReadPreview(report))
+            Dialogs.ClickItem(All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Print") AndAlso Not s.Items.ContainsKey("Find")).Items("Print"))
+            Assert.Contains("Order title search", report(1))
+            Assert.Contains("John Smith", report(1))
+            Assert.Contains("F-1", report(1))
 
             answers.Enqueue("Yes")
             Dialogs.ClickItem(strip.Items("Remove"))
