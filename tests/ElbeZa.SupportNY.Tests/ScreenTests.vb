@@ -131,6 +131,18 @@ Public Class ScreenTests
         Assert.Same(Data.CaseManager.FinancesIncome.SalaryOrWage.GetDataView.Table, CType(Grid.Rows(0).ListObject, DataRowView).Row.Table)
     End Sub
 
+    ''' <summary>Case Info > Children: each grid shows only its own relationship's children.</summary>
+    <Fact>
+    Public Sub ChildrenGrids_ShowOnlyTheirRelationshipsChildren()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Manager.ChildrenBO.AddNew(ChildParty.ThisParty)
+        Manager.ChildrenBO.AddNew(ChildParty.OtherParty)
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucChildren(ChildParty.ThisParty)
+        Shown(Page)
+        Page.RefreshControl()
+        Assert.Equal(1, Page.Controls.OfType(Of UltraGrid).First.Rows.Count)
+    End Sub
+
     ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>
     <Fact>
     Public Sub AmountTickedTBD_ShowsUnknown()

@@ -44,7 +44,11 @@ Namespace Controls
         Public Sub RefreshControl()
             moDataProvider_ = DirectCast(Registrar.Instance.GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
             CaseManager_ = moDataProvider_.CaseManager
-            Binder_.DataSource = GetDataView()
+            ' The binder takes the view's filter: Mono's BindingSource puts its own Filter on the
+            ' view it is given.
+            Dim oView As DataView = GetDataView()
+            Binder_.Filter = oView.RowFilter
+            Binder_.DataSource = oView
             Grid_.DataSource = Binder_
         End Sub
 
