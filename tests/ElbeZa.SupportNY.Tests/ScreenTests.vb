@@ -143,6 +143,18 @@ Public Class ScreenTests
         Assert.Equal(1, Page.Controls.OfType(Of UltraGrid).First.Rows.Count)
     End Sub
 
+    ''' <summary>Child Support tab: the number of children and its text follow a change made on Basic Info.</summary>
+    <Fact>
+    Public Sub ChildSupportTab_FollowsTheNumberOfChildrenSetOnBasicInfo()
+        Dim ws As SpousalWS = CaseFixture.Worksheet(Provider().CaseManager, 3, 60000, 30000)
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucChildSupport(ws)
+        Shown(Page)
+        Page.RefreshControl()
+        ws.NumOfChildren.Amount = 1
+        Assert.Equal("1", Page.Controls.Find("lblNumOfChildren_", True)(0).Text)
+        Assert.Equal("1", Page.Controls.Find("uneNumOfChildren", True)(0).Text)
+    End Sub
+
     ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>
     <Fact>
     Public Sub AmountTickedTBD_ShowsUnknown()

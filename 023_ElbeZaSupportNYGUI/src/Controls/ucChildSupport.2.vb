@@ -494,10 +494,12 @@ Namespace Controls
         ''' <summary>
         ''' The business object asks for the sheet to be redrawn, so all child support bindings are
         ''' rebuilt. This also refreshes lblExcessIncome_, which is set as plain text and is not
-        ''' data-bound.
+        ''' data-bound. The number of children, bound once, is read again (Mono's binding does not
+        ''' read it when Basic Info changes it).
         ''' </summary>
         Private Sub ChildSupportBO__CSSheetNeedRefresh() Handles ChildSupportBO_.CSSheetNeedRefresh
             MapCSControls()
+            lblNumOfChildren_.DataBindings(0).ReadValue() : uneNumOfChildren.DataBindings(0).ReadValue()
         End Sub
 
         ''' <summary>
