@@ -245,17 +245,22 @@ Public Module Common
         Other = 3
     End Enum
 
+    ''' <summary>
+    ''' Children of this relationship (Mine, 1 like the husband's PlaintiffIs) and of the other
+    ''' relationship (Other, 2 like the wife's): the Children page, the file reader and the
+    ''' SupportNYlite import name them by the aliases below.
+    ''' </summary>
     Public Enum ChildParty
         Mine = 1
-        NonMaj = 2
-        Other = 3
+        NonMaj = 3
+        Other = 2
         Atty = 4
-        ThisParty = 5
-        OtherParty = 6
-        Husband = 7
-        Wife = 8
-        Joint = 9
-        Current = 10
+        ThisParty = Mine
+        OtherParty = Other
+        Husband = Mine
+        Wife = Other
+        Joint = Other
+        Current = Mine
     End Enum
 
     Public Enum ChildResidesWith

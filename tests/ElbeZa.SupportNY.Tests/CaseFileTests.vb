@@ -46,6 +46,25 @@ Public Class CaseFileTests
         File.Delete(FileName)
     End Sub
 
+    ''' <summary>A child of each relationship, added as the Children page adds them, comes back in its own grid and prints.</summary>
+    <Fact>
+    Public Sub SaveAndOpen_BringsEachChildBackToItsRelationship()
+        Dim FileName As String = TempFile(".cis")
+        Dim Saved As CaseManager = NewCase()
+        Saved.ChildrenBO.AddNew(ChildParty.ThisParty)("FName") = "Kim"
+        Saved.ChildrenBO.AddNew(ChildParty.OtherParty)("FName") = "Lee"
+        Saved.SaveFile(FileName)
+        Saved.CreateNew()
+
+        Dim Opened As CaseManager = NewCase()
+        Opened.LoadFile(FileName)
+        Assert.Equal("Kim", Opened.ChildrenBO.GetDataView(ChildParty.ThisParty)(0)("FName"))
+        Assert.Equal("Lee", Opened.ChildrenBO.GetDataView(ChildParty.OtherParty)(0)("FName"))
+        Assert.Equal("Kim", Opened.PrintBO.GetFieldData("CaseChildren..HChildrenName"))
+        Opened.CreateNew()
+        File.Delete(FileName)
+    End Sub
+
     <Fact>
     Public Sub OpeningAFileThatIsNoCase_FailsAndLeavesABlankCase()
         Dim FileName As String = TempFile(".cis")

@@ -21,6 +21,15 @@ Public Class PrintAndMenuTests
         Assert.DoesNotContain("Time Log", Text)
     End Sub
 
+    ''' <summary>Children's health insurance by the wife, who is the plaintiff: the plaintiff's box is ticked.</summary>
+    <Fact>
+    Public Sub InsuranceByTheWifeAsPlaintiff_TicksThePlaintiffBox()
+        Dim Manager As CaseManager = NewCase()
+        Manager.GeneralInfoBO.PlaintiffIs = PlaintiffIs.Wife
+        Manager.ChildrenBO.InsProvidedBy = ChildInsProvidedBy.Wife
+        Assert.Equal("True", Manager.PrintBO.GetFieldData("CaseChildren..chkIP_PL"))
+    End Sub
+
     <Fact>
     Public Sub MainMenu_EntriesAndToolbarRaiseTheirKeys_RecentFilesListed()
         Dim Menu As New ElbeZa.SupportNY.MainMenu
