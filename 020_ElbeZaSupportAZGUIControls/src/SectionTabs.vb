@@ -102,10 +102,17 @@ Public Class ucFieldsPage
         Add(Caption, cbo, "SelectedValue", DataSource, Member)
     End Sub
 
-    ''' <summary>A grid of rows (children) with a caption above it.</summary>
-    Public Sub Grid(ByVal Caption As String, ByVal Rows As DataView)
+    ''' <summary>
+    ''' A grid of a party's children with a caption above it; their keys are not shown. The
+    ''' business object makes every new row: Add makes one by CaseChildren.AddNew with that party.
+    ''' </summary>
+    Public Sub Grid(ByVal Caption As String, ByVal Children As CaseChildren, ByVal Party As ChildParty)
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
-        Dim grd As New DataGridView With {.DataSource = Rows, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
+        Dim btnAdd As New Button With {.Text = "Add", .Location = New Point(637, 6 + Row_ * 26), .Size = New Size(75, 24)}
+        AddHandler btnAdd.Click, Sub() Children.AddNew(Party)
+        Controls.Add(btnAdd)
+        Dim grd As New DataGridView With {.DataSource = Children.GetDataView(Party), .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
+        AddHandler grd.DataBindingComplete, Sub() If grd.Columns.Contains("ChildID") Then grd.Columns("ChildID").Visible = False : grd.Columns("PartyID").Visible = False
         Controls.Add(grd)
         Row_ += 8
     End Sub
@@ -183,8 +190,8 @@ Public Class CaseInfoTabs
     End Sub
 
     Private Shared Sub Children(ByVal p As ucFieldsPage, ByVal m As CaseManager)
-        p.Grid("Children of this relationship", m.ChildrenBO.GetDataView(ChildParty.Husand))
-        p.Grid("Children of other relationships", m.ChildrenBO.GetDataView(ChildParty.Wife))
+        p.Grid("Children of this relationship", m.ChildrenBO, ChildParty.Husand)
+        p.Grid("Children of other relationships", m.ChildrenBO, ChildParty.Wife)
         p.Field("Notes", m.ChildrenBO, "Notes")
     End Sub
 

@@ -294,6 +294,18 @@ Public Class AppTests
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Assert.Contains("Misc Values", App.Texts(App.Form))
     End Sub
+    <Fact>
+    Public Sub CaseInfoChildren_AddMakesAChildOfThatGrid_KeysNotShown()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        AllControls(Page).OfType(Of Button).Last(Function(b) b.Text = "Add").PerformClick()
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        Assert.Equal(1, App.Manager.ChildrenBO.GetDataView(ChildParty.Wife).Count)
+        Assert.Equal(1, Grid.Rows.Count)
+        Assert.DoesNotContain(Grid.Columns.Cast(Of DataGridViewColumn), Function(c) c.Visible AndAlso c.Name.EndsWith("ID"))
+    End Sub
+
     ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
     Private Function Tabs(ByVal Caption As String) As TabControl
         Return AllControls(App.Form).OfType(Of TabControl).First(Function(t) t.Visible AndAlso t.TabPages.Cast(Of TabPage).Any(Function(p) p.Text = Caption))
