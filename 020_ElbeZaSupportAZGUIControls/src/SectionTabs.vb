@@ -93,13 +93,13 @@ Public Class ucFieldsPage
         b.ReadValue()
     End Sub
 
-    ''' <summary>A caption and a drop-down list of a pick list (ID, Description) bound to DataSource.Member.</summary>
-    Public Sub Choice(ByVal Caption As String, ByVal DataSource As Object, ByVal Member As String, ByVal List As DataTable)
+    ''' <summary>A caption and a drop-down list of a pick list (ID, Description) bound to DataSource.Member, by ID or (Prop "Text") by name.</summary>
+    Public Sub Choice(ByVal Caption As String, ByVal DataSource As Object, ByVal Member As String, ByVal List As DataTable, Optional ByVal Prop As String = "SelectedValue")
         Dim cbo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
         cbo.DisplayMember = List.Columns(1).ColumnName
         cbo.ValueMember = List.Columns(0).ColumnName
         cbo.DataSource = List
-        Add(Caption, cbo, "SelectedValue", DataSource, Member)
+        Add(Caption, cbo, Prop, DataSource, Member)
     End Sub
 
     ''' <summary>
@@ -147,7 +147,7 @@ Public Class CaseInfoTabs
         p.Field("Case Name / File No.", G, "InternalFileNoOrCaseName")
         p.Field("Case No.", G, "CaseNo")
         p.Field("ATLAS No.", G, "ATLASNo")
-        p.Choice("County", G, "County", DataProvider.GetCountyList)
+        p.Choice("County", G, "County", DataProvider.GetCountyList, "Text")
         p.DateField("Date Prepared", G, "PreparedDate")
         p.Choice("Attorney For", G, "AttorneyFor", DataProvider.GetAttorneyForList)
         p.Choice("Petitioner Is", G, "PetitionerIs", DataProvider.GetPetitioner_IsList)

@@ -295,6 +295,18 @@ Public Class AppTests
         Assert.Contains("Misc Values", App.Texts(App.Form))
     End Sub
     <Fact>
+    Public Sub CaseInfoGeneral_CountyIsStoredAndShownByName()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        App.Manager.GeneralInfoBO.County = "Maricopa"
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim County As ComboBox = AllControls(Tabs("General").TabPages(0)).OfType(Of ComboBox).First()
+        Assert.Equal("Maricopa", County.Text)
+        County.SelectedIndex = County.FindStringExact("Coconino")
+        County.DataBindings(0).WriteValue()
+        Assert.Equal("Coconino", App.Manager.GeneralInfoBO.County)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_AddMakesAChildOfThatGrid_KeysNotShown()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Dim Page As TabPage = Tabs("Children").TabPages("Children")
