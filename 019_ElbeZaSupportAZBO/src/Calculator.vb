@@ -305,10 +305,20 @@ End Class
 ''' Holds one per-period amount. Each change raises CalcTotal so the owner can recompute its total.
 ''' </summary>
 Public Class SupportAZNumericAmount
+    Implements INotifyPropertyChanged
 
     Friend Event CalcTotal As EventHandler
 
     Friend Event AmountChanged As EventHandler
+
+    ''' <summary>
+    ''' Raised for Amount with each AmountChanged (not while loading), so a screen bound to the
+    ''' amount can read it again.
+    ''' </summary>
+    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    Private Sub Me_AmountChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.AmountChanged
+        RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Amount"))
+    End Sub
 
     Friend Delegate Sub BeforeValueChangedEventHandler(ByRef NewVal As Object, ByRef Cancel As Boolean)
     Friend Event BeforeValueChanged As BeforeValueChangedEventHandler

@@ -463,6 +463,20 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub MainWorksheetChildCounts_FollowTheWorksheet()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 5000, 3000, 0)
+        Using Host As New Form
+            Dim Main As New MainWorksheet(ws)
+            Host.Controls.Add(Main)
+            Host.Show()
+            Main.IsControlActive = True
+            ws.BasicInfo.ChildThisGuidelines.Amount = 7
+            ws.BasicInfo.ChildThisGuidelinesOver12.Amount = 2
+            Assert.Equal(New String() {"7", "2", "2"}, New String() {"uneNumOfChildInThisGuidlines", "uneNumOfChildInOver12", "uneNumOfChildrenOver12"}.Select(Function(n) Main.Controls.Find(n, True)(0).Text).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChildCareDialog_TaxCreditOnAndOff()
         Dim ws As Worksheet = Worksheet(App.Manager, 1, 4000, 3000, 100)
         ws.Wife.ChildCare.ChildCareCost.Amount = 300
