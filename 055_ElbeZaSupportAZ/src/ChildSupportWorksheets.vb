@@ -307,10 +307,11 @@ Public Class ChildSupportWorksheets : Inherits ElbeZa.Plugin
     End Sub
 
     ''' <summary>
-    ''' Keeps the caption amount in step with the default worksheet.
+    ''' Keeps the caption amount in step with the default worksheet while this page is on show
+    ''' (StartPlugin sets it when the page is shown again), so it is never put over another page.
     ''' </summary>
     Private Sub Manager__OnDefaultWSSupportOrderChanged() Handles Manager_.OnDefaultWSSupportOrderChanged
-        setParentText()
+        If GetWidget().Visible Then setParentText()
     End Sub
 
 #End Region

@@ -295,6 +295,21 @@ Public Class AppTests
         Assert.Contains("Misc Values", App.Texts(App.Form))
     End Sub
     <Fact>
+    Public Sub PageOnShow_PickedOnItsTab_ShowsTheOpenedCase_UnderItsOwnCaption()
+        Dim FileName As String = CaseFile("shown.cis", "S-1")
+        App.MenuItem("ElbeZa.SupportAZ.ChildSupportWorksheets").PerformClick()
+        Dim Pages = AllControls(App.Form).OfType(Of Infragistics.Win.UltraWinTabControl.UltraTabControl).First(Function(t) t.Tabs.Exists("ElbeZa.SupportAZ.CaseInfo"))
+        Pages.SelectedTab = Pages.Tabs("ElbeZa.SupportAZ.CaseInfo")
+        Dim Recent As Infragistics.Win.UltraWinToolbars.ListTool = DirectCast(App.MenuItem("RecentFiles"), Infragistics.Win.UltraWinToolbars.ListTool)
+        Recent.ListToolItems.Add(FileName, FileName)
+        Using New DialogCatcher(DialogResult.No)
+            Recent.DropDownItems(FileName).PerformClick()
+        End Using
+        Assert.Contains("S-1", App.Texts(Tabs("General")))
+        Assert.DoesNotContain(App.Texts(App.Form), Function(t) t.Contains("(Support Pay By"))
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoGeneral_CountyIsStoredAndShownByName()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         App.Manager.GeneralInfoBO.County = "Maricopa"
