@@ -708,11 +708,11 @@ Public Class WSCommon
         End If
 
         If ParentBO_.Husband.GuidLineSupportAmt > ParentBO_.Wife.GuidLineSupportAmt Then
-            LabelText = (CustodialParent.Mother).ToString
+            LabelText = (CustodialParent.Father).ToString
             Label11Text = LabelText
             PreliminarySupportObligor = PreliminarySupportObligor.Father
         ElseIf ParentBO_.Wife.GuidLineSupportAmt > ParentBO_.Husband.GuidLineSupportAmt Then
-            LabelText = (CustodialParent.Father).ToString
+            LabelText = (CustodialParent.Mother).ToString
             Label11Text = LabelText
             PreliminarySupportObligor = PreliminarySupportObligor.Mother
         Else

@@ -66,6 +66,16 @@ Public Class WorksheetRuleTests
     End Sub
 
     <Fact>
+    Public Sub Line11_NamesTheObligorItSets()
+        Dim ws As Worksheet = Worksheet(NewCase(), 2, 6000, 2000)
+        Assert.Equal(PreliminarySupportObligor.Father, ws.WSCommon.PreliminarySupportObligor)
+        Assert.Equal("Father", ws.WSCommon.Label11Text)
+        ws.Husband.NumOfOverNights = 300
+        Assert.Equal(PreliminarySupportObligor.Mother, ws.WSCommon.PreliminarySupportObligor)
+        Assert.Equal("Mother", ws.WSCommon.Label11Text)
+    End Sub
+
+    <Fact>
     Public Sub ReserveTest_LimitsTheOrderToIncomeAboveTheReserve()
         Dim Manager As CaseManager = NewCase()
         Dim ws As Worksheet = Worksheet(Manager, 4, 1200, 9000, 0)
