@@ -294,6 +294,45 @@ Public Class AppTests
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Assert.Contains("Misc Values", App.Texts(App.Form))
     End Sub
+    <Fact>
+    Public Sub PageOnShow_PickedOnItsTab_ShowsTheOpenedCase_UnderItsOwnCaption()
+        Dim FileName As String = CaseFile("shown.cis", "S-1")
+        App.MenuItem("ElbeZa.SupportAZ.ChildSupportWorksheets").PerformClick()
+        Dim Pages = AllControls(App.Form).OfType(Of Infragistics.Win.UltraWinTabControl.UltraTabControl).First(Function(t) t.Tabs.Exists("ElbeZa.SupportAZ.CaseInfo"))
+        Pages.SelectedTab = Pages.Tabs("ElbeZa.SupportAZ.CaseInfo")
+        Dim Recent As Infragistics.Win.UltraWinToolbars.ListTool = DirectCast(App.MenuItem("RecentFiles"), Infragistics.Win.UltraWinToolbars.ListTool)
+        Recent.ListToolItems.Add(FileName, FileName)
+        Using New DialogCatcher(DialogResult.No)
+            Recent.DropDownItems(FileName).PerformClick()
+        End Using
+        Assert.Contains("S-1", App.Texts(Tabs("General")))
+        Assert.DoesNotContain(App.Texts(App.Form), Function(t) t.Contains("(Support Pay By"))
+    End Sub
+
+    <Fact>
+    Public Sub CaseInfoGeneral_CountyIsStoredAndShownByName()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        App.Manager.GeneralInfoBO.County = "Maricopa"
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim County As ComboBox = AllControls(Tabs("General").TabPages(0)).OfType(Of ComboBox).First()
+        Assert.Equal("Maricopa", County.Text)
+        County.SelectedIndex = County.FindStringExact("Coconino")
+        County.DataBindings(0).WriteValue()
+        Assert.Equal("Coconino", App.Manager.GeneralInfoBO.County)
+    End Sub
+
+    <Fact>
+    Public Sub CaseInfoChildren_AddMakesAChildOfThatGrid_KeysNotShown()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        AllControls(Page).OfType(Of Button).Last(Function(b) b.Text = "Add").PerformClick()
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        Assert.Equal(1, App.Manager.ChildrenBO.GetDataView(ChildParty.Wife).Count)
+        Assert.Equal(1, Grid.Rows.Count)
+        Assert.DoesNotContain(Grid.Columns.Cast(Of DataGridViewColumn), Function(c) c.Visible AndAlso c.Name.EndsWith("ID"))
+    End Sub
+
     ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
     Private Function Tabs(ByVal Caption As String) As TabControl
         Return AllControls(App.Form).OfType(Of TabControl).First(Function(t) t.Visible AndAlso t.TabPages.Cast(Of TabPage).Any(Function(p) p.Text = Caption))
@@ -435,6 +474,20 @@ Public Class AppTests
             DirectCast(Main.Controls.Find("chkTableB", True)(0), CheckBox).Checked = True
             Assert.True(ws.WSCommon.PTTableBFlag)
             Assert.False(TableA.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainWorksheetChildCounts_FollowTheWorksheet()
+        Dim ws As Worksheet = Worksheet(App.Manager, 2, 5000, 3000, 0)
+        Using Host As New Form
+            Dim Main As New MainWorksheet(ws)
+            Host.Controls.Add(Main)
+            Host.Show()
+            Main.IsControlActive = True
+            ws.BasicInfo.ChildThisGuidelines.Amount = 7
+            ws.BasicInfo.ChildThisGuidelinesOver12.Amount = 2
+            Assert.Equal(New String() {"7", "2", "2"}, New String() {"uneNumOfChildInThisGuidlines", "uneNumOfChildInOver12", "uneNumOfChildrenOver12"}.Select(Function(n) Main.Controls.Find(n, True)(0).Text).ToArray)
         End Using
     End Sub
 
