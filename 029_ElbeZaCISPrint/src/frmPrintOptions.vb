@@ -491,10 +491,12 @@ Public Class frmPrintOptions
 
   ''' <summary>
   ''' Shows the CIS pages flags again after a tick in their group. The ticked box's binding writes
-  ''' its flag only after this handler, so it is written first.
+  ''' its flag only after this handler, so it is written first. A box whose binding is still being
+  ''' added (ticked by its remembered flag) has nothing to write and shows the flags already.
   ''' </summary>
   Private Sub RefreshCISPagesGroup(ByVal sender As Object)
 
+    If DirectCast(sender, CheckBox).DataBindings("Checked") Is Nothing Then Exit Sub
     DirectCast(sender, CheckBox).DataBindings("Checked").WriteValue()
     MapCISPagesControls()
 

@@ -23,10 +23,16 @@ namespace TXTextControl
             set { int p = tx_.SelectionStart; tx_.ReplaceRange(p, tx_.SelectionLength, value ?? "", null); tx_.Select(p + (value ?? "").Length, 0); }
         }
         private Font Current => tx_.SelectionFont ?? tx_.Font;
+        /// <summary>A font the machine lacks (the check boxes' Wingdings 2) keeps the text's family: in its place GDI+
+        /// gives the generic sans-serif, whose font units Mono's RichTextBox mixes with the line's, drawing it over the next.</summary>
         public string FontName
         {
             get => Current.Name;
-            set => tx_.SelectionFont = new Font(value, Current.Size, Current.Style);
+            set
+            {
+                var f = new Font(value, Current.Size, Current.Style);
+                tx_.SelectionFont = f.FontFamily.Equals(FontFamily.GenericSansSerif) && !f.Name.Equals(value, StringComparison.OrdinalIgnoreCase) ? new Font(Current.FontFamily, Current.Size, Current.Style) : f;
+            }
         }
         /// <summary>In twips (1/20 point), as the callers give it (165 = 8.25 pt).</summary>
         public int FontSize

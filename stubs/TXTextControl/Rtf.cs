@@ -173,7 +173,8 @@ namespace TXTextControl
                 if (end == start) break;
                 var id = new Regex(@"\{\\\*\\txtableid (\d+)\}\s*$").Match(rtf.Substring(0, start));
                 string key = "T" + n++;
-                doc.Spans[key] = new Table { ID = id.Success ? int.Parse(id.Groups[1].Value) : 0 };
+                var cellx = Regex.Matches(rtf.Substring(start, row.Match(rtf, start).Index - start), @"\\cellx(\d+)").Cast<Match>();
+                doc.Spans[key] = new Table { ID = id.Success ? int.Parse(id.Groups[1].Value) : 0, CellX = cellx.Select(x => int.Parse(x.Groups[1].Value)).ToArray() };
                 if (id.Success) start = id.Index;
                 rtf = rtf.Substring(0, start) + "~[" + key + "~" + sb + "~]" + key + "~" + rtf.Substring(end);
             }

@@ -11,6 +11,8 @@ namespace TXTextControl
         internal readonly Dictionary<long, TableCellFormat> Formats = new Dictionary<long, TableCellFormat>();
         internal Table() { Rows = new TableRowCollection(this); Columns = new TableColumnCollection(this); Cells = new TableCellCollection(this); }
         public int ID { get; set; }
+        /// <summary>Right edges of the first row's cells in twips (the RTF's \cellx); empty for a table made here.</summary>
+        internal int[] CellX = new int[0];
         public TableRowCollection Rows { get; }
         public TableColumnCollection Columns { get; }
         public TableCellCollection Cells { get; }

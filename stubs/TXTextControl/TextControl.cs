@@ -361,14 +361,19 @@ namespace TXTextControl
             var pages = new List<List<string>> { new List<string>() };
             float lh = Font.GetHeight(g);
             int perPage = Math.Max(1, (int)((area.Height - 2 * lh) / lh));
-            foreach (string para in base.Text.Replace("\t", "    ").Split('\n'))
+            int at = 0;
+            foreach (string line in base.Text.Split('\n'))
             {
+                // A table row is one line whose cells start at their columns, a blank cell too.
+                var table = Spans.OfType<Table>().FirstOrDefault(t => t.Pos <= at && at < t.End);
+                string para = table == null ? line.Replace("\t", "    ") : line + "\0" + string.Join(" ", table.CellX);
+                at += line.Length + 1;
                 if (para.StartsWith("\f")) pages.Add(new List<string>());
                 string rest = para.TrimStart('\f');
                 do
                 {
                     int n = rest.Length;
-                    while (n > 1 && g.MeasureString(rest.Substring(0, n), Font).Width > area.Width)
+                    while (n > 1 && table == null && g.MeasureString(rest.Substring(0, n), Font).Width > area.Width)
                     {
                         int sp = rest.LastIndexOf(' ', n - 1, n - 1);
                         n = sp > 0 ? sp : n - 1;
@@ -381,6 +386,15 @@ namespace TXTextControl
             return pages;
         }
 
+        /// <summary>A laid-out line's pieces and where each starts: a table row's cells (marked by Layout) at their
+        /// columns, the table's cell edges (\cellx) scaled to the width, else even; other lines whole.</summary>
+        internal static IEnumerable<Tuple<string, float>> Pieces(string line, float left, float width)
+        {
+            string[] parts = line.Split('\0'), cells = parts[0].Split('\t');
+            int[] x = parts.Length > 1 ? parts[1].Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries).Select(int.Parse).ToArray() : new int[0];
+            return cells.Select((c, i) => Tuple.Create(c, left + width * (i == 0 ? 0 : x.Length == cells.Length ? x[i - 1] / (float)x[x.Length - 1] : i / (float)cells.Length)));
+        }
+
         internal void DrawPage(Graphics g, RectangleF area, List<string> lines, int page, int count)
         {
             float lh = Font.GetHeight(g);
@@ -388,7 +402,7 @@ namespace TXTextControl
             string foot = HeadersAndFooters.TextFor(page == 1 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, page, count);
             if (head.Length > 0) g.DrawString(head, Font, Brushes.Black, area.Left, area.Top - lh);
             float y = area.Top + lh;
-            foreach (var l in lines) { g.DrawString(l, Font, Brushes.Black, area.Left, y); y += lh; }
+            foreach (var l in lines) { foreach (var p in Pieces(l, area.Left, area.Width)) g.DrawString(p.Item1, Font, Brushes.Black, p.Item2, y); y += lh; }
             if (foot.Length > 0) g.DrawString(foot, Font, Brushes.Black, area.Left, area.Bottom);
         }
 

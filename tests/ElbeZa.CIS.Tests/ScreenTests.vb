@@ -105,4 +105,14 @@ Public Class ScreenTests
         PrintBO.CISPages = False
     End Sub
 
+    <Fact>
+    Public Sub PrintOptionsOpenAgainWithTheRememberedTick()
+        Dim PrintBO As ElbeZa.CIS.BO.Print = CISProgram.Provider().CaseManager.PrintBO
+        PrintBO.CISPages = True
+        Using Options As New ElbeZa.CIS.Print.frmPrintOptions
+            Assert.True(Dialogs.Find(Of CheckBox)(Options, "chkCISMainPages").Checked)
+        End Using
+        PrintBO.CISPages = False
+    End Sub
+
 End Class

@@ -79,6 +79,9 @@ Public Class ucChildren
 
         I = ToolStripGrid_.Items.Add(MenuRemove, Registrar.Instance().GetImage("imgDeleteSmall"))
         I.Name = MenuRemove
+        ' Mono leaves an item that comes back from the overflow (Remove, at the control's first
+        ' width) drawn where the overflow had it, over Add; kept off the overflow it is placed anew.
+        I.Overflow = ToolStripItemOverflow.Never
 
         'add toolstrip to the controls collection
         MyBase.Controls.Add(ToolStripGrid_)
