@@ -71,4 +71,21 @@ Public Class PrintTests
         Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
+    <Fact>
+    Public Sub CheckBoxesKeepTheFontOfTheirLine()
+        Dim cm As CaseManager = NewCase()
+        cm.PrintBO.CISPages = True
+        CISProgram.Provider()
+        Dim Merged As New ElbeZa.CIS.Print.ucTextControl(cm, cm.PrintBO)
+        Using Shown As New ElbeZa.CIS.Print.frmTextControl(Merged, cm)
+            Shown.Show()
+            Dim Tx As TXTextControl.TextControl = Dialogs.AllControls(Merged).OfType(Of TXTextControl.TextControl)().Single()
+            Dim Line As Integer = Tx.Text.IndexOf("Agreement between")
+            Tx.Select(Line, 1)
+            Dim LineFont As String = Tx.SelectionFont.Name
+            Tx.Select(Tx.Text.IndexOf(ChrW(163), Line), 1)
+            Assert.Equal(LineFont, Tx.SelectionFont.Name)
+        End Using
+    End Sub
+
 End Class

@@ -57,6 +57,16 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub ChildrenToolbarShowsAddAndRemoveApart()
+        CISProgram.Provider()
+        Using List As New Controls.ucChildren(ChildParty.ThisParty)
+            List.Width = 758
+            Dim Items As ToolStripItemCollection = List.Controls.OfType(Of ToolStrip)().Single().Items
+            Assert.False(Items("Add").Bounds.IntersectsWith(Items("Remove").Bounds), Items("Remove").Bounds.ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LifeInsuranceFaceAmountIsTypedInItsBox()
         Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
         Using Dialog As New frmLifeInsurance(New LifeInsuranceDetail)
