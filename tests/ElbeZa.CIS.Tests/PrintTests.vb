@@ -72,6 +72,29 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub TaxAllocationFiguresPrintUnderTheirHeadings()
+        Dim cm As CaseManager = NewCase()
+        cm.PrintBO.IncomeTaxAllocation = True
+        CISProgram.Provider()
+        Dim Pdf As String = Path.Combine(Path.GetTempPath(), "cis-ta-" & Guid.NewGuid().ToString("N") & ".pdf")
+        Dim Merged As New ElbeZa.CIS.Print.ucTextControl(cm, cm.PrintBO)
+        Using Shown As New ElbeZa.CIS.Print.frmTextControl(Merged, cm)
+            Shown.Show()
+            Merged.SaveAsPDF(Pdf)
+        End Using
+        ' Where each text of page 1 starts: its moves (Td) add up within a text block.
+        Dim X As Double, Starts As New List(Of Integer)
+        For Each Op As PdfSharp.Pdf.Content.Objects.COperator In PdfSharp.Pdf.Content.ContentReader.ReadContent(PdfSharp.Pdf.IO.PdfReader.Open(Pdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).Pages(0)).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)()
+            If Op.OpCode.Name = "BT" Then X = 0
+            If Op.OpCode.Name = "Td" Then X += Val(Op.Operands(0).ToString())
+            If Op.OpCode.Name = "Tj" Then Starts.Add(CInt(X))
+        Next
+        ' The page's text is 432 points wide from 72; the columns Yours, Spouse and Joint begin at the
+        ' template's cell edges 5200, 6900 and 8600 of 10300.
+        Assert.Equal({72, 290, 361, 433}, Starts.Distinct().OrderBy(Function(s) s))
+    End Sub
+
+    <Fact>
     Public Sub CheckBoxesKeepTheFontOfTheirLine()
         Dim cm As CaseManager = NewCase()
         cm.PrintBO.CISPages = True
