@@ -387,12 +387,19 @@ namespace TXTextControl
         }
 
         /// <summary>A laid-out line's pieces and where each starts: a table row's cells (marked by Layout) at their
-        /// columns, the table's cell edges (\cellx) scaled to the width, else even; other lines whole.</summary>
-        internal static IEnumerable<Tuple<string, float>> Pieces(string line, float left, float width)
+        /// columns, the table's cell edges (\cellx) scaled to the width, else even, a cell wider than its column
+        /// pushing the next on; other lines whole.</summary>
+        internal static IEnumerable<Tuple<string, float>> Pieces(string line, float left, float width, Func<string, float> measure)
         {
             string[] parts = line.Split('\0'), cells = parts[0].Split('\t');
             int[] x = parts.Length > 1 ? parts[1].Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries).Select(int.Parse).ToArray() : new int[0];
-            return cells.Select((c, i) => Tuple.Create(c, left + width * (i == 0 ? 0 : x.Length == cells.Length ? x[i - 1] / (float)x[x.Length - 1] : i / (float)cells.Length)));
+            float at = left;
+            for (int i = 0; i < cells.Length; i++)
+            {
+                at = Math.Max(at, left + width * (i == 0 ? 0 : x.Length == cells.Length ? x[i - 1] / (float)x[x.Length - 1] : i / (float)cells.Length));
+                yield return Tuple.Create(cells[i], at);
+                at += measure(cells[i] + "n");
+            }
         }
 
         internal void DrawPage(Graphics g, RectangleF area, List<string> lines, int page, int count)
@@ -402,7 +409,7 @@ namespace TXTextControl
             string foot = HeadersAndFooters.TextFor(page == 1 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, page, count);
             if (head.Length > 0) g.DrawString(head, Font, Brushes.Black, area.Left, area.Top - lh);
             float y = area.Top + lh;
-            foreach (var l in lines) { foreach (var p in Pieces(l, area.Left, area.Width)) g.DrawString(p.Item1, Font, Brushes.Black, p.Item2, y); y += lh; }
+            foreach (var l in lines) { foreach (var p in Pieces(l, area.Left, area.Width, t => g.MeasureString(t, Font).Width)) g.DrawString(p.Item1, Font, Brushes.Black, p.Item2, y); y += lh; }
             if (foot.Length > 0) g.DrawString(foot, Font, Brushes.Black, area.Left, area.Bottom);
         }
 
