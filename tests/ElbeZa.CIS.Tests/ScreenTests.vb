@@ -57,6 +57,16 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub ChildrenToolbarShowsAddAndRemoveApart()
+        CISProgram.Provider()
+        Using List As New Controls.ucChildren(ChildParty.ThisParty)
+            List.Width = 758
+            Dim Items As ToolStripItemCollection = List.Controls.OfType(Of ToolStrip)().Single().Items
+            Assert.False(Items("Add").Bounds.IntersectsWith(Items("Remove").Bounds), Items("Remove").Bounds.ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LifeInsuranceFaceAmountIsTypedInItsBox()
         Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
         Using Dialog As New frmLifeInsurance(New LifeInsuranceDetail)
@@ -101,6 +111,16 @@ Public Class ScreenTests
             Box("chkCISMainPages").Checked = True
             Assert.Equal({False, True}, {Box("chkHE").Checked, Box("chkCISMainPages").Checked})
             Assert.Equal({False, True}, {PrintBO.HE, PrintBO.CISPages})
+        End Using
+        PrintBO.CISPages = False
+    End Sub
+
+    <Fact>
+    Public Sub PrintOptionsOpenAgainWithTheRememberedTick()
+        Dim PrintBO As ElbeZa.CIS.BO.Print = CISProgram.Provider().CaseManager.PrintBO
+        PrintBO.CISPages = True
+        Using Options As New ElbeZa.CIS.Print.frmPrintOptions
+            Assert.True(Dialogs.Find(Of CheckBox)(Options, "chkCISMainPages").Checked)
         End Using
         PrintBO.CISPages = False
     End Sub
