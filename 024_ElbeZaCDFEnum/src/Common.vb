@@ -115,7 +115,7 @@ Public Class CDFEnum
         Receiver = 2
         Recipient = Receiver
         Client01 = Payor
-        NONEJERSEY = Payor
+        NONEJERSEY = Receiver
     End Enum
 
     Public Enum AssetLiability

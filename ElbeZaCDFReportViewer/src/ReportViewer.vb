@@ -131,8 +131,8 @@ Public Class ReportViewer
                 Dim Col As DataColumn = Table.Columns(i)
                 Fields.AppendFormat("<Field Name=""F{0}""><DataField>{1}</DataField></Field>", i, SecurityElement.Escape(Col.ColumnName))
                 Columns.AppendFormat("<TableColumn><Width>{0}in</Width></TableColumn>", Width.ToString(Globalization.CultureInfo.InvariantCulture))
-                Header.Append(Cell(Name & "H" & i, Col.ColumnName, "<FontWeight>Bold</FontWeight>"))
                 Dim Numeric As Boolean = Col.DataType Is GetType(Double) OrElse Col.DataType Is GetType(Decimal) OrElse Col.DataType Is GetType(Single)
+                Header.Append(Cell(Name & "H" & i, Col.ColumnName, "<FontWeight>Bold</FontWeight>" & If(Numeric, "<TextAlign>Right</TextAlign>", "")))
                 Detail.Append(Cell(Name & "D" & i, "=Fields!F" & i & ".Value", If(Numeric, "<Format>#,##0.##</Format><TextAlign>Right</TextAlign>", "")))
             Next
             DataSets.AppendFormat("<DataSet Name=""{0}""><Fields>{1}</Fields></DataSet>", Name, Fields)

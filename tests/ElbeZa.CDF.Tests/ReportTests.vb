@@ -137,6 +137,30 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub TradeOff_RowAgreesWithTheScenarioReport_FiguresUnderTheirHeaders()
+        Dim Manager As CaseManager = CaseWithChildren()
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim TradeOff As New ucAlimonyChildSupportTradeoffParamGrid
+        Grid.RefreshControl()
+        TradeOff.RefreshControl()
+        Dim Alimony As DataRow = Manager.AlimonyChildPaymentBO.GetRow(CDFEnum.AliCSPaymentParamType.AlimonyParam)
+        Alimony("PaymentFrequencyID") = CDFEnum.PaymentFrequency.Yearly
+        Alimony("Case1") = 20000
+        Manager.AlimonyChildTradeoffBO.AlimonyPayFrequencyID = CDFEnum.PaymentFrequency.Yearly
+        Manager.AlimonyChildTradeoffBO.AlimonyAmt = 20000
+        Click(Grid, "TSCalcSC")
+        Click(TradeOff, "btnAutoCalcCS")
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.AlimonyChildPayCaseReport(Grid.ChildSupportData, Grid.AlimonyData, CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim Net As DataRow = ReportTables(Viewer)(1).Select("ID = 5")(0)
+        Viewer.AliCSTradeoffReport(TradeOff.ChildSupportData, TradeOff.AlimonyData, 1, True, 20000, 20000)
+        Dim Row As DataRow = ReportTables(Viewer)(1).Rows(0)
+        Assert.Equal({Grid.ChildSupportData.Value(0), Net("PayorValue1"), Net("ReceiverValue1")}, {Row("ChildSupport"), Row("PayorDisposable"), Row("ReceiverDisposable")})
+        Dim Layout As String = IO.File.ReadAllText(Viewer.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer).Single.LocalReport.ReportPath)
+        Assert.Contains("<Value>PayorDisposable</Value><Style><FontWeight>Bold</FontWeight><TextAlign>Right</TextAlign>", Layout)
+    End Sub
+
+    <Fact>
     Public Sub ChildSupport_NoChildrenOrOverTheTable()
         Dim Manager As CaseManager = NewCase()
         Dim Warn As String = ""

@@ -193,7 +193,7 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
             Me.Validate()
             If Item45.Length > 0 Then Saved = New Object() {Item45(0)("PayorValue"), Item45(0)("ReceiverValue")}
             With moDataProvider_.CaseManager().AlimonyChildTradeoffBO()
-                .ChildSupportAmt = moDataProvider_.CaseManager.ChildSupportCalculatorBO.GetChildSupportAmount(.AlimonyPayFrequencyID, .AlimonyAmt, AlimonyData.PayingParty, Warn)
+                .ChildSupportAmt = moDataProvider_.CaseManager.ChildSupportCalculatorBO.GetChildSupportAmount(.AlimonyPayFrequencyID, .AlimonyAmt, PartyType.Payor, Warn)
                 .ChildSupportPayFrequencyID = PaymentFrequency.Yearly
             End With
         Catch ex As Exception
