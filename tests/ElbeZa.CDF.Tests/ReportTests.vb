@@ -161,6 +161,21 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub AutoCalculate_FailsWithoutChildren_CaseStaysUnchanged()
+        Dim Manager As CaseManager = NewCase()
+        Dim Grid As New ucAlimonyChildSupportPayParamGrid(CDFEnum.AliVsCSReport.A_CS_PaySummary)
+        Dim TradeOff As New ucAlimonyChildSupportTradeoffParamGrid
+        Grid.RefreshControl()
+        TradeOff.RefreshControl()
+        Using Answers As New MessageAnswers(DialogResult.OK, DialogResult.OK)
+            Click(Grid, "TSCalcSC")
+            Click(TradeOff, "btnAutoCalcCS")
+            Assert.Equal(2, Answers.Shown.Count)
+        End Using
+        Assert.False(Manager.IsDirty)
+    End Sub
+
+    <Fact>
     Public Sub ChildSupport_NoChildrenOrOverTheTable()
         Dim Manager As CaseManager = NewCase()
         Dim Warn As String = ""

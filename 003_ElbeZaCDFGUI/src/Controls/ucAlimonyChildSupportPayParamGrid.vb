@@ -149,6 +149,7 @@ Namespace Controls
             Dim Warn As String = ""
             Dim Item45() As DataRow = moDataProvider_.CaseManager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(BO.DataItems.DataItem.AlimonyPaidPriorMarriage))
             Dim Saved() As Object = Nothing
+            Dim Dirty As Boolean = moDataProvider_.CaseManager.IsDirty
             Try
                 grd_AliCSPayParam_.PerformAction(UltraGridAction.ExitEditMode)
                 If Item45.Length > 0 Then Saved = New Object() {Item45(0)("PayorValue"), Item45(0)("ReceiverValue")}
@@ -164,6 +165,7 @@ Namespace Controls
                 For i As Integer = 0 To 4
                     Row("Case" & (i + 1).ToString) = CS.Value(i)
                 Next
+                Dirty = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
@@ -171,6 +173,7 @@ Namespace Controls
                     Item45(0)("PayorValue") = Saved(0)
                     Item45(0)("ReceiverValue") = Saved(1)
                 End If
+                moDataProvider_.CaseManager.MarkDirty = Dirty
             End Try
             If Warn.Length > 0 Then MessageBox.Show(Warn, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Sub

@@ -189,6 +189,7 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
         Dim Warn As String = ""
         Dim Item45() As DataRow = moDataProvider_.CaseManager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(DataItems.DataItem.AlimonyPaidPriorMarriage))
         Dim Saved() As Object = Nothing
+        Dim Dirty As Boolean = moDataProvider_.CaseManager.IsDirty
         Try
             Me.Validate()
             If Item45.Length > 0 Then Saved = New Object() {Item45(0)("PayorValue"), Item45(0)("ReceiverValue")}
@@ -196,6 +197,7 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
                 .ChildSupportAmt = moDataProvider_.CaseManager.ChildSupportCalculatorBO.GetChildSupportAmount(.AlimonyPayFrequencyID, .AlimonyAmt, PartyType.Payor, Warn)
                 .ChildSupportPayFrequencyID = PaymentFrequency.Yearly
             End With
+            Dirty = True
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
@@ -203,6 +205,7 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
                 Item45(0)("PayorValue") = Saved(0)
                 Item45(0)("ReceiverValue") = Saved(1)
             End If
+            moDataProvider_.CaseManager.MarkDirty = Dirty
         End Try
         AliCSTradeoffControlParamDataBinder_.ResetBindings(False)
         If Warn.Length > 0 Then MessageBox.Show(Warn, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
