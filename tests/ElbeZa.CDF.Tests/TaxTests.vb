@@ -127,6 +127,16 @@ Public Class TaxTests
     End Sub
 
     <Fact>
+    Public Sub AMT_TopGridShowsTheAGILineUnderItsColumns()
+        SetItem(NewCase(), CDFEnum.DataItem.SalariesWagesTips, 50000, 20000)
+        Dim Top As New ElbeZa.CDF.GUI.Controls.ucAMTTopSummary
+        Top.RefreshControl()
+        Dim Grid As DataGridView = Top.Controls.OfType(Of DataGridView).Single
+        Assert.NotEqual(IntPtr.Zero, Grid.Handle)
+        Assert.Equal({"Adjusted Gross Income: |50,000|20,000| "}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)))))
+    End Sub
+
+    <Fact>
     Public Sub DisposableIncome_IsGrossIncomeLessAllTaxes_NonTaxableIncomeCounts()
         Dim Manager As CaseManager = NewCase()
         SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 50000, 0)
