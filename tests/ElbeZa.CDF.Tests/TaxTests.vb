@@ -53,6 +53,23 @@ Public Class TaxTests
         Assert.Equal(0, Manager.NumChildrenBelow12)
     End Sub
 
+    <Fact>
+    Public Sub CaseInformation_ClickedCountBoxTakesTheFocusAfterAnotherPage()
+        NewCase()
+        Dim Plugin As ElbeZa.Plugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.CDF.AlimonyVsCS")
+        Dim Nav As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Plugin.GetType.GetProperty("ExpBarNav_", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Plugin, Nothing), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+        Nav.Groups("Main").Items("2").Checked = True
+        ' The clicked navigation button has the focus when the page change rebuilds it away.
+        Nav.Controls.OfType(Of CheckBox).First(Function(b) b.Text = "Case Information").Focus()
+        Nav.Groups("Main").Items("1").Checked = True
+        Dim Box As Control = ElbeZa.Registrar.Instance().Shell.ContainerForm.Controls.Find("mskNumChildrenBelow12", True)(0)
+        Dim WndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each Msg As Integer In {&H201, &H202}
+            WndProc.Invoke(Box, {Message.Create(Box.Handle, Msg, New IntPtr(If(Msg = &H201, 1, 0)), IntPtr.Zero)})
+        Next
+        Assert.True(Box.Focused)
+    End Sub
+
     ''' <summary>Types into a box as the user does (the click that enters it selects its text).</summary>
     Private Shared Sub TypeInto(ByVal Box As MaskedTextBox, ByVal Keys As String)
         Box.SelectAll()

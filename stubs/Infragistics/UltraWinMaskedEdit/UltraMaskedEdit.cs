@@ -125,6 +125,9 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// <summary>The click that enters the box selects its text (Mono puts the caret where it clicked, past the
         /// entries, where nothing can be typed).</summary>
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); clicked_ = MouseButtons != MouseButtons.None; }
+        /// <summary>A click takes the focus, as Mono's TextBox does itself (its MaskedTextBox only asks the container,
+        /// which gives none while the form has lost the focus, e.g. to a navigation button that was rebuilt).</summary>
+        protected override void OnMouseDown(MouseEventArgs e) { if (!Focused) Focus(); base.OnMouseDown(e); }
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
 
         static MaskFormat ToFormat(MaskMode mode)
