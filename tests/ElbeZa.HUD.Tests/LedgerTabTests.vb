@@ -104,6 +104,34 @@ Public Class LedgerTabTests
         Assert.Equal(Saved, Entries())
     End Sub
 
+    ''' <summary>
+    ''' A deposit saved without an amount is refused; the Amount box then clicked takes the keys
+    ''' typed (they go to the box that has the focus), and Save &amp; Close keeps the amount.
+    ''' </summary>
+    <Fact>
+    Public Sub AmountClickedAndTypedAfterTheBlankAmountMessageIsKept()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Dim Send As Action(Of Control, Integer, Integer) = Sub(c, Msg, WParam) GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, Msg, New IntPtr(WParam), New IntPtr(&H50005))})
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Dialogs.Find(Of RadioButton)(f, "optDeposit").Checked = True
+                                                             Fill("City Water", "")(f)
+                                                             Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H201, 1)
+                                                             Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H202, 0)
+                                                             For Each Key As Char In "125"
+                                                                 For Each Focused As Control In Dialogs.AllControls(f).Where(Function(c) c.Focused)
+                                                                     Send(Focused, &H102, AscW(Key))
+                                                                 Next
+                                                             Next
+                                                             Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()
+                                                             If f.Visible Then Dialogs.Find(Of Button)(f, "btnCancel").PerformClick()
+                                                         End Sub))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+            Assert.Equal("Invalid: Transaction amount can not be blank.", Answers.Seen(1))
+        End Using
+        Assert.Equal(125.0, Bo.LedgerBO.Transactions.TotalDepositsAmount)
+    End Sub
+
     Private Shared Function Pick(ByVal Ledger As Control) As ToolStrip
         Dialogs.Find(Of Button)(Ledger, "btnSelectAll").PerformClick()
         Return Strip(Ledger)

@@ -127,6 +127,10 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); clicked_ = MouseButtons != MouseButtons.None; }
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
 
+        /// <summary>A click takes the focus, as a text box's does (Mono's masked box does not while its window is without
+        /// it, e.g. after a message box, and the keys then typed went nowhere).</summary>
+        protected override void OnMouseDown(MouseEventArgs e) { Focus(); base.OnMouseDown(e); }
+
         static MaskFormat ToFormat(MaskMode mode)
         {
             switch (mode)
