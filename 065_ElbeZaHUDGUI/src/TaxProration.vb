@@ -162,10 +162,11 @@ Public Class TaxProration
 
     ''' <summary>
     ''' An entry left writes its bindings, as the HUD-1 pages' pickers do (Mono writes a picker's
-    ''' Checked binding only on CheckedChanged, which a picker lacks). The boxes the business object
-    ''' derives from the entries then show its values again: nothing tells their bindings of a change.
+    ''' Checked binding only on CheckedChanged, which a picker lacks), a picker also once it has lost
+    ''' the focus (Mono's picker takes a part typed only then, after Validated). The boxes the business
+    ''' object derives from the entries then show its values again: nothing tells their bindings of a change.
     ''' </summary>
-    Private Sub Entry_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles dtpStDt_.Validated, dtpCloseDt_.Validated, cboTaxPeriod.Validated, uceTaxDays.Validated, uceDueTaxAmt.Validated, uceSellerAmt.Validated, chkInclude_.Validated
+    Private Sub Entry_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles dtpStDt_.Validated, dtpCloseDt_.Validated, cboTaxPeriod.Validated, uceTaxDays.Validated, uceDueTaxAmt.Validated, uceSellerAmt.Validated, chkInclude_.Validated, dtpStDt_.LostFocus, dtpCloseDt_.LostFocus
         ScreenBuilder.WriteBindings(sender, e)
         For Each Derived As Binding In New Control() {dtpStDt_, uceTaxDays, uceSellerRespoDays, uceDiemAmt, uceUnderOverAmt, lblUnderOverPaid}.SelectMany(Function(c) c.DataBindings.Cast(Of Binding)())
             Derived.ReadValue()

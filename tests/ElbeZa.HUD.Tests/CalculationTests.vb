@@ -124,4 +124,30 @@ Public Class CalculationTests
         Assert.Equal({"$2,490.00", "Seller Owes 349 days"}, {Dialogs.Find(Of Control)(Page(), "uce210Amt").Text, Dialogs.Find(Of Control)(Page(), "txt219Desc").Text})
     End Sub
 
+    ''' <summary>
+    ''' A start date typed (its month, 7) and left at once is kept and counted: from 7/1 to a 12/15
+    ''' closing the seller has 168 days, also once the next box is left.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxProrationStartDateTypedAndLeftIsKeptAndCounted()
+        NewPurchase()
+        Dim Kept As New List(Of String)
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Dim Tab As Control = Dialogs.AllControls(f).OfType(Of GUI.TaxProration)().First()
+                                                             Dim Start As DateTimePicker = Dialogs.Find(Of DateTimePicker)(Tab, "dtpStDt_"), Closing As DateTimePicker = Dialogs.Find(Of DateTimePicker)(Tab, "dtpCloseDt_")
+                                                             TypedEntryTests.PickDate(Start, New Date(2026, 1, 1), Closing)
+                                                             TypedEntryTests.PickDate(Closing, New Date(2026, 12, 15), Start)
+                                                             TypedEntryTests.Send(Start, &H100, Keys.Right)
+                                                             TypedEntryTests.Type(Start, "7")
+                                                             TypedEntryTests.Type(Closing, "")
+                                                             TypedEntryTests.Type(Dialogs.Find(Of Control)(Tab, "uceDueTaxAmt"), "")
+                                                             Kept.AddRange({Start.Value.ToShortDateString(), Dialogs.Find(Of Control)(Tab, "uceSellerRespoDays").Text})
+                                                             Dialogs.Find(Of Button)(f, "btnClose").PerformClick()
+                                                         End Sub))
+            ClickMenu("mnuPage1")
+            ClickMenu("Tax Proration")
+        End Using
+        Assert.Equal({"7/1/2026", "168"}, Kept)
+    End Sub
+
 End Class

@@ -112,15 +112,14 @@ Public Class LedgerTabTests
     Public Sub AmountClickedAndTypedAfterTheBlankAmountMessageIsKept()
         Dim Bo As Purchase = NewPurchase()
         Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
-        Dim Send As Action(Of Control, Integer, Integer) = Sub(c, Msg, WParam) GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, Msg, New IntPtr(WParam), New IntPtr(&H50005))})
         Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
                                                              Dialogs.Find(Of RadioButton)(f, "optDeposit").Checked = True
                                                              Fill("City Water", "")(f)
-                                                             Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H201, 1)
-                                                             Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H202, 0)
+                                                             TypedEntryTests.Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H201, 1)
+                                                             TypedEntryTests.Send(Dialogs.Find(Of Control)(f, "mskAmt"), &H202, 0)
                                                              For Each Key As Char In "125"
                                                                  For Each Focused As Control In Dialogs.AllControls(f).Where(Function(c) c.Focused)
-                                                                     Send(Focused, &H102, AscW(Key))
+                                                                     TypedEntryTests.Send(Focused, &H102, AscW(Key))
                                                                  Next
                                                              Next
                                                              Dialogs.Find(Of Button)(f, "btnSaveClose").PerformClick()

@@ -19,6 +19,11 @@ Public Class TypedEntryTests
         Next
     End Sub
 
+    ''' <summary>A window message to the control as the message loop hands it on (a mouse message at 5,5 in it).</summary>
+    Friend Shared Sub Send(ByVal box As Control, ByVal msg As Integer, ByVal wParam As Integer)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {Message.Create(box.Handle, msg, New IntPtr(wParam), New IntPtr(&H50005))})
+    End Sub
+
     ''' <summary>
     ''' Line 801 rebinds section 800 at each keystroke (line 803 follows it): the typed digits stay
     ''' in order, and the charge reaches line 1400, line 103 and the cash of line 303.
