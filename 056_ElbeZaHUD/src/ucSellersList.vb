@@ -67,7 +67,9 @@ Public Class ucSellersList
 
         ToolStripGrid_ = New ToolStrip
         ' Mono raises the click of an item in the overflow on the overflow's drop-down only, so it
-        ' is handled there too, like a visible item.
+        ' is handled there too, like a visible item. The drop-down closes first: Mono closes it only
+        ' after the click's handlers, and not once a dialog they open has taken the mouse away.
+        AddHandler ToolStripGrid_.OverflowButton.DropDown.ItemClicked, Sub(sender, e) ToolStripGrid_.OverflowButton.HideDropDown()
         AddHandler ToolStripGrid_.OverflowButton.DropDown.ItemClicked, AddressOf ToolStripGrid__ItemClicked
         With ToolStripGrid_.Items
 

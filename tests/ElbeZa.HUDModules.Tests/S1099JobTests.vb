@@ -173,7 +173,7 @@ Public Class S1099JobTests
     End Sub
 
     <Fact>
-    Public Sub DeleteInTheToolbarOverflowRemovesTheSeller()
+    Public Sub DeleteInTheToolbarOverflowRemovesTheSellerAndClosesTheOverflow()
         WithDefaultFiler("Title Firm", Sub()
             Using t As New HudTestCase, answers As New Dialogs("Yes")
                 Dim s1099 As BO._1099s = NewCase(t, "123456789")
@@ -181,9 +181,11 @@ Public Class S1099JobTests
                 Dim tab As HUD._1099s = ShowTab(t)
                 Dim delete As ToolStripItem = Item(tab, "Delete")
                 Assert.True(delete.IsOnOverflow)
+                delete.Owner.OverflowButton.ShowDropDown()
                 Dialogs.ClickItem(delete)
                 Assert.Contains("Delete selected Seller information", answers.Text)
                 Assert.Equal(1, s1099.SellersList.Count)
+                Assert.False(delete.Owner.OverflowButton.DropDown.Visible)
                 tab.FindForm().Close()
             End Using
         End Sub)
