@@ -193,6 +193,32 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Remove deletes the task whose row header was clicked (that row highlighted) after a cell of
+    ''' another task: the row header makes its row the current one.
+    ''' </summary>
+    <Fact>
+    Public Sub MasterTaskRemoveDeletesTheTaskWhoseRowHeaderWasClicked()
+        Using t As New HudTestCase, answers As New Dialogs("Yes")
+            RegisterProvider()
+            Dim host As New Form
+            Dim tasks As New MasterTaskListGrid
+            host.Controls.Add(tasks)
+            host.Show()
+            tasks.SetGridFilter(Constants.CaseType.HUD)
+            Dim grid As Infragistics.Win.UltraWinGrid.UltraGrid = All(tasks).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First()
+            grid.ActiveRow = grid.Rows(2)
+            Dim header As Rectangle = grid.GetCellDisplayRectangle(-1, 0, False)
+            For Each Msg As Integer In {&H201, &H202}
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {Message.Create(grid.Handle, Msg, New IntPtr(If(Msg = &H201, 1, 0)), New IntPtr((header.Top + 5) << 16 Or (header.Left + 5)))})
+            Next
+            Dialogs.ClickItem(All(tasks).OfType(Of ToolStrip)().First().Items("Remove"))
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Assert.Equal({"Review contract of sale", "Schedule closing"}, t.Manager.PurchaseBO.GroupTasks.GetDataView().Cast(Of DataRowView)().Select(Function(r) CStr(r("Description"))).OrderBy(Function(d) d))
+            host.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CaseLogListsSavedFilesFindsClearsAndRemoves()
         Using t As New HudTestCase, answers As New Dialogs
