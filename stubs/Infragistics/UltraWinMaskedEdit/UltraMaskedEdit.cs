@@ -126,13 +126,10 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         /// entries, where nothing can be typed).</summary>
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); clicked_ = MouseButtons != MouseButtons.None; }
         /// <summary>A click takes the focus, as Mono's TextBox does itself (its MaskedTextBox only asks the container,
-        /// which gives none while the form has lost the focus, e.g. to a navigation button that was rebuilt).</summary>
+        /// which gives none while the form has lost the focus, e.g. to a navigation button that was rebuilt or to a
+        /// message box, and the keys then typed went nowhere).</summary>
         protected override void OnMouseDown(MouseEventArgs e) { if (!Focused) Focus(); base.OnMouseDown(e); }
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); if (clicked_ && SelectionLength == 0) SelectAll(); clicked_ = false; }
-
-        /// <summary>A click takes the focus, as a text box's does (Mono's masked box does not while its window is without
-        /// it, e.g. after a message box, and the keys then typed went nowhere).</summary>
-        protected override void OnMouseDown(MouseEventArgs e) { Focus(); base.OnMouseDown(e); }
 
         static MaskFormat ToFormat(MaskMode mode)
         {
