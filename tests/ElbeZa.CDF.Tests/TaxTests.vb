@@ -43,6 +43,15 @@ Public Class TaxTests
     End Sub
 
     <Fact>
+    Public Sub CaseInformation_TypedNcpOvernightsShowTheRestInTheCpBox()
+        Dim Manager As CaseManager = NewCase()
+        Dim Screen As Form = ElbeZa.Registrar.Instance().Shell.ContainerForm
+        TypeInto(CType(Screen.Controls.Find("mskPOverNights", True)(0), MaskedTextBox), "100")
+        Assert.Equal(265, Manager.ReceiverOverNights)
+        Assert.Equal("265", Shown(CType(Screen.Controls.Find("mskROverNights", True)(0), MaskedTextBox)))
+    End Sub
+
+    <Fact>
     Public Sub CaseInformation_ClearedChildrenCountShowsEmptyAndIsNoChildren()
         Dim Manager As CaseManager = NewCase()
         Dim Box As MaskedTextBox = CType(ElbeZa.Registrar.Instance().Shell.ContainerForm.Controls.Find("mskNumChildrenBelow12", True)(0), MaskedTextBox)

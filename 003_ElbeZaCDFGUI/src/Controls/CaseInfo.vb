@@ -590,17 +590,14 @@ Public Class CaseInfo
 
     ''' <summary>
     ''' Re-syncs the radio buttons with CaseManager_.WorkSheetType whenever an overnight count is
-    ''' edited.
+    ''' edited. The count typed is written first (this runs before its binding does), then the
+    ''' other counts and the shared button the case derives from it are read again (not the box being
+    ''' typed in): Mono's BindingSource reads no other binding again when one writes.
     ''' </summary>
-    Private Sub mskROverNights_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mskROverNights.TextChanged
-        MapWSTypeControls()
-    End Sub
-
-    Private Sub mskPOverNights_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mskPOverNights.TextChanged
-        MapWSTypeControls()
-    End Sub
-
-    Private Sub mskTotOverNights_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mskTotOverNights.TextChanged
+    Private Sub mskROverNights_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mskROverNights.TextChanged, mskPOverNights.TextChanged, mskTotOverNights.TextChanged
+        For Each Bound As Binding In New Control() {sender, mskPOverNights, mskROverNights, mskTotOverNights, optShared}.SelectMany(Function(c) c.DataBindings.Cast(Of Binding)())
+            If Bound.Control Is sender Then Bound.WriteValue() Else If Not Bound.Control.Focused Then Bound.ReadValue()
+        Next
         MapWSTypeControls()
     End Sub
 
