@@ -143,16 +143,20 @@ Public Class ScreenTests
         Assert.Equal(1, Page.Controls.OfType(Of UltraGrid).First.Rows.Count)
     End Sub
 
-    ''' <summary>Child Support tab: the number of children and its text follow a change made on Basic Info.</summary>
+    ''' <summary>Child Support tab: the number of children and its text follow a change made on Basic Info; Basic Info's box follows one made on the tab.</summary>
     <Fact>
-    Public Sub ChildSupportTab_FollowsTheNumberOfChildrenSetOnBasicInfo()
+    Public Sub NumberOfChildren_FollowsBetweenBasicInfoAndTheChildSupportTab()
         Dim ws As SpousalWS = CaseFixture.Worksheet(Provider().CaseManager, 3, 60000, 30000)
         Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucChildSupport(ws)
-        Shown(Page)
-        Page.RefreshControl()
+        Dim BasicInfo As New ElbeZa.SupportNY.GUI.Controls.ucWsCaseInfo(ws)
+        Shown(Page) : Shown(BasicInfo)
+        Page.RefreshControl() : BasicInfo.RefreshControl()
         ws.NumOfChildren.Amount = 1
         Assert.Equal("1", Page.Controls.Find("lblNumOfChildren_", True)(0).Text)
-        Assert.Equal("1", Page.Controls.Find("uneNumOfChildren", True)(0).Text)
+        Dim Box As Control = Page.Controls.Find("uneNumOfChildren", True)(0)
+        Assert.Equal("1", Box.Text)
+        Box.Text = "2" : Box.DataBindings(0).WriteValue()
+        Assert.Equal("2", BasicInfo.Controls.Find("uneNumOfChildren", True)(0).Text)
     End Sub
 
     ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>

@@ -29,6 +29,7 @@ Public Class ucWsCaseInfo
     Private WithEvents WorkSheetBO_ As BO.SpousalWS
     '///// Basic Info for the current worksheet
     Private WithEvents BasicInfoBO_ As BO.BasicInfo
+    Private WithEvents ChildSupportBO_ As BO.ChildSupport
     ''////Husband /wife  Info 
     Private WithEvents HusbandBO_ As BO.Party
     Private WithEvents WifeBO_ As BO.Party
@@ -141,6 +142,14 @@ Public Class ucWsCaseInfo
 
     End Sub
 
+    ''' <summary>
+    ''' The number of children, bound once, is read again when child support is recalculated (Mono's
+    ''' binding does not read it when the Child Support tab changes it).
+    ''' </summary>
+    Private Sub ChildSupportBO__CSSheetNeedRefresh() Handles ChildSupportBO_.CSSheetNeedRefresh
+        uneNumOfChildren.DataBindings(0).ReadValue()
+    End Sub
+
     Private Sub BasicInfoBO__DefaultChanged(ByVal value As Boolean) Handles BasicInfoBO_.DefaultWSChanged
         Try
             MapDefaultControl()
@@ -164,6 +173,7 @@ Public Class ucWsCaseInfo
         BasicInfoBO_ = WorkSheetBO_.BasicInfo
         '///Map BasicInfo Controls Controls 
         MapBasicInfoControls()
+        ChildSupportBO_ = WorkSheetBO_.ChildSupportBO
         MapDefaultControl()
         RefreshWarningGrid()
     End Sub
