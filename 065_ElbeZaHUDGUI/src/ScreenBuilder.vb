@@ -29,11 +29,13 @@ Friend Module ScreenBuilder
             Created.Name = Name
             ' The screens bind a picker's Checked to its date's Exists flag and write the date, a short
             ' date, as that binding parses. A picker has no CheckedChanged, so the binding writes when
-            ' the picker is left, as Windows Forms does on validation.
+            ' the picker is left, as Windows Forms does on validation, and again once it has lost the
+            ' focus (Mono's picker takes a part typed only then, after Validated).
             If TypeOf Created Is DateTimePicker Then
                 CType(Created, DateTimePicker).ShowCheckBox = True
                 CType(Created, DateTimePicker).Format = DateTimePickerFormat.Short
                 AddHandler Created.Validated, AddressOf WriteBindings
+                AddHandler Created.LostFocus, AddressOf WriteBindings
             End If
             Dim WithEventsProperty As PropertyInfo = Screen.GetType().GetProperty(Name, Flags)
             If WithEventsProperty IsNot Nothing AndAlso WithEventsProperty.CanWrite Then
@@ -46,11 +48,12 @@ Friend Module ScreenBuilder
 
     ''' <summary>
     ''' The designer-made case controls bind their pickers as the screens do: each picker writes its
-    ''' bindings when left.
+    ''' bindings when left (also on LostFocus, when Mono's picker takes a part typed).
     ''' </summary>
     Friend Sub WritePickersWhenLeft(ByVal Parent As Control)
         For Each Child As Control In Parent.Controls
             If TypeOf Child Is DateTimePicker Then AddHandler Child.Validated, AddressOf WriteBindings
+            If TypeOf Child Is DateTimePicker Then AddHandler Child.LostFocus, AddressOf WriteBindings
             WritePickersWhenLeft(Child)
         Next
     End Sub

@@ -80,6 +80,21 @@ Public Class TypedEntryTests
         End Using
     End Sub
 
+    ''' <summary>A month typed into line 510's date (7) and left at once is in the case, not only on screen.</summary>
+    <Fact>
+    Public Sub DateTypedOnLine510AndLeftIsKept()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider), host As New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1200, 900)}, answers As New Dialogs
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim screen = PartyContactsTests.ShowPurchaseScreen(host)
+            Dim picker As DateTimePicker = Dialogs.Find(Of DateTimePicker)(screen, "dtp510From")
+            PickDate(picker, New Date(2026, 3, 15), Dialogs.Find(Of Control)(screen, "txt510Desc"))
+            Send(picker, &H100, Keys.Right)
+            Type(picker, "7")
+            Type(Dialogs.Find(Of Control)(screen, "txt510Desc"), "")
+            Assert.Equal("7/15/2026", t.Manager.PurchaseBO.Group500.Line10.FromDate)
+        End Using
+    End Sub
+
     ''' <summary>The Case Info tab's dates (a designer-made control) are kept the same way.</summary>
     <Fact>
     Public Sub ContractDatePickedOnCaseInfoIsSaved()
