@@ -52,8 +52,7 @@ Friend Module ScreenBuilder
     ''' </summary>
     Friend Sub WritePickersWhenLeft(ByVal Parent As Control)
         For Each Child As Control In Parent.Controls
-            If TypeOf Child Is DateTimePicker Then AddHandler Child.Validated, AddressOf WriteBindings
-            If TypeOf Child Is DateTimePicker Then AddHandler Child.LostFocus, AddressOf WriteBindings
+            If TypeOf Child Is DateTimePicker Then AddHandler Child.Validated, AddressOf WriteBindings : AddHandler Child.LostFocus, AddressOf WriteBindings
             WritePickersWhenLeft(Child)
         Next
     End Sub
