@@ -159,6 +159,18 @@ Public Class ScreenTests
         Assert.Equal("2", BasicInfo.Controls.Find("uneNumOfChildren", True)(0).Text)
     End Sub
 
+    ''' <summary>Basic Info shows the names Case Info holds each time it is shown, so a Tab there keeps them.</summary>
+    <Fact>
+    Public Sub BasicInfo_ShowsThePartiesNamesCaseInfoChanged()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim BasicInfo As New ElbeZa.SupportNY.GUI.Controls.ucWsCaseInfo(Manager.SpousalWorksheets.WorksheetsList(0))
+        Shown(BasicInfo) : BasicInfo.RefreshControl()
+        Manager.WifeInfoBO.Name1 = "Ida" : Manager.HusbandInfoBO.Name2 = "Black"
+        BasicInfo.Hide() : BasicInfo.Show()
+        Assert.Equal("Ida", BasicInfo.Controls.Find("txtFirstName_M", True)(0).Text)
+        Assert.Equal("Black", BasicInfo.Controls.Find("txtLastName_F", True)(0).Text)
+    End Sub
+
     ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>
     <Fact>
     Public Sub AmountTickedTBD_ShowsUnknown()
