@@ -105,14 +105,27 @@ Public Class ucFieldsPage
     ''' <summary>
     ''' A grid of a party's children with a caption above it; their keys are not shown. The
     ''' business object makes every new row: Add makes one by CaseChildren.AddNew with that party.
+    ''' The view is sorted by birth date, so a typed date can move its row while the grid is still
+    ''' moving between cells; Mono's grid rebuilds its rows on a move and then fails. The grid is
+    ''' not told of the change its own edit makes (it shows the view's rows by position, so they
+    ''' appear in their new order), and the row's edit is ended in that same spell: the first row
+    ''' of a view bound with rows in it holds a typed value as pending until its edit ends.
     ''' </summary>
     Public Sub Grid(ByVal Caption As String, ByVal Children As CaseChildren, ByVal Party As ChildParty)
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
         Dim btnAdd As New Button With {.Text = "Add", .Location = New Point(637, 6 + Row_ * 26), .Size = New Size(75, 24)}
         AddHandler btnAdd.Click, Sub() Children.AddNew(Party)
         Controls.Add(btnAdd)
-        Dim grd As New DataGridView With {.DataSource = Children.GetDataView(Party), .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
+        Dim Rows As DataView = Children.GetDataView(Party)
+        ' The filter is given first: a binding source puts its own filter on the view.
+        Dim View As New BindingSource With {.Filter = Rows.RowFilter, .DataSource = Rows}
+        Dim grd As New DataGridView With {.DataSource = View, .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
         AddHandler grd.DataBindingComplete, Sub() If grd.Columns.Contains("ChildID") Then grd.Columns("ChildID").Visible = False : grd.Columns("PartyID").Visible = False
+        AddHandler grd.CellValidated, Sub() View.RaiseListChangedEvents = False
+        AddHandler grd.CellValueChanged, Sub()
+                                             View.EndEdit()
+                                             View.RaiseListChangedEvents = True
+                                         End Sub
         Controls.Add(grd)
         Row_ += 8
     End Sub

@@ -333,6 +333,26 @@ Public Class AppTests
         Assert.DoesNotContain(Grid.Columns.Cast(Of DataGridViewColumn), Function(c) c.Visible AndAlso c.Name.EndsWith("ID"))
     End Sub
 
+    <Fact>
+    Public Sub CaseInfoChildren_ADateThatReordersTheGrid_StaysWithItsChild()
+        For Each Child As String() In {New String() {"Ben", "06/01/2010"}, New String() {"Eve", "11/02/2015"}}
+            Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Husand)
+            Row("FName") = Child(0)
+            Row("Date of Birth") = CDate(Child(1))
+        Next
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).First()
+        ' Ben's date typed later than Eve's, then a click on Eve's row.
+        Grid.CurrentCell = Grid.Rows(0).Cells("Date of Birth")
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "01/01/2020"
+        Grid.CurrentCell = Grid.Rows(1).Cells("FName")
+        Assert.Equal(New String() {"Eve 11/2/2015", "Ben 1/1/2020"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("FName").Value & " " & CDate(r.Cells("Date of Birth").Value).ToShortDateString).ToArray)
+    End Sub
+
     ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
     Private Function Tabs(ByVal Caption As String) As TabControl
         Return AllControls(App.Form).OfType(Of TabControl).First(Function(t) t.Visible AndAlso t.TabPages.Cast(Of TabPage).Any(Function(p) p.Text = Caption))
