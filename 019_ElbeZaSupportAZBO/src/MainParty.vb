@@ -200,6 +200,7 @@ End Class
 
 Public MustInherit Class MainParty
   Inherits PartyBase
+  Implements System.ComponentModel.INotifyPropertyChanged
 
   Protected Manager_ As CaseManager
   Private MI_ As String = ""
@@ -222,6 +223,11 @@ Public MustInherit Class MainParty
   Friend MustOverride Sub SaveAdditionalAttribs()
 
   Friend Event MIChanged(ByVal NewName As String)
+  ''' <summary>
+  ''' Raised for Name1, MiddleInitial and Name2 with each change, so a screen bound to a name can
+  ''' read it again.
+  ''' </summary>
+  Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
   Friend Sub New(ByVal Manager As CaseManager)
     Manager_ = Manager
     BirthAddressBO_ = New Address
@@ -239,6 +245,7 @@ Public MustInherit Class MainParty
         MI_ = Value
         ' A middle initial change also refreshes petitioner data, unlike the other fields here.
         Manager_.GeneralInfoBO.PetitionerChanges()
+        RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("MiddleInitial"))
       End If
     End Set
   End Property
@@ -416,6 +423,7 @@ Public MustInherit Class MainParty
       RaiseName1ChangedEvent()
     End If
     Manager_.GeneralInfoBO.PetitionerChanges()
+    RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Name1"))
   End Sub
 
   Protected Overrides Sub OnName2Changed()
@@ -423,6 +431,7 @@ Public MustInherit Class MainParty
       RaiseName2ChangedEvent()
     End If
     Manager_.GeneralInfoBO.PetitionerChanges()
+    RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Name2"))
   End Sub
 
 Default Friend Overrides ReadOnly Property GetFieldData( _

@@ -512,6 +512,22 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub BasicInfoNames_FollowCaseInfo_ATabWritesNoOldName()
+        Using Host As New Form
+            Dim Basic As New ElbeZa.SupportAZ.GUI.Controls.CaseInfo(App.Manager.DefaultWorkSheet)
+            Host.Controls.Add(Basic)
+            Host.Show()
+            Basic.IsControlActive = True
+            App.Manager.HusbandInfoBO.Name1 = "Jon"
+            App.Manager.WifeInfoBO.MiddleInitial = "Q"
+            App.Manager.WifeInfoBO.Name2 = "Lee"
+            Assert.Equal(New String() {"Jon", "Q", "Lee"}, New String() {"txtFirstName_F", "txtMiddleName_M", "txtLastName_M"}.Select(Function(n) Basic.Controls.Find(n, True)(0).Text).ToArray)
+            Basic.Controls.Find("txtFirstName_F", True)(0).DataBindings("Text").WriteValue()
+            Assert.Equal("Jon", App.Manager.HusbandInfoBO.Name1)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChildCareDialog_TaxCreditOnAndOff()
         Dim ws As Worksheet = Worksheet(App.Manager, 1, 4000, 3000, 100)
         ws.Wife.ChildCare.ChildCareCost.Amount = 300
