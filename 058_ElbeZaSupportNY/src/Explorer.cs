@@ -51,7 +51,24 @@ namespace ElbeZa.SupportNY
 			{
 				menu_.OnMenuItemClicked += new MenuItemClicked(menu__OnMenuItemClicked);
 			}
+			Plugin information = Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Information");
+			if(information != null)
+			{
+				information.OnMessage += new MessageHandler(information_OnMessage);
+			}
 			return 0;
+		}
+
+		/// <summary>
+		/// A page picked on the information area's tabs becomes the active group, the one
+		/// RefreshPlugin refreshes (its page is already on show, so nothing more changes).
+		/// </summary>
+		private void information_OnMessage(object sender, string messageId, Item messageArgs)
+		{
+			if(messageId == MSG_SELECTION_CHANGED && container_.Groups.Exists(messageArgs.ID))
+			{
+				container_.Groups[messageArgs.ID].Active = true;
+			}
 		}
 
 		private void SendGroupSelection(UltraExplorerBarGroup group)

@@ -68,6 +68,9 @@ namespace ElbeZa.SupportNY
                 {
                     group_.Text = e.Tab.Text;
                     p.StartPlugin(null);
+                    // The explorer follows a page picked on these tabs, so what it refreshes (as
+                    // after File > New or Open) is the page on show.
+                    SendMessage(MSG_SELECTION_CHANGED, new Item(p.ID, p.Name));
                 }
             }
         }

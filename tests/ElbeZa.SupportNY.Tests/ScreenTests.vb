@@ -12,7 +12,11 @@ Public Class ScreenTests
         Dim Found As IDataProvider = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
         If Found Is Nothing Then
             File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ElbeZa.SupportNY.Tests.plugins.xml"),
-                "<plugins><plugin id=""ElbeZa.SupportNY.Data.DataProvider"" name=""Data Provider"" parent="""" assembly=""ElbeZaSupportNYData"" imageId="""" visibleIndex=""-1"" /></plugins>")
+                "<plugins><plugin id=""ElbeZa.SupportNY.Data.DataProvider"" name=""Data Provider"" parent="""" assembly=""ElbeZaSupportNYData"" imageId="""" visibleIndex=""-1"" />" &
+                "<plugin id=""ElbeZa.SupportNY.Information"" name=""Information"" parent="""" assembly=""ElbeZa.SupportNY.Shell"" imageId="""" visibleIndex=""-1"" />" &
+                "<plugin id=""ElbeZa.SupportNY.Explorer"" name=""Explorer"" parent="""" assembly=""ElbeZa.SupportNY.Shell"" imageId="""" visibleIndex=""-1"" />" &
+                "<plugin id=""ElbeZa.SupportNY.CaseInfo"" name=""Case Info"" parent=""ElbeZa.SupportNY.Information"" assembly=""ElbeZaSupportNY"" imageId="""" visibleIndex=""0"" />" &
+                "<plugin id=""ElbeZa.SupportNY.Finances"" name=""Finances"" parent=""ElbeZa.SupportNY.Information"" assembly=""ElbeZaSupportNY"" imageId="""" visibleIndex=""1"" /></plugins>")
             Assert.True(ElbeZa.Registrar.Instance().Start())
             DataManager.Instance()
             Found = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
@@ -169,6 +173,25 @@ Public Class ScreenTests
         BasicInfo.Hide() : BasicInfo.Show()
         Assert.Equal("Ida", BasicInfo.Controls.Find("txtFirstName_M", True)(0).Text)
         Assert.Equal("Black", BasicInfo.Controls.Find("txtLastName_F", True)(0).Text)
+    End Sub
+
+    ''' <summary>File > New with Case Info picked on its tab over another page: the page on show is refreshed, so it shows the new case's names.</summary>
+    <Fact>
+    Public Sub CaseInfoPickedOnItsTab_ShowsTheNewCasesNames()
+        Dim Data As IDataProvider = Provider()
+        Data.CaseManager.WifeInfoBO.Name1 = "Eva"
+        Dim Explorer As ElbeZa.Plugin = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Explorer")
+        ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Information").StartPlugin(Nothing)
+        Explorer.StartPlugin(Nothing)
+        Dim Shell As Form = ElbeZa.Registrar.Instance().Shell.ContainerForm
+        CType(Shell.Controls.Find("explorer", True)(0), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar).Groups("ElbeZa.SupportNY.Finances").Active = True
+        Dim Pages As Control = Shell.Controls.Find("txtWife_FirstName", True)(0)
+        Do Until TypeOf Pages Is Infragistics.Win.UltraWinTabControl.UltraTabControl : Pages = Pages.Parent : Loop
+        With CType(Pages, Infragistics.Win.UltraWinTabControl.UltraTabControl) : .SelectedTab = .Tabs("ElbeZa.SupportNY.CaseInfo") : End With
+        Data.CaseManager.CreateNew()
+        Data.CaseManager.WifeInfoBO.Name1 = "Ida"
+        Explorer.RefreshPlugin(Nothing)
+        Assert.Equal("Ida", Shell.Controls.Find("txtWife_FirstName", True)(0).Text)
     End Sub
 
     ''' <summary>An amount ticked TBD (a click: the box has the focus) shows "Unknown" in its box.</summary>
