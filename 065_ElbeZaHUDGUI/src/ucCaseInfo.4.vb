@@ -422,6 +422,10 @@ Partial Public Class ucCaseInfo
                     .DisplayMember = "Description"
                     ' This list is keyed by CaseTransTypeID. The other lookup lists use ID.
                     .ValueMember = "CaseTransTypeID"
+                    ' Once Case Info has been shown (File > New or Open after it), the combo picks its first
+                    ' item here. With none picked, binding a case's 0, which no item matches, changes nothing
+                    ' instead of writing an empty value into the Integer.
+                    .SelectedIndex = -1
                 End With
             End If
         End If

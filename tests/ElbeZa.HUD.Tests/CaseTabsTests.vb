@@ -207,6 +207,24 @@ Public Class CaseTabsTests
     End Sub
 
     ''' <summary>
+    ''' Case Info shown, then File, New: Case Info shows the new case (no error from the Transaction
+    ''' Type drop-down) and a field after that drop-down edits it.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseInfoAfterFileNewShowsAndEditsTheNewCase()
+        NewPurchase()
+        Dim Tabs As TabControl = Find(Of TabControl)(Page(), "tabMain")
+        Tabs.SelectedTab = Tabs.TabPages(Constants.HudTabs.CaseInfo.ToString)
+        Dim Bo As Purchase = NewPurchase()
+        Using Answers As New Dialogs
+            Tabs.SelectedTab = Tabs.TabPages(Constants.HudTabs.CaseInfo.ToString)
+            Find(Of TextBox)(Page(), "txtFileNum").Text = "F-12"
+            Assert.Equal("", Answers.Text)
+        End Using
+        Assert.Equal("F-12", Bo.GroupB.FileNum)
+    End Sub
+
+    ''' <summary>
     ''' Line 504's calculator: statement amount plus per diem for each day from good-through to
     ''' receipt, shown as it is typed; OK posts it to line 504.
     ''' </summary>
