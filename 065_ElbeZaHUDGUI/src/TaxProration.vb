@@ -173,6 +173,15 @@ Public Class TaxProration
         Next
     End Sub
 
+    ''' <summary>
+    ''' Mono offers a plain character typed into a date picker to the mnemonics, so the labels 4. and 5.
+    ''' took the 4s and 5s typed into the dates. The picker keeps them; with Alt they go on to the labels.
+    ''' </summary>
+    Protected Overrides Function ProcessDialogChar(ByVal charCode As Char) As Boolean
+        If TypeOf ActiveControl Is DateTimePicker AndAlso (ModifierKeys And Keys.Alt) = 0 Then Return False
+        Return MyBase.ProcessDialogChar(charCode)
+    End Function
+
     Private Sub btnApply__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply_.Click
         RaiseEvent OnApplyChanges()
     End Sub

@@ -150,4 +150,35 @@ Public Class CalculationTests
         Assert.Equal({"7/1/2026", "168"}, Kept)
     End Sub
 
+    ''' <summary>
+    ''' A 5 and a 4 typed into the dates' months as the message loop hands them on (the labels 4. and
+    ''' 5. are mnemonics) reach the pickers: a 5/1 closing, then a start on 4/1.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxProrationDatesTakeATyped4And5()
+        NewPurchase()
+        Dim Kept As New List(Of String)
+        Dim Key As Action(Of DateTimePicker, Char) = Sub(Picker, Digit)
+                                                         TypedEntryTests.Type(Picker, "")
+                                                         TypedEntryTests.Send(Picker, &H100, Keys.Right)
+                                                         Dim M As Message = Message.Create(Picker.Handle, &H102, New IntPtr(AscW(Digit)), IntPtr.Zero)
+                                                         If Picker.PreProcessControlMessage(M) <> PreProcessControlState.MessageProcessed Then TypedEntryTests.Type(Picker, Digit)
+                                                     End Sub
+        Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                             Dim Tab As Control = Dialogs.AllControls(f).OfType(Of GUI.TaxProration)().First()
+                                                             Dim Start As DateTimePicker = Dialogs.Find(Of DateTimePicker)(Tab, "dtpStDt_"), Closing As DateTimePicker = Dialogs.Find(Of DateTimePicker)(Tab, "dtpCloseDt_")
+                                                             TypedEntryTests.PickDate(Start, New Date(2026, 1, 1), Closing)
+                                                             TypedEntryTests.PickDate(Closing, New Date(2026, 12, 1), Start)
+                                                             Key(Closing, "5"c)
+                                                             Key(Start, "4"c)
+                                                             TypedEntryTests.Type(Dialogs.Find(Of Control)(Tab, "uceDueTaxAmt"), "")
+                                                             Kept.AddRange({Start.Value.ToShortDateString(), Closing.Value.ToShortDateString()})
+                                                             Dialogs.Find(Of Button)(f, "btnClose").PerformClick()
+                                                         End Sub))
+            ClickMenu("mnuPage1")
+            ClickMenu("Tax Proration")
+        End Using
+        Assert.Equal({"4/1/2026", "5/1/2026"}, Kept)
+    End Sub
+
 End Class
