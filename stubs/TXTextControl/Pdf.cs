@@ -36,7 +36,7 @@ namespace TXTextControl
                         string foot = tx.HeadersAndFooters.TextFor(i == 0 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, i + 1, pages.Count);
                         if (head.Length > 0) xg.DrawString(head, font, XBrushes.Black, pts.Left, pts.Top - lh, XStringFormats.TopLeft);
                         float y = pts.Top + lh;
-                        foreach (var l in pages[i]) { foreach (var c in TextControl.Pieces(l, pts.Left, pts.Width, t => (float)xg.MeasureString(t, font).Width)) xg.DrawString(c.Item1, font, XBrushes.Black, c.Item2, y, XStringFormats.TopLeft); y += lh; }
+                        foreach (var l in pages[i]) { foreach (var c in TextControl.Pieces(l, pts.Left, pts.Width)) xg.DrawString(c.Item1, font, XBrushes.Black, c.Item2, y, XStringFormats.TopLeft); y += lh; }
                         if (foot.Length > 0) xg.DrawString(foot, font, XBrushes.Black, pts.Left, pts.Bottom, XStringFormats.TopLeft);
                     }
                 }

@@ -364,42 +364,56 @@ namespace TXTextControl
             int at = 0;
             foreach (string line in base.Text.Split('\n'))
             {
-                // A table row is one line whose cells start at their columns, a blank cell too.
+                // A table row is one line whose cells start at their columns, a blank cell too; a cell wider
+                // than its column wraps within it, so the row takes as many lines as its longest cell.
                 var table = Spans.OfType<Table>().FirstOrDefault(t => t.Pos <= at && at < t.End);
-                string para = table == null ? line.Replace("\t", "    ") : line + "\0" + string.Join(" ", table.CellX);
                 at += line.Length + 1;
-                if (para.StartsWith("\f")) pages.Add(new List<string>());
-                string rest = para.TrimStart('\f');
-                do
+                if (line.StartsWith("\f")) pages.Add(new List<string>());
+                var rows = new List<string>();
+                if (table == null) rows = Wrap(g, line.TrimStart('\f').Replace("\t", "    "), area.Width);
+                else
                 {
-                    int n = rest.Length;
-                    while (n > 1 && table == null && g.MeasureString(rest.Substring(0, n), Font).Width > area.Width)
-                    {
-                        int sp = rest.LastIndexOf(' ', n - 1, n - 1);
-                        n = sp > 0 ? sp : n - 1;
-                    }
+                    string[] cells = line.TrimStart('\f').Split('\t');
+                    int[] x = table.CellX.Length == cells.Length ? table.CellX : Enumerable.Range(1, cells.Length).ToArray();
+                    var wrapped = cells.Select((c, i) => Wrap(g, c, area.Width * (x[i] - (i == 0 ? 0 : x[i - 1])) / x[x.Length - 1] - g.MeasureString("n", Font).Width)).ToList();
+                    for (int r = 0; r < wrapped.Max(w => w.Count); r++)
+                        rows.Add(string.Join("\t", wrapped.Select(w => r < w.Count ? w[r] : "")) + "\0" + string.Join(" ", x));
+                }
+                foreach (string row in rows)
+                {
                     if (pages.Last().Count >= perPage) pages.Add(new List<string>());
-                    pages.Last().Add(rest.Substring(0, n));
-                    rest = rest.Substring(n).TrimStart(' ');
-                } while (rest.Length > 0);
+                    pages.Last().Add(row);
+                }
             }
             return pages;
         }
 
-        /// <summary>A laid-out line's pieces and where each starts: a table row's cells (marked by Layout) at their
-        /// columns, the table's cell edges (\cellx) scaled to the width, else even, a cell wider than its column
-        /// pushing the next on; other lines whole.</summary>
-        internal static IEnumerable<Tuple<string, float>> Pieces(string line, float left, float width, Func<string, float> measure)
+        /// <summary>The text in lines no wider than width, broken at spaces (within a word where it has none).</summary>
+        List<string> Wrap(Graphics g, string rest, float width)
+        {
+            var lines = new List<string>();
+            do
+            {
+                int n = rest.Length;
+                while (n > 1 && g.MeasureString(rest.Substring(0, n), Font).Width > width)
+                {
+                    int sp = rest.LastIndexOf(' ', n - 1, n - 1);
+                    n = sp > 0 ? sp : n - 1;
+                }
+                lines.Add(rest.Substring(0, n));
+                rest = rest.Substring(n).TrimStart(' ');
+            } while (rest.Length > 0);
+            return lines;
+        }
+
+        /// <summary>A laid-out line's pieces and where each starts: a table row's cells (marked by Layout with the
+        /// table's cell edges, \cellx, else even ones) at their columns, the edges scaled to the width; other lines whole.</summary>
+        internal static IEnumerable<Tuple<string, float>> Pieces(string line, float left, float width)
         {
             string[] parts = line.Split('\0'), cells = parts[0].Split('\t');
             int[] x = parts.Length > 1 ? parts[1].Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries).Select(int.Parse).ToArray() : new int[0];
-            float at = left;
             for (int i = 0; i < cells.Length; i++)
-            {
-                at = Math.Max(at, left + width * (i == 0 ? 0 : x.Length == cells.Length ? x[i - 1] / (float)x[x.Length - 1] : i / (float)cells.Length));
-                yield return Tuple.Create(cells[i], at);
-                at += measure(cells[i] + "n");
-            }
+                yield return Tuple.Create(cells[i], left + width * (i == 0 ? 0 : x[i - 1] / (float)x[x.Length - 1]));
         }
 
         internal void DrawPage(Graphics g, RectangleF area, List<string> lines, int page, int count)
@@ -409,7 +423,7 @@ namespace TXTextControl
             string foot = HeadersAndFooters.TextFor(page == 1 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, page, count);
             if (head.Length > 0) g.DrawString(head, Font, Brushes.Black, area.Left, area.Top - lh);
             float y = area.Top + lh;
-            foreach (var l in lines) { foreach (var p in Pieces(l, area.Left, area.Width, t => g.MeasureString(t, Font).Width)) g.DrawString(p.Item1, Font, Brushes.Black, p.Item2, y); y += lh; }
+            foreach (var l in lines) { foreach (var p in Pieces(l, area.Left, area.Width)) g.DrawString(p.Item1, Font, Brushes.Black, p.Item2, y); y += lh; }
             if (foot.Length > 0) g.DrawString(foot, Font, Brushes.Black, area.Left, area.Bottom);
         }
 

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports ElbeZa.CIS.BO
 Imports ElbeZa.Data
 Imports Xunit
@@ -71,10 +72,8 @@ Public Class PrintTests
         Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
-    <Fact>
-    Public Sub TaxAllocationFiguresPrintUnderTheirHeadings()
-        Dim cm As CaseManager = NewCase()
-        cm.PrintBO.IncomeTaxAllocation = True
+    ''' <summary>Where each text of the PDF of the ticked forms starts, by page: its moves (Td) add up within a text block.</summary>
+    Private Shared Function TextStarts(ByVal cm As CaseManager) As List(Of List(Of Integer))
         CISProgram.Provider()
         Dim Pdf As String = Path.Combine(Path.GetTempPath(), "cis-ta-" & Guid.NewGuid().ToString("N") & ".pdf")
         Dim Merged As New ElbeZa.CIS.Print.ucTextControl(cm, cm.PrintBO)
@@ -82,16 +81,45 @@ Public Class PrintTests
             Shown.Show()
             Merged.SaveAsPDF(Pdf)
         End Using
-        ' Where each text of page 1 starts: its moves (Td) add up within a text block.
-        Dim X As Double, Starts As New List(Of Integer)
-        For Each Op As PdfSharp.Pdf.Content.Objects.COperator In PdfSharp.Pdf.Content.ContentReader.ReadContent(PdfSharp.Pdf.IO.PdfReader.Open(Pdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).Pages(0)).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)()
-            If Op.OpCode.Name = "BT" Then X = 0
-            If Op.OpCode.Name = "Td" Then X += Val(Op.Operands(0).ToString())
-            If Op.OpCode.Name = "Tj" Then Starts.Add(CInt(X))
+        Dim Pages As New List(Of List(Of Integer))
+        For Each Page As PdfSharp.Pdf.PdfPage In PdfSharp.Pdf.IO.PdfReader.Open(Pdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).Pages
+            Dim X As Double, Starts As New List(Of Integer)
+            For Each Op As PdfSharp.Pdf.Content.Objects.COperator In PdfSharp.Pdf.Content.ContentReader.ReadContent(Page).OfType(Of PdfSharp.Pdf.Content.Objects.COperator)()
+                If Op.OpCode.Name = "BT" Then X = 0
+                If Op.OpCode.Name = "Td" Then X += Val(Op.Operands(0).ToString())
+                If Op.OpCode.Name = "Tj" Then Starts.Add(CInt(X))
+            Next
+            Pages.Add(Starts)
         Next
+        Return Pages
+    End Function
+
+    <Fact>
+    Public Sub TaxAllocationFiguresPrintUnderTheirHeadings()
+        Dim cm As CaseManager = NewCase()
+        cm.PrintBO.IncomeTaxAllocation = True
         ' The page's text is 432 points wide from 72; the columns Yours, Spouse and Joint begin at the
         ' template's cell edges 5200, 6900 and 8600 of 10300.
-        Assert.Equal({72, 290, 361, 433}, Starts.Distinct().OrderBy(Function(s) s))
+        Assert.Equal({72, 290, 361, 433}, TextStarts(cm)(0).Distinct().OrderBy(Function(s) s))
+    End Sub
+
+    <Fact>
+    Public Sub CaseInformationStatementCellsPrintUnderTheirHeadings()
+        Dim cm As CaseManager = NewCase()
+        Dim Debt As DataRow = cm.PartE.Liabilities.AddNew(ElbeZa.CIS.Common.LibilityGroup.Mortgages)
+        Debt("Description") = "First mortgage"
+        Debt("TotalOwed") = 250000
+        Dim Child As DataRow = cm.PartA.Children.AddNew(ChildParty.ThisParty)
+        Child("FName") = "Anna"
+        Child("Address1") = "40 Oak Ave Camden, NJ 08101"
+        cm.PrintBO.CISPages = True
+        ' Each text starts at the margin (72) or at a cell edge of CIS.rtf's tables ("Monthly payment"
+        ' pushed "Total owed", and the address the birth date, off theirs).
+        Dim Edges As New List(Of Integer) From {72}
+        For Each Edge As Match In Regex.Matches(File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "Forms", "CIS.rtf")), "\\cellx(\d+)")
+            Edges.Add(CInt(72 + 432 * CInt(Edge.Groups(1).Value) / 10300))
+        Next
+        Assert.Empty(TextStarts(cm).SelectMany(Function(p) p).Where(Function(s) Not Edges.Any(Function(e) Math.Abs(e - s) <= 1)))
     End Sub
 
     <Fact>
