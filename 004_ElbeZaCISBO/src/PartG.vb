@@ -294,15 +294,15 @@ Public Class PartG
 
 #Region "Utility"
     ''' <summary>
-    ''' Maps 0 to the No text and 1 to the Yes text of Common.YesNoNAType, and 2 to "N/A". Any
-    ''' other value gives "". The result is always a String even though the declared type is
-    ''' Object.
+    ''' Maps the Part F page's codes to their texts: 0 to the Yes text and 1 to the No text of
+    ''' Common.YesNoNAType, and 2 to "N/A". Any other value gives "". The result is always a
+    ''' String even though the declared type is Object.
     ''' </summary>
     Private Function GetYesNoNAFlagValue(ByVal value As Integer) As Object
         Dim flagText As String = ""
         Select Case value
-            Case 0 : flagText = Common.YesNoNAType.No.ToString
-            Case 1 : flagText = Common.YesNoNAType.Yes.ToString
+            Case 0 : flagText = Common.YesNoNAType.Yes.ToString
+            Case 1 : flagText = Common.YesNoNAType.No.ToString
             Case 2 : flagText = "N/A"
         End Select
         Return flagText

@@ -123,6 +123,20 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub PartGAnswersPrintAsChosenOnPartF()
+        Dim cm As CaseManager = CISProgram.Provider().CaseManager
+        Using Shown As New Form, Page As New ElbeZa.CIS.GUI.Controls.PartF
+            Shown.Controls.Add(Page)
+            Page.RefreshControl()
+            Shown.Show()
+            Dialogs.Find(Of RadioButton)(Page, "optG1_Yes").Checked = True
+            Dialogs.Find(Of RadioButton)(Page, "optG3_NA").Checked = True
+        End Using
+        Assert.Equal({"Yes", "No", "N/A"}, {"PartG.FedStTaxReturn", "PartG.W2", "PartG.RecentPayStubs"}.Select(Function(k) cm.PrintBO.GetFieldData(k).ToString()))
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
     Public Sub CheckBoxesKeepTheFontOfTheirLine()
         Dim cm As CaseManager = NewCase()
         cm.PrintBO.CISPages = True
