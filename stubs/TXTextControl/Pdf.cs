@@ -23,8 +23,10 @@ namespace TXTextControl
             using (var doc = new PdfDocument())
             {
                 g.PageUnit = GraphicsUnit.Point;
-                var pages = tx.Layout(g, pts);
                 var font = new XFont(tx.Font.Name, tx.Font.SizeInPoints);
+                // Laid out by the PDF font's own widths, so a table cell wraps where it fills its column here.
+                var mg = XGraphics.CreateMeasureContext(new XSize(pts.Width, pts.Height), XGraphicsUnit.Point, XPageDirection.Downwards);
+                var pages = tx.Layout(g, pts, t => (float)mg.MeasureString(t, font).Width);
                 float lh = tx.Font.GetHeight(g);
                 for (int i = 0; i < pages.Count; i++)
                 {

@@ -355,9 +355,10 @@ namespace TXTextControl
         #region Print
         internal static RectangleF PageArea(Size page) => new RectangleF(100, 100, page.Width - 200, page.Height - 200);
 
-        /// <summary>Lays the text out in lines and pages for the given area.</summary>
-        internal List<List<string>> Layout(Graphics g, RectangleF area)
+        /// <summary>Lays the text out in lines and pages for the given area, text measured as measure says (else on g).</summary>
+        internal List<List<string>> Layout(Graphics g, RectangleF area, Func<string, float> measure = null)
         {
+            measure = measure ?? (t => g.MeasureString(t, Font).Width);
             var pages = new List<List<string>> { new List<string>() };
             float lh = Font.GetHeight(g);
             int perPage = Math.Max(1, (int)((area.Height - 2 * lh) / lh));
@@ -370,12 +371,12 @@ namespace TXTextControl
                 at += line.Length + 1;
                 if (line.StartsWith("\f")) pages.Add(new List<string>());
                 var rows = new List<string>();
-                if (table == null) rows = Wrap(g, line.TrimStart('\f').Replace("\t", "    "), area.Width);
+                if (table == null) rows = Wrap(measure, line.TrimStart('\f').Replace("\t", "    "), area.Width);
                 else
                 {
                     string[] cells = line.TrimStart('\f').Split('\t');
                     int[] x = table.CellX.Length == cells.Length ? table.CellX : Enumerable.Range(1, cells.Length).ToArray();
-                    var wrapped = cells.Select((c, i) => Wrap(g, c, area.Width * (x[i] - (i == 0 ? 0 : x[i - 1])) / x[x.Length - 1] - g.MeasureString("n", Font).Width)).ToList();
+                    var wrapped = cells.Select((c, i) => Wrap(measure, c, area.Width * (x[i] - (i == 0 ? 0 : x[i - 1])) / x[x.Length - 1] - measure("n"))).ToList();
                     for (int r = 0; r < wrapped.Max(w => w.Count); r++)
                         rows.Add(string.Join("\t", wrapped.Select(w => r < w.Count ? w[r] : "")) + "\0" + string.Join(" ", x));
                 }
@@ -389,13 +390,13 @@ namespace TXTextControl
         }
 
         /// <summary>The text in lines no wider than width, broken at spaces (within a word where it has none).</summary>
-        List<string> Wrap(Graphics g, string rest, float width)
+        static List<string> Wrap(Func<string, float> measure, string rest, float width)
         {
             var lines = new List<string>();
             do
             {
                 int n = rest.Length;
-                while (n > 1 && g.MeasureString(rest.Substring(0, n), Font).Width > width)
+                while (n > 1 && measure(rest.Substring(0, n)) > width)
                 {
                     int sp = rest.LastIndexOf(' ', n - 1, n - 1);
                     n = sp > 0 ? sp : n - 1;
