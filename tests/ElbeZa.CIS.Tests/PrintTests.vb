@@ -72,6 +72,34 @@ Public Class PrintTests
         Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
+    ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
+    Private Shared Function CaseWithFigures() As CaseManager
+        Dim cm As CaseManager = NewCase()
+        cm.DefaultWorkSheet.Custodial.TaxableIncome.FicaIncome.Salaries.Amount = 52000
+        cm.DefaultWorkSheet.Custodial.OtherDependent.OtherParentName.FirstName = "Oscar"
+        cm.DefaultWorkSheet.NonCustodial.OtherDependent.OtherParentName.FirstName = "Nadia"
+        cm.DefaultWorkSheet.Custodial.ChildCareMain.ChildCareCost.Amount = 7800
+        cm.DefaultWorkSheet.NonCustodial.ChildCareMain.ChildCareCost.Amount = 6500
+        cm.EndNotes.Update("G.FedStTaxReturn.EN", "Returns filed late")
+        Return cm
+    End Function
+
+    <Theory>
+    <InlineData("Sole", "52,000")>
+    <InlineData("Share", "52,000")>
+    <InlineData("ODD_CP", "Oscar")>
+    <InlineData("ODD_NCP", "Nadia")>
+    <InlineData("Custodial_ChildCare", "$7,800")>
+    <InlineData("NonCustodial_ChildCare", "$6,500")>
+    <InlineData("WSSummary", "$52,000")>
+    <InlineData("Income_TaxReport", "Salaries/Wages/Commissions" & vbTab & "$52,000")>
+    <InlineData("CISPages", "1" & vbTab & "Returns filed late")>
+    Public Sub EachPrintOptionsDocumentPrintsItsFigures(ByVal PrintOption As String, ByVal Figure As String)
+        Dim cm As CaseManager = CaseWithFigures()
+        CallByName(cm.PrintBO, PrintOption, CallType.Let, True)
+        Assert.Contains(Figure, Preview(cm))
+    End Sub
+
     ''' <summary>Where each text of the PDF of the ticked forms starts, by page: its moves (Td) add up within a text block.</summary>
     Private Shared Function TextStarts(ByVal cm As CaseManager) As List(Of List(Of Integer))
         CISProgram.Provider()
