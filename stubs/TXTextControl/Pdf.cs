@@ -23,8 +23,10 @@ namespace TXTextControl
             using (var doc = new PdfDocument())
             {
                 g.PageUnit = GraphicsUnit.Point;
-                var pages = tx.Layout(g, pts);
                 var font = new XFont(tx.Font.Name, tx.Font.SizeInPoints);
+                // Laid out by the PDF font's own widths, so a table cell wraps where it fills its column here.
+                var mg = XGraphics.CreateMeasureContext(new XSize(pts.Width, pts.Height), XGraphicsUnit.Point, XPageDirection.Downwards);
+                var pages = tx.Layout(g, pts, t => (float)mg.MeasureString(t, font).Width);
                 float lh = tx.Font.GetHeight(g);
                 for (int i = 0; i < pages.Count; i++)
                 {
@@ -36,7 +38,7 @@ namespace TXTextControl
                         string foot = tx.HeadersAndFooters.TextFor(i == 0 ? HeaderFooterType.FirstPageFooter : HeaderFooterType.Footer, i + 1, pages.Count);
                         if (head.Length > 0) xg.DrawString(head, font, XBrushes.Black, pts.Left, pts.Top - lh, XStringFormats.TopLeft);
                         float y = pts.Top + lh;
-                        foreach (var l in pages[i]) { foreach (var c in TextControl.Pieces(l, pts.Left, pts.Width, t => (float)xg.MeasureString(t, font).Width)) xg.DrawString(c.Item1, font, XBrushes.Black, c.Item2, y, XStringFormats.TopLeft); y += lh; }
+                        foreach (var l in pages[i]) { foreach (var c in TextControl.Pieces(l, pts.Left, pts.Width)) xg.DrawString(c.Item1, font, XBrushes.Black, c.Item2, y, XStringFormats.TopLeft); y += lh; }
                         if (foot.Length > 0) xg.DrawString(foot, font, XBrushes.Black, pts.Left, pts.Bottom, XStringFormats.TopLeft);
                     }
                 }
