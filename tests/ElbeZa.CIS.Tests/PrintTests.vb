@@ -71,6 +71,35 @@ Public Class PrintTests
         Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
+    ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
+    Private Shared Function CaseWithFigures() As CaseManager
+        Dim cm As CaseManager = NewCase()
+        cm.PartD.PartDA.Tenant.Rent.MotherAmt.Amount = 1234
+        Dim Asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.RealProperty)
+        Asset("Description") = "Shore house"
+        Asset("CurrentValue") = 200000
+        cm.PriorPendingActionsSummary.PriorPendingActions.AddNew()("docketNumber") = "FD-04-1234"
+        cm.EmploymentBenefitsSummary.CorporateBenefits = "Company car"
+        cm.CommissionSummary.CommissionAndBonus = "Year-end bonus"
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Acme Life"
+        cm.ConfidentialLitigantSheet.LitigantProfile.LitigantInfo.EyeColor = "Hazel"
+        Return cm
+    End Function
+
+    <Theory>
+    <InlineData("HE", "$1,234")>
+    <InlineData("ALD", "Shore house")>
+    <InlineData("PriorFamilyActions", "FD-04-1234")>
+    <InlineData("EmploymentBenefitSummary", "Company car")>
+    <InlineData("CommisionBonuses", "Year-end bonus")>
+    <InlineData("InsuranceCertification", "Acme Life")>
+    <InlineData("ConfLitigantSheet", "Hazel")>
+    Public Sub EachPrintOptionsDocumentPrintsItsFigures(ByVal PrintOption As String, ByVal Figure As String)
+        Dim cm As CaseManager = CaseWithFigures()
+        CallByName(cm.PrintBO, PrintOption, CallType.Let, True)
+        Assert.Contains(Figure, Preview(cm))
+    End Sub
+
     <Fact>
     Public Sub TaxAllocationFiguresPrintUnderTheirHeadings()
         Dim cm As CaseManager = NewCase()
