@@ -75,6 +75,15 @@ Public Class PrintTests
     ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
     Private Shared Function CaseWithFigures() As CaseManager
         Dim cm As CaseManager = NewCase()
+        cm.PartD.PartDA.Tenant.Rent.MotherAmt.Amount = 1234
+        Dim Asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.RealProperty)
+        Asset("Description") = "Shore house"
+        Asset("CurrentValue") = 200000
+        cm.PriorPendingActionsSummary.PriorPendingActions.AddNew()("docketNumber") = "FD-04-1234"
+        cm.EmploymentBenefitsSummary.CorporateBenefits = "Company car"
+        cm.CommissionSummary.CommissionAndBonus = "Year-end bonus"
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Acme Life"
+        cm.ConfidentialLitigantSheet.LitigantProfile.LitigantInfo.EyeColor = "Hazel"
         cm.DefaultWorkSheet.Custodial.TaxableIncome.FicaIncome.Salaries.Amount = 52000
         cm.DefaultWorkSheet.Custodial.OtherDependent.OtherParentName.FirstName = "Oscar"
         cm.DefaultWorkSheet.NonCustodial.OtherDependent.OtherParentName.FirstName = "Nadia"
@@ -85,6 +94,13 @@ Public Class PrintTests
     End Function
 
     <Theory>
+    <InlineData("HE", "$1,234")>
+    <InlineData("ALD", "Shore house")>
+    <InlineData("PriorFamilyActions", "FD-04-1234")>
+    <InlineData("EmploymentBenefitSummary", "Company car")>
+    <InlineData("CommisionBonuses", "Year-end bonus")>
+    <InlineData("InsuranceCertification", "Acme Life")>
+    <InlineData("ConfLitigantSheet", "Hazel")>
     <InlineData("Sole", "52,000")>
     <InlineData("Share", "52,000")>
     <InlineData("ODD_CP", "Oscar")>
