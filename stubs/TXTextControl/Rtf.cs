@@ -234,7 +234,7 @@ namespace TXTextControl
             foreach (var r in rows)
             {
                 sb.Append("\\trowd");
-                for (int c = 1; c <= cols; c++) sb.Append("\\cellx").Append(c * 9000 / cols);
+                for (int c = 1; c <= cols; c++) sb.Append("\\cellx").Append(t.CellX.Length == cols ? t.CellX[c - 1] : c * 9000 / cols);
                 string cells = Regex.Replace(r, @"\\tab(?![a-z]) ?", "\\cell ").Replace("\t", "\\cell ").Replace("\\pard", "\\pard\\intbl");
                 sb.Append("\\intbl ").Append(cells).Append("\\cell\\row\n");
             }

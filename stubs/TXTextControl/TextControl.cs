@@ -90,6 +90,8 @@ namespace TXTextControl
             get => base.Text;
             set { Spans.Clear(); Quiet(() => base.Text = value); }
         }
+        /// <summary>Mono's RichTextBox counts each line break of the selection twice in its SelectionLength; the selected text has the true length.</summary>
+        public new int SelectionLength { get => SelectedText.Length; set => base.SelectionLength = value; }
         public new void Clear() { Spans.Clear(); Quiet(() => base.Clear()); }
         public void ResetContents() { Clear(); HeadersAndFooters.Reset(); }
 
@@ -262,7 +264,16 @@ namespace TXTextControl
             Quiet(() =>
             {
                 bool ro = base.ReadOnly; base.ReadOnly = false;
-                if (whole) base.Rtf = doc.Body; else { base.Select(pos, 0); SelectedRtf = doc.Body; }
+                if (whole) base.Rtf = doc.Body;
+                else
+                {
+                    // Mono puts the second and later paragraphs of RTF put in mid-text after the caret's line, the rest of
+                    // that line behind the first: a line break at the caret keeps them in order (the last one takes it).
+                    bool lines = pos < TextLength && System.Text.RegularExpressions.Regex.IsMatch(System.Text.RegularExpressions.Regex.Replace(doc.Body, @"\\par(?![a-z])[\s}]*$", ""), @"\\par(?![a-z])");
+                    base.Select(pos, 0);
+                    if (lines) { SelectedText = "\n"; base.Select(pos, 0); }
+                    SelectedRtf = doc.Body;
+                }
                 base.ReadOnly = ro;
             });
             Adjust(pos, 0, TextLength - before, null);
@@ -338,6 +349,8 @@ namespace TXTextControl
             {
                 base.ReadOnly = false;
                 for (int i = marks.Count - 1; i >= 0; i--) { base.Select(marks[i].Item1, 0); SelectedText = marks[i].Item3; }
+                // The selection as it was, the marks in and before it with it (Selection.Save reads the selected RTF).
+                base.Select(selS + marks.Where(m => m.Item1 < selS).Sum(m => m.Item3.Length), selL + marks.Where(m => m.Item1 >= selS && m.Item1 <= selS + selL).Sum(m => m.Item3.Length));
                 result = get();
                 for (int i = marks.Count - 1; i >= 0; i--)
                 {

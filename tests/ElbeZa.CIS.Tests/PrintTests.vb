@@ -116,6 +116,17 @@ Public Class PrintTests
         Assert.Contains(Figure, Preview(cm))
     End Sub
 
+    <Fact>
+    Public Sub InsuranceCertificationPrintsEachPolicy()
+        Dim cm As CaseManager = NewCase()
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Acme Life"
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Beta Mutual"
+        cm.PrintBO.InsuranceCertification = True
+        Dim Text As String = Preview(cm)
+        Assert.Contains("Acme Life", Text)
+        Assert.Contains("Beta Mutual", Text)
+    End Sub
+
     ''' <summary>Where each text of the PDF of the ticked forms starts, by page: its moves (Td) add up within a text block.</summary>
     Private Shared Function TextStarts(ByVal cm As CaseManager) As List(Of List(Of Integer))
         CISProgram.Provider()
