@@ -1216,7 +1216,10 @@ Partial Public Class ucTextControl
         ' each paste then overwrites column 2 row by row.
         txTextControl_.Selection.Save(Points, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
 
-        txTextControl_.Selection.Start = SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count).Start
+        ' Past the table's last cell (its Start is one-based), so that the copies go after the table, not into that cell.
+        With SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count)
+            txTextControl_.Selection.Start = .Start + .Text.Length
+        End With
         txTextControl_.Selection.Length = 0
         startPos = txTextControl_.Selection.Start
         ' Record 0 always fills the original table, even when it is blank. Only records 1 and
@@ -1312,7 +1315,9 @@ Partial Public Class ucTextControl
         Points = Nothing
         txTextControl_.Selection.Save(Points, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
 
-        txTextControl_.Selection.Start = SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count).Start
+        With SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count)
+            txTextControl_.Selection.Start = .Start + .Text.Length
+        End With
         txTextControl_.Selection.Length = 0
         startPos = txTextControl_.Selection.Start
         For I As Integer = 1 To dv.Count - 1
@@ -1390,7 +1395,9 @@ Partial Public Class ucTextControl
         Points = Nothing
         txTextControl_.Selection.Save(Points, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
 
-        txTextControl_.Selection.Start = SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count).Start
+        With SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count)
+            txTextControl_.Selection.Start = .Start + .Text.Length
+        End With
         txTextControl_.Selection.Length = 0
         startPos = txTextControl_.Selection.Start
         For I As Integer = 1 To dv.Count - 1
@@ -1475,7 +1482,9 @@ Partial Public Class ucTextControl
         Points = Nothing
         txTextControl_.Selection.Save(Points, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
 
-        txTextControl_.Selection.Start = SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count).Start
+        With SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count)
+            txTextControl_.Selection.Start = .Start + .Text.Length
+        End With
         txTextControl_.Selection.Length = 0
         startPos = txTextControl_.Selection.Start
         For I As Integer = 1 To dv.Count - 1
@@ -1556,7 +1565,9 @@ Partial Public Class ucTextControl
         Points = Nothing
         txTextControl_.Selection.Save(Points, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
 
-        txTextControl_.Selection.Start = SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count).Start
+        With SelectedTable.Cells.GetItem(SelectedTable.Rows.Count, SelectedTable.Columns.Count)
+            txTextControl_.Selection.Start = .Start + .Text.Length
+        End With
         txTextControl_.Selection.Length = 0
         startPos = txTextControl_.Selection.Start
         For I As Integer = 1 To dv.Count - 1

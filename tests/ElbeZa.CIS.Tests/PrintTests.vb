@@ -127,6 +127,15 @@ Public Class PrintTests
         Assert.Contains("Beta Mutual", Text)
     End Sub
 
+    <Fact>
+    Public Sub InsuranceCertificationPrintsAPolicysLastLineWhole()
+        Dim cm As CaseManager = NewCase()
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("PolicyTerm") = "20 years"
+        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Beta Mutual"
+        cm.PrintBO.InsuranceCertification = True
+        Assert.Contains("Policy term" & vbTab & "20 years" & vbLf, Preview(cm))
+    End Sub
+
     ''' <summary>Where each text of the PDF of the ticked forms starts, by page: its moves (Td) add up within a text block.</summary>
     Private Shared Function TextStarts(ByVal cm As CaseManager) As List(Of List(Of Integer))
         CISProgram.Provider()
