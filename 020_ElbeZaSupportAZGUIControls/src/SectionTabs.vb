@@ -115,6 +115,8 @@ Public Class ucFieldsPage
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
         Dim btnAdd As New Button With {.Text = "Add", .Location = New Point(637, 6 + Row_ * 26), .Size = New Size(75, 24)}
         AddHandler btnAdd.Click, Sub() Children.AddNew(Party)
+        ' A click on Add while a cell is being edited leaves no control with the focus under Mono.
+        AddHandler btnAdd.Click, Sub() btnAdd.Focus()
         Controls.Add(btnAdd)
         Dim Rows As DataView = Children.GetDataView(Party)
         ' The filter is given first: a binding source puts its own filter on the view.

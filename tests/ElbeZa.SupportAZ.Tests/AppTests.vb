@@ -353,6 +353,26 @@ Public Class AppTests
         Assert.Equal(New String() {"Eve 11/2/2015", "Ben 1/1/2020"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("FName").Value & " " & CDate(r.Cells("Date of Birth").Value).ToShortDateString).ToArray)
     End Sub
 
+    <Fact>
+    Public Sub CaseInfoChildren_AddClickedMidEdit_TheGridTakesTypingAgain()
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Add As Button = AllControls(Page).OfType(Of Button).First(Function(b) b.Text = "Add")
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).First()
+        Add.PerformClick()
+        Grid.Focus()
+        Grid.CurrentCell = Grid.Rows(0).Cells("Date of Birth")
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "06/01/2010"
+        ' A click on Add while the date is typed (the button is selected, then clicked), then a click on the new row.
+        Add.Select()
+        Add.PerformClick()
+        Grid.Select()
+        Assert.True(Grid.Focused)
+        Assert.Equal(CDate("06/01/2010"), Grid.Rows(1).Cells("Date of Birth").Value)
+    End Sub
+
     ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
     Private Function Tabs(ByVal Caption As String) As TabControl
         Return AllControls(App.Form).OfType(Of TabControl).First(Function(t) t.Visible AndAlso t.TabPages.Cast(Of TabPage).Any(Function(p) p.Text = Caption))
