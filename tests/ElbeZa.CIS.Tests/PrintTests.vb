@@ -116,24 +116,19 @@ Public Class PrintTests
         Assert.Contains(Figure, Preview(cm))
     End Sub
 
+    ''' <summary>Each policy prints in its own copy of the table, the first one's last line whole.</summary>
     <Fact>
     Public Sub InsuranceCertificationPrintsEachPolicy()
         Dim cm As CaseManager = NewCase()
-        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Acme Life"
+        Dim First As DataRow = cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()
+        First("CompanyName") = "Acme Life"
+        First("PolicyTerm") = "20 years"
         cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Beta Mutual"
         cm.PrintBO.InsuranceCertification = True
         Dim Text As String = Preview(cm)
         Assert.Contains("Acme Life", Text)
         Assert.Contains("Beta Mutual", Text)
-    End Sub
-
-    <Fact>
-    Public Sub InsuranceCertificationPrintsAPolicysLastLineWhole()
-        Dim cm As CaseManager = NewCase()
-        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("PolicyTerm") = "20 years"
-        cm.InsuranceCertification.InsCoverage.LifeIns.AddNew()("CompanyName") = "Beta Mutual"
-        cm.PrintBO.InsuranceCertification = True
-        Assert.Contains("Policy term" & vbTab & "20 years" & vbLf, Preview(cm))
+        Assert.Contains("Policy term" & vbTab & "20 years" & vbLf, Text)
     End Sub
 
     ''' <summary>Where each text of the PDF of the ticked forms starts, by page: its moves (Td) add up within a text block.</summary>
