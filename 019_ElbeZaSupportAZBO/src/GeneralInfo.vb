@@ -4,6 +4,7 @@
 ''' meaning "no date". They are exposed as short-date strings in the current culture.
 ''' </summary>
 Public Class GeneralInfo
+    Implements System.ComponentModel.INotifyPropertyChanged
 
 #Region "***Object Field Members***"
     Private Const GenNotesLblValue As String = "General Info"
@@ -40,6 +41,11 @@ Public Class GeneralInfo
     Private RespondentMN_ As String = ""
     Private RespondentLN_ As String = ""
     Public Event PetitionerChanged As EventHandler
+    ''' <summary>
+    ''' Raised for County, CaseNo, ATLASNo, PetitionerIs and OtherName with each change, so a
+    ''' screen bound to one of them can read it again.
+    ''' </summary>
+    Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
     Private MarriageCity_ As String = ""
     Private MarriageZip_ As String = ""
     Private MarriageCounty_ As String = ""
@@ -126,6 +132,7 @@ Public Class GeneralInfo
             If County_ <> Value Then
                 MarkDirty = True
                 County_ = Value
+                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("County"))
             End If
         End Set
     End Property
@@ -152,6 +159,7 @@ Public Class GeneralInfo
             If CaseNo_ <> Value Then
                 MarkDirty = True
                 CaseNo_ = Value
+                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("CaseNo"))
             End If
         End Set
     End Property
@@ -165,6 +173,7 @@ Public Class GeneralInfo
             If ATLASNo_ <> Value Then
                 MarkDirty = True
                 ATLASNo_ = Value
+                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("ATLASNo"))
             End If
         End Set
     End Property
@@ -198,6 +207,7 @@ Public Class GeneralInfo
                 MarkDirty = True
                 PetitionerIs_ = Value
                 PetitionerChanges()
+                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("PetitionerIs"))
             End If
         End Set
     End Property
@@ -211,6 +221,7 @@ Public Class GeneralInfo
             If OtherName_ <> Value Then
                 MarkDirty = True
                 OtherName_ = Value
+                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("OtherName"))
             End If
         End Set
     End Property

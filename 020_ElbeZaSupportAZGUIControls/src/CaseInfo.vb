@@ -27,7 +27,7 @@ Public Class CaseInfo
 
     Public Sub New(ByVal WorksheetBO As Worksheet)
         InitializeComponent()
-        ReadBindingsOnNotify(txtCostodialParentIs, txtFirstName_M, txtMiddleName_M, txtLastName_M, txtFirstName_F, txtMiddleName_F, txtLastName_F)
+        ReadBindingsOnNotify(txtCostodialParentIs, txtFirstName_M, txtMiddleName_M, txtLastName_M, txtFirstName_F, txtMiddleName_F, txtLastName_F, cboPetitionerIs, txtOtherName, cboCounty, txtCaseNo, txtATLASNo)
         ' Resolved before the combo loads, which read their lists from the provider.
         If moDataProvider_ Is Nothing Then
             moDataProvider_ = Registrar.Instance.GetPlugin("ElbeZa.SupportAZ.Data.DataProvider")

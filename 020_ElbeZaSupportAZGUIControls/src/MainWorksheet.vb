@@ -36,7 +36,7 @@ Partial Public Class MainWorksheet
     Public Sub New(ByVal WorksheetBO As Worksheet)
 
         InitializeComponent()
-        ReadBindingsOnNotify(txtCostodialparentis, lblNCPOvernight, chkTableA, chkTableB, lblLine11, lblLine13, uneNumOfChildInThisGuidlines, uneNumOfChildInOver12, uneNumOfChildrenOver12)
+        ReadBindingsOnNotify(txtCostodialparentis, lblNCPOvernight, chkTableA, chkTableB, lblLine11, lblLine13, uneNumOfChildInThisGuidlines, uneNumOfChildInOver12, uneNumOfChildrenOver12, txtCaseNo, txtATLASNo)
 
         ' The provider is resolved from the Registrar only when the field is still Nothing, so a
         ' provider already assigned is kept.

@@ -548,6 +548,23 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub BasicInfoAndMainWorksheetCaseFields_FollowCaseInfo_ATabWritesNoOldNumber()
+        Using Host As New Form
+            Dim Basic As New ElbeZa.SupportAZ.GUI.Controls.CaseInfo(App.Manager.DefaultWorkSheet), Main As New MainWorksheet(App.Manager.DefaultWorkSheet)
+            Host.Controls.AddRange(New Control() {Basic, Main})
+            Host.Show()
+            Basic.IsControlActive = True
+            Main.IsControlActive = True
+            With App.Manager.GeneralInfoBO
+                .CaseNo = "CV-A2" : .ATLASNo = "AT-2" : .County = "Pinal" : .PetitionerIs = 3 : .OtherName = "Zed"
+            End With
+            Assert.Equal(New String() {"CV-A2", "AT-2", "Pinal", "Other", "Zed", "CV-A2", "AT-2"}, New String() {"txtCaseNo", "txtATLASNo", "cboCounty", "cboPetitionerIs", "txtOtherName"}.Select(Function(n) Basic.Controls.Find(n, True)(0).Text).Concat({"txtCaseNo", "txtATLASNo"}.Select(Function(n) Main.Controls.Find(n, True)(0).Text)).ToArray)
+            Basic.Controls.Find("txtCaseNo", True)(0).DataBindings("Text").WriteValue()
+            Assert.Equal("CV-A2", App.Manager.GeneralInfoBO.CaseNo)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChildCareDialog_TaxCreditOnAndOff()
         Dim ws As Worksheet = Worksheet(App.Manager, 1, 4000, 3000, 100)
         ws.Wife.ChildCare.ChildCareCost.Amount = 300
