@@ -799,7 +799,7 @@ Public Class DataProvider
         dt.Rows.Add(dr)
 
         dr = dt.NewRow
-        ' The judge row is always "J" and takes no suffix.
+        ' The joint row is always "J" and takes no suffix.
         dr.Item("TitleID") = ALPartyType.Judge
         dr.Item("Description") = "J"
         dt.Rows.Add(dr)

@@ -59,7 +59,8 @@ Public Module Common
         Plaintiff = 1
         Defendant = 2
         Joint = 3
-        Judge = 4
+        ''' <summary>The title list's "J": the joint title.</summary>
+        Judge = Joint
         DontKnow = 5
         Husband = 6
         Wife = 7
@@ -481,10 +482,14 @@ Public Module Common
         Defendant = 2
     End Enum
 
+    ''' <summary>
+    ''' The preparer's side, numbered as Preparer_A_Type: UpdatePreparerStatus gives Wife for the
+    ''' plaintiff's attorney and Husband for the defendant's.
+    ''' </summary>
     Public Enum Preparer_A_Or_B_Type
         None = 0
-        Husband = 1
-        Wife = 2
+        Wife = 1
+        Husband = 2
     End Enum
 
     Public Enum Preparer_C_Is

@@ -72,6 +72,23 @@ Public Class PrintTests
         Assert.Contains("Total gross assets: $300,000", Text)
     End Sub
 
+    <Fact>
+    Public Sub ConfidentialLitigantTicksTheSideOfTheAttorney()
+        Dim cm As CaseManager = NewCase()
+        cm.GroupAttorney.AttorneyFor = AttForType.Defendant
+        Assert.Equal({"False", "True"}, {"chkPlaintiff", "chkDefendant"}.Select(Function(k) cm.PrintBO.GetFieldData("LitigantProfile.CaseInfo." & k).ToString()))
+    End Sub
+
+    <Fact>
+    Public Sub DebtTitledJPrintsAsJoint()
+        Dim cm As CaseManager = NewCase()
+        Dim Debt As DataRow = cm.PartE.Liabilities.AddNew(LibilityGroup.OtherShortTermDebts)
+        Debt("Description") = "Family car loan"
+        Debt("TitleID") = CISProgram.Provider().GetTitleList("", "").Select("Description = 'J'")(0)("TitleID")
+        cm.PrintBO.CISPages = True
+        Assert.Matches("Family car loan\tJoint", Preview(cm))
+    End Sub
+
     ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
     Private Shared Function CaseWithFigures() As CaseManager
         Dim cm As CaseManager = NewCase()
