@@ -157,11 +157,12 @@ Public Module Common
         OtherShortTerm = OtherShortTermDebts
         ContingentLiabilities = 5
         Contingent = ContingentLiabilities
-        IncomeDeduction = 6
-        LongTermDebt = 7
-        ShortTermDebt = 8
-        [Property] = 9
-        Personal = 10
+        ''' <summary>The five groups by the names the totals use: income deductions are the contingent ones.</summary>
+        [Property] = RealEstateMortgage
+        LongTermDebt = OtherLongTermDebts
+        Personal = RevolvingCredit
+        ShortTermDebt = OtherShortTermDebts
+        IncomeDeduction = ContingentLiabilities
     End Enum
 
     Public Enum AssetLiability

@@ -80,11 +80,15 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub DebtTitledJPrintsAsJoint()
+    Public Sub DebtTitledJPrintsAndCountsAsJoint()
         Dim cm As CaseManager = NewCase()
         Dim Debt As DataRow = cm.PartE.Liabilities.AddNew(LibilityGroup.OtherShortTermDebts)
         Debt("Description") = "Family car loan"
         Debt("TitleID") = CISProgram.Provider().GetTitleList("", "").Select("Description = 'J'")(0)("TitleID")
+        Debt("CurrentValue") = 1000
+        cm.PartD.PartDC.Personal.CalcJoint = True
+        cm.PartD.PartDC.Personal.UpdateDebtServiceTotals()
+        Assert.Equal(1000, cm.PartD.PartDC.Personal.DebtService_J)
         cm.PrintBO.CISPages = True
         Assert.Matches("Family car loan\tJoint", Preview(cm))
     End Sub
