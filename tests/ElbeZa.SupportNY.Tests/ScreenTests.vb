@@ -163,16 +163,31 @@ Public Class ScreenTests
         Assert.Equal("2", BasicInfo.Controls.Find("uneNumOfChildren", True)(0).Text)
     End Sub
 
-    ''' <summary>Basic Info shows the names Case Info holds each time it is shown, so a Tab there keeps them.</summary>
+    ''' <summary>Basic Info shows the names and case fields Case Info holds each time it is shown, so a Tab there keeps them.</summary>
     <Fact>
-    Public Sub BasicInfo_ShowsThePartiesNamesCaseInfoChanged()
+    Public Sub BasicInfo_ShowsThePartiesNamesAndCaseFieldsCaseInfoChanged()
         Dim Manager As CaseManager = Provider().CaseManager
         Dim BasicInfo As New ElbeZa.SupportNY.GUI.Controls.ucWsCaseInfo(Manager.SpousalWorksheets.WorksheetsList(0))
         Shown(BasicInfo) : BasicInfo.RefreshControl()
         Manager.WifeInfoBO.Name1 = "Ida" : Manager.HusbandInfoBO.Name2 = "Black"
+        Manager.GeneralInfoBO.IndexNo = "IDX-99" : Manager.GeneralInfoBO.PlaintiffIs = PlaintiffIs.Wife
         BasicInfo.Hide() : BasicInfo.Show()
         Assert.Equal("Ida", BasicInfo.Controls.Find("txtFirstName_M", True)(0).Text)
         Assert.Equal("Black", BasicInfo.Controls.Find("txtLastName_F", True)(0).Text)
+        Assert.Equal("IDX-99", BasicInfo.Controls.Find("txtIndexNo", True)(0).Text)
+        Assert.Equal(CInt(PlaintiffIs.Wife), CInt(CType(BasicInfo.Controls.Find("cboPetitionerIs", True)(0), ComboBox).SelectedValue))
+    End Sub
+
+    ''' <summary>The Child Support tab shows the names and docket number Case Info holds each time it is shown, so a Tab there keeps them.</summary>
+    <Fact>
+    Public Sub ChildSupportTab_ShowsThePartiesNamesCaseInfoChanged()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucChildSupport(Manager.SpousalWorksheets.WorksheetsList(0))
+        Shown(Page) : Page.RefreshControl()
+        Manager.WifeInfoBO.Name1 = "Ida" : Manager.GeneralInfoBO.DocketNo = "DKT-7"
+        Page.Hide() : Page.Show()
+        Assert.Equal("Ida", Page.Controls.Find("txtFirstName_M", True)(0).Text)
+        Assert.Equal("DKT-7", Page.Controls.Find("txtDocketNo", True)(0).Text)
     End Sub
 
     ''' <summary>File > New with Case Info picked on its tab over another page: the page on show is refreshed, so it shows the new case's names.</summary>

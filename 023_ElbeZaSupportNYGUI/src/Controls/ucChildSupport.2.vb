@@ -503,6 +503,18 @@ Namespace Controls
         End Sub
 
         ''' <summary>
+        ''' The parties' names and the index and docket numbers, bound once, are read again whenever this tab
+        ''' is shown (Mono's binding does not read them when Case Info changes them, and a Tab here would
+        ''' write the old ones back).
+        ''' </summary>
+        Private Sub ucChildSupport_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+            If Not Visible OrElse WifeInfoBO_ Is Nothing Then Return
+            For Each Box As Control In New Control() {txtFirstName_M, txtMiddleName_M, txtLastName_M, txtFirstName_F, txtMiddleName_F, txtLastName_F, txtIndexNo, txtDocketNo}
+                Box.DataBindings(0).ReadValue()
+            Next
+        End Sub
+
+        ''' <summary>
         ''' CaseManager_ and GeneralInfoBO_ must be refreshed before MapScreenControls runs, because
         ''' the index and docket bindings read GeneralInfoBO_.
         ''' </summary>

@@ -151,12 +151,13 @@ Public Class ucWsCaseInfo
     End Sub
 
     ''' <summary>
-    ''' The parties' names, bound once, are read again whenever this page is shown (Mono's binding
-    ''' does not read them when Case Info changes them, and a Tab here would write the old ones back).
+    ''' The parties' names and case fields, bound once, are read again whenever this page is shown (Mono's
+    ''' binding does not read them when Case Info changes them, and a Tab here would write the old ones back).
     ''' </summary>
     Private Sub ucWsCaseInfo_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not Visible OrElse WifeInfoBO_ Is Nothing Then Return
-        For Each Box As Control In New Control() {txtFirstName_M, txtMiddleName_M, txtLastName_M, txtFirstName_F, txtMiddleName_F, txtLastName_F}
+        For Each Box As Control In New Control() {txtFirstName_M, txtMiddleName_M, txtLastName_M, txtFirstName_F, txtMiddleName_F, txtLastName_F,
+                                                  cboPetitionerIs, cboCourt, cboCounty, cboAttorneyFor, txtFileNoCaseName, txtIndexNo, txtDocNo}
             Box.DataBindings(0).ReadValue()
         Next
     End Sub
