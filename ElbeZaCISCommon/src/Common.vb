@@ -272,8 +272,9 @@ Public Module Common
         None = 0
         Husband = 1
         Wife = 2
-        Plaintiff = 3
-        Defendant = 4
+        ''' <summary>The worksheets' custodial parent, numbered as CustodialParentIs.</summary>
+        Plaintiff = 1
+        Defendant = 2
         Plaintiff_Is_Father = Husband
     End Enum
 
@@ -383,8 +384,9 @@ Public Module Common
         None = 0
         Plaintiff = 1
         Defendant = 2
-        Self = 3
-        AffectedParty = 4
+        ''' <summary>A new worksheet's custodial parent is the plaintiff; the other party is the defendant.</summary>
+        Self = Plaintiff
+        AffectedParty = Defendant
     End Enum
 
     Public Enum CustodialParentIsType

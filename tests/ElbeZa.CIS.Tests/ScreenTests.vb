@@ -57,6 +57,28 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub DefendantCustodialShowsOnSoleWithItsTitleAndPrintsOnCPODD()
+        Dim cm As CaseManager = CISProgram.Provider().CaseManager, ws As Worksheet = cm.DefaultWorkSheet
+        cm.DefendantInfoBO.Name1 = "Jane"
+        Using Info As New Controls.CaseInfo(ws), Shown As New Form, Seen As New Bitmap(80, 8)
+            Info.IsControlActive = True
+            Dialogs.Find(Of RadioButton)(Info, "optDefendant").Checked = True
+            Dim Sole As New Controls.Sole(ws)
+            Shown.Controls.Add(Sole)
+            Shown.Show()
+            Sole.IsControlActive = True
+            Assert.True(Dialogs.Find(Of RadioButton)(Sole, "optDefendant").Checked)
+            Assert.Contains("Jane", cm.PrintBO.GetFieldData("oddc.op.opFullName"))
+            ' The title "Husband" shows in the disabled Plaintiff is box: some of it darker than the box.
+            System.Windows.Forms.Application.DoEvents()
+            Dim Title As ComboBox = Dialogs.Find(Of ComboBox)(Sole, "cboPlaintiffIs")
+            Graphics.FromImage(Seen).CopyFromScreen(Title.PointToScreen(New Point(4, Title.Height \ 2 - 4)), Point.Empty, Seen.Size)
+            Assert.Contains(Enumerable.Range(0, 640), Function(i) Seen.GetPixel(i Mod 80, i \ 80).GetBrightness() < 0.75)
+        End Using
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
     Public Sub ChildrenToolbarShowsAddAndRemoveApart()
         CISProgram.Provider()
         Using List As New Controls.ucChildren(ChildParty.ThisParty)

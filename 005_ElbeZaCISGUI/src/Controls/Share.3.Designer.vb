@@ -121,7 +121,9 @@ Partial Class Share
         'cboPlaintiffIs
         '
         Me.cboPlaintiffIs.BackColor = System.Drawing.SystemColors.Control
-        Me.cboPlaintiffIs.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        ' Mono draws the item of a disabled drop-down list in the inactive caption colour, which does not
+        ' show on the control colour; a disabled drop-down shows its text in gray.
+        Me.cboPlaintiffIs.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.cboPlaintiffIs.Enabled = False
         Me.cboPlaintiffIs.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboPlaintiffIs.FormattingEnabled = True
