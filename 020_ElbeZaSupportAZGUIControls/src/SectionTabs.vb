@@ -105,11 +105,11 @@ Public Class ucFieldsPage
     ''' <summary>
     ''' A grid of a party's children with a caption above it; their keys are not shown. The
     ''' business object makes every new row: Add makes one by CaseChildren.AddNew with that party.
-    ''' The view is sorted by birth date, so a typed date can move its row while the grid is still
-    ''' moving between cells; Mono's grid rebuilds its rows on a move and then fails. The grid is
-    ''' not told of the change its own edit makes (it shows the view's rows by position, so they
-    ''' appear in their new order), and the row's edit is ended in that same spell: the first row
-    ''' of a view bound with rows in it holds a typed value as pending until its edit ends.
+    ''' The view is sorted (by birth date, or by a clicked column), so a typed value can move its
+    ''' row: the row is held in edit while it is typed across, and its edit ends when the grid
+    ''' moves to another row (between RowLeave and RowEnter) or is left. Mono's grid rebuilds its
+    ''' rows when told of the move and then fails mid-move, so it is not told of it (it shows the
+    ''' view's rows by position, so they appear in their new order).
     ''' </summary>
     Public Sub Grid(ByVal Caption As String, ByVal Children As CaseChildren, ByVal Party As ChildParty)
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
@@ -123,11 +123,14 @@ Public Class ucFieldsPage
         Dim View As New BindingSource With {.Filter = Rows.RowFilter, .DataSource = Rows}
         Dim grd As New DataGridView With {.DataSource = View, .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
         AddHandler grd.DataBindingComplete, Sub() If grd.Columns.Contains("ChildID") Then grd.Columns("ChildID").Visible = False : grd.Columns("PartyID").Visible = False
-        AddHandler grd.CellValidated, Sub() View.RaiseListChangedEvents = False
-        AddHandler grd.CellValueChanged, Sub()
-                                             View.EndEdit()
-                                             View.RaiseListChangedEvents = True
-                                         End Sub
+        AddHandler grd.CellBeginEdit, Sub() DirectCast(View.Current, DataRowView).BeginEdit()
+        AddHandler grd.RowLeave, Sub() View.RaiseListChangedEvents = False
+        AddHandler grd.RowEnter, Sub() View.RaiseListChangedEvents = True
+        AddHandler grd.Leave, Sub()
+                                  View.RaiseListChangedEvents = False
+                                  View.EndEdit()
+                                  View.RaiseListChangedEvents = True
+                              End Sub
         Controls.Add(grd)
         Row_ += 8
     End Sub

@@ -354,6 +354,26 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub CaseInfoChildren_TypingOnAcrossARowWhoseDateMovesIt_GoesIntoThatChild()
+        Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+        Row("FName") = "Cal"
+        Row("Date of Birth") = CDate("02/02/2011")
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        AllControls(Page).OfType(Of Button).Last(Function(b) b.Text = "Add").PerformClick()
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        ' Dan's date, later than Cal's, then his ResideWith, then a click on Cal's row.
+        For Each Cell As String() In {New String() {"FName", "Dan"}, New String() {"Date of Birth", "03/03/2015"}, New String() {"ResideWith", "Mother"}}
+            Grid.CurrentCell = Grid.Rows(0).Cells(Cell(0))
+            Grid.BeginEdit(True)
+            Grid.EditingControl.Text = Cell(1)
+        Next
+        Grid.CurrentCell = Grid.Rows(1).Cells("FName")
+        Assert.Equal(New String() {"Cal ", "Dan Mother"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("FName").Value & " " & r.Cells("ResideWith").Value).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_AddClickedMidEdit_TheGridTakesTypingAgain()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Dim Page As TabPage = Tabs("Children").TabPages("Children")
