@@ -116,6 +116,20 @@ Public Class PrintTests
         Assert.Contains(Figure, Preview(cm))
     End Sub
 
+    ''' <summary>A note saved under an end-note button's key prints its number on the button's line and its text on the End Notes page.</summary>
+    <Theory>
+    <InlineData("CISPages", "PartC1.EarnedIncome.EN", "1. Gross earned income (1)")>
+    <InlineData("HE", "DA.T.Rent.EN", "Rent  (1)")>
+    <InlineData("CISPages", "G.Bonus.EN", "bonus information No (1)")>
+    Public Sub EndNotesPrintOnTheirLines(ByVal PrintOption As String, ByVal LinkID As String, ByVal Line As String)
+        Dim cm As CaseManager = NewCase()
+        cm.EndNotes.Update(LinkID, "Checked with the client")
+        CallByName(cm.PrintBO, PrintOption, CallType.Let, True)
+        Dim Text As String = Preview(cm)
+        Assert.Contains(Line, Text)
+        Assert.Contains("1" & vbTab & "Checked with the client", Text)
+    End Sub
+
     ''' <summary>Each policy prints in its own copy of the table, the first one's last line whole.</summary>
     <Fact>
     Public Sub InsuranceCertificationPrintsEachPolicy()
