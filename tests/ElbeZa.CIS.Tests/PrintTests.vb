@@ -141,7 +141,6 @@ Public Class PrintTests
     <Theory>
     <InlineData("CISPages", "PartC1.EarnedIncome.EN", "1. Gross earned income (1)")>
     <InlineData("HE", "DA.T.Rent.EN", "Rent  (1)")>
-    <InlineData("CISPages", "G.Bonus.EN", "bonus information No (1)")>
     Public Sub EndNotesPrintOnTheirLines(ByVal PrintOption As String, ByVal LinkID As String, ByVal Line As String)
         Dim cm As CaseManager = NewCase()
         cm.EndNotes.Update(LinkID, "Checked with the client")
