@@ -66,6 +66,8 @@ Public Class frmDetailEditor
             ElseIf (t Is GetType(String) OrElse t.IsPrimitive OrElse t Is GetType(Decimal) OrElse t Is GetType(Object)) AndAlso prop.CanWrite AndAlso Not prop.Name.EndsWith("ID") Then
                 Dim txt As New TextBox With {.Width = 300}
                 txt.DataBindings.Add("Text", Obj, prop.Name, True, DataSourceUpdateMode.OnValidation)
+                ' A blank amount is no amount (DBNull), as in a row read from the database.
+                If t Is GetType(Object) Then AddHandler txt.DataBindings(0).Parse, Sub(sender As Object, e As ConvertEventArgs) If "".Equals(e.Value) Then e.Value = DBNull.Value
                 AddRow(prop.Name, txt)
             ElseIf Not prop.CanWrite AndAlso t.Namespace = GetType(CaseManager).Namespace AndAlso t.IsClass AndAlso Caption.Length = 0 Then
                 AddFields(prop.Name, prop.GetValue(Obj, Nothing))

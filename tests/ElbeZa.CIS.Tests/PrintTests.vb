@@ -93,6 +93,20 @@ Public Class PrintTests
         Assert.Matches("Family car loan\tJoint", Preview(cm))
     End Sub
 
+    <Fact>
+    Public Sub DebtAddedWithItsAmountsLeftBlankPrints()
+        Dim cm As CaseManager = CISProgram.Provider().CaseManager
+        Using Detail As New ElbeZa.CIS.GUI.frmLiabilitiesDetail(cm)
+            Detail.init(LibilityGroup.Mortgages, Guid.Empty)
+            Detail.Show()
+            Dialogs.AllControls(Detail).OfType(Of TextBox)().First().Text = "Store card"
+            Dialogs.AllControls(Detail).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+        End Using
+        cm.PrintBO.CISPages = True
+        Assert.Contains("Store card", Preview(cm))
+        CISProgram.NewCase()
+    End Sub
+
     ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
     Private Shared Function CaseWithFigures() As CaseManager
         Dim cm As CaseManager = NewCase()
