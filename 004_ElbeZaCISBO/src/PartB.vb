@@ -183,6 +183,8 @@ Public Class PartB
                     ' Employer data comes from the represented party: plaintiff for PLAINTIFF
                     ' or BOTH, defendant for DEFENDANT or THIRD_PARTY_DEFENDANT. Any other
                     ' AttorneyFor value falls through and throws.
+                    ' EndNote marks the note of the employer printed: the screen's end-note keys
+                    ' are PartB.Emp3.EN / Emp4.EN for the plaintiff's employers, Emp1 / Emp2 for the defendant's.
                     Select Case Manager_.GroupAttorney.AttorneyFor
                         Case Enums.eAttorneyFor.PLAINTIFF, Enums.eAttorneyFor.BOTH
                             Select Case FieldName
@@ -192,6 +194,8 @@ Public Class PartB
                                     RetVal = Manager_.PlaintiffInfoBO.Employer1(SubObjName, FieldName)
                                 Case "Address"
                                     RetVal = Manager_.PlaintiffInfoBO.Employer1.Address(Common.AddressCombinedType.AddrOneLine)
+                                Case "EndNote"
+                                    RetVal = Manager_.EndNotes.GetIndexValue("PartB.Emp3.EN")
                             End Select
                         Case Enums.eAttorneyFor.DEFENDANT, Enums.eAttorneyFor.THIRD_PARTY_DEFENDANT
                             Select Case FieldName
@@ -199,6 +203,8 @@ Public Class PartB
                                     RetVal = Manager_.DefendantInfoBO.Employer1(SubObjName, FieldName)
                                 Case "Address"
                                     RetVal = Manager_.DefendantInfoBO.Employer1.Address(Common.AddressCombinedType.AddrOneLine)
+                                Case "EndNote"
+                                    RetVal = Manager_.EndNotes.GetIndexValue("PartB.Emp1.EN")
                             End Select
                     End Select
                 Case "Emp2"
@@ -209,6 +215,8 @@ Public Class PartB
                                     RetVal = Manager_.PlaintiffInfoBO.Employer2(SubObjName, FieldName)
                                 Case "Address"
                                     RetVal = Manager_.PlaintiffInfoBO.Employer2.Address(Common.AddressCombinedType.AddrOneLine)
+                                Case "EndNote"
+                                    RetVal = Manager_.EndNotes.GetIndexValue("PartB.Emp4.EN")
                             End Select
                         Case Enums.eAttorneyFor.DEFENDANT, Enums.eAttorneyFor.THIRD_PARTY_DEFENDANT
                             Select Case FieldName
@@ -216,6 +224,8 @@ Public Class PartB
                                     RetVal = Manager_.DefendantInfoBO.Employer2(SubObjName, FieldName)
                                 Case "Address"
                                     RetVal = Manager_.DefendantInfoBO.Employer2.Address(Common.AddressCombinedType.AddrOneLine)
+                                Case "EndNote"
+                                    RetVal = Manager_.EndNotes.GetIndexValue("PartB.Emp2.EN")
                             End Select
                     End Select
                 Case "InsThrough"

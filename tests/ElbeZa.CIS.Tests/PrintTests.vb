@@ -164,6 +164,23 @@ Public Class PrintTests
         Assert.Contains("1" & vbTab & "Checked with the client", Text)
     End Sub
 
+    ''' <summary>Each Employer line prints the note of the employer it prints, of the side the attorney acts for.</summary>
+    <Theory>
+    <InlineData(AttForType.Plaintiff, "Placo Inc", "Plaintiff's employer")>
+    <InlineData(AttForType.Defendant, "Acme Corp", "Defendant's employer")>
+    Public Sub EmployerLinesPrintTheNotesOfTheirEmployers(ByVal Side As AttForType, ByVal Employer As String, ByVal Note As String)
+        Dim cm As CaseManager = NewCase()
+        cm.GroupAttorney.AttorneyFor = Side
+        cm.PlaintiffInfoBO.Employer1.Name1 = "Placo Inc"
+        cm.DefendantInfoBO.Employer1.Name1 = "Acme Corp"
+        cm.EndNotes.Update("PartB.Emp3.EN", "Plaintiff's employer")
+        cm.EndNotes.Update("PartB.Emp1.EN", "Defendant's employer")
+        cm.PrintBO.CISPages = True
+        Dim Text As String = Preview(cm)
+        Assert.Contains("Employer 1: " & Employer & "   (1)", Text)
+        Assert.Contains("1" & vbTab & Note, Text)
+    End Sub
+
     ''' <summary>Each policy prints in its own copy of the table, the first one's last line whole.</summary>
     <Fact>
     Public Sub InsuranceCertificationPrintsEachPolicy()
