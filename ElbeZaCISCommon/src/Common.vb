@@ -424,10 +424,10 @@ Public Module Common
     Public Enum AttForType
         Plaintiff = 1
         Defendant = 2
+        MedForPlaintiff = 3
+        MedForDefendant = 4
         Contempt_Plaintiff = 3
         Contempt_Defendant = 4
-        MedForPlaintiff = 5
-        MedForDefendant = 6
     End Enum
 
     Public Enum AttorneyParty

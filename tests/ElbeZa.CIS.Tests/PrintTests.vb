@@ -79,6 +79,22 @@ Public Class PrintTests
         Assert.Equal({"False", "True"}, {"chkPlaintiff", "chkDefendant"}.Select(Function(k) cm.PrintBO.GetFieldData("LitigantProfile.CaseInfo." & k).ToString()))
     End Sub
 
+    ''' <summary>A mediator's CIS and Confidential Litigant Sheet print the party the mediator's entry is for.</summary>
+    <Theory>
+    <InlineData(AttForType.MedForPlaintiff, "Pine, Paula", "555-0101")>
+    <InlineData(AttForType.MedForDefendant, "Dale, Dan", "555-0202")>
+    Public Sub MediatorPrintsTheSideItIsFor(ByVal AttorneyFor As AttForType, ByVal Name As String, ByVal Phone As String)
+        Dim cm As CaseManager = NewCase()
+        cm.PlaintiffInfoBO.Name1 = "Paula" : cm.PlaintiffInfoBO.Name2 = "Pine" : cm.PlaintiffInfoBO.Phone = "555-0101"
+        cm.DefendantInfoBO.Name1 = "Dan" : cm.DefendantInfoBO.Name2 = "Dale" : cm.DefendantInfoBO.Phone = "555-0202"
+        cm.GroupAttorney.AttorneyFor = AttorneyFor
+        cm.PrintBO.CISPages = True
+        Assert.Contains("Your name and address: " & Name, Preview(cm))
+        cm.PrintBO.CISPages = False
+        cm.PrintBO.ConfLitigantSheet = True
+        Assert.Contains("Telephone: " & Phone, Preview(cm))
+    End Sub
+
     <Fact>
     Public Sub DebtTitledJPrintsAndCountsAsJoint()
         Dim cm As CaseManager = NewCase()
