@@ -57,6 +57,26 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub PartECloseAllThenShowAllAfterADebtIsClickedKeepsItsGroupActive()
+        CISProgram.Provider().CaseManager.PartE.Liabilities.AddNew(LibilityGroup.Mortgages)("Description") = "Home loan"
+        Using Shown As New Form, Page As New Controls.ucLiabilities
+            Shown.Controls.Add(Page)
+            Page.RefreshControl()
+            Shown.Show()
+            Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = Dialogs.AllControls(Page).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Dim Items As ToolStripItemCollection = Dialogs.AllControls(Page).OfType(Of ToolStrip)().Single().Items
+            Grid.Rows(0).Expanded = True
+            System.Windows.Forms.Application.DoEvents()
+            Grid.CurrentCell = CType(Grid, DataGridView).Rows(1).Cells(0)
+            Dialogs.ClickItem(Items("CloseAll"))
+            System.Windows.Forms.Application.DoEvents()
+            Dialogs.ClickItem(Items("ShowAll"))
+            Assert.Same(Grid.Rows(0), Grid.ActiveRow)
+        End Using
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
     Public Sub DefendantCustodialShowsOnSoleWithItsTitleAndPrintsOnCPODD()
         Dim cm As CaseManager = CISProgram.Provider().CaseManager, ws As Worksheet = cm.DefaultWorkSheet
         cm.DefendantInfoBO.Name1 = "Jane"
