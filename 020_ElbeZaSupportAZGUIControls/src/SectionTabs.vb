@@ -109,7 +109,9 @@ Public Class ucFieldsPage
     ''' row: the row is held in edit while it is typed across, and its edit ends when the grid
     ''' moves to another row (between RowLeave and RowEnter) or is left. Mono's grid rebuilds its
     ''' rows when told of the move and then fails mid-move, so it is not told of it (it shows the
-    ''' view's rows by position, so they appear in their new order).
+    ''' view's rows by position, so they appear in their new order). When the grid rejects a typed
+    ''' value, Mono's grid ends the row's edit while the cell stays in edit: the row's edit is taken
+    ''' back first, so the row keeps its place, and held again with its typed values after that.
     ''' </summary>
     Public Sub Grid(ByVal Caption As String, ByVal Children As CaseChildren, ByVal Party As ChildParty)
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
@@ -124,6 +126,17 @@ Public Class ucFieldsPage
         Dim grd As New DataGridView With {.DataSource = View, .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
         AddHandler grd.DataBindingComplete, Sub() If grd.Columns.Contains("ChildID") Then grd.Columns("ChildID").Visible = False : grd.Columns("PartyID").Visible = False
         AddHandler grd.CellBeginEdit, Sub() DirectCast(View.Current, DataRowView).BeginEdit()
+        AddHandler grd.DataError, Sub()
+                                      Dim Row As DataRow = DirectCast(View.Current, DataRowView).Row
+                                      Dim Typed As Object() = Row.ItemArray
+                                      Row.CancelEdit()
+                                      grd.BeginInvoke(New MethodInvoker(Sub()
+                                                                            Row.BeginEdit()
+                                                                            For Col As Integer = 0 To Typed.Length - 1
+                                                                                Row(Col) = Typed(Col)
+                                                                            Next
+                                                                        End Sub))
+                                  End Sub
         AddHandler grd.RowLeave, Sub() View.RaiseListChangedEvents = False
         AddHandler grd.RowEnter, Sub() View.RaiseListChangedEvents = True
         AddHandler grd.Leave, Sub()

@@ -374,6 +374,31 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub CaseInfoChildren_RejectedValuesCorrectedInARowWhoseDateMovesIt_GoIntoThatChild()
+        For Each Child As String() In {New String() {"Ann", "01/01/2009"}, New String() {"Cal", "02/02/2011"}, New String() {"Eve", "03/03/2013"}}
+            Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+            Row("FName") = Child(0)
+            Row("Date of Birth") = CDate(Child(1))
+        Next
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        ' Cal's date typed abc and Tab (the cell keeps it), corrected to a date later than Eve's and Tab,
+        ' then his Sex typed x and Tab, corrected to 2 and Tab, then a click on Ann's row.
+        Grid.CurrentCell = Grid.Rows(1).Cells("Date of Birth")
+        For Each Typed As String() In {New String() {"abc", "Sex"}, New String() {"04/04/2016", "Sex"}, New String() {"x", "Race"}, New String() {"2", "Race"}}
+            If Not Grid.IsCurrentCellInEditMode Then Grid.BeginEdit(True)
+            Grid.EditingControl.Text = Typed(0)
+            Grid.CurrentCell = Grid.Rows(1).Cells(Typed(1))
+            System.Windows.Forms.Application.DoEvents()
+        Next
+        Grid.CurrentCell = Grid.Rows(0).Cells("FName")
+        Assert.Equal(New String() {"Ann 0 1/1/2009", "Eve 0 3/3/2013", "Cal 2 4/4/2016"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("FName").Value & " " & r.Cells("Sex").Value & " " & CDate(r.Cells("Date of Birth").Value).ToShortDateString).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_AddClickedMidEdit_TheGridTakesTypingAgain()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Dim Page As TabPage = Tabs("Children").TabPages("Children")
