@@ -107,9 +107,10 @@ Public Class ucFieldsPage
     ''' business object makes every new row: Add makes one by CaseChildren.AddNew with that party.
     ''' The view is sorted (by birth date, or by a clicked column), so a typed value can move its
     ''' row: the row is held in edit while it is typed across, and its edit ends when the grid
-    ''' moves to another row (between RowLeave and RowEnter) or is left. Mono's grid rebuilds its
+    ''' moves to another row (between RowLeave and RowEnter) or is left (it is then painted again). Mono's grid rebuilds its
     ''' rows when told of the move and then fails mid-move, so it is not told of it (it shows the
-    ''' view's rows by position, so they appear in their new order). When the grid rejects a typed
+    ''' view's rows by position, so they appear in their new order); the grid then goes to the child
+    ''' that was shown where it entered (clicked) a row. When the grid rejects a typed
     ''' value, Mono's grid ends the row's edit while the cell stays in edit: the row's edit is taken
     ''' back first, so the row keeps its place, and held again with its typed values after that.
     ''' </summary>
@@ -137,12 +138,22 @@ Public Class ucFieldsPage
                                                                             Next
                                                                         End Sub))
                                   End Sub
-        AddHandler grd.RowLeave, Sub() View.RaiseListChangedEvents = False
-        AddHandler grd.RowEnter, Sub() View.RaiseListChangedEvents = True
+        Dim Shown As Object() = {}
+        AddHandler grd.RowLeave, Sub()
+                                     View.RaiseListChangedEvents = False
+                                     Shown = View.Cast(Of Object).ToArray
+                                 End Sub
+        AddHandler grd.RowEnter, Sub(sender, e)
+                                     View.RaiseListChangedEvents = True
+                                     Dim Entered As Integer = If(e.RowIndex < Shown.Length, View.IndexOf(Shown(e.RowIndex)), e.RowIndex)
+                                     Shown = {}
+                                     If Entered >= 0 AndAlso Entered <> e.RowIndex Then grd.BeginInvoke(New MethodInvoker(Sub() grd.CurrentCell = grd.Rows(Entered).Cells(e.ColumnIndex)))
+                                 End Sub
         AddHandler grd.Leave, Sub()
                                   View.RaiseListChangedEvents = False
                                   View.EndEdit()
                                   View.RaiseListChangedEvents = True
+                                  grd.Invalidate()
                               End Sub
         Controls.Add(grd)
         Row_ += 8

@@ -399,6 +399,29 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub CaseInfoChildren_ARowClickedWhileTheRowLeftMoves_TakesTheTypingForTheChildShownThere()
+        Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+        Row("FName") = "Ann"
+        Row("Date of Birth") = CDate("01/01/2010")
+        App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+        App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        ' Cal and a date later than Ann's typed in the first empty row, then a click on the second one and Eve typed.
+        For Each Cell As String() In {New String() {"0", "FName", "Cal"}, New String() {"0", "Date of Birth", "02/02/2011"}, New String() {"1", "FName", "Eve"}}
+            Grid.CurrentCell = Grid.Rows(CInt(Cell(0))).Cells(Cell(1))
+            System.Windows.Forms.Application.DoEvents()
+            Grid.BeginEdit(True)
+            Grid.EditingControl.Text = Cell(2)
+        Next
+        Grid.EndEdit()
+        Assert.Equal(New String() {"Eve", "Ann", "Cal"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("FName").Value)).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_AddClickedMidEdit_TheGridTakesTypingAgain()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Dim Page As TabPage = Tabs("Children").TabPages("Children")
