@@ -64,6 +64,19 @@ Public Class ScreenTests
         Assert.Equal("(a) Cash", View.Rows(0).Cells(View.ColumnCount - 1).FormattedValue)
     End Sub
 
+    ''' <summary>Finances > Assets: both bands hide their headers, so no header line calls an item's first
+    ''' column (its Location; the grid shows no Description for an item) "Description".</summary>
+    <Fact>
+    Public Sub AssetsGrid_ShowsNoHeaderLine()
+        Provider()
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucAssets
+        Shown(Page)
+        Page.RefreshControl()
+        Dim Grid As UltraGrid = Page.Controls.Find("pnlMainGrid", True)(0).Controls.OfType(Of UltraGrid).First
+        System.Windows.Forms.Application.DoEvents()
+        Assert.False(CType(Grid, DataGridView).ColumnHeadersVisible)
+    End Sub
+
     ''' <summary>File > Print: one document is ticked at a time, as the case's print flags hold it.</summary>
     <Fact>
     Public Sub PrintOptions_ShowTheOneDocumentChosen()
