@@ -74,6 +74,8 @@ Public Class frmAsset
             If TypeOf Entry Is CheckBox Then
                 CType(Entry, CheckBox).Checked = CBool(Source(Key))
             ElseIf TypeOf Entry Is ComboBox Then
+                ' A pick list selects a value only with a binding context: Mono passes the form's on when it is shown.
+                Entry.BindingContext = BindingContext
                 CType(Entry, ComboBox).SelectedValue = CInt(Source(Key))
             Else
                 Entry.Text = Source(Key).ToString

@@ -42,6 +42,21 @@ Public Class ScreenTests
         Dialog.Close()
     End Sub
 
+    ''' <summary>Finances > Assets, Edit: the dialog shows the item's Title, and OK keeps it.</summary>
+    <Fact>
+    Public Sub AssetDialog_EditShowsAndKeepsTheItemsTitle()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Row As DataRow = Manager.AssetsDebts.Assets.AddNew(AssetGroup.Cash)
+        Row("TitleID") = ALPartyType.Wife
+        Dim Dialog As New ElbeZa.SupportNY.GUI.frmAsset(Manager)
+        Dialog.init(AssetGroup.Cash, CType(Row("AssetDebtID"), Guid))
+        Dialog.Show()
+        Assert.Equal("W", Dialog.Controls.OfType(Of ComboBox).First.Text)
+        Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
+        Assert.Equal(CInt(ALPartyType.Wife), CInt(Row("TitleID")))
+        Dialog.Close()
+    End Sub
+
     ''' <summary>Finances > Assets, Show All: an asset's values show in the grid under its whole category name.</summary>
     <Fact>
     Public Sub AssetsGrid_ItemRowShowsItsValues()
