@@ -112,7 +112,8 @@ Public Class ucFieldsPage
     ''' view's rows by position, so they appear in their new order); the grid then goes to the child
     ''' that was shown where it entered (clicked) a row. When the grid rejects a typed
     ''' value, Mono's grid ends the row's edit while the cell stays in edit: the row's edit is taken
-    ''' back first, so the row keeps its place, and held again with its typed values after that.
+    ''' back first, so the row keeps its place, and held again with its typed values after that (a
+    ''' rejection that comes again before then keeps the values typed, not those taken back).
     ''' </summary>
     Public Sub Grid(ByVal Caption As String, ByVal Children As CaseChildren, ByVal Party As ChildParty)
         Controls.Add(New Label With {.Text = Caption, .Location = New Point(12, 12 + Row_ * 26), .AutoSize = True})
@@ -127,11 +128,14 @@ Public Class ucFieldsPage
         Dim grd As New DataGridView With {.DataSource = View, .AllowUserToAddRows = False, .Location = New Point(12, 32 + Row_ * 26), .Size = New Size(700, 160)}
         AddHandler grd.DataBindingComplete, Sub() If grd.Columns.Contains("ChildID") Then grd.Columns("ChildID").Visible = False : grd.Columns("PartyID").Visible = False
         AddHandler grd.CellBeginEdit, Sub() DirectCast(View.Current, DataRowView).BeginEdit()
+        Dim Pending As Object() = Nothing
         AddHandler grd.DataError, Sub()
                                       Dim Row As DataRow = DirectCast(View.Current, DataRowView).Row
-                                      Dim Typed As Object() = Row.ItemArray
+                                      Dim Typed As Object() = If(Pending, Row.ItemArray)
+                                      Pending = Typed
                                       Row.CancelEdit()
                                       grd.BeginInvoke(New MethodInvoker(Sub()
+                                                                            Pending = Nothing
                                                                             Row.BeginEdit()
                                                                             For Col As Integer = 0 To Typed.Length - 1
                                                                                 Row(Col) = Typed(Col)

@@ -399,6 +399,34 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub CaseInfoChildren_AValueRejectedAgainBeforeTheGridIsDone_TheRowKeepsItsTypedValues()
+        Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
+        Row("FName") = "Ivy"
+        Row("LName") = "Other"
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        ' Ivy's LName typed Othery and Tab, her date qqq and Tab (the cell keeps it), rejected again (as a scroll does)
+        ' before the grid is done, then corrected and Tab.
+        Grid.CurrentCell = Grid.Rows(0).Cells("LName")
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "Othery"
+        Grid.CurrentCell = Grid.Rows(0).Cells("Date of Birth")
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "qqq"
+        Grid.CurrentCell = Grid.Rows(0).Cells("ResideWith")
+        Grid.CurrentCell = Grid.Rows(0).Cells("Sex")
+        System.Windows.Forms.Application.DoEvents()
+        Grid.EditingControl.Text = "05/05/2010"
+        Grid.CurrentCell = Grid.Rows(0).Cells("ResideWith")
+        System.Windows.Forms.Application.DoEvents()
+        Grid.EndEdit()
+        Assert.Equal("Othery 5/5/2010", Row("LName") & " " & CDate(Row("Date of Birth")).ToShortDateString)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_ARowClickedWhileTheRowLeftMoves_TakesTheTypingForTheChildShownThere()
         Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
         Row("FName") = "Ann"
