@@ -76,6 +76,26 @@ Public Class ScreenTests
         CISProgram.NewCase()
     End Sub
 
+    ''' <summary>Part E - Liabilities shown again (its grid bound again), Show All before any row is clicked:
+    ''' the grid follows its binding's position, so the first group is active and Edit stays off.</summary>
+    <Fact>
+    Public Sub PartEShownAgainShowAllBeforeARowIsClickedKeepsTheFirstGroupActive()
+        CISProgram.Provider().CaseManager.PartE.Liabilities.AddNew(LibilityGroup.Mortgages)("Description") = "Home loan"
+        Using Shown As New Form, Page As New Controls.ucLiabilities
+            Shown.Controls.Add(Page)
+            Page.RefreshControl()
+            Shown.Show()
+            Page.RefreshControl()
+            Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = Dialogs.AllControls(Page).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Dim Items As ToolStripItemCollection = Dialogs.AllControls(Page).OfType(Of ToolStrip)().Single().Items
+            Dialogs.ClickItem(Items("ShowAll"))
+            Dialogs.ClickItem(Items("CloseAll"))
+            Assert.Same(Grid.Rows(0), Grid.ActiveRow)
+            Assert.False(Items("Edit").Enabled)
+        End Using
+        CISProgram.NewCase()
+    End Sub
+
     <Fact>
     Public Sub DefendantCustodialShowsOnSoleWithItsTitleAndPrintsOnCPODD()
         Dim cm As CaseManager = CISProgram.Provider().CaseManager, ws As Worksheet = cm.DefaultWorkSheet

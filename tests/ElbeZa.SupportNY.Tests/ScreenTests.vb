@@ -77,6 +77,27 @@ Public Class ScreenTests
         Assert.False(CType(Grid, DataGridView).ColumnHeadersVisible)
     End Sub
 
+    ''' <summary>Finances > Assets, File > New, Show All before any row is clicked: the grid bound again follows
+    ''' its binding's position, so the first category is active and Edit stays off.</summary>
+    <Fact>
+    Public Sub AssetsGrid_ShowAllAfterNewCaseKeepsTheFirstCategoryActive()
+        Dim Data As IDataProvider = Provider()
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.ucAssets
+        Shown(Page)
+        Page.RefreshControl()
+        Data.CaseManager.CreateNew()
+        Page.RefreshControl()
+        Dim Grid As UltraGrid = Page.Controls.Find("pnlMainGrid", True)(0).Controls.OfType(Of UltraGrid).First
+        Dim Strip As ToolStrip = Page.Controls.Find("pnlToolStrip", True)(0).Controls.OfType(Of ToolStrip).First
+        Dim Items As ToolStripItemCollection = Strip.Items
+        ' A click as the mouse gives it: the strip's ItemClicked (Mono's PerformClick raises only the item's Click).
+        Dim ItemClicked As Reflection.MethodInfo = GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        ItemClicked.Invoke(Strip, {New ToolStripItemClickedEventArgs(Items("ShowAll"))})
+        ItemClicked.Invoke(Strip, {New ToolStripItemClickedEventArgs(Items("CloseAll"))})
+        Assert.Same(Grid.Rows(0), Grid.ActiveRow)
+        Assert.False(Items("Edit").Enabled)
+    End Sub
+
     ''' <summary>File > Print: one document is ticked at a time, as the case's print flags hold it.</summary>
     <Fact>
     Public Sub PrintOptions_ShowTheOneDocumentChosen()
