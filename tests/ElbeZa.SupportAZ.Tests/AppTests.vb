@@ -340,11 +340,7 @@ Public Class AppTests
             Row("FName") = Child(0)
             Row("Date of Birth") = CDate(Child(1))
         Next
-        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
-        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
-        Dim Page As TabPage = Tabs("Children").TabPages("Children")
-        Tabs("Children").SelectedTab = Page
-        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).First()
+        Dim Grid As DataGridView = ChildrenGrid(False)
         ' Ben's date typed later than Eve's, then a click on Eve's row.
         Grid.CurrentCell = Grid.Rows(0).Cells("Date of Birth")
         Grid.BeginEdit(True)
@@ -380,11 +376,7 @@ Public Class AppTests
             Row("FName") = Child(0)
             Row("Date of Birth") = CDate(Child(1))
         Next
-        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
-        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
-        Dim Page As TabPage = Tabs("Children").TabPages("Children")
-        Tabs("Children").SelectedTab = Page
-        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        Dim Grid As DataGridView = ChildrenGrid(True)
         ' Cal's date typed abc and Tab (the cell keeps it), corrected to a date later than Eve's and Tab,
         ' then his Sex typed x and Tab, corrected to 2 and Tab, then a click on Ann's row.
         Grid.CurrentCell = Grid.Rows(1).Cells("Date of Birth")
@@ -403,11 +395,7 @@ Public Class AppTests
         Dim Row As DataRow = App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
         Row("FName") = "Ivy"
         Row("LName") = "Other"
-        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
-        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
-        Dim Page As TabPage = Tabs("Children").TabPages("Children")
-        Tabs("Children").SelectedTab = Page
-        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        Dim Grid As DataGridView = ChildrenGrid(True)
         ' Ivy's LName typed Othery and Tab, her date qqq and Tab (the cell keeps it), rejected again (as a scroll does)
         ' before the grid is done, then corrected and Tab.
         Grid.CurrentCell = Grid.Rows(0).Cells("LName")
@@ -433,11 +421,7 @@ Public Class AppTests
         Row("Date of Birth") = CDate("01/01/2010")
         App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
         App.Manager.ChildrenBO.AddNew(ChildParty.Wife)
-        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
-        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
-        Dim Page As TabPage = Tabs("Children").TabPages("Children")
-        Tabs("Children").SelectedTab = Page
-        Dim Grid As DataGridView = AllControls(Page).OfType(Of DataGridView).Last()
+        Dim Grid As DataGridView = ChildrenGrid(True)
         ' Cal and a date later than Ann's typed in the first empty row, then a click on the second one and Eve typed.
         For Each Cell As String() In {New String() {"0", "FName", "Cal"}, New String() {"0", "Date of Birth", "02/02/2011"}, New String() {"1", "FName", "Eve"}}
             Grid.CurrentCell = Grid.Rows(CInt(Cell(0))).Cells(Cell(1))
@@ -468,6 +452,16 @@ Public Class AppTests
         Assert.True(Grid.Focused)
         Assert.Equal(CDate("06/01/2010"), Grid.Rows(1).Cells("Date of Birth").Value)
     End Sub
+
+    ''' <summary>Case Info > Children shown again with the case's children: its grid of this relationship, or of other relationships.</summary>
+    Private Function ChildrenGrid(ByVal OtherRelationships As Boolean) As DataGridView
+        App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
+        AllControls(App.Form).OfType(Of CaseInfoTabs).First().RefreshControl()
+        Dim Page As TabPage = Tabs("Children").TabPages("Children")
+        Tabs("Children").SelectedTab = Page
+        Dim Grids As IEnumerable(Of DataGridView) = AllControls(Page).OfType(Of DataGridView)()
+        Return If(OtherRelationships, Grids.Last(), Grids.First())
+    End Function
 
     ''' <summary>The tab control of the page on show whose pages include this caption.</summary>
     Private Function Tabs(ByVal Caption As String) As TabControl
