@@ -231,15 +231,17 @@ Public Module Common
         AmountPer = Amount
         Percent = 2
         Percentage = Percent
-        Equally = 3
+        ''' <summary>A new row's even split: its D and P are percentages.</summary>
+        Equally = Percent
         PadOwingToSpouse = 4
         AllowanceReceivedFromSpouse = 5
         PerOfNetAmt = 6
     End Enum
 
+    ''' <summary>The liability dialog's types, kept in the same DistributionOptionID column: EqualBoth is Percent, OlnyPart is Amount.</summary>
     Public Enum DistributionOption
-        EqualBoth = 1
-        OlnyPart = 2
+        EqualBoth = DistributionType.Percent
+        OlnyPart = DistributionType.Amount
     End Enum
 
     Public Enum UseOfVehicleType

@@ -123,6 +123,47 @@ Public Class PrintTests
         CISProgram.NewCase()
     End Sub
 
+    ''' <summary>
+    ''' A new asset starts at Percent, shown by name in its dialog; a Percent row with D 70 of
+    ''' 10,000 gives P 30 and the distribution print's totals count $7,000 to the defendant.
+    ''' </summary>
+    <Fact>
+    Public Sub NewAssetStartsAtPercentAndPercentRowsWorkOutP()
+        Dim cm As CaseManager = CISProgram.Provider().CaseManager
+        Using Detail As New ElbeZa.CIS.GUI.frmAssetDetail(cm)
+            Detail.init(AssetGroup.BankAccounts, Guid.Empty)
+            Detail.Show()
+            Assert.Equal("Percent", Dialogs.AllControls(Detail).OfType(Of ComboBox)().Single(Function(c) c.Name = "cboDistribOption").Text)
+        End Using
+        Dim Asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.BankAccounts)
+        Asset("Description") = "First Bank"
+        Asset("DistribAmt_D") = 70
+        Asset("CurrentValue") = 10000
+        cm.PartE.Assets.UpdateDisturabtion(CType(Asset("AssetLiabilityID"), Guid))
+        Assert.Equal(30, CInt(Asset("DistribAmt_P")))
+        Assert.Equal("$7,000", cm.PrintBO.GetFieldData("PartE.NetEffDisAmttoDE"))
+        CISProgram.NewCase()
+    End Sub
+
+    ''' <summary>A debt added in the liability dialog starts at Percent 50 / 50: P 50, not 9,000 - 50.</summary>
+    <Fact>
+    Public Sub DebtAddedInItsDialogStartsAtPercentFiftyFifty()
+        Dim cm As CaseManager = CISProgram.Provider().CaseManager
+        Using Detail As New ElbeZa.CIS.GUI.frmLiabilitiesDetail(cm)
+            Detail.init(LibilityGroup.RevolvingCredit, Guid.Empty)
+            Detail.Show()
+            Dim Field As Func(Of String, TextBox) = Function(Name) Dialogs.AllControls(Detail).OfType(Of Label)().Single(Function(l) l.Text = Name).Parent.Controls.OfType(Of TextBox)().Single()
+            Field("Description").Text = "Visa"
+            Field("TotalOwed").Text = "9000"
+            Field("SubToDistAmt").Text = "9000"
+            Dialogs.AllControls(Detail).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+        End Using
+        Dim Debt As DataRow = cm.PartE.Liabilities.GetDataView().Table.Select("Description = 'Visa'").Single()
+        Assert.Equal(DistributionType.Percent, CType(Debt("DistributionOptionID"), DistributionType))
+        Assert.Equal(50, CInt(Debt("DistribAmt_P")))
+        CISProgram.NewCase()
+    End Sub
+
     ''' <summary>A case with a figure typed on the screens of each Print Options document.</summary>
     Private Shared Function CaseWithFigures() As CaseManager
         Dim cm As CaseManager = NewCase()
