@@ -96,6 +96,32 @@ Public Class ScreenTests
         CISProgram.NewCase()
     End Sub
 
+    ''' <summary>Part E - Liabilities: a debt picked by a click on its Description cell (which leaves that cell in
+    ''' edit with the old text), then Edit: the description given in the dialog stays after OK.</summary>
+    <Fact>
+    Public Sub PartEEditOfADebtPickedOnItsDescriptionCellKeepsTheDialogsDescription()
+        Dim Debt As DataRow = CISProgram.Provider().CaseManager.PartE.Liabilities.AddNew(LibilityGroup.Mortgages)
+        Debt("Description") = "Home loan"
+        Using Shown As New Form, Page As New Controls.ucLiabilities
+            Shown.Controls.Add(Page)
+            Page.RefreshControl()
+            Shown.Show()
+            Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = Dialogs.AllControls(Page).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Grid.Rows(0).Expanded = True
+            System.Windows.Forms.Application.DoEvents()
+            Grid.CurrentCell = CType(Grid, DataGridView).Rows(1).Cells(0)
+            Grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+            Using Answers As New Dialogs(New Action(Of Form)(Sub(f)
+                                                                 Dialogs.AllControls(f).OfType(Of TextBox)().First().Text = "Mortgage loan"
+                                                                 Dialogs.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                             End Sub))
+                Dialogs.ClickItem(Dialogs.AllControls(Page).OfType(Of ToolStrip)().Single().Items("Edit"))
+            End Using
+            Assert.Equal("Mortgage loan", Debt("Description"))
+        End Using
+        CISProgram.NewCase()
+    End Sub
+
     <Fact>
     Public Sub DefendantCustodialShowsOnSoleWithItsTitleAndPrintsOnCPODD()
         Dim cm As CaseManager = CISProgram.Provider().CaseManager, ws As Worksheet = cm.DefaultWorkSheet
