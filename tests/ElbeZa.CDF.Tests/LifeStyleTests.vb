@@ -55,4 +55,28 @@ Public Class LifeStyleTests
             Assert.Empty(Boxes.Shown)
         End Using
     End Sub
+
+    ''' <summary>A statement's transactions shown again: a click on its one transaction (the row the binding is on)
+    ''' turns Edit and Delete on.</summary>
+    <Fact>
+    Public Sub Transactions_ClickOnTheOnlyOne_TurnsEditAndDeleteOn()
+        Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
+        Lsa.AddAccountName(LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString, "First Bank")
+        Lsa.AddStatement(CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid), #1/31/2010#, 1000, 500)
+        Dim Statement As Guid = CType(Lsa.Statement.Rows(0)(LifeStyleAnalyzer.colStatementID), Guid)
+        Lsa.AddTransaction(Statement, #1/5/2010#, "Grocer", 300, "1", CDFEnum.TransType.Expense, False, "")
+        Using Host As New Form, Screen As New ElbeZa.CDF.GUI.ucLifeStyleAnalysis(Lsa)
+            Host.Controls.Add(Screen)
+            Host.Show()
+            Screen.DataLoadType = CDFEnum.LifeStyleTreeLevel.Transaction
+            Screen.ParentID = Statement.ToString
+            Screen.RefreshControl()
+            System.Windows.Forms.Application.DoEvents() ' the grid shows its lines
+            Dim Grid As DataGridView = Screen.grdDetails_
+            Grid.CurrentCell = Grid.Rows(0).Cells(Grid.Columns("Payee").Index) ' the click on its payee
+            Dim Items As ToolStripItemCollection = Screen.Controls.OfType(Of ToolStrip)().First(Function(t) t.Items.ContainsKey("EditT")).Items
+            Assert.True(Items("EditT").Enabled)
+            Assert.True(Items("DeleteT").Enabled)
+        End Using
+    End Sub
 End Class

@@ -30,4 +30,34 @@ Public Class MoreLinesTests
         Assert.Equal(298249.5, Bo.Group300.Line303Amount)
     End Sub
 
+    ''' <summary>Section 200's More: right after an add, a click on the line added before it makes that line the one Edit opens.</summary>
+    <Fact>
+    Public Sub MoreLinesOfSection200_ClickAfterAnAdd_EditsTheLineClicked()
+        NewPurchase()
+        Dim Line As Func(Of String, Double, Action(Of Form)) =
+            Function(Description, Amount) Sub(f)
+                                              Dialogs.Find(Of TextBox)(f, "txtDesc").Text = Description
+                                              Dialogs.Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(f, "uceAmt").Value = Amount
+                                              Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
+                                          End Sub
+        Dim Edited As String = Nothing
+        Dim More As Action(Of Form) = Sub(f)
+                                          Dim Items As ToolStripItemCollection = Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items
+                                          Dialogs.ClickItem(Items("New"))
+                                          Dialogs.ClickItem(Items("New"))
+                                          Dim Grid As DataGridView = Dialogs.AllControls(f).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First()
+                                          Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "Survey credit").Cells(0)
+                                          Dialogs.ClickItem(Items("Edit"))
+                                          Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
+                                      End Sub
+        Dim Opened As Action(Of Form) = Sub(f)
+                                            Edited = Dialogs.Find(Of TextBox)(f, "txtDesc").Text
+                                            f.Close()
+                                        End Sub
+        Using Answers As New Dialogs(More, Line("Survey credit", 150), Line("HOA credit", 250), Opened)
+            Dialogs.Find(Of Button)(Page(), "btn200More").PerformClick()
+        End Using
+        Assert.Equal("Survey credit", Edited)
+    End Sub
+
 End Class
