@@ -188,6 +188,12 @@ Public Class frmLiabilitiesDetail
         If Row Is Nothing Then Detail.GroupID = CInt(Group)
         Target_ = Detail
         AddFields("", Detail)
+        ' The distribution type by name, from the list the distribution grid offers.
+        Dim Box As Control = pnlFields_.Controls.OfType(Of FlowLayoutPanel)().First(Function(r) r.Controls(0).Text = "DistributionOption").Controls(1)
+        Dim Types As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = Box.Width, .BindingContext = BindingContext, .DisplayMember = "Description", .ValueMember = "DistributionOptionID", .DataSource = moDataProvider_.GetDistributionOptionList()}
+        Types.DataBindings.Add("SelectedValue", Detail, "DistributionOption", False, DataSourceUpdateMode.OnPropertyChanged)
+        Box.Parent.Controls.Add(Types)
+        Box.Dispose()
     End Sub
 
     Protected Overrides Sub ApplyChanges()

@@ -145,7 +145,7 @@ Public Class PrintTests
         CISProgram.NewCase()
     End Sub
 
-    ''' <summary>A debt added in the liability dialog starts at Percent 50 / 50: P 50, not 9,000 - 50.</summary>
+    ''' <summary>A debt added in the liability dialog starts at Percent 50 / 50, shown by name: P 50, not 9,000 - 50.</summary>
     <Fact>
     Public Sub DebtAddedInItsDialogStartsAtPercentFiftyFifty()
         Dim cm As CaseManager = CISProgram.Provider().CaseManager
@@ -156,6 +156,7 @@ Public Class PrintTests
             Field("Description").Text = "Visa"
             Field("TotalOwed").Text = "9000"
             Field("SubToDistAmt").Text = "9000"
+            Assert.Equal("Percent", Dialogs.AllControls(Detail).OfType(Of Label)().Single(Function(l) l.Text = "DistributionOption").Parent.Controls(1).Text)
             Dialogs.AllControls(Detail).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
         End Using
         Dim Debt As DataRow = cm.PartE.Liabilities.GetDataView().Table.Select("Description = 'Visa'").Single()
