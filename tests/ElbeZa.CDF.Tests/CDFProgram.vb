@@ -25,6 +25,13 @@ Public Module CDFProgram
         Return Manager
     End Function
 
+    ''' <summary>A new case's bank account "First Bank" with one statement (1/31/2010, 1,000 to 500): the statement's ID.</summary>
+    Public Function FirstBankStatement(ByVal Lsa As LifeStyleAnalyzer) As Guid
+        Lsa.AddAccountName(LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString, "First Bank")
+        Lsa.AddStatement(CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid), #1/31/2010#, 1000, 500)
+        Return CType(Lsa.Statement.Rows(0)(LifeStyleAnalyzer.colStatementID), Guid)
+    End Function
+
     ''' <summary>Sets a party's amount of a data item (as the Income and tax grids do).</summary>
     Public Sub SetItem(ByVal Manager As CaseManager, ByVal Item As Integer, ByVal PayorValue As Double, ByVal ReceiverValue As Double)
         Dim Row As DataRow = Manager.DataItemsObject.DataTable.Select("DataItemID = " & CInt(Item))(0)

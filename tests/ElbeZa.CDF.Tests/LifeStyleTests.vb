@@ -61,9 +61,7 @@ Public Class LifeStyleTests
     <Fact>
     Public Sub Transactions_ClickOnTheOnlyOne_TurnsEditAndDeleteOn()
         Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
-        Lsa.AddAccountName(LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString, "First Bank")
-        Lsa.AddStatement(CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid), #1/31/2010#, 1000, 500)
-        Dim Statement As Guid = CType(Lsa.Statement.Rows(0)(LifeStyleAnalyzer.colStatementID), Guid)
+        Dim Statement As Guid = FirstBankStatement(Lsa)
         Lsa.AddTransaction(Statement, #1/5/2010#, "Grocer", 300, "1", CDFEnum.TransType.Expense, False, "")
         Using Host As New Form, Screen As New ElbeZa.CDF.GUI.ucLifeStyleAnalysis(Lsa)
             Host.Controls.Add(Screen)

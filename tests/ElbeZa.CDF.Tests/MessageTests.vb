@@ -73,9 +73,7 @@ Public Class MessageTests
     <Fact>
     Public Sub TransactionDialog_TakesTheStatementDate_BlankAmountRefused()
         Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
-        Lsa.AddAccountName(LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString, "First Bank")
-        Lsa.AddStatement(CType(Lsa.AccountName.Rows(0)(LifeStyleAnalyzer.colAcNameID), Guid), #1/31/2010#, 1000, 500)
-        Dim Statement As Guid = CType(Lsa.Statement.Rows(0)(LifeStyleAnalyzer.colStatementID), Guid)
+        Dim Statement As Guid = FirstBankStatement(Lsa)
         Using Dlg As New ElbeZa.CDF.GUI.frmTransaction(Lsa, Statement)
             Dlg.Init(Guid.Empty)
             Dlg.Show()

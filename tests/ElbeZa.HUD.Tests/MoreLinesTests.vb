@@ -11,12 +11,6 @@ Public Class MoreLinesTests
     Public Sub MoreLinesOfSection200AreCarriedIntoItsTotalAndTheCash()
         Dim Bo As Purchase = NewPurchase()
         Bo.Group100.Line1Amount = 300000
-        Dim Line As Func(Of String, Double, Action(Of Form)) =
-            Function(Description, Amount) Sub(f)
-                                              Dialogs.Find(Of TextBox)(f, "txtDesc").Text = Description
-                                              Dialogs.Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(f, "uceAmt").Value = Amount
-                                              Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
-                                          End Sub
         Dim More As Action(Of Form) = Sub(f)
                                           Dim Items As ToolStripItemCollection = Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items
                                           Dialogs.ClickItem(Items("New"))
@@ -34,12 +28,6 @@ Public Class MoreLinesTests
     <Fact>
     Public Sub MoreLinesOfSection200_ClickAfterAnAdd_EditsTheLineClicked()
         NewPurchase()
-        Dim Line As Func(Of String, Double, Action(Of Form)) =
-            Function(Description, Amount) Sub(f)
-                                              Dialogs.Find(Of TextBox)(f, "txtDesc").Text = Description
-                                              Dialogs.Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(f, "uceAmt").Value = Amount
-                                              Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
-                                          End Sub
         Dim Edited As String = Nothing
         Dim More As Action(Of Form) = Sub(f)
                                           Dim Items As ToolStripItemCollection = Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items
@@ -59,5 +47,14 @@ Public Class MoreLinesTests
         End Using
         Assert.Equal("Survey credit", Edited)
     End Sub
+
+    ''' <summary>The answer to a More dialog's line dialog: the description and amount typed, then OK.</summary>
+    Private Shared Function Line(ByVal Description As String, ByVal Amount As Double) As Action(Of Form)
+        Return Sub(f)
+                   Dialogs.Find(Of TextBox)(f, "txtDesc").Text = Description
+                   Dialogs.Find(Of Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)(f, "uceAmt").Value = Amount
+                   Dialogs.Find(Of Button)(f, "btnOK").PerformClick()
+               End Sub
+    End Function
 
 End Class
