@@ -35,6 +35,8 @@ Public MustInherit Class frmFieldsDialog
         Ctrl.Location = New Point(167, 12 + Row * 28)
         Ctrl.Width = 210
         Dim Prop As String = If(TypeOf Ctrl Is CheckBox, "Checked", If(TypeOf Ctrl Is ComboBox, "SelectedValue", "Text"))
+        ' A pick list selects a value only with a binding context: Mono passes the form's on when it is shown.
+        If TypeOf Ctrl Is ComboBox Then Ctrl.BindingContext = BindingContext
         Ctrl.DataBindings.Add(Prop, DataSource, Member, False, DataSourceUpdateMode.OnValidation)
         Controls.Add(Ctrl)
         Return Ctrl

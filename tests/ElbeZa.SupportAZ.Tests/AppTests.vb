@@ -559,6 +559,20 @@ Public Class AppTests
         End Using
         Assert.Contains(App.Manager.AssetDebt.Debts.GetDataView(DebtGroup.Debts).Cast(Of DataRowView), Function(r) CStr(r("Description")) = "Car loan")
     End Sub
+
+    <Fact>
+    Public Sub AssetDetails_OKUnchanged_KeepsCategoryOwnershipAndStatus()
+        Dim Row As DataRow = App.Manager.AssetDebt.Assets.AddNew(AssetGroup.StocksBonds)
+        Row("Description") = "Bonds" : Row("TitleID") = ALPartyType.Wife : Row("StatusID") = ALStatusType.Estimated
+        Using Dialog As New frmAssetDetail(New AssetDetail(CType(Row("AssetDebtID"), Guid)))
+            Dialog.init(True)
+            Dialog.Show()
+            Assert.Equal(New String() {"Investments", "W", "Estimated"}, Dialog.Controls.OfType(Of ComboBox).Select(Function(c) c.Text).ToArray)
+            Dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "&OK").PerformClick()
+        End Using
+        Dim Bonds As DataRowView = App.Manager.AssetDebt.Assets.GetDataView(AssetGroup.StocksBonds).Cast(Of DataRowView).Single(Function(r) r("Description").ToString = "Bonds")
+        Assert.Equal(New Integer() {ALPartyType.Wife, ALStatusType.Estimated}, New Integer() {CInt(Bonds("TitleID")), CInt(Bonds("StatusID"))})
+    End Sub
     <Fact>
     Public Sub ParentingDaysButton_OvernightCalculator_OtherParentGetsTheRest()
         Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 0)
