@@ -8,6 +8,7 @@ using System.Drawing;
 using System.Drawing.Printing;
 using System.IO;
 using System.Linq;
+using System.Reflection;
 using System.Text;
 using System.Windows.Forms;
 
@@ -22,6 +23,7 @@ namespace TXTextControl
         private EditMode editMode_ = EditMode.Edit;
         private int zoom_ = 100;
         private ButtonBar buttonBar_;
+        private bool layoutHeld_;
 
         public TextControl()
         {
@@ -213,6 +215,26 @@ namespace TXTextControl
             if (f != null && e.Button == MouseButtons.Left) TextFieldClicked?.Invoke(this, new TextFieldEventArgs(f));
         }
 
+        /// <summary>A hidden control lays its text out once, when it is shown again (the HUD preview fills its fields hidden).</summary>
+        protected override void OnVisibleChanged(EventArgs e)
+        {
+            if (Visible == layoutHeld_) HoldLayout(layoutHeld_ = !Visible);
+            base.OnVisibleChanged(e);
+        }
+
+        /// <summary>Runs a, laying the text out once at its end: Mono's document lays the whole text out again after each change.</summary>
+        private void LaidOutOnce(Action a)
+        {
+            HoldLayout(true);
+            try { a(); } finally { HoldLayout(false); }
+        }
+
+        private void HoldLayout(bool hold)
+        {
+            object doc = typeof(TextBoxBase).GetField("document", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(this);
+            doc.GetType().GetMethod(hold ? "SuspendRecalc" : "ResumeRecalc", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(doc, hold ? null : new object[] { true });
+        }
+
         protected override void OnDoubleClick(EventArgs e)
         {
             base.OnDoubleClick(e);
@@ -296,7 +318,7 @@ namespace TXTextControl
                 }
                 removed += m.Length;
             }
-            foreach (var m in marks.AsEnumerable().Reverse()) ReplaceRange(m.Index, m.Length, "", null);
+            LaidOutOnce(() => { foreach (var m in marks.AsEnumerable().Reverse()) ReplaceRange(m.Index, m.Length, "", null); });
             Spans.AddRange(found);
             Modified = false;
         }
