@@ -222,13 +222,7 @@ namespace TXTextControl
             base.OnVisibleChanged(e);
         }
 
-        /// <summary>Runs a, laying the text out once at its end: Mono's document lays the whole text out again after each change.</summary>
-        private void LaidOutOnce(Action a)
-        {
-            HoldLayout(true);
-            try { a(); } finally { HoldLayout(false); }
-        }
-
+        /// <summary>Holds or lays out Mono's document, which otherwise lays the whole text out again after each change.</summary>
         private void HoldLayout(bool hold)
         {
             object doc = typeof(TextBoxBase).GetField("document", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(this);
@@ -318,7 +312,8 @@ namespace TXTextControl
                 }
                 removed += m.Length;
             }
-            LaidOutOnce(() => { foreach (var m in marks.AsEnumerable().Reverse()) ReplaceRange(m.Index, m.Length, "", null); });
+            HoldLayout(true);
+            try { foreach (var m in marks.AsEnumerable().Reverse()) ReplaceRange(m.Index, m.Length, "", null); } finally { HoldLayout(false); }
             Spans.AddRange(found);
             Modified = false;
         }
