@@ -35,7 +35,7 @@ Public Class Constants
 		Buyer = BuyerCharge
 		BuyerChanges = BuyerCharge
 		SellerChanges = SellerCharge
-		B5 = BuyerCharge
+		B5 = BothCharge
 		BorrowerPOC = BuyerCharge
 		Escrow = BuyerCharge
 		StandardItem = BothCharge

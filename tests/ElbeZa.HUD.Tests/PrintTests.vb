@@ -68,6 +68,8 @@ Public Class PrintTests
                 .Group200.Line2Amount = 240000
                 .Group800.Line4.BorrowerAmt = 400
                 .Group800.Line4.Net = True
+                .Group700.Line4.Description = "Listing commission"
+                .Group700.Line4.SellerAmt = 8250
             End With
             Dim buyer As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.SummaryBuyer)
             Assert.Contains("Purchase Price" & vbTab & "300,000.00", buyer)
@@ -75,7 +77,8 @@ Public Class PrintTests
             Assert.Contains("Totals" & vbTab & "300,400.00" & vbTab & "240,000.00", buyer)
             Assert.Contains("Funds needed at closing" & vbTab & "60,400.00", buyer)
             Dim seller As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.SummarySeller)
-            Assert.Contains("Funds disbursed at closing" & vbTab & "300,000.00", seller)
+            Assert.Contains("Listing commission to" & vbTab & "8,250.00", seller)
+            Assert.Contains("Funds disbursed at closing" & vbTab & "291,750.00", seller)
             Assert.DoesNotContain("Appraisal fee", seller)
             Dim lender As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.LenderWorksheet)
             Assert.Contains("Loan amount" & vbTab & "240,000.00", lender)
