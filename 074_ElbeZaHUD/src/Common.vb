@@ -258,9 +258,9 @@ Public Class Common
         Dim FI As New DirectoryInfo(FolderName)
 
         If Not FI.Exists Then
-            ' Builds the parent folders first, recursing until a folder that already exists is
-            ' reached.
-            MakeSureFolderExists(FI.FullName.Replace(FI.Name, ""))
+            ' Builds the parent folders first, recursing until a folder that already exists or
+            ' the root (whose Parent is Nothing) is reached.
+            If FI.Parent IsNot Nothing Then MakeSureFolderExists(FI.Parent.FullName)
             FI.Create()
         End If
     End Sub

@@ -40,4 +40,27 @@ Public Class SettlementDefaultsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DatabaseLocationUnderTheRootThatDoesNotExistIsMadeWithItsDatabaseOnSave()
+        Const PrefKey As String = "Software\ValdaLor\HUD\Preference"
+        Provider()
+        Dim stored As Object = Registry.CurrentUser.CreateSubKey(PrefKey).GetValue("DefaultDbLocation")
+        Dim Root As String = "\ElbeZaTest" & Guid.NewGuid().ToString("N")
+        Try
+            Dim save As Action(Of Form) = Sub(f)
+                                              Dialogs.Find(Of TextBox)(f, "txtDBLoc").Text = Root & "\HUD Files"
+                                              Dialogs.Find(Of Button)(f, "btnSave").PerformClick()
+                                              If f.Visible Then Dialogs.Find(Of Button)(f, "btnClose").PerformClick()
+                                          End Sub
+            Using Answers As New Dialogs(save, "OK", "No")
+                ClickMenu("Default Settings")
+                Assert.True(Answers.Seen.Count = 1, Answers.Text)
+            End Using
+            Assert.True(IO.File.Exists(Root & "\HUD Files\EasyHUDData.ehd"))
+        Finally
+            Registry.CurrentUser.CreateSubKey(PrefKey).SetValue("DefaultDbLocation", stored)
+            If IO.Directory.Exists(Root) Then IO.Directory.Delete(Root, True)
+        End Try
+    End Sub
+
 End Class
