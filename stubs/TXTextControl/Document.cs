@@ -205,6 +205,10 @@ namespace TXTextControl
         private readonly ToolStripComboBox size_ = new ToolStripComboBox { Width = 50 };
         public ButtonBar()
         {
+            // Mono's ToolStripControlHost disposes its control from its finalizer too: a bar left undisposed when a
+            // test domain unloads then recalculates a combo box's text with a font that the same unload has finalized.
+            // Disposing the bar still disposes both.
+            GC.SuppressFinalize(font_); GC.SuppressFinalize(size_);
             foreach (var f in FontFamily.Families) font_.Items.Add(f.Name);
             foreach (var s in new[] { 8, 9, 10, 11, 12, 14, 16, 18, 20, 24, 28, 36 }) size_.Items.Add(s.ToString());
             font_.SelectedIndexChanged += (s, e) => { if (TextControl != null) TextControl.Selection.FontName = font_.Text; };
