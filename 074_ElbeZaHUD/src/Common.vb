@@ -251,8 +251,7 @@ Public Class Common
 
     Public Shared Sub MakeSureFolderExists(ByVal FolderName As String)
 
-        ' Trailing backslashes are stripped first so FI.Name is the last folder name rather than
-        ' empty.
+        ' Trailing backslashes are stripped first.
         RemoveTrailingSlash(FolderName)
 
         Dim FI As New DirectoryInfo(FolderName)
