@@ -296,14 +296,14 @@ namespace ElbeZa.CDF
             {
                 //Add new node.
                 string newNode1 = cis_.createNode("TaxItems", @"dfs/taxAnalysis");
-                
-                //Add child node exempt
-                string newNode2 = cis_.createNode("item", taxItemUri);
-
-                cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "id" , "60");
-                cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "payor" , payor);
-                cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "receiver" ,receiver);
             }
+
+            //Add child node exempt
+            string newNode2 = cis_.createNode("item", taxItemUri);
+
+            cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "id" , "60");
+            cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "payor" , payor);
+            cis_.setNodePropertyByCriterion(taxItemUri, "name=" + newNode2 , "receiver" ,receiver);
 
             //Custodial FICA income. CIS -> DFS
             setIncomeToDFS(custFicaUri + @"salaries", "", taxItemUri, CUST_RC, CDFEnum.DataItem.salaries.ToString("D"));
@@ -575,12 +575,11 @@ namespace ElbeZa.CDF
                     // first 2 main children are copied. This reading calls the indexer on
                     // assetGroup, so initCounters must have run first or a KeyNotFoundException
                     // follows.
-                    childCount = group.AllowedMainItemCount - 1;
+                    childCount = Math.Min(childCount, group.AllowedMainItemCount - 1);
                 }
             }
-            // childCount can exceed the children actually present only if AllowedMainItemCount - 1
-            // is larger than the node's child count. Any index past the end throws from
-            // ChildNodes[i].
+            // childCount never exceeds the children actually present, even when
+            // AllowedMainItemCount - 1 is larger than the node's child count.
             for (int i = 0; i < childCount; i++)
             {
                 // Every item must carry a description attribute, or this line throws
