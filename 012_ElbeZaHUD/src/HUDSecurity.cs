@@ -83,12 +83,25 @@ namespace ElbeZa.HUD
 		public bool secureRead(string strFileName, bool ThrowError)
 		{
 			if (File.Exists(strFileName)==false)
-				throw new Exception(strFileName + " file not found.");
-			if( (isFileSecure(strFileName)==true) && 
-				(DoRead(strFileName) == true) )
-				return true;
-			else
+			{
+				if (ThrowError)
+					throw new Exception(strFileName + " file not found.");
 				return false;
+			}
+			try
+			{
+				if( (isFileSecure(strFileName)==true) && 
+					(DoRead(strFileName) == true) )
+					return true;
+				else
+					return false;
+			}
+			catch (Exception)
+			{
+				if (ThrowError)
+					throw;
+				return false;
+			}
 		}
 
 		//Read an encrypted document
