@@ -178,9 +178,8 @@ namespace ElbeZa.HUD
                     }
                 case EXIT_1099:
                     {
-                        Process procMortgageTran = Process.Start("Mortgage.exe");
-                        procMortgageTran.WaitForInputIdle();
-                        SendMessage(procMortgageTran.MainWindowHandle, HUD_LOCK_OWNER, process_.MainWindowHandle, IntPtr.Zero);
+                        if (_1099sLoaded)
+                            n1099s__OnExit();
                         break;
                     }
                 case EXIT_APP_REQUEST:
