@@ -93,7 +93,7 @@ namespace ElbeZa.SupportNY
             statusbar_.WrapText = true;
 
             pnlLicInfo = new Infragistics.Win.UltraWinStatusBar.UltraStatusPanel();
-            pnlLicInfo.Style = Infragistics.Win.UltraWinStatusBar.PanelStyle.HostControl;
+            pnlLicInfo.Style = Infragistics.Win.UltraWinStatusBar.PanelStyle.Text;
             // Spring sizing lets the licence panel take whatever width the fixed 200-wide update
             // panel leaves.
             pnlLicInfo.SizingMode = Infragistics.Win.UltraWinStatusBar.PanelSizingMode.Spring;
