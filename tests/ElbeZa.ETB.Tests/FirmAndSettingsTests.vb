@@ -1,5 +1,5 @@
 ''' <summary>
-''' Firm list, firm defaults, database upgrades and copying (jobs 1-5 of the ETB data library).
+''' Firm list, firm defaults, database upgrades and copying.
 ''' </summary>
 Public Class FirmAndSettingsTests
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lookup lists, editable lists and the client, matter, timekeeper and ledger lists with their
-''' balances (jobs 7-9).
+''' balances.
 ''' </summary>
 Public Class ListTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Balance, transaction and timekeeper reports (jobs 12-14) and the rules they rest on.
+''' Balance, transaction and timekeeper reports and the rules they rest on.
 ''' </summary>
 Public Class ReportTests
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' ETB's status bar in the Shell and the web-service proxies of 036 against the vendor-services
-''' replacement on this machine (jobs 15-17): updates are answered, activation is refused.
+''' replacement on this machine: updates are answered, activation is refused.
 ''' </summary>
 Public Class ShellAndServiceTests
     Implements IClassFixture(Of VendorServicesFixture)

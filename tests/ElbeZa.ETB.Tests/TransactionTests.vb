@@ -1,5 +1,5 @@
 ''' <summary>
-''' Bank transactions, deposit slips and month-end statements (jobs 10-11).
+''' Bank transactions, deposit slips and month-end statements.
 ''' </summary>
 Public Class TransactionTests
 

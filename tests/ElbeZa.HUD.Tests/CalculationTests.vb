@@ -94,7 +94,7 @@ Public Class CalculationTests
     End Sub
 
     ''' <summary>
-    ''' Tools, Tax Proration, as the issue's user fills the city tab: an annual tax of 3650 from 1/1
+    ''' Tools, Tax Proration, as a user fills the city tab: an annual tax of 3650 from 1/1
     ''' with closing on 12/15, 1000 paid by the seller. The picked dates reach the proration, the
     ''' dialog shows the seller's days, per diem and under-paid balance, and Apply puts them on the HUD-1.
     ''' </summary>
