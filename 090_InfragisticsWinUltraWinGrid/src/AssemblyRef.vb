@@ -18,7 +18,7 @@ Friend Class AssemblyRef
     ''' Concatenated at compile time into each name below, so changing it renames all of them
     ''' together.
     ''' </summary>
-    Private Const AssemblyPrefix As String = "Pelvalio"
+    Private Const AssemblyPrefix As String = "Infragistics"
 
 ''' <summary>
 ''' Full strong names: binding by such a string requires the version, culture and public key
