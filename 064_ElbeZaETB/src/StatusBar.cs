@@ -9,7 +9,7 @@ namespace ElbeZa.ETB
 			statusbar_ = new UltraStatusBar();
 			// InitPlugin must run before SetStatusBarText; until it does, statusbar_ is unset and
 			// SetStatusBarText has no control to write to.
-			Registrar.Instance().Shell.SetBottomArea((System.Windows.Forms.Control) statusbar_);
+			Registrar.Instance().Shell.SetBottomArea(statusbar_);
 			return 0;
 		}
 
@@ -25,11 +25,11 @@ namespace ElbeZa.ETB
 		}
 
 		/// <summary>
-		/// Sets the bar's Text property through Control.
+		/// Sets the bar's Text property.
 		/// </summary>
 		public override void SetStatusBarText(string sText)
 		{
-			((System.Windows.Forms.Control) statusbar_).Text = sText;
+			statusbar_.Text = sText;
 		}
 
 		public override int associate()
