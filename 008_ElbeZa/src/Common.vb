@@ -62,17 +62,14 @@ Public Class Common
             cent = "00"
         End If
 
-        Dim billsInt As Integer = CInt(Number.Substring(0, 3))
-        Dim bills As String = convertHundreds(billsInt)
+        Dim millions As String = convertHundreds(CInt(Number.Substring(0, 3)))
         Dim mstr As String
-        Dim millionsInt As Integer = CInt(Number.Substring(3, 3))
-        Dim millions As String = convertHundreds(millionsInt)
-        Dim thausandsInt As Integer = CInt(Number.Substring(6, 3))
-        Dim thousands As String = convertHundreds(thausandsInt)
+        Dim thousands As String = convertHundreds(CInt(Number.Substring(3, 3)))
+        Dim hundreds As String = convertHundreds(CInt(Number.Substring(6, 3)))
 
-        mstr = IIf(bills.Trim() = "", "", bills + " Million ")
-        mstr += IIf(millions.Trim() = "", "", millions + " Thousand ")
-        mstr += IIf(thousands.Trim() = "", "", thousands)
+        mstr = IIf(millions.Trim() = "", "", millions + " Million ")
+        mstr += IIf(thousands.Trim() = "", "", thousands + " Thousand ")
+        mstr += IIf(hundreds.Trim() = "", "", hundreds)
 
         mstr = IIf(mstr.Length = 0, "Zero Dollars and ", mstr + " Dollars and ")
         ' The singular form applies only when the whole amount is exactly one dollar.
