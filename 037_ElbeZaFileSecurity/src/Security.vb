@@ -19,8 +19,7 @@ Public Class Security
 
                     xmlDoc.Load(strFileName)
 
-                    Dim keyBytes As Byte() = KeyBytesOf(KeyValue)
-                    triple.Key = keyBytes
+                    triple.Key = KeyBytesOf(KeyValue)
 
                     Dim eXml As New EncryptedXml(xmlDoc)
 
@@ -90,8 +89,7 @@ Public Class Security
         Dim triple As New System.Security.Cryptography.TripleDESCryptoServiceProvider()
         If KeyValue.Length > 0 Then
 
-            Dim keyBytes As Byte() = KeyBytesOf(KeyValue)
-            triple.Key = keyBytes
+            triple.Key = KeyBytesOf(KeyValue)
 
             Dim xmlDoc As New System.Xml.XmlDocument()
             Dim XmlList As XmlNodeList
