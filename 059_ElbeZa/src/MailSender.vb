@@ -116,8 +116,7 @@ Public Class MailSender
                 ' Credentials are sent only when Authenticate is set. Otherwise the server gets no
                 ' sign-in.
                 If Authenticate Then
-                    Dim Credentials As New NetworkCredential(AuthEmail, Password)
-                    .Credentials = Credentials
+                    .Credentials = New NetworkCredential(AuthEmail, Password)
                 End If
                 .Send(MessageObject)
             End With
