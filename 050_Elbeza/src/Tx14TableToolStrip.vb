@@ -62,9 +62,7 @@ Public Class Tx14TableToolStrip
             If myfrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Convert.ToInt32 on a Decimal rounds half to even, so 2.5 becomes 2 and 3.5
                 ' becomes 4.
-                Dim numrow As Integer = Convert.ToInt32(myfrm.nudNumRow.Value)
-                Dim numcol As Integer = Convert.ToInt32(myfrm.nudNumCol.Value)
-                MyTxControl_.Tables.Add(numrow, numcol)
+                MyTxControl_.Tables.Add(Convert.ToInt32(myfrm.nudNumRow.Value), Convert.ToInt32(myfrm.nudNumCol.Value))
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK)
