@@ -629,26 +629,26 @@ Public Class AutomobileExpenses : Implements INotifyPropertyChanged
                 Case "Insurance" : RetVal = Insurance.GetPrintAmount
                 Case "InsuranceCT" : RetVal = CType(Insurance_CT, Common.CostTypeList).ToString
                     ' A cost type of ct_NONE prints as an empty string instead of its enum name.
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "InsCovered1" : RetVal = InsCovered1
                 Case "InsCovered2" : RetVal = InsCovered2
                 Case "InsCovered3" : RetVal = InsCovered3
                 Case "Payment" : RetVal = Payment.GetPrintAmount
                 Case "PaymentCT" : RetVal = CType(Payment_CT, Common.CostTypeList).ToString
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "Maintenance" : RetVal = Maintenance.GetPrintAmount
                 Case "MaintenanceCT" : RetVal = CType(Maintenance_CT, Common.CostTypeList).ToString
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "Fuel" : RetVal = Fuel.GetPrintAmount
                 Case "FuelCT" : RetVal = CType(Fuel_CT, Common.CostTypeList).ToString
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "FareAndParkingFee" : RetVal = FareAndParkingFee.GetPrintAmount
                 Case "FareAndParkingFeeCT" : RetVal = CType(FareAndParkingFee_CT, Common.CostTypeList).ToString
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "OtherDesc" : RetVal = OtherDesc
                 Case "Other" : RetVal = Other.GetPrintAmount
                 Case "OtherCT" : RetVal = CType(Other_CT, Common.CostTypeList).ToString
-                    If RetVal = CType(Common.CostTypeList.ct_NONE, Common.CostTypeList).ToString Then RetVal = ""
+                    If RetVal = Common.CostTypeList.ct_NONE.ToString Then RetVal = ""
                 Case "AETotal" : RetVal = AE_Total.ToString
             End Select
             ' Every tag listed above gives a non-Nothing string, so reaching here with Nothing

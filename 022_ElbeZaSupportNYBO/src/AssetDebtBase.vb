@@ -264,11 +264,11 @@ Public MustInherit Class AssetDebtBase
     ''' or non-numeric values. CLng rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
     ''' </summary>
     Friend Function GetAmount(ByVal objAmount As Object, ByVal StatusID As Int32) As Long
-        If CInt(StatusID) = CInt(Common.ALStatusType.UNKNOWN) Or CInt(StatusID) = CInt(Common.ALStatusType.NA) Then
-            Return CLng(0)
+        If StatusID = CInt(Common.ALStatusType.UNKNOWN) Or StatusID = CInt(Common.ALStatusType.NA) Then
+            Return 0
         End If
-        If objAmount Is System.DBNull.Value Then Return CLng(0)
-        If Not IsNumeric(objAmount) Then Return CLng(0)
+        If objAmount Is System.DBNull.Value Then Return 0
+        If Not IsNumeric(objAmount) Then Return 0
         Return CLng(objAmount)
     End Function
 
@@ -277,8 +277,8 @@ Public MustInherit Class AssetDebtBase
     ''' column.
     ''' </summary>
     Friend Function GetAmount(ByVal objAmount As Object) As Long
-        If objAmount Is System.DBNull.Value Then Return CLng(0)
-        If Not IsNumeric(objAmount) Then Return CLng(0)
+        If objAmount Is System.DBNull.Value Then Return 0
+        If Not IsNumeric(objAmount) Then Return 0
         Return CLng(objAmount)
     End Function
 

@@ -104,16 +104,16 @@ Public Class Finances
         Return SupportAZView_.Container
     End Function
     Public Overrides Function associate() As Integer
-        Dim oParent As Plugin = CType(Registrar.Instance().GetPlugin("ElbeZa.SupportAZ.Explorer"), Plugin)
+        Dim oParent As Plugin = Registrar.Instance().GetPlugin("ElbeZa.SupportAZ.Explorer")
         If Not oParent Is Nothing Then
-            oParent.Childs.Add(CType(Me, Plugin))
+            oParent.Childs.Add(Me)
         End If
         informationMenu_ = CType(Registrar.Instance().GetPlugin("ElbeZa.SupportAZ.MainMenu"), IMenuProvider)
         Return 0
     End Function
 
     Private Sub setParentText(Optional ByVal NeedFocus As Boolean = False)
-        Dim oParent As Plugin = CType(Registrar.Instance.GetPlugin(Me.Parent), Plugin)
+        Dim oParent As Plugin = Registrar.Instance.GetPlugin(Me.Parent)
         If NeedFocus Then
             ExpBarNav_.Focus()
         End If

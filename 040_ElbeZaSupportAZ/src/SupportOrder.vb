@@ -92,7 +92,7 @@ Public Class SupportOrder
             RefreshMainGrpItems()
 
             'Set item checked
-            Dim ItemValue As String = CType(Common.SupportOrderSection.Tickets, Common.SupportOrderSection).ToString()
+            Dim ItemValue As String = Common.SupportOrderSection.Tickets.ToString()
 
             ' Checking this item raises ItemCheckStateChanged. Because no item is selected
             ' yet, the handler only records it, and the RefreshPlugin call below loads its
@@ -278,9 +278,9 @@ Public Class SupportOrder
 
                 ' The row value is compared with the enum name, e.g. "Tickets". Rows matching
                 ' neither section get no image.
-                If FinancesNavDTID = CType(Common.SupportOrderSection.Tickets, Common.SupportOrderSection).ToString() Then
+                If FinancesNavDTID = Common.SupportOrderSection.Tickets.ToString() Then
                     .Settings.AppearancesSmall.Appearance.Image = Registrar.Instance.GetImage("imgCaseinfo")
-                ElseIf FinancesNavDTID = CType(Common.SupportOrderSection.Priority, Common.SupportOrderSection).ToString() Then
+                ElseIf FinancesNavDTID = Common.SupportOrderSection.Priority.ToString() Then
                     .Settings.AppearancesSmall.Appearance.Image = Registrar.Instance.GetImage("imgIncome")
                 End If
             End With

@@ -140,7 +140,7 @@ Public Overrides Function associate() As Integer
 	Dim ExplorerProvider As ElbeZa.Plugin
 	ExplorerProvider = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Explorer")
 	' The plugin registers as a child of the Explorer plugin only when that plugin is registered.
-	If Not ExplorerProvider Is Nothing Then  ExplorerProvider.Childs.Add(CType(Me, ElbeZa.Plugin))
+	If Not ExplorerProvider Is Nothing Then  ExplorerProvider.Childs.Add(Me)
 	informationMenu_ = CType(ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.SupportNY.MainMenu"), IMenuProvider)
 End Function
 #End Region
