@@ -131,9 +131,7 @@ Public Class EndNotes
     End Property
 
     Public Function AddNew() As DataRow
-        Dim Row As DataRow = AddNewRow()
-
-        Return Row
+        Return AddNewRow()
     End Function
 
     ''' <summary>
@@ -269,15 +267,11 @@ Public Class EndNotes
     End Function
 
     Public Function IsEmpty() As Boolean
-        Dim Result As Boolean = (DataTable.Rows.Count = 0)
-
-        Return Result
+        Return (DataTable.Rows.Count = 0)
     End Function
 
     Public Function IsPrintDataTableEmpty() As Boolean
-        Dim Result As Boolean = (PrintDataTable.Rows.Count = 0)
-
-        Return Result
+        Return (PrintDataTable.Rows.Count = 0)
     End Function
 
     Public ReadOnly Property PrintDataTable() As System.Data.DataTable

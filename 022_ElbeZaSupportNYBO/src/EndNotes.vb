@@ -128,9 +128,7 @@ Public Class EndNotes
   End Property
 
   Public Function AddNew() As DataRow
-    Dim NewRow As DataRow = AddNewRow()
-
-    Return NewRow
+    Return AddNewRow()
   End Function
 
   ''' <summary>

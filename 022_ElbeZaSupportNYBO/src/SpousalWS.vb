@@ -296,9 +296,7 @@ Public Class SpousalWS
       Get
          ' ToString gives the enum member name, so "NOT_SPECIFIED" comes back when there is no
          ' payor.
-         Dim temp As String = CType(Me.TempMaintenancePayorType(), TempMaintenancePayorType).ToString()
-
-         Return temp
+         Return Me.TempMaintenancePayorType().ToString()
       End Get
    End Property
 
