@@ -657,7 +657,7 @@ Public Class CaseManager
         With textWriter_
             .WriteStartElement("cis")
             .WriteAttributeString("document_type", "EzSupport")
-            .WriteAttributeString("docVersion", CStr(2100))
+            .WriteAttributeString("docVersion", CStr(EzSuppFileVersion.Version2100))
             .WriteAttributeString("ezsupportstate", "AZ")
 
             GeneralInfoBO_.Save()

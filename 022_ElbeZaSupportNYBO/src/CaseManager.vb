@@ -426,7 +426,7 @@ Public Class CaseManager
         With textWriter_
             .WriteStartElement("cis")
             .WriteAttributeString("document_type", "EzSupport")
-            .WriteAttributeString("docVersion", CStr(2300))
+            .WriteAttributeString("docVersion", CStr(Common.EzSuppFileVersion.v2300))
             .WriteAttributeString("ezsupportstate", "NY")
 
             GeneralInfoBO_.Save()
