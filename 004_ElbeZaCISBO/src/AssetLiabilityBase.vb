@@ -370,7 +370,7 @@ Public MustInherit Class AssetLiabilityBase
         EquitableDistributionAmttoDefendant_ = 0
 
         For Each row As DataRow In DataTable.Rows
-            If Not row("Exempt") Then 'ticket# 32968
+            If Not row("Exempt") Then
                 Dim FHold As Long = 0
                 Dim D As Long = 0
                 FHold = GetAmount(row("SubToDisAmt"))
@@ -558,7 +558,7 @@ Public MustInherit Class AssetLiabilityBase
         EffDisPertoDefendant_ = 0
 
         For Each row As DataRow In DataTable.Rows
-            If Not row("Exempt") Then 'ticket# 32968
+            If Not row("Exempt") Then
                 Dim L As Long = 0
                 Dim D As Long = 0
                 Dim F As Double = 0

@@ -92,7 +92,7 @@ Public Class GrpParty
         Handles NumOfChildren_.AmountChanged
 
         'MSC_SCR00254* Populate CC Data after changing # of Children
-        If Not Manager_.LoadingData Then                ' Prevent call to RecalcWitholding during the Data Load (QA Defect #5514)
+        If Not Manager_.LoadingData Then                ' Prevent call to RecalcWitholding during the Data Load
 
             RaiseEvent RecalcWitholding()
 

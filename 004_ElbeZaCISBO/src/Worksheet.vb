@@ -395,7 +395,6 @@ Public Class Worksheet
     ''' is the plaintiff, and Spouse goes there when it is the defendant.
     ''' </summary>
     Public Sub ImportIncomeFromCIS()
-        'For Bug 20429
 
         If Me.Manager_ IsNot Nothing Then
             'If Preparer is plaintiff (1)

@@ -135,9 +135,8 @@ Public Class ucCalcAmount
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Try
-            'BUG #16813 - Calc Amount window doesn't refresh if no detail is added
+            'Calc Amount window doesn't refresh if no detail is added
 
-            'BUG # 26014
             Dim objfrmAmountCalc As New frmAmountCalc(CISCalAmtBO_)
             objfrmAmountCalc.ShowDialog()
             ' The icon is refreshed after the dialog closes, whatever its result.
