@@ -95,7 +95,7 @@ If ((AssetDesc_.Trim.Length > 0 Or CType(row("TitleID"), Integer) <> 0 Or (CType
 (row("AmtSubjectToDisburse") <> 0) Or _
 (row.IsNull("EvalDate") = False)) Then
 
-Dim NodeNameStr_ As String = CType("n" & RowNum.ToString(), String)
+Dim NodeNameStr_ As String = "n" & RowNum.ToString()
 Dim Dt_ As Date
 Dim Writer_ As XmlTextWriter = Manager_.DataKeeper.TextWriter()
 

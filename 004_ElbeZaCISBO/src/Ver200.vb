@@ -406,8 +406,7 @@ Public Class Ver200
     ''' attribute throws.
     ''' </summary>
     Friend Overrides Function GetDocumentRTFString(ByVal DocNode As Xml.XmlNode) As String
-        Dim RTFString As String = DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString
-        Return RTFString
+        Return DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString
     End Function
 
 #End Region

@@ -355,8 +355,7 @@ Public Class Ver2300
 
     Friend Overrides Function GetDocumentRTFString(ByVal DocNode As System.Xml.XmlNode) As String
         ' The DocRTF attribute is returned unchanged; a document node without it throws.
-        Dim docContent As String = DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString
-        Return docContent
+        Return DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString
     End Function
 
     ''' <summary>

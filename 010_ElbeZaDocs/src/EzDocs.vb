@@ -110,7 +110,7 @@ Public Class EzDocs
         'Add this  to the list of plugins the Explorer provides.
         Dim loExplorerPlugin As Plugin = Registrar.Instance().GetPlugin("ElbeZa.CIS.Explorer")
         If Not loExplorerPlugin Is Nothing Then
-            loExplorerPlugin.Childs.Add(CType(Me, Plugin))
+            loExplorerPlugin.Childs.Add(Me)
         End If
 
     End Function

@@ -117,7 +117,7 @@ Public Class CisAttachments
         ' Attaching as a child happens only when the Explorer plug-in is registered. Otherwise the
         ' plug-in stays unattached.
         If Not poSearch Is Nothing Then
-            poSearch.Childs.Add(CType(Me, ElbeZa.Plugin))
+            poSearch.Childs.Add(Me)
         End If
 
         Return 0
