@@ -15,7 +15,7 @@ Public MustInherit Class PartyBase
     Private SelfEmploymentTax_, FICADeduction_ As Double
     Private TaxStateID_ As String
     'Personal data
-    Private FillingStatusID_ As TaxFilingStatus = 1
+    Private FillingStatusID_ As TaxFilingStatus = TaxFilingStatus.Single
     Private NumDepandent_ As Integer = 0
     Private Name_ As String = ""
     Private Gender_ As Integer = 1
