@@ -629,11 +629,11 @@ Public MustInherit Class BaseReader
             End If
 
             If Not String.IsNullOrEmpty(GetAttributeValue(ItemNode, P_EvalDate)) Then
-                Dim dtxx As DateTime = CDate(GetAttributeValue(ItemNode, P_EvalDate))
+                Dim EvalDt As DateTime = CDate(GetAttributeValue(ItemNode, P_EvalDate))
                 ' This literal is DateTime.MinValue, the value a blank date converts to. It is
                 ' treated as "no evaluation date", and the column keeps its existing value.
-                If dtxx <> #12:00:00 AM# Then
-                    row("EvalDate") = dtxx
+                If EvalDt <> #12:00:00 AM# Then
+                    row("EvalDate") = EvalDt
                 End If
             End If
 
