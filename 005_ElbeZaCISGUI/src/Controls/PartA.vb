@@ -539,7 +539,7 @@ Partial Public Class PartA
     ''' <summary>
     ''' The Husband controls hold the defendant, matching the "Defendant's" captions on screen.
     ''' </summary>
-    Private Sub dtYourBirthDtCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtHusbandBirthDtCheckBinder.Format
+    Private Sub dtHusbandBirthDtCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtHusbandBirthDtCheckBinder.Format
         If CaseManager_.DefendantInfoBO.BirthDateExists Then
             dtpHusbandBirthdate.Value = CType(CaseManager_.DefendantInfoBO.BirthDate, Date)
         Else
@@ -547,7 +547,7 @@ Partial Public Class PartA
         End If
     End Sub
 
-    Private Sub dtYourBirthDtCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtHusbandBirthDtCheckBinder.Parse
+    Private Sub dtHusbandBirthDtCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtHusbandBirthDtCheckBinder.Parse
         If dtpHusbandBirthdate.Checked Then
             CaseManager_.DefendantInfoBO.BirthDate = dtpHusbandBirthdate.Value.ToShortDateString
         Else
@@ -559,7 +559,7 @@ Partial Public Class PartA
     ''' The Wife and OtherParty controls hold the plaintiff, matching the "Plaintiff's" captions on
     ''' screen.
     ''' </summary>
-    Private Sub dtOtherPartyBirthDtCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtWifeBirthDtCheckBinder.Format
+    Private Sub dtWifeBirthDtCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtWifeBirthDtCheckBinder.Format
         If CaseManager_.PlaintiffInfoBO.BirthDateExists Then
             dtpWifeBirthdate.Value = CType(CaseManager_.PlaintiffInfoBO.BirthDate, Date)
         Else
@@ -567,7 +567,7 @@ Partial Public Class PartA
         End If
     End Sub
 
-    Private Sub dtOtherPartyBirthDtCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtWifeBirthDtCheckBinder.Parse
+    Private Sub dtWifeBirthDtCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtWifeBirthDtCheckBinder.Parse
         If dtpWifeBirthdate.Checked Then
             CaseManager_.PlaintiffInfoBO.BirthDate = dtpWifeBirthdate.Value.ToShortDateString
         Else

@@ -94,7 +94,7 @@ Implements ICISControl
 
 #End Region
 
-  Private Sub Sole_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub Share_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     uccIncometaxWithheld_C.SetControlDisableColor(Color.Red, Color.White)
     uccIncometaxWithheld_NC.SetControlDisableColor(Color.Red, Color.White)
   End Sub
@@ -346,7 +346,7 @@ Implements ICISControl
     'Replacement for Data Binding
     uneNumWitholdingAllowances_C.ReadOnly = CustodialBO_.AutoCalcAllowence
     ' The withheld-tax editor is enabled only when TaxMethod equals 2. Its disabled colours are
-    ' set in Sole_Load.
+    ' set in Share_Load.
     uccIncometaxWithheld_C.Enabled = (CustodialBO_.TaxMethod = 2)
     MapNumericControl(uneNumWitholdingAllowances_C, CustodialBO_.NumOfWitholdingAllowances)
     With chkCalc_C

@@ -272,7 +272,7 @@ Public Event OnLiabilitiesChanged()
     ''' Only a TotalOwed edit triggers the recalculation. It works on the active row, so it relies
     ''' on the edited row also being active. Row.Update then commits the recalculated values.
     ''' </summary>
-    Private Sub grdAsset__AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grdLiabilities_.AfterCellUpdate
+    Private Sub grdLiabilities__AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grdLiabilities_.AfterCellUpdate
         If e.Cell.Column.Key = "TotalOwed" Then
             Dim ID As System.Guid = GetCurrentID()
             If ID <> System.Guid.Empty Then

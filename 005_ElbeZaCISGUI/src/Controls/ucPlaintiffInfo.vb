@@ -265,7 +265,7 @@ Public Class ucPlaintiffInfo
     ''' Runs when BirthDateExists is pushed to the picker. With no birth date, it shows today at
     ''' midnight so the unchecked picker still holds a valid value.
     ''' </summary>
-    Private Sub dtWifeDobCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtPlaintiffDobCheckBinder.Format
+    Private Sub dtPlaintiffDobCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtPlaintiffDobCheckBinder.Format
         If PlaintiffInfoBO_.BirthDateExists Then
             dtWifeDob.Value = CDate(PlaintiffInfoBO_.BirthDate)
         Else
@@ -278,7 +278,7 @@ Public Class ucPlaintiffInfo
     ''' culture. Unchecking writes DateTime.MinValue in that same format instead of clearing the
     ''' field.
     ''' </summary>
-    Private Sub dtWifeDobCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtPlaintiffDobCheckBinder.Parse
+    Private Sub dtPlaintiffDobCheckBinder_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtPlaintiffDobCheckBinder.Parse
         If dtWifeDob.Checked Then
             PlaintiffInfoBO_.BirthDate = dtWifeDob.Value.ToShortDateString()
         Else

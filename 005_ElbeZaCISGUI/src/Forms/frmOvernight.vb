@@ -31,7 +31,7 @@ Public Class frmOvernight
         Me.Close()
     End Sub
 
-    Private Sub frmIncomeCalculations_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOvernight_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MapScreenControls()
     End Sub
 #End Region
