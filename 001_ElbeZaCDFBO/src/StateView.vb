@@ -9,8 +9,7 @@ Public Class StateView
 
         MyBase.New(server, ViewName)
 
-        Dim strSelect As String = "Select * from State Where HiddenFlag = 0 Order by ShortDescription"
-        Init(strSelect)
+        Init("Select * from State Where HiddenFlag = 0 Order by ShortDescription")
         table = MyBase.DataTable
     End Sub
 

@@ -119,8 +119,7 @@ Public Class TaxAnalysisReport
     ''' federal-only list used for adjustments.
     ''' </summary>
     Public Function GetIncomeDetailData() As DataTable
-        Dim vw As System.Data.DataView = Me.ParentBO_.DataItemsObject.FedFicaStateDataItems(CDFEnum.Category.Income)
-        Return GetReturnDetailTable("IncomeDetail", vw)
+        Return GetReturnDetailTable("IncomeDetail", Me.ParentBO_.DataItemsObject.FedFicaStateDataItems(CDFEnum.Category.Income))
     End Function
 
     ''' <summary>
@@ -128,8 +127,7 @@ Public Class TaxAnalysisReport
     ''' sections apart by the category, not by the table name.
     ''' </summary>
     Public Function GetFedDetailData(ByVal Category As CDFEnum.Category) As DataTable
-        Dim vw As System.Data.DataView = Me.ParentBO_.DataItemsObject.FedDataItems(Category)
-        Return GetReturnDetailTable("FedAdjustmentDetail", vw)
+        Return GetReturnDetailTable("FedAdjustmentDetail", Me.ParentBO_.DataItemsObject.FedDataItems(Category))
     End Function
 
     ''' <summary>

@@ -10,8 +10,7 @@ Public Class TaxYearView
         MyBase.New(server, "TaxYearView")
 
         ' Every TaxYear row is selected without a filter, and Fill is not called here.
-        Dim strSelect As String = "Select * from TaxYear"
-        Init(strSelect)
+        Init("Select * from TaxYear")
         table = MyBase.DataTable
 
     End Sub

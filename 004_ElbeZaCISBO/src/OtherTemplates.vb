@@ -87,8 +87,7 @@ Public Class OtherTemplates
             MyData = document.SelectSingleNode("CISOtherTemplates")
 
         End If
-        Dim newNode As XmlNode = GetTemplateNode(TemplateName, TemplateData)
-        AppendOrReplaceNode(newNode, TemplateName)
+        AppendOrReplaceNode(GetTemplateNode(TemplateName, TemplateData), TemplateName)
 
 
     End Sub

@@ -640,8 +640,7 @@ Public Class Ver2800
         If InsuranceCertification Is Nothing Then Exit Sub
         ' Only insurance_coverage is read from the certification node. LoadInsCoverage itself
         ' returns when it is missing.
-        Dim InsCoverageNode As System.Xml.XmlNode = InsuranceCertification.SelectSingleNode("insurance_coverage")
-        LoadInsCoverage(InsCoverageNode)
+        LoadInsCoverage(InsuranceCertification.SelectSingleNode("insurance_coverage"))
     End Sub
 
     Private Sub LoadInsCoverage(ByVal InsCoverageNode As System.Xml.XmlNode)
