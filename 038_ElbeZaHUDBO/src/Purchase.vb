@@ -955,7 +955,6 @@ Public Class Purchase
             ' The 1400 group's settlement agent text and the lot and block captions are taken
             ' from the settlement agent defaults, not from the firm defaults.
             With Defaults.SettlementAgent
-                '#311798
                 Group1400.SettlementAgent = .Name2
 
                 PropertyLocation.LotCaption = .LotCaption

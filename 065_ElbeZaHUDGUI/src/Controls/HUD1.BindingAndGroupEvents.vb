@@ -169,7 +169,7 @@ Namespace Controls
             End If
         End Sub
 
-        'Started code changes from here for add the Closing date tab (#2028)
+        'Started code changes from here for add the Closing date tab
         Private Sub dtClosingDtCheckBinder_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dtClosingDtCheckBinder.Format
             If grp1400BO_.ClosingDateExists Then
                 dtpClosingDate.Value = grp1400BO_.ClosingDate

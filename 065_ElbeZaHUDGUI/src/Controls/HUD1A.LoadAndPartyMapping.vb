@@ -262,9 +262,9 @@ Partial Public Class HUD1A
         LoadGFEControl()
         LoadManualGFEControl()
         LoadLTControl()
-        LoadCaseInfoControl()  'TS/187.
+        LoadCaseInfoControl()
         LoadDocViewerControl()
-        LoadTasksControl() 'TS/196.
+        LoadTasksControl()
 
         ' Runs last and reads the misc items of the same case the fields were just bound to.
         SetMiscItemsButtons()
@@ -372,10 +372,9 @@ Partial Public Class HUD1A
             grpLoanTerm_.Controls.Remove(LTCtrl_)
         End If
 
-        LTCtrl_ = New ucLoanTerm(PurchaseBO_) 'TS/181.
+        LTCtrl_ = New ucLoanTerm(PurchaseBO_)
         grpLoanTerm_.Controls.Add(LTCtrl_)
         '---
-        'TS/181.
         With LTCtrl_
             .Dock = DockStyle.Fill
             .BringToFront()
@@ -383,7 +382,7 @@ Partial Public Class HUD1A
 
     End Sub
 
-    Private Sub LoadCaseInfoControl() 'TS/187.
+    Private Sub LoadCaseInfoControl()
         If Me.tbCaseInfo.Controls.Contains(CaseInfoCtrl_) Then
             Me.tbCaseInfo.Controls.Remove(CaseInfoCtrl_)
         End If
