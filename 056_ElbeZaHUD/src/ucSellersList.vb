@@ -121,7 +121,7 @@ Public Class ucSellersList
     Private Sub RefreshTabs()
         ' Tabs are numbered from 1 in list order, so deleting a seller renumbers the tabs that
         ' follow it.
-        Dim iCounter As Integer = CInt(0)
+        Dim iCounter As Integer = 0
 
         Try
             mbClearingTabs = True
