@@ -641,8 +641,7 @@ Public Class Ver600
     ''' GetDecompressdString has expanded it.
     ''' </summary>
     Friend Overrides Function GetDocumentRTFString(ByVal DocNode As System.Xml.XmlNode) As String
-        Dim DocRTFString As String = GetDecompressdString(DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString)
-        Return DocRTFString
+        Return GetDecompressdString(DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString)
     End Function
 
 #Region "300 Group Data Load"

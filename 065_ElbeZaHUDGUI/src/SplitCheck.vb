@@ -174,9 +174,7 @@ Public Class SplitCheck
         If TransBinderSource.Current IsNot Nothing Then
             Dim dataView As DataRowView = CType(TransBinderSource.Current, DataRowView)
             Dim currRow As DataRow = dataView.Row
-            Dim id As Guid = CType(currRow.Item("transId"), Guid)
-
-            Return id
+            Return CType(currRow.Item("transId"), Guid)
         End If
 
         ' Returned when the binding source has no current row.

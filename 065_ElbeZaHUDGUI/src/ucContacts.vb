@@ -59,8 +59,7 @@ Public Class ucContacts
   Public Function GetCurrentContactRow() As DataRow
     If Not MainBinderSource.Current Is Nothing Then
 
-      Dim SelRow As DataRow = CType(MainBinderSource.Current, DataRowView).Row
-      Return SelRow
+      Return CType(MainBinderSource.Current, DataRowView).Row
     End If
     Return Nothing
   End Function

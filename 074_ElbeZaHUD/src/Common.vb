@@ -584,18 +584,14 @@ Public Class Common
         ' Cuts TemplateExt.Length characters from the end without checking what they are. For
         ' example, ("payoff-letter.rtf", ".rtf") gives "payoff-letter". An extension longer than
         ' the name throws.
-        Dim ReturnVal As String = TemplateName.Substring(0, TemplateName.Length - TemplateExt.Length)
-
-        Return ReturnVal
+        Return TemplateName.Substring(0, TemplateName.Length - TemplateExt.Length)
     End Function
 
     Public Shared ReadOnly Property GetUserDictionaryFileName() As String
         Get
             Dim HUDFolderName As String = GetUserHUDFolderName()
 
-            Dim ReturnVal As String = HUDFolderName & "\" & User_Dictionary_File
-
-            Return ReturnVal
+            Return HUDFolderName & "\" & User_Dictionary_File
         End Get
     End Property
 

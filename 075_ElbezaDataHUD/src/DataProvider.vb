@@ -127,8 +127,7 @@ Public Class DataProvider
 
     Public Function GetCategoryBO() As Category
 
-        Dim BO As Category = New Category(Server)
-        Return BO
+        Return New Category(Server)
 
     End Function
 
@@ -150,8 +149,7 @@ Public Class DataProvider
 
     Public Function GetCaseLogBO(ByVal Filter As ActiveFilterOptions) As CaseLog
 
-        Dim bo As CaseLog = New CaseLog(Server, Filter)
-        Return bo
+        Return New CaseLog(Server, Filter)
 
     End Function
 
