@@ -425,37 +425,37 @@ Public Class Seller
     End Function
 
     Friend Sub ValidateSavingData() Implements I1099sXml.ValidateSavingData
-        If Name1.Trim.Length > 40 Then
-            Throw New Exception("Seller Name1 can not be more than " & 40 & " characters.")
+        If Name1.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New Exception("Seller Name1 can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
-        If Name2.Trim.Length > 40 Then
-            Throw New Exception("Seller Name2 can not be more than " & 40 & " characters.")
-        End If
-
-        If Address.StreetAddress.Trim.Length > 40 Then
-            Throw New Exception("Seller Address can not be more than " & 40 & " characters.")
+        If Name2.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New Exception("Seller Name2 can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
 
-        If Address.State.Trim.Length > 2 Then
-            Throw New Exception("Seller State can not be more than " & 2 & " characters.")
+        If Address.StreetAddress.Trim.Length > Constants.STREET_MAX_LEN Then
+            Throw New Exception("Seller Address can not be more than " & Constants.STREET_MAX_LEN & " characters.")
         End If
-        If Address.City.Trim.Length > 40 Then
-            Throw New Exception("Seller City can not be more than " & 40 & " characters.")
+
+        If Address.State.Trim.Length > Constants.STATE_MAX_LEN Then
+            Throw New Exception("Seller State can not be more than " & Constants.STATE_MAX_LEN & " characters.")
+        End If
+        If Address.City.Trim.Length > Constants.CITY_MAX_LEN Then
+            Throw New Exception("Seller City can not be more than " & Constants.CITY_MAX_LEN & " characters.")
         End If
         ' An empty zip passes. Any other zip must have exactly 5 or 9 characters.
         If Address.Zip.Trim.Length > 0 AndAlso _
-            Address.Zip.Trim.Length <> 5 AndAlso _
-            Address.Zip.Trim.Length <> 9 Then
-            Throw New Exception("Seller Zip must be " & 5 & " or " & 9 & " characters.")
+            Address.Zip.Trim.Length <> Constants.ZIP_MIN_LEN AndAlso _
+            Address.Zip.Trim.Length <> Constants.ZIP_MAX_LEN Then
+            Throw New Exception("Seller Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
-        If AccountNumber.Trim.Length > 20 Then
-            Throw New Exception("Seller Account # can not be more than " & 20 & " characters.")
+        If AccountNumber.Trim.Length > Constants.ACCT_NUM_MAX_LEN Then
+            Throw New Exception("Seller Account # can not be more than " & Constants.ACCT_NUM_MAX_LEN & " characters.")
         End If
         If TaxID.Trim.Length > 0 Then
-            If TaxID.Trim.Length < 9 Or TaxID.Trim.Length > 11 Then
+            If TaxID.Trim.Length < Constants.TAXID_MAX_UNFORMATTED_LENGTH Or TaxID.Trim.Length > Constants.TAXID_MAX_LEN Then
                 Throw New Exception("Invalid Seller Tax ID #.")
             End If
-            If GetNumberString(TaxID.Trim).Trim.Length <> 9 Then
+            If GetNumberString(TaxID.Trim).Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
                 Throw New Exception("Invalid Seller Tax ID #.")
             End If
             ' The tax ID must already be in the formatted form: only digits and at most two

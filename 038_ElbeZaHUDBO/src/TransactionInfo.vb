@@ -341,37 +341,37 @@ Public Class TransactionInfo
     Friend Sub ValidateSavingData() Implements I1099sXml.ValidateSavingData
         ' Every limit applies to the trimmed value. The first check that fails throws, so
         ' later fields are not reported.
-        If PropDescription.Trim.Length > 39 Then
-            Throw New Exception("Property description can not be more than " & 39 & " characters.")
+        If PropDescription.Trim.Length > Constants.PROP_DESC_MAX_LENGTH Then
+            Throw New Exception("Property description can not be more than " & Constants.PROP_DESC_MAX_LENGTH & " characters.")
         End If
 
-        If PropLot.Trim.Length > 20 Then
-            Throw New Exception("Property Lot can not be more than " & 20 & " characters.")
+        If PropLot.Trim.Length > Constants.PROP_LOT_BLOCK_MAX_LENGTH Then
+            Throw New Exception("Property Lot can not be more than " & Constants.PROP_LOT_BLOCK_MAX_LENGTH & " characters.")
         End If
 
-        If PropBlock.Trim.Length > 20 Then
-            Throw New Exception("Property Block can not be more than " & 20 & " characters.")
+        If PropBlock.Trim.Length > Constants.PROP_LOT_BLOCK_MAX_LENGTH Then
+            Throw New Exception("Property Block can not be more than " & Constants.PROP_LOT_BLOCK_MAX_LENGTH & " characters.")
         End If
 
-        If (Address.StreetAddress.Trim.Length > 40) Then
-            Throw New Exception("Property Address can not be more than " & 40 & " characters.")
+        If (Address.StreetAddress.Trim.Length > Constants.STREET_MAX_LEN) Then
+            Throw New Exception("Property Address can not be more than " & Constants.STREET_MAX_LEN & " characters.")
         End If
 
-        If (Address.State.Trim.Length > 2) Then
-            Throw New Exception("Property State can not be more than " & 2 & " characters.")
+        If (Address.State.Trim.Length > Constants.STATE_MAX_LEN) Then
+            Throw New Exception("Property State can not be more than " & Constants.STATE_MAX_LEN & " characters.")
         End If
 
-        If (Address.City.Trim.Length > 40) Then
-            Throw New Exception("Property City can not be more than " & 40 & " characters.")
+        If (Address.City.Trim.Length > Constants.CITY_MAX_LEN) Then
+            Throw New Exception("Property City can not be more than " & Constants.CITY_MAX_LEN & " characters.")
         End If
 
         ' An empty zip passes here; the Exemption print check below rejects it.
-        If (Address.Zip.Trim.Length > 0) AndAlso (Address.Zip.Trim.Length <> 5) AndAlso (Address.Zip.Trim.Length <> 9) Then
-            Throw New Exception("Property Zip must be " & 5 & " or " & 9 & " characters.")
+        If (Address.Zip.Trim.Length > 0) AndAlso (Address.Zip.Trim.Length <> Constants.ZIP_MIN_LEN) AndAlso (Address.Zip.Trim.Length <> Constants.ZIP_MAX_LEN) Then
+            Throw New Exception("Property Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
 
-        If (FileNum.Trim.Length > 26) Then
-            Throw New Exception("Case File # can not be more than " & 26 & " characters.")
+        If (FileNum.Trim.Length > Constants.FILE_NUM_MAX_LEN) Then
+            Throw New Exception("Case File # can not be more than " & Constants.FILE_NUM_MAX_LEN & " characters.")
         End If
     End Sub
 
