@@ -632,7 +632,7 @@ Public Class grpB
                         Case "BalDueAtClosing"
                             ' Unlike the other amounts, a zero balance gives "0" and not an
                             ' empty string.
-                            FieldValue = CType(0, String)
+                            FieldValue = "0"
                             If BalDueAtClosing <> 0 Then
                                 FieldValue = Format(BalDueAtClosing, "#,##0.00")
                             End If
