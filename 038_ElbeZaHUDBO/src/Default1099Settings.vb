@@ -600,24 +600,24 @@ Public Class Default1099Settings
         If Name1.Trim.Length = 0 Then
             Throw New Exception("Filer Name1 is required.")
         End If
-        If Name1.Trim.Length > 40 Then
-            Throw New Exception("Filer Name1 can not be more than " & 40 & " characters.")
+        If Name1.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New Exception("Filer Name1 can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
-        If Name2.Trim.Length > 40 Then
-            Throw New Exception("Filer Name2 can not be more than " & 40 & " characters.")
+        If Name2.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New Exception("Filer Name2 can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
-        If ContactName.Trim.Length > 30 Then
-            Throw New Exception("Filer Contact Name can not be more than " & 30 & " characters.")
+        If ContactName.Trim.Length > Constants.CONTACT_NAME_MAX_LEN Then
+            Throw New Exception("Filer Contact Name can not be more than " & Constants.CONTACT_NAME_MAX_LEN & " characters.")
         End If
-        If Title.Trim.Length > 30 Then
-            Throw New Exception("Filer Title can not be more than " & 30 & " characters.")
+        If Title.Trim.Length > Constants.TITLE_MAX_LEN Then
+            Throw New Exception("Filer Title can not be more than " & Constants.TITLE_MAX_LEN & " characters.")
         End If
 
         If FedID.Trim.Length = 0 Then
             Throw New Exception("Filer Fed ID # is required.")
         End If
-        If FedID.Trim.Length <> 9 Then
-            Throw New Exception("Filer Fed ID # must be " & 9 & " characters.")
+        If FedID.Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
+            Throw New Exception("Filer Fed ID # must be " & Constants.TAXID_MAX_UNFORMATTED_LENGTH & " characters.")
         End If
         If FedIDType = 0 Then
             Throw New Exception("Filer Fed ID Type is required.")
@@ -626,33 +626,33 @@ Public Class Default1099Settings
         If Phone.Trim.Length = 0 Then
             Throw New Exception("Filer Phone # is required.")
         End If
-        If Phone.Trim.Length <> 10 Then
-            Throw New Exception("Filer Phone # must be " & 10 & " characters.")
+        If Phone.Trim.Length <> Constants.PHONE_FAX_MAX_LEN Then
+            Throw New Exception("Filer Phone # must be " & Constants.PHONE_FAX_MAX_LEN & " characters.")
         End If
 
         If Address.StreetAddress.Trim.Length = 0 Then
             Throw New Exception("Filer Address is required.")
         End If
-        If Address.StreetAddress.Trim.Length > 40 Then
-            Throw New Exception("Filer Address can not be more than " & 40 & " characters.")
+        If Address.StreetAddress.Trim.Length > Constants.STREET_MAX_LEN Then
+            Throw New Exception("Filer Address can not be more than " & Constants.STREET_MAX_LEN & " characters.")
         End If
 
         If Address.State.Trim.Length = 0 Then
             Throw New Exception("Filer State is required.")
         End If
-        If Address.State.Trim.Length > 2 Then
-            Throw New Exception("Filer State can not be more than " & 2 & " characters.")
+        If Address.State.Trim.Length > Constants.STATE_MAX_LEN Then
+            Throw New Exception("Filer State can not be more than " & Constants.STATE_MAX_LEN & " characters.")
         End If
 
         If Address.City.Trim.Length = 0 Then
             Throw New Exception("Filer City is required.")
         End If
-        If Address.City.Trim.Length > 40 Then
-            Throw New Exception("Filer City can not be more than " & 40 & " characters.")
+        If Address.City.Trim.Length > Constants.CITY_MAX_LEN Then
+            Throw New Exception("Filer City can not be more than " & Constants.CITY_MAX_LEN & " characters.")
         End If
 
-        If Address.Zip.Trim.Length <> 5 AndAlso Address.Zip.Trim.Length <> 9 Then
-            Throw New Exception("Filer Zip must be " & 5 & " or " & 9 & " characters.")
+        If Address.Zip.Trim.Length <> Constants.ZIP_MIN_LEN AndAlso Address.Zip.Trim.Length <> Constants.ZIP_MAX_LEN Then
+            Throw New Exception("Filer Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
 
     End Sub

@@ -380,44 +380,44 @@ Public Class DefaultRTSettings
         'Filer
         If Company.Trim.Length = 0 Then
             Throw New System.Exception("Filer Firm Name is required.")
-        ElseIf Company.Trim.Length > 40 Then
-            Throw New System.Exception("Filer Firm Name can not be more than " & CType(40, String) & " characters.")
+        ElseIf Company.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New System.Exception("Filer Firm Name can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
         If ContactName.Trim.Length = 0 Then
             Throw New System.Exception("Filer Contact Name is required.")
-        ElseIf ContactName.Trim.Length > 30 Then
-            Throw New System.Exception("Filer Contact Name can not be more than " & CType(30, String) & " characters.")
+        ElseIf ContactName.Trim.Length > Constants.CONTACT_NAME_MAX_LEN Then
+            Throw New System.Exception("Filer Contact Name can not be more than " & Constants.CONTACT_NAME_MAX_LEN & " characters.")
         End If
         If Phone.Trim.Length = 0 Then
             Throw New System.Exception("Filer Phone # is required.")
         ElseIf Phone.Trim.Length > 30 Then
-            Throw New System.Exception("Filer Phone # can not be more than " & CType(30, String) & " characters.")
+            Throw New System.Exception("Filer Phone # can not be more than " & 30 & " characters.")
         End If
-        If Email.Trim.Length > 30 Then
-            Throw New System.Exception("Filer Email can not be more than " & CType(30, String) & " characters.")
+        If Email.Trim.Length > Constants.EMAIL_MAX_LEN Then
+            Throw New System.Exception("Filer Email can not be more than " & Constants.EMAIL_MAX_LEN & " characters.")
         End If
         If Address.StreetAddress.Trim.Length = 0 Then
             Throw New System.Exception("Filer Address is required.")
-        ElseIf Address.StreetAddress.Trim.Length > 40 Then
-            Throw New System.Exception("Filer Address can not be more than " & CType(40, String) & " characters.")
+        ElseIf Address.StreetAddress.Trim.Length > Constants.STREET_MAX_LEN Then
+            Throw New System.Exception("Filer Address can not be more than " & Constants.STREET_MAX_LEN & " characters.")
         End If
         If Address.State.Trim.Length = 0 Then
             Throw New System.Exception("Filer State is required.")
-        ElseIf Address.State.Trim.Length > 2 Then
-            Throw New System.Exception("Filer State can not be more than " & CType(2, String) & " characters.")
+        ElseIf Address.State.Trim.Length > Constants.STATE_MAX_LEN Then
+            Throw New System.Exception("Filer State can not be more than " & Constants.STATE_MAX_LEN & " characters.")
         End If
         If Address.City.Trim.Length = 0 Then
             Throw New System.Exception("Filer City is required.")
-        ElseIf Address.City.Trim.Length > 40 Then
-            Throw New System.Exception("Filer City can not be more than " & CType(40, String) & " characters.")
+        ElseIf Address.City.Trim.Length > Constants.CITY_MAX_LEN Then
+            Throw New System.Exception("Filer City can not be more than " & Constants.CITY_MAX_LEN & " characters.")
         End If
-        If Not (Address.Zip.Trim.Length = 5 OrElse Address.Zip.Trim.Length = 9) Then
-            Throw New System.Exception("Filer Zip must be " & CType(5, String) & " or " & CType(9, String) & " characters.")
+        If Not (Address.Zip.Trim.Length = Constants.ZIP_MIN_LEN OrElse Address.Zip.Trim.Length = Constants.ZIP_MAX_LEN) Then
+            Throw New System.Exception("Filer Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
         If FedID.Trim.Length = 0 Then
             Throw New System.Exception("Filer Fed ID # is required.")
-        ElseIf FedID.Trim.Length <> 9 Then
-            Throw New System.Exception("Filer Fed ID # must be " & CType(9, String) & " characters.")
+        ElseIf FedID.Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
+            Throw New System.Exception("Filer Fed ID # must be " & Constants.TAXID_MAX_UNFORMATTED_LENGTH & " characters.")
         End If
         If FedIDType = Constants.TaxIdType.Undefined Then
             Throw New System.Exception("Filer Fed ID Type is required.")

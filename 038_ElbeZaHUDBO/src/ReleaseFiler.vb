@@ -206,8 +206,8 @@ Public Class ReleaseFiler
         ' first.
         ValidateSavingData()
 
-        If NewPwd.Length < 6 Or NewPwd.Length > 15 Then
-            Throw New Exception("Password must be between " & 6 & " or " & 15 & " characters.")
+        If NewPwd.Length < Constants.PWD_MIN_LEN Or NewPwd.Length > Constants.PWD_MAX_LEN Then
+            Throw New Exception("Password must be between " & Constants.PWD_MIN_LEN & " or " & Constants.PWD_MAX_LEN & " characters.")
         End If
 
         If Not String.Equals(NewPwd, ReNewPwd) Then
@@ -314,15 +314,15 @@ Public Class ReleaseFiler
 
         If Company.Trim.Length = 0 Then
             Throw New Exception("Filer Firm Name is required.")
-        ElseIf Company.Trim.Length > 40 Then
-            Throw New Exception("Filer Firm Name can not be more than " & 40 & " characters.")
+        ElseIf Company.Trim.Length > Constants.NAME_MAX_LEN Then
+            Throw New Exception("Filer Firm Name can not be more than " & Constants.NAME_MAX_LEN & " characters.")
         End If
 
 
         If ContactName.Trim.Length = 0 Then
             Throw New Exception("Filer Contact Name is required.")
-        ElseIf ContactName.Trim.Length > 30 Then
-            Throw New Exception("Filer Contact Name can not be more than " & 30 & " characters.")
+        ElseIf ContactName.Trim.Length > Constants.CONTACT_NAME_MAX_LEN Then
+            Throw New Exception("Filer Contact Name can not be more than " & Constants.CONTACT_NAME_MAX_LEN & " characters.")
         End If
 
         If Phone.Trim.Length = 0 Then
@@ -334,27 +334,27 @@ Public Class ReleaseFiler
 
         If Email.Trim.Length = 0 Then
             Throw New Exception("Filer Email is required.")
-        ElseIf Email.Trim.Length > 30 Then
-            Throw New Exception("Filer Email can not be more than " & 30 & " characters.")
+        ElseIf Email.Trim.Length > Constants.EMAIL_MAX_LEN Then
+            Throw New Exception("Filer Email can not be more than " & Constants.EMAIL_MAX_LEN & " characters.")
         End If
 
 
         If Address.StreetAddress.Trim.Length = 0 Then
             Throw New Exception("Filer street address is required.")
-        ElseIf Address.StreetAddress.Trim.Length > 40 Then
-            Throw New Exception("Filer street address can not be more than " & 40 & " characters.")
+        ElseIf Address.StreetAddress.Trim.Length > Constants.STREET_MAX_LEN Then
+            Throw New Exception("Filer street address can not be more than " & Constants.STREET_MAX_LEN & " characters.")
         End If
 
         If Address.State.Trim.Length = 0 Then
             Throw New Exception("Filer state is required.")
-        ElseIf Address.State.Trim.Length > 2 Then
-            Throw New Exception("Filer state can not be more than " & 2 & " characters.")
+        ElseIf Address.State.Trim.Length > Constants.STATE_MAX_LEN Then
+            Throw New Exception("Filer state can not be more than " & Constants.STATE_MAX_LEN & " characters.")
         End If
 
         If Address.City.Trim.Length = 0 Then
             Throw New Exception("Filer city is required.")
-        ElseIf Address.City.Trim.Length > 40 Then
-            Throw New Exception("Filer city can not be more than " & 40 & " characters.")
+        ElseIf Address.City.Trim.Length > Constants.CITY_MAX_LEN Then
+            Throw New Exception("Filer city can not be more than " & Constants.CITY_MAX_LEN & " characters.")
         End If
 
         ' Only 5 or 9 trimmed characters pass, e.g. "12345" or "123456789". "12345-6789" is 10
@@ -362,17 +362,17 @@ Public Class ReleaseFiler
         If Address.Zip.Trim.Length = 0 Then
             Throw New Exception("Filer zip is required.")
         ElseIf Address.Zip.Trim.Length > 0 AndAlso _
-                        Address.Zip.Trim.Length <> 5 AndAlso _
-                        Address.Zip.Trim.Length <> 9 Then
+                        Address.Zip.Trim.Length <> Constants.ZIP_MIN_LEN AndAlso _
+                        Address.Zip.Trim.Length <> Constants.ZIP_MAX_LEN Then
 
-            Throw New Exception("Filer zip must be " & 5 & " or " & 9 & " characters.")
+            Throw New Exception("Filer zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
 
         ' Exactly 9 trimmed characters are required.
         If FedID.Trim.Length = 0 Then
             Throw New Exception("Filer Fed ID # is required.")
-        ElseIf FedID.Trim.Length <> 9 Then
-            Throw New Exception("Filer Fed ID # must be " & 9 & " characters.")
+        ElseIf FedID.Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
+            Throw New Exception("Filer Fed ID # must be " & Constants.TAXID_MAX_UNFORMATTED_LENGTH & " characters.")
         End If
 
 

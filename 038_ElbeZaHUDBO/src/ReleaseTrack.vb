@@ -417,8 +417,8 @@ Public Class ReleaseTrack
         Dim ResposeOrder As ResposeOrder = Nothing
 
         '-- Data validations.------------------------------------------------------
-        If (NewPwd.Length < 6 Or NewPwd.Length > 15) Then
-            Throw New Exception("Password must be between " & 6 & " or " & 15 & " characters.")
+        If (NewPwd.Length < Constants.PWD_MIN_LEN Or NewPwd.Length > Constants.PWD_MAX_LEN) Then
+            Throw New Exception("Password must be between " & Constants.PWD_MIN_LEN & " or " & Constants.PWD_MAX_LEN & " characters.")
         End If
 
         ' String.Equals is ordinal and case-sensitive, so "abc123" and "ABC123" do not match.

@@ -207,9 +207,9 @@ Public Class _1099s
 
         ' The length rule is checked before the match rule, so a too-short entry reports length
         ' even when the two boxes differ. Both bounds are inclusive: 6 to 15 characters pass.
-        If NewPwd.Length < 6 Or NewPwd.Length > 15 Then
-            Throw New Exception("Password must be between " & 6 _
-             & " or " & 15 & " characters.")
+        If NewPwd.Length < Constants.PWD_MIN_LEN Or NewPwd.Length > Constants.PWD_MAX_LEN Then
+            Throw New Exception("Password must be between " & Constants.PWD_MIN_LEN _
+             & " or " & Constants.PWD_MAX_LEN & " characters.")
         End If
 
         If Not System.String.Equals(NewPwd, ReNewPwd) Then _
