@@ -469,14 +469,10 @@ Public Class grp800
 
 #Region "Total Section"
     Friend Function GetGroupBorrowerTotal() As Double
-        Dim dTotal As Double
-        dTotal = Line3.BorrowerAmt + Line4.BorrowerAmt + Line5.BorrowerAmt + Line6.BorrowerAmt + Line7.BorrowerAmt + Line8.BorrowerAmt + Line9.BorrowerAmt + Line10.BorrowerAmt + Line11.BorrowerAmt
-        Return dTotal
+        Return Line3.BorrowerAmt + Line4.BorrowerAmt + Line5.BorrowerAmt + Line6.BorrowerAmt + Line7.BorrowerAmt + Line8.BorrowerAmt + Line9.BorrowerAmt + Line10.BorrowerAmt + Line11.BorrowerAmt
     End Function
     Friend Function GetGroupSellerTotal() As Double
-        Dim dTotal As Double
-        dTotal = Line3.SellerAmt + Line4.SellerAmt + Line5.SellerAmt + Line6.SellerAmt + Line7.SellerAmt + Line8.SellerAmt + Line9.SellerAmt + Line10.SellerAmt + Line11.SellerAmt
-        Return dTotal
+        Return Line3.SellerAmt + Line4.SellerAmt + Line5.SellerAmt + Line6.SellerAmt + Line7.SellerAmt + Line8.SellerAmt + Line9.SellerAmt + Line10.SellerAmt + Line11.SellerAmt
     End Function
 #End Region
 

@@ -153,11 +153,7 @@ Public Class grpTasks
 
     Public Function GetDataView() As System.Data.DataView
         Dim sFilter As String = ""
-        Dim dv As System.Data.DataView
-
-        dv = New System.Data.DataView(DataTable)
-
-        Return dv
+        Return New System.Data.DataView(DataTable)
 
     End Function
 

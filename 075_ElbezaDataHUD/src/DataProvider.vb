@@ -111,17 +111,13 @@ Public Class DataProvider
 
     Public Function GetAllStatesView() As StateView
 
-        Dim _View As StateView
-        _View = New StateView(Server, "StatesView")
-        Return _View
+        Return New StateView(Server, "StatesView")
 
     End Function
 
     Public Function GetAllContactView() As ContactView
 
-        Dim _View As ContactView
-        _View = New ContactView(Server)
-        Return _View
+        Return New ContactView(Server)
 
     End Function
 
@@ -133,17 +129,13 @@ Public Class DataProvider
 
     Public Function GetCategoryView() As CategoryView
 
-        Dim _View As CategoryView
-        _View = New CategoryView(Server, "CategoryView")
-        Return _View
+        Return New CategoryView(Server, "CategoryView")
 
     End Function
 
     Public Function GetCategoryView(ByVal CategoryID As String) As CategoryView
 
-        Dim _View As CategoryView
-        _View = New CategoryView(Server, CategoryID, "CategoryView")
-        Return _View
+        Return New CategoryView(Server, CategoryID, "CategoryView")
 
     End Function
 
@@ -156,25 +148,19 @@ Public Class DataProvider
 
     Public Function GetCaseTypeView() As CaseTypeView
 
-        Dim _View As CaseTypeView
-        _View = New CaseTypeView(Server, "CaseTypeView")
-        Return _View
+        Return New CaseTypeView(Server, "CaseTypeView")
 
     End Function
 
     Public Function GetCaseTypeView(ByVal CaseTypeID As CaseLog.CaseType) As CaseTypeView
 
-        Dim _View As CaseTypeView
-        _View = New CaseTypeView(Server, CaseTypeID, "CaseTypeView")
-        Return _View
+        Return New CaseTypeView(Server, CaseTypeID, "CaseTypeView")
 
     End Function
 
     Public Function GetHUDStateView() As HUDStateView
 
-        Dim _View As HUDStateView
-        _View = New HUDStateView(Server, "HUDStateView")
-        Return _View
+        Return New HUDStateView(Server, "HUDStateView")
 
     End Function
 
