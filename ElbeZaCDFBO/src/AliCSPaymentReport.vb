@@ -305,6 +305,7 @@ Public Class AliCSPaymentReport
 
         Dim Payor_Pre_AlimonyValue As Double = 0.0
         Dim Receiver_Aft_AlimonyValue As Double = 0.0
+        Dim SignedAlimonyValue As Double = 0.0
         Dim dr As DataRowView = Nothing
 
         Payor_Pre_AlimonyValue = GetPayorAlimonyValue(CaseNum)
@@ -321,15 +322,15 @@ Public Class AliCSPaymentReport
         Do While I < 250
             With ParentBO_
                 If Alimony_.PayingParty = CDFEnum.PartyType.Payor Then
-                    CalculatedAlimonyValue = CalculatedAlimonyValue
+                    SignedAlimonyValue = CalculatedAlimonyValue
                 Else
-                    CalculatedAlimonyValue = CalculatedAlimonyValue * -1
+                    SignedAlimonyValue = CalculatedAlimonyValue * -1
                 End If
 
                 dr = ParentBO_.DataItemsObject.GetDataItemRow(DataItems.DataItem.AlimonyPaidPriorMarriage)
                 If Not (dr Is Nothing) Then
-                    dr(c_PayorValue) = Payor_Org_AlimonyPaid + CalculatedAlimonyValue
-                    dr(c_ReceiverValue) = Receiver_Org_AlimonyPaid - CalculatedAlimonyValue
+                    dr(c_PayorValue) = Payor_Org_AlimonyPaid + SignedAlimonyValue
+                    dr(c_ReceiverValue) = Receiver_Org_AlimonyPaid - SignedAlimonyValue
                 End If
 
                 If Alimony_.PayingParty = CDFEnum.PartyType.Payor Then
