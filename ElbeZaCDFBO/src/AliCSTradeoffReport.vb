@@ -201,6 +201,10 @@ Public Class AliCSTradeoffReport
 
         End If
 
+        ' Put the original values back once all rows are built
+        SetChildSupportAmount(Payor_Org_NTI, Receiver_Org_NTI, 0.0#)
+        SetAlimonyAmount(Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid, 0.0#)
+
     End Sub
 
     ''' <summary>
