@@ -19,7 +19,7 @@ Public Class AlimonyRecapture
     Private ReceiverMarginalFedTaxRate_ As Double = 0
     Private ReceiverMarginalStateTaxRate_ As Double = 0
 
-    Private AlimonyRecaptureApplicableYorN_ As Boolean = True
+    Private AlimonyRecaptureApplicableYorN_ As Boolean = False
     Private AlimonyRecaptureApplicable_ As String
     Private Y2RecaptureAmount_ As Integer = 0
     Private Y3RecaptureAmount_ As Integer = 0
@@ -132,8 +132,8 @@ Public Class AlimonyRecapture
 
     Public ReadOnly Property AlimonyRecaptureApplicable() As String
         Get
-            ' The flag starts as True, so this reads "YES" until CalcAlimonyRecapture has run
-            ' once.
+            ' The flag starts as False, matching the zero amounts, so this reads "NO" until
+            ' CalcAlimonyRecapture finds recapture applicable.
             If AlimonyRecaptureApplicableYorN_ = True Then
                 AlimonyRecaptureApplicable_ = "YES"
             Else
