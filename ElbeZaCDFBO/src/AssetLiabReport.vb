@@ -177,12 +177,12 @@ Public Class AssetLiabReport
 
 
     ''' <summary>
-    ''' Dollar-type entries return DistributionValue unchanged. A zero subject amount returns 0,
+    ''' Dollar-type entries use DistributionValue as the husband's amount. A zero subject amount returns 0,
     ''' which shows the husband at 0% and the wife at 100%.
     ''' </summary>
     Private Function GetHusbandDistributionPercentage(ByVal DistributionType As CDFEnum.DistributionType, ByVal DistributionValue As Double, ByVal SubjectToDisburseAmount As Double, ByVal HusbandDisburseAmount As Double) As Double
 
-        If DistributionType = CDFEnum.DistributionType.Dollar Then Return DistributionValue
+        If DistributionType = CDFEnum.DistributionType.Dollar Then HusbandDisburseAmount = DistributionValue
         If SubjectToDisburseAmount = 0 Then Return 0.0
 
         ' The ratio is rounded to two decimals before scaling. Example: 1 of 3 gives "0.33",
