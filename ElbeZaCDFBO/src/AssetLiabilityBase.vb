@@ -355,7 +355,7 @@ Public MustInherit Class AssetLiabilityBase
             Case colExempt, colCurrentValue, colAmtSubjectToDisburse, colEquitableDistributionValue, colEquitableDistributionTypeID, colEffectuatingDistributionValue, colEffectuatingDistributionTypeID
                 If e.Row.IsNull(e.Column.ColumnName) Then
                     RaiseDataChanged = True
-                    e.Row(e.Column.ColumnName) = "0.00"
+                    e.Row(e.Column.ColumnName) = 0
                 End If
                 If RaiseDataChanged Then
                     RaiseDataChanged = False
