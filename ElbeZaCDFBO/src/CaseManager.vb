@@ -613,9 +613,11 @@ Public Class CaseManager
                 DFData.TotalOverNights = Nval
                 ' Giving the total to the receiver also sets the payor to Total - Receiver, which
                 ' is 0. For example, a total of 365 gives receiver 365 and payor 0. If the
-                ' receiver already held that count, the receiver setter does nothing and the payor
-                ' is left unchanged.
+                ' receiver already held that count, the receiver setter does nothing, so the payor
+                ' is also set here.
                 ReceiverOverNights = Nval
+                Payor.OverNights = TotalOverNights - DFData.Receiver.OverNights
+                UpdateWsType()
             End If
         End Set
     End Property
@@ -1323,8 +1325,9 @@ Public Class CaseManager
     End Sub
     Friend Sub ReleaseFile()
 
-        ' The rule kept here is that fs_ holds an open lock whenever LoadedFileName is non-empty.
-        If LoadedFileName.Trim().Length > 0 Then
+        ' The rule kept here is that fs_ holds an open lock whenever LoadedFileName is non-empty,
+        ' except in a Clone copy, where fs_ is Nothing.
+        If LoadedFileName.Trim().Length > 0 AndAlso fs_ IsNot Nothing Then
             fs_.Close()
         End If
 
@@ -1403,6 +1406,7 @@ Public Class CaseManager
                 ReleaseFile()
                 BOUtils.CreateBackupFile(FileName)
                 LockFile(FileName)
+                LoadedFile_ = FileName
             End If
         Catch Ex As Exception
             ' After a failure the name is cleared, so the stream is never closed a second time.
