@@ -2,7 +2,7 @@ Imports ElbeZa.CDF.[Enum]
 ''' <summary>
 ''' Works in weekly figures against the NJ support table and returns annual amounts. These methods
 ''' overwrite the AlimonyPaidPriorMarriage row with original values adjusted by the new alimony, and
-''' never write the originals back.
+''' write the originals back once the amounts are computed.
 ''' </summary>
 Public Class ChildSupportCalculator
 
@@ -54,6 +54,7 @@ Public Class ChildSupportCalculator
 
         OverTableLimit = False  'table limit of $3600 per week.
         ChildSupport = GetChildSupportFromDb(PayingParty, PayorNewAlimonyAmount, OverTableLimit)
+        SetAlimonyAmount(Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid, 0.0, PayingParty)
 
         If OverTableLimit = True Then
             WarningMsg = GetChildSupportWarningMsg("case")
@@ -374,6 +375,7 @@ Public Class ChildSupportCalculator
                     Next
 
                     If iter = 250 Then
+                        SetAlimonyAmount(Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid, 0.0, Alimony.PayingParty)
                         Throw New Exception("Error computing child support. Please check data entered.")
                     End If
 
@@ -389,6 +391,7 @@ Public Class ChildSupportCalculator
                 End If
             End If
         Next
+        SetAlimonyAmount(Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid, 0.0, Alimony.PayingParty)
 
         If WarningStr.Trim().Length > 0 Then
             WarningMsg = GetChildSupportWarningMsg(WarningStr)
