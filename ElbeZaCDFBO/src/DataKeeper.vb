@@ -557,7 +557,7 @@ Public Class DataKeeper
             For IndexNum = 1 To 5
                 ' Element names carry the parameter type as a prefix, e.g. ChildSupportParamCase3,
                 ' so both parameter sets share one report element without clashing.
-                CreateReportParamItem(ParamType.ToString & "Case" & IndexNum.ToString, ACPReportRow("Case" & IndexNum.ToString))
+                CreateReportParamItem(ParamType.ToString & "Case" & IndexNum.ToString, If(ACPReportRow.IsNull("Case" & IndexNum.ToString), 0, ACPReportRow("Case" & IndexNum.ToString)))
             Next
         End If
 
