@@ -271,15 +271,14 @@ Public Class ImportVer230
 		MyBase.LoadAssetLiabilityRow(ItemNode, row, ALType)
 
 		Dim DisType As DistributionType
-		Dim vDistribAmt_H As Integer
-		Dim vAmtSubjectToDis As Integer = 0
+		Dim vDistribAmt_H As Decimal
+		Dim vAmtSubjectToDis As Decimal = 0
 
 
 		' get amtSubjectToDis
 		If String.IsNullOrEmpty(BaseReader.GetAttributeValue(ItemNode, "SubToDisAmt")) = False Then
-			' CInt rounds to a whole number with ties to even: "1234.56" gives 1235, and "2.5"
-			' gives 2.
-			vAmtSubjectToDis = CInt(BaseReader.GetAttributeValue(ItemNode, "SubToDisAmt"))
+			' CDec keeps the cents: "1234.56" gives 1234.56.
+			vAmtSubjectToDis = CDec(BaseReader.GetAttributeValue(ItemNode, "SubToDisAmt"))
 			row("AmtSubjectToDisburse") = vAmtSubjectToDis
 		End If
 
@@ -291,8 +290,8 @@ Public Class ImportVer230
 		vDistribAmt_H = 0
 		If String.IsNullOrEmpty(BaseReader.GetAttributeValue(ItemNode, "DistribAmt_H")) = False Then
 
-			vDistribAmt_H = CInt(BaseReader.GetAttributeValue(ItemNode, "DistribAmt_H"))
-			' DistribAmt_H is rounded the same way and stored in
+			vDistribAmt_H = CDec(BaseReader.GetAttributeValue(ItemNode, "DistribAmt_H"))
+			' DistribAmt_H is read the same way and stored in
 			' EffectuatingDistributionValue.
 			row("EffectuatingDistributionValue") = vDistribAmt_H
 		End If
