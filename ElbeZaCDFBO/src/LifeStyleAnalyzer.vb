@@ -186,9 +186,9 @@ Public Class LifeStyleAnalyzer
     Public Sub EditAccountName(ByVal KeyID As Guid, ByVal Desc As String)
         Dim dt As DataTable = DS_.Tables(AccountName_Table_Name)
         Dim dr As DataRow = dt.Rows.Find(KeyID)
-        Dim TypeID As String = dr(colAcTypeID)
 
         If Not dr Is Nothing Then
+            Dim TypeID As String = dr(colAcTypeID)
             ' Passing KeyID excludes this row from the duplicate check, so saving an unchanged
             ' name is allowed.
             Me.ValidateCompanyName(TypeID, KeyID, Desc)
@@ -227,9 +227,9 @@ Public Class LifeStyleAnalyzer
     End Sub
     Public Sub EditStatement(ByVal KeyID As Guid, ByVal StatementDate As Date, ByVal BeginingBalance As Double, ByVal EndingBalance As Double)
         Dim dt As DataTable = DS_.Tables(Statement_Table_Name), dr As DataRow = dt.Rows.Find(KeyID)
-        Dim AcNameID As Guid = CType(dr(colAcNameID), Guid)
 
         If Not dr Is Nothing Then
+            Dim AcNameID As Guid = CType(dr(colAcNameID), Guid)
             Me.ValidateStatementDate(AcNameID, KeyID, StatementDate)
             dr(colStatementDate) = StatementDate
             dr(colStatementBeginingBalance) = BeginingBalance
@@ -278,8 +278,8 @@ Public Class LifeStyleAnalyzer
     End Sub
     Public Sub EditTransaction(ByVal KeyID As Guid, ByVal TransDate As Date, ByVal Payee As String, ByVal Amount As Double, ByVal Category As String, ByVal TransType As Integer, ByVal Exempt As Boolean, ByVal Memo As String)
         Dim dt As DataTable = DS_.Tables(Transactions_Table_Name), dr As DataRow = dt.Rows.Find(KeyID)
-        Dim StatID As Guid = CType(dr(colStatementID), Guid)
         If Not dr Is Nothing Then
+            Dim StatID As Guid = CType(dr(colStatementID), Guid)
             ' Validation runs before any column is written, so a rejected edit leaves the row
             ' as it was.
             ValidateTransactionData(Amount, Payee, TransDate, Category)
@@ -798,7 +798,7 @@ Public Class LifeStyleAnalyzer
     ''' with balances and exempt and non-exempt totals.
     ''' </summary>
     Public Function GetLSASummaryData(ByVal FromDate As Date, ByVal ToDate As Date) As DataTable
-        Dim dr As DataRow, DateRowFilter As String = "StatementDate >= #" & FromDate.ToShortDateString & "# AND StatementDate <= #" & ToDate.ToShortDateString & "#", SDTDR As DataRow, ObjDBNull As Object = Nothing
+        Dim dr As DataRow, DateRowFilter As String = "StatementDate >= #" & FromDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# AND StatementDate <= #" & ToDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#", SDTDR As DataRow, ObjDBNull As Object = Nothing
         Dim EXIncome As Double = 0, NONExIncome As Double = 0, EXExp As Double = 0, NONExExp As Double = 0, Analysis4 As String = "", DS As DefaultSettings = ParentBO_.DefaultSettingsBO
         Dim sdv_ As DataView, SDT_ As DataTable = GetSummaryTable(), iCnt As Integer = 0
 
@@ -872,7 +872,7 @@ Public Class LifeStyleAnalyzer
         ' The filter names the relation "AcStatTransID" literally, so it must keep the same
         ' value as RelAcStatTransID. Each transaction is matched on its parent statement's
         ' date, inclusive at both ends.
-        Dim TransDTFilter As String = "parent(AcStatTransID).StatementDate >= #" & FromDate.ToShortDateString & "# AND parent(AcStatTransID).StatementDate <= #" & ToDate.ToShortDateString & "#", TransDT As DataTable = Nothing
+        Dim TransDTFilter As String = "parent(AcStatTransID).StatementDate >= #" & FromDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# AND parent(AcStatTransID).StatementDate <= #" & ToDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#", TransDT As DataTable = Nothing
 
         TransDT = ElbeZa.CDF.Enum.Common.SelectIntoDataTable(TransDTFilter, Transaction)
 
