@@ -160,6 +160,7 @@ Public Class TaxYear
         CapGainBelowThresholdTaxRate_ = "0.00"
         CapGainAboveThresholdTaxRate_ = "0.00"
         ChildTaxCreditAmt_ = "0.00"
+        SSRAmt_ = 0
         SelfEmploymentTaxRate_ = "0.00"
     End Sub
 
