@@ -129,7 +129,7 @@ Namespace Controls
             If AliCSPayParamDataBinder_ Is Nothing Then AliCSPayParamDataBinder_ = New BindingSource
 
             Select Case ReportID_
-                Case AliVsCSReport.AliVsCSReport
+                Case AliVsCSReport.AliVsCSReport, AliVsCSReport.APTVsCSReport
                     AliCSPayParamDataBinder_.DataSource = moDataProvider_.CaseManager.AlimonyChildPaymentBO.DataTable
                 Case AliVsCSReport.RALVsCSReport
                     AliCSPayParamDataBinder_.DataSource = moDataProvider_.CaseManager.ReceiverAlimonyBudgetBO.DataTable
