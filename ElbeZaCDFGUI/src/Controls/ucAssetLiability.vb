@@ -778,21 +778,9 @@ Public Class ucAssetLiability
         ' Only rows of the root band are configured here.
         If e.Row.Band Is Band Then
 
-            If CType(e.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 2 Then
-                ' Type 2 limits the effectuating value column to 100. Any other type clears the
-                ' limit.
-                e.Row.Cells("EffectuatingDistributionValue").Column.MaxValue = 100
-            Else
-                e.Row.Cells("EffectuatingDistributionValue").Column.MaxValue = Nothing
-            End If
-
-            ' The same rule applies to the equitable value column: type 2 limits it to 100, and
-            ' any other type clears the limit.
-            If CType(e.Row.Cells("EquitableDistributionTypeID").Value, Integer) = 2 Then
-                e.Row.Cells("EquitableDistributionValue").Column.MaxValue = 100
-            Else
-                e.Row.Cells("EquitableDistributionValue").Column.MaxValue = Nothing
-            End If
+            ' MaxValue belongs to the whole column, so the limits are applied for the active row
+            ' only, and again when a row becomes active.
+            If e.Row Is grdAssetLiability_.ActiveRow Then SetDistributionValueLimits(e.Row)
 
             ' Exempt rows lock the amount subject to distribution and both distribution values.
             ' Non-exempt rows have all three unlocked.
@@ -813,6 +801,31 @@ Public Class ucAssetLiability
         End If
 
 
+    End Sub
+
+    Private Sub grdAssetLiability__AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs) Handles grdAssetLiability_.AfterRowActivate
+        Dim Row As UltraGridRow = grdAssetLiability_.ActiveRow
+        If Row IsNot Nothing AndAlso Row.Band Is grdAssetLiability_.DisplayLayout.Bands(0) Then
+            SetDistributionValueLimits(Row)
+        End If
+    End Sub
+
+    Private Sub SetDistributionValueLimits(ByVal Row As UltraGridRow)
+        If CType(Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 2 Then
+            ' Type 2 limits the effectuating value column to 100. Any other type clears the
+            ' limit.
+            Row.Cells("EffectuatingDistributionValue").Column.MaxValue = 100
+        Else
+            Row.Cells("EffectuatingDistributionValue").Column.MaxValue = Nothing
+        End If
+
+        ' The same rule applies to the equitable value column: type 2 limits it to 100, and
+        ' any other type clears the limit.
+        If CType(Row.Cells("EquitableDistributionTypeID").Value, Integer) = 2 Then
+            Row.Cells("EquitableDistributionValue").Column.MaxValue = 100
+        Else
+            Row.Cells("EquitableDistributionValue").Column.MaxValue = Nothing
+        End If
     End Sub
 
     Private Sub grdAssetLiability__KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdAssetLiability_.KeyDown
