@@ -37,7 +37,7 @@ Public Class frmTextDisplay
         Try
             PrintText()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
