@@ -124,7 +124,7 @@ Public Class frmStatement
 
                 Case DialogResult.Cancel
 
-                    Me.LifeStyleAnalyzerBO_.CancelStatementChanges()
+                    Cancel = True
             End Select
 
         End If
