@@ -170,9 +170,9 @@ Public Class Address
         If strZip.Trim.Length > subLength Then
             Dim strTemp As String
             Dim subLength2 As Integer
-            strTemp = strZip.Substring(0, subLength)
+            strTemp = strZip.Trim.Substring(0, subLength)
             subLength2 = strZip.Trim.Length - subLength
-            strTemp = strTemp & "-" & strZip.Substring(subLength, subLength2)
+            strTemp = strTemp & "-" & strZip.Trim.Substring(subLength, subLength2)
             rtnZip = strTemp.Trim
         Else
             rtnZip = strZip.Trim
