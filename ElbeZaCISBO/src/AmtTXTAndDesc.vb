@@ -95,7 +95,7 @@ Public Class AmtTXTAndDesc
                 Case "Amt"
                     ReturnVal = Amount.GetPrintAmount
                 Case "Desc"
-                    ReturnVal = Description
+                    ReturnVal = If(Description, "")
                 Case "Txt"
                     ReturnVal = TXT
 
