@@ -105,6 +105,7 @@ Public Class Asset
             ' The group is set only when the row is created. An existing row keeps its group
             ' whatever DataLine.GroupID holds.
             drAsset("GroupID") = CInt(DataLine.GroupID)
+            DataLine.AssetID = CType(drAsset("AssetLiabilityID"), Guid)
 
         End If
 
