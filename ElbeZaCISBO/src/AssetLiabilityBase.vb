@@ -475,6 +475,9 @@ Public MustInherit Class AssetLiabilityBase
                 End If
 
                 Me.calDisAmtForPlaintiff(e.Row)
+                Me.CalculateDistributionAmounts()
+                DataTable.AcceptChanges()
+                RaiseEvent OnTotalsChanged(Nothing, Nothing)
 
             Case "Description", "Details", "EvalDate"
                 CaseManager_.MarkDirty = True
@@ -556,6 +559,7 @@ Public MustInherit Class AssetLiabilityBase
     Public Sub UpdateEffectuationDistribution()
         EffDisAmttoDefendant_ = 0
         EffDisPertoDefendant_ = 0
+        Dim TotalL As Long = 0
 
         For Each row As DataRow In DataTable.Rows
             If Not row("Exempt") Then
@@ -579,10 +583,13 @@ Public MustInherit Class AssetLiabilityBase
                 End Select
 
                 EffDisAmttoDefendant_ += D
+                TotalL += L
 
             End If
 
         Next
+
+        If TotalL <> 0 Then EffDisPertoDefendant_ = CDbl(EffDisAmttoDefendant_) / CDbl(TotalL) * 100
 
     End Sub
 
