@@ -269,7 +269,7 @@ Public Class AttorneyInfo
                 Case "CityStateZip"
                     strValue = Common.GetFullAddress("", "", Address.City, Address.State, Address.Zip, Common.AddressCombinedType.csz)
                 Case "TelNo"
-                    strValue = Format("(###) ###-####", Phone.ToString)
+                    strValue = If(Phone Like "##########", Format(CLng(Phone), "(###) ###-####"), Phone)
                 Case "VAddress"
                     strValue = GetFirmAttNameAddress("", "", Common.AddressCombinedType.Vertical)
                 Case "HAddress"
