@@ -227,10 +227,11 @@ Public Class AutoInsurance
       DRow.Item("CompanyName") = .CompanyName
       DRow.Item("PolicyNumber") = .PolicyNumber
 
-      ' With no date on the detail, the row keeps whatever it held before, which is DBNull for a
-      ' new row.
+      ' Without a date on the detail the column is set to DBNull.
       If .PolicyExpDateExists Then
         DRow.Item("PolicyExpDate") = .PolicyExpDate
+      Else
+        DRow.Item("PolicyExpDate") = DBNull.Value
       End If
 
       DRow.Item("Address1") = .Address.Address1
@@ -353,7 +354,7 @@ Public Class AutoInsurance
           TextWriter_.WriteAttributeString("VehicleMake", CType(DRow.Item("VehicleMake"), String))
           TextWriter_.WriteAttributeString("VehicleModel", CType(DRow.Item("VehicleModel"), String))
           TextWriter_.WriteAttributeString("VehicleYear", CType(DRow.Item("VehicleYear"), String))
-          TextWriter_.WriteAttributeString("CoverageLimit", CType(DRow.Item("CoverageLimit"), String))
+          TextWriter_.WriteAttributeString("CoverageLimit", DRow.Item("CoverageLimit").ToString)
           TextWriter_.WriteAttributeString("UmbrellaCoverageFlag", CType(DRow.Item("UmbrellaCoverageFlag"), String))
           If DRow.Item("UmbrellaCoverageAmount") IsNot DBNull.Value Then
             TextWriter_.WriteAttributeString("UmbrellaCoverageAmount", CType(DRow.Item("UmbrellaCoverageAmount"), String))
