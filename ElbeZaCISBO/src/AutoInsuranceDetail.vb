@@ -153,7 +153,7 @@ Public Class AutoInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If UmbrellaCoverageAmount_ Is DBNull.Value Then
+                    If UmbrellaCoverageAmount_ Is DBNull.Value OrElse UmbrellaCoverageAmount_ Is Nothing Then
                         UmbrellaCoverageAmount_ = Value
                         mbDataChanged = True
                     ElseIf UmbrellaCoverageAmount_ <> Value Then
