@@ -71,6 +71,9 @@ Public MustInherit Class BaseCISFile
     Protected Sub LoadMainNode()
         Dim xmlNode As XmlNode
         Dim ValdaLorNode As XmlNode = xmlDoc_.SelectSingleNode("/valdalor")
+        If ValdaLorNode Is Nothing Then
+            Return
+        End If
         xmlNode = ValdaLorNode.SelectSingleNode("cis")
         If xmlNode IsNot Nothing Then
             Dim StateNode As XmlNode = xmlNode.Attributes("CIS_STATE")
@@ -1849,12 +1852,10 @@ Public MustInherit Class BaseCISFile
             .County = CourtInfoNode.Attributes.GetNamedItem("county").Value
             .Notes = CourtInfoNode.Attributes.GetNamedItem("notes").Value
             JudgeInfoNode = CourtInfoNode.SelectSingleNode("JudgeInfo")
-            ' Returning here also skips ClerkInfo, so a clerk is loaded only when a JudgeInfo
-            ' element exists.
-            If JudgeInfoNode Is Nothing Then
-                Return
+            ' JudgeInfo and ClerkInfo are read independently, so either may be absent.
+            If JudgeInfoNode IsNot Nothing Then
+                LoadOtherPartyInfo(.JudgeInfoBO, JudgeInfoNode)
             End If
-            LoadOtherPartyInfo(.JudgeInfoBO, JudgeInfoNode)
             Dim ClerkInfoNode As XmlNode = CourtInfoNode.SelectSingleNode("ClerkInfo")
             If ClerkInfoNode Is Nothing Then
                 Return
