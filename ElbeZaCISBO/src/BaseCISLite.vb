@@ -1588,7 +1588,7 @@ Public MustInherit Class BaseCISLite
             NewRow("LienHoldeZip") = GetInsValue(AutoInsName, "LHZip")
 
             ' Yes, No and anything else map to 1, 2 and 3 through GetYesNoBlankValue.
-            NewRow("UmbrellaCoverageFlag") = GetYesNoBlankValue(CType(GetInsValue(AutoInsName, "UmbCoverage"), String))
+            NewRow("UmbrellaCoverageFlag") = GetYesNoBlankValue(CType(GetInsValue(AutoInsName, "UmbCovFlag"), String))
             NewRow("LawsuitThreshold") = GetYesNoBlankValue(CType(GetInsValue(AutoInsName, "LSuitThreshold"), String))
 
             strDate = ""
@@ -1911,8 +1911,8 @@ Public MustInherit Class BaseCISLite
         End With
     End Sub
     ''' <summary>
-    ''' "Yes" sets only the Yes flag and "No" sets only the No flag, leaving the other flag as
-    ''' it was. Any other text clears both.
+    ''' "Yes" sets the Yes flag and "No" the No flag; YesNo clears the other flag itself. Any
+    ''' other text clears both.
     ''' </summary>
     Private Sub LoadYesNoDesc(ByVal BO As YesNoAndDesc, ByVal FieldName As String, ByVal FieldValue As String)
         With BO
