@@ -8,7 +8,7 @@ Public Class CISLiteVer400
         MyBase.New(CManager)
     End Sub
     Friend Overrides Sub Load(ByVal docWord As Object)
-        MyBase.LoadMain(docWord)
+        Me.LoadMain(docWord)
 
     End Sub
 
