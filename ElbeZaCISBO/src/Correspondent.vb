@@ -64,7 +64,7 @@ Public Class Correspondent
                 Case "CityStateZip"
                     strValue = Common.GetFullAddress("", "", Address.City, Address.State, Address.Zip, Common.AddressCombinedType.csz)
                 Case "TelNo"
-                    strValue = Format("(###) ###-####", Phone.ToString)
+                    strValue = If(Phone Like "##########", Format(CLng(Phone), "(###) ###-####"), Phone)
                 Case "VNameAddress"
                     strValue = GetFirmAttNameAddress(Name1, "", Common.AddressCombinedType.Vertical)
                 Case "HNameAddress"
