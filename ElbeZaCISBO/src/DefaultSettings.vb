@@ -445,6 +445,8 @@ Public Class DefaultSettings
                 RecentFileList(I - 1) = Val.ToString
             Next
         Catch ex As Exception
+        Finally
+            If RK IsNot Nothing Then RK.Close()
         End Try
         Return RecentFileList
     End Function
@@ -464,6 +466,8 @@ Public Class DefaultSettings
                 Next
             End If
         Catch ex As Exception
+        Finally
+            If RK IsNot Nothing Then RK.Close()
         End Try
     End Sub
 
@@ -504,6 +508,7 @@ Public Class DefaultSettings
 
         RK = Common.GetRegKey("Software\ValdaLor\CIS\Preference", False)
         If RK IsNot Nothing Then VersionStr = RK.GetValue("DocsVersion", "")
+        If RK IsNot Nothing Then RK.Close()
         If VersionStr.Trim.Length > 0 AndAlso IsNumeric(VersionStr) Then ret = CInt(VersionStr)
         Return ret
     End Function
@@ -519,6 +524,7 @@ Public Class DefaultSettings
                 RegKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\CIS\Preference")
                 RegKey.Close()
             End If
+            If RegKey IsNot Nothing Then RegKey.Close()
             RegKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\CIS\Preference", True)
             Try
                 SaveFolderKey(RegKey, "DefaultDocumentFolder", DefaultDocumentFolder)
