@@ -130,10 +130,10 @@ Public Class EmploymentBenefitsSummary
     Public Function IsEmpty() As Boolean
         Dim bIsEmpty As Boolean = False
 
-        If (Me.FringeBenefits_.Trim.Length > 0) Or _
-        (Me.Comments_.Trim.Length > 0) Or _
-        (Me.CorporateBenefits_.Trim.Length > 0) Or _
-        (Me.Notes_.Trim.Length > 0) Then
+        If (Trim(Me.FringeBenefits_).Length > 0) Or _
+        (Trim(Me.Comments_).Length > 0) Or _
+        (Trim(Me.CorporateBenefits_).Length > 0) Or _
+        (Trim(Me.Notes_).Length > 0) Then
             bIsEmpty = False
         Else
             bIsEmpty = True
