@@ -252,8 +252,10 @@ Public Class HealthInsurance
             If RowView Is Nothing Then Return ""
             Dim EmploymentStatement As String
             Select Case ColName
-                Case "CompanyName", "GroupNumber", "Beneficiary", "InsuredName", "IDNumber"
+                Case "CompanyName", "GroupNumber", "InsuredName", "IDNumber"
                     Result = RowView.Item(ColName)
+                Case "Beneficiary"
+                    Result = ""
                 Case "CoverageType"
                     Result = Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Single").ToString) & " Single, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("ParentChild").ToString) & " Parent-Child, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Family").ToString) & " Family, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Optical").ToString) & " Optical, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Hospital").ToString) & " Hospital, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("MajorMedical").ToString) & " Major Medical, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Dental").ToString) & " Dental, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Drug").ToString) & " Drug, " & Manager_.PrintBO.GetCheckBoxCharacter1(RowView.Item("Diagnostics").ToString) & " Diagnostic "
 
