@@ -159,10 +159,11 @@ Public Class HomeInsurance
 		With DataLine
 			row.Item("CompanyName") = .CompanyName
 			row.Item("PolicyNumber") = .PolicyNumber
-			' Without a date the column keeps what it already held, which is DBNull for a new
-			' row.
+			' Without a date the column is set to DBNull.
 			If .PolicyExpDateExists = True Then
 				row.Item("PolicyExpDate") = .PolicyExpDate
+			Else
+				row.Item("PolicyExpDate") = System.DBNull.Value
 			End If
 			row.Item("Address1") = .Address.Address1
 			row.Item("City") = .Address.City
