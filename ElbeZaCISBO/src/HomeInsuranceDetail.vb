@@ -128,7 +128,7 @@ Public Class HomeInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If JewelryLimit_ Is DBNull.Value Then
+                    If JewelryLimit_ Is DBNull.Value OrElse JewelryLimit_ Is Nothing Then
                         JewelryLimit_ = Value
                         mbDataChanged = True
                     ElseIf JewelryLimit_ <> Value Then
@@ -158,7 +158,7 @@ Public Class HomeInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If ContentsLimit_ Is DBNull.Value Then
+                    If ContentsLimit_ Is DBNull.Value OrElse ContentsLimit_ Is Nothing Then
                         ContentsLimit_ = Value
                         mbDataChanged = True
                     ElseIf ContentsLimit_ <> Value Then
@@ -188,7 +188,7 @@ Public Class HomeInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If LiabilityLimit_ Is DBNull.Value Then
+                    If LiabilityLimit_ Is DBNull.Value OrElse LiabilityLimit_ Is Nothing Then
                         LiabilityLimit_ = Value
                         mbDataChanged = True
                     ElseIf LiabilityLimit_ <> Value Then
@@ -218,7 +218,7 @@ Public Class HomeInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If DwellingLimit_ Is DBNull.Value Then
+                    If DwellingLimit_ Is DBNull.Value OrElse DwellingLimit_ Is Nothing Then
                         DwellingLimit_ = Value
                         mbDataChanged = True
                     ElseIf DwellingLimit_ <> Value Then
@@ -261,7 +261,7 @@ Public Class HomeInsuranceDetail
                 If Not IsNumeric(Value) Then
                     Throw New System.Exception("Value must be numeric.")
                 Else
-                    If UmbrellaCoverageAmount_ Is DBNull.Value Then
+                    If UmbrellaCoverageAmount_ Is DBNull.Value OrElse UmbrellaCoverageAmount_ Is Nothing Then
                         UmbrellaCoverageAmount_ = Value
                         mbDataChanged = True
                     ElseIf UmbrellaCoverageAmount_ <> Value Then
