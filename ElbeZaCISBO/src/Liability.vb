@@ -84,11 +84,12 @@ Public Class Liability
         bAdd = False
         ' Rows.Find needs the table's primary key. When no row matches, a new row is added and
         ' only then is GroupID set, so an existing row keeps its group. DataLine.LiabilityID
-        ' is not written into the new row.
+        ' is not written into the new row; the new row's ID is written back to DataLine.
         dr = table_.Rows.Find(DataLine.LiabilityID)
         If dr Is Nothing Then
             dr = AddNewRow()
             dr.Item("GroupID") = DataLine.GroupID
+            DataLine.LiabilityID = CType(dr.Item("AssetLiabilityID"), System.Guid)
         End If
 
 
@@ -287,9 +288,9 @@ Public Class LiabilityDetail
         Me.UpdateDetailBO(dr)
         ' This runs after loading, so for the OlnyPart and EqualBoth options the DistribAmt_P
         ' read from the row is replaced by the computed value. Other options keep the stored
-        ' one. The loading setters also leave IsDataChanged True whenever a loaded value
-        ' differs from the field defaults.
+        ' one. IsDataChanged is cleared once loading and calculation are done.
         CalculateDistributionAmounts()
+        Me.mbDataChanged = False
     End Sub
 
     Private Sub UpdateDetailBO(ByVal dr As DataRow)
@@ -513,7 +514,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If MonthlyPmt_ Is DBNull.Value Then
+                If MonthlyPmt_ Is DBNull.Value OrElse (TypeOf MonthlyPmt_ Is String AndAlso CStr(MonthlyPmt_).Trim.Length = 0) Then
                     MonthlyPmt_ = value
                     Me.mbDataChanged = True
                 ElseIf MonthlyPmt_ <> value Then
@@ -546,7 +547,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If TotalOwed_ Is DBNull.Value Then
+                If TotalOwed_ Is DBNull.Value OrElse (TypeOf TotalOwed_ Is String AndAlso CStr(TotalOwed_).Trim.Length = 0) Then
                     TotalOwed_ = value
                     If Not mbLoadingData Then Me.SubToDistAmt = value
                     mbDataChanged = True
@@ -579,7 +580,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If SubToDistAmt_ Is DBNull.Value Then
+                If SubToDistAmt_ Is DBNull.Value OrElse (TypeOf SubToDistAmt_ Is String AndAlso CStr(SubToDistAmt_).Trim.Length = 0) Then
                     SubToDistAmt_ = value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
@@ -657,7 +658,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If DistribDebtMthlyPayment_D_ Is DBNull.Value Then
+                If DistribDebtMthlyPayment_D_ Is DBNull.Value OrElse (TypeOf DistribDebtMthlyPayment_D_ Is String AndAlso CStr(DistribDebtMthlyPayment_D_).Trim.Length = 0) Then
                     DistribDebtMthlyPayment_D_ = value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
@@ -687,7 +688,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If DistribDebtMthlyPayment_P_ Is DBNull.Value Then
+                If DistribDebtMthlyPayment_P_ Is DBNull.Value OrElse (TypeOf DistribDebtMthlyPayment_P_ Is String AndAlso CStr(DistribDebtMthlyPayment_P_).Trim.Length = 0) Then
                     DistribDebtMthlyPayment_P_ = value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
@@ -733,7 +734,7 @@ Public Class LiabilityDetail
                     Throw New Exception("Value must be numeric.")
                 End If
 
-                If DistribAmt_D_ Is DBNull.Value Then
+                If DistribAmt_D_ Is DBNull.Value OrElse (TypeOf DistribAmt_D_ Is String AndAlso CStr(DistribAmt_D_).Trim.Length = 0) Then
                     DistribAmt_D_ = value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
