@@ -225,8 +225,11 @@ Public Class MisInsurances
 
 			Select Case ColName
 				Case "CompanyName", "PolicyNumber", _
-						"InsuredName", "PolicyOwner", "TypeOfMiscIns", "Details", "CovLimit"
+						"InsuredName", "TypeOfMiscIns", "Details", "CovLimit"
 					sTagData = CType(RowView(ColName), String)
+				Case "PolicyOwner"
+					' This table holds no owner column, so the tag prints as "".
+					sTagData = ""
 				Case "FullAddress"
 					sTagData = Manager_.PrintBO.GetFullAddress(CType(RowView("Address1"), String), "", _
 						CType(RowView("City"), String), CType(RowView("State"), String), CType(RowView("Zip"), String), AddressCombinedType.SingleLine)
