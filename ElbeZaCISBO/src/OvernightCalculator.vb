@@ -256,10 +256,14 @@ Public Class OvernightCalculator
 
     ''' <summary>
     ''' Values go through the property setters, so each one is checked against 366 and marks the
-    ''' case dirty. The check uses whatever this object already holds, so a value can be rejected
-    ''' when existing counts from the other types push the sum past 366.
+    ''' case dirty. The current counts are cleared first, so the check runs against the imported
+    ''' values rather than the ones this object held before.
     ''' </summary>
     Friend Sub ImportData(ByVal overnightBO As OvernightCalculator)
+        WeeklyOvernights = 0
+        BiWeeklyOvernights = 0
+        MonthlyOvernights = 0
+        AddAnnualOvernights = 0
         With overnightBO
             WeeklyOvernights = .WeeklyOvernights
 
