@@ -119,12 +119,11 @@ Public Class PartA
 						Case "LastFirstAndMidName"
 							Select Case Manager_.GroupAttorney.AttorneyFor
 								Case ATTypeClient.PetitionerAttorney, ATTypeClient.PetitionerOther_AttorneyAttorney
-									' OtherParty's name is built by GetFullName from first
-									' name, middle initial and last name, while YourParty uses
-									' GetLastFirstAndMidName.
-									Value = Common.GetFullName(Manager_.DefendantInfoBO.Name1, Manager_.DefendantInfoBO.MiddleInitial, Manager_.DefendantInfoBO.Name2)
+									' OtherParty's name is built by GetLastFirstAndMidName,
+									' the same as YourParty.
+									Value = Common.GetLastFirstAndMidName(Manager_.DefendantInfoBO.Name2, Manager_.DefendantInfoBO.Name1, Manager_.DefendantInfoBO.MiddleInitial)
 								Case ATTypeClient.RespondentAttorney, ATTypeClient.RespondentOther_AttorneyAttorney
-									Value = Common.GetFullName(Manager_.PlaintiffInfoBO.Name1, Manager_.PlaintiffInfoBO.MiddleInitial, Manager_.PlaintiffInfoBO.Name2)
+									Value = Common.GetLastFirstAndMidName(Manager_.PlaintiffInfoBO.Name2, Manager_.PlaintiffInfoBO.Name1, Manager_.PlaintiffInfoBO.MiddleInitial)
 							End Select
 						Case Else
 							Select Case Manager_.GroupAttorney.AttorneyFor
