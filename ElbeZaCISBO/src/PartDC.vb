@@ -251,13 +251,13 @@ Public Class PartDC
                             ' Blank or whitespace-only notes give "" rather than Nothing, so no
                             ' exception is thrown. "  see list " gives the "CIS: Part D, C"
                             ' header, a line break, then "see list".
-                            If Notes.Trim.Length > 0 Then
-                                R = "CIS: Part D, C" & vbCrLf & Notes.Trim
+                            If Trim(Notes).Length > 0 Then
+                                R = "CIS: Part D, C" & vbCrLf & Trim(Notes)
                             Else
                                 R = ""
                             End If
                         Case "Notes"
-                            R = Notes.Trim
+                            R = Trim(Notes)
                         Case "OtherDesc"
                             ' Returned as stored. Unlike Notes, it is not trimmed.
                             R = OtherDesc
