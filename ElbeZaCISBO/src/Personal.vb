@@ -472,8 +472,8 @@ Public Class Personal
             Return DebtServiceAutoUpdate_J_
         End Get
         Set(ByVal value As Boolean)
-            ' Changing this flag reruns UpdateDebtServiceTotals, which can overwrite the joint
-            ' and current debt service.
+            ' Changing this flag reruns UpdateDebtServiceTotals, which overwrites the joint
+            ' debt service only while this flag and CalcJoint are on.
             If DebtServiceAutoUpdate_J_ <> value Then
                 MarkDirty = True
                 DebtServiceAutoUpdate_J_ = value
@@ -845,14 +845,14 @@ Public Class Personal
             ' range fails when it is stored.
             Dim liabilities As Integer = 0
             liabilities = .TotalDefendantLiabilities + .TotalPlaintiffLiabilities + .TotalJointLiabilities 'total of all liabilities
-            ' With CalcJoint on, any joint value already stored is overwritten by the full
-            ' liabilities sum. With it off, the stored value is left as it is.
-            If CalcJoint Then
+            ' With CalcJoint and its auto-update flag on, any joint value already stored is
+            ' overwritten by the full liabilities sum. Otherwise the stored value is left as it is.
+            If CalcJoint AndAlso DebtServiceAutoUpdate_J Then
                 DebtService_J = liabilities
             End If
             ' The current column starts at half of all liabilities. It is replaced only when
             ' the preparer setting is 1 or 2; any other value keeps the half.
-            If CalcCurrent Then
+            If CalcCurrent AndAlso DebtServiceAutoUpdate_C Then
                 With Manager_.PartE.Liabilities
                     ' Dividing with / gives a Double, and storing it in the Integer field
                     ' rounds half to even. Liabilities of 1,001 give 500.5, kept as 500;
