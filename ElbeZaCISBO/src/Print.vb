@@ -1910,7 +1910,7 @@ Public Class Print
         If strZip.Trim.Length > ZipLength Then
             Dim Left As String = strZip.Substring(0, ZipLength)
             Dim SecondLen As Integer = strZip.Trim.Length - ZipLength
-            Left += "-" & strZip.Substring(ZipLength, SecondLen)
+            Left += "-" & strZip.Substring(ZipLength, SecondLen).TrimStart("-"c)
 
             FZip = Left.Trim
         Else
