@@ -292,7 +292,7 @@ Public Class PriorPendingActions
             w.WriteStartElement("prior_pending_actions")
             For Each row In table_.Rows
                 If row("docketNumber").ToString.Trim.Length > 0 _
-                Or row("county").ToString.Trim.Length > 0 _
+                Or CInt(row("county")) <> CInt(Common.County.Unknown) _
                 Or row("State").ToString.Trim.Length > 0 _
                 Or row("disposition").ToString.Trim.Length > 0 Then
 
@@ -310,13 +310,13 @@ Public Class PriorPendingActions
     End Sub
 
     ''' <summary>
-    ''' A row is blank only when all four values are empty after trimming.
+    ''' A row is blank only when the three text values are empty after trimming and the county is Unknown.
     ''' </summary>
     Public ReadOnly Property IsBlankRow(ByVal RowView As DataRowView) As Boolean
         Get
             Dim retvalue As Boolean = False
             If RowView("docketNumber").ToString.Trim.Length > 0 _
-            Or RowView("county").ToString.Trim.Length > 0 _
+            Or CInt(RowView("county")) <> CInt(Common.County.Unknown) _
             Or RowView("State").ToString.Trim.Length > 0 _
             Or RowView("disposition").ToString.Trim.Length > 0 Then
 
