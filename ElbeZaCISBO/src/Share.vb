@@ -57,7 +57,7 @@ Public Class Share
             ' notes neither marks the case dirty nor changes the value.
             If Notes_ <> value Then
                 MarkDirty = True
-                Notes_ = value
+                Notes_ = If(value, "")
             End If
         End Set
     End Property
