@@ -181,8 +181,8 @@ Public Class Transportation
             If MotherAmtTotal_ <> Value Then
                 MarkDirty = True
                 MotherAmtTotal_ = Value
+                RaiseEvent RefreshMotherAmtTotal(Nothing, Nothing)
             End If
-            RaiseEvent RefreshMotherAmtTotal(Nothing, Nothing)
         End Set
     End Property
 
