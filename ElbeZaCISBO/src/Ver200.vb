@@ -197,13 +197,17 @@ Public Class Ver200
             Case 1, 3
                 PlaintiffAddressNode = YourAddressNode
                 DefendantAddressNode = OtherPartyAddressNode
-                CaseManager_.PlaintiffInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("birthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                If Not DatesNode Is Nothing Then
+                    CaseManager_.PlaintiffInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("birthDate").Value
+                    CaseManager_.DefendantInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                End If
             Case 2, 4
                 PlaintiffAddressNode = OtherPartyAddressNode
                 DefendantAddressNode = YourAddressNode
-                CaseManager_.PlaintiffInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("otherBirthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("birthDate").Value
+                If Not DatesNode Is Nothing Then
+                    CaseManager_.PlaintiffInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                    CaseManager_.DefendantInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("birthDate").Value
+                End If
         End Select
 
         If Not PlaintiffAddressNode Is Nothing Then
@@ -299,8 +303,8 @@ Public Class Ver200
             .Notes = node.Attributes.GetNamedItem("notes").Value
             caseInfoNode = node.SelectSingleNode("caseinfo")
             litigantInfoNode = node.SelectSingleNode("litigantInfo")
-            attorneyInfoNode = caseInfoNode.SelectSingleNode("attorneyInfo")
-            mothersInfoNode = litigantInfoNode.SelectSingleNode("litigant_mothersInfo")
+            attorneyInfoNode = If(caseInfoNode Is Nothing, Nothing, caseInfoNode.SelectSingleNode("attorneyInfo"))
+            mothersInfoNode = If(litigantInfoNode Is Nothing, Nothing, litigantInfoNode.SelectSingleNode("litigant_mothersInfo"))
 
             If Not caseInfoNode Is Nothing Then
                 .CaseInfo.CS = caseInfoNode.Attributes.GetNamedItem("cs").Value
@@ -358,7 +362,7 @@ Public Class Ver200
             employmentInfoNode = node.SelectSingleNode("employmentinfo")
             dependantHealthInfoNode = node.SelectSingleNode("dependant_health_info")
             drivingInfoNode = node.SelectSingleNode("drivingInfo")
-            employerNode = employmentInfoNode.SelectSingleNode("employer_info")
+            employerNode = If(employmentInfoNode Is Nothing, Nothing, employmentInfoNode.SelectSingleNode("employer_info"))
 
             If Not employmentInfoNode Is Nothing Then
                 .EmploymentInfo.License1 = employmentInfoNode.Attributes.GetNamedItem("license1").Value
