@@ -175,13 +175,13 @@ Public Class Ver2300
             Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                 PlaintiffAddrsNd = yourAddressNd
                 DefendantAddrsNd = OtherPartyAddressNd
-                CaseManager_.PlaintiffInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("birthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("otherBirthDate").Value
+                If Not DatesNd Is Nothing Then CaseManager_.PlaintiffInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("birthDate").Value
+                If Not DatesNd Is Nothing Then CaseManager_.DefendantInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("otherBirthDate").Value
             Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                 PlaintiffAddrsNd = OtherPartyAddressNd
                 DefendantAddrsNd = yourAddressNd
-                CaseManager_.PlaintiffInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("otherBirthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("birthDate").Value
+                If Not DatesNd Is Nothing Then CaseManager_.PlaintiffInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("otherBirthDate").Value
+                If Not DatesNd Is Nothing Then CaseManager_.DefendantInfoBO.BirthDate = DatesNd.Attributes.GetNamedItem("birthDate").Value
         End Select
 
         If Not PlaintiffAddrsNd Is Nothing Then LoadPartyAddress(CType(CaseManager_.PlaintiffInfoBO, CaseInfoParty), PlaintiffAddrsNd)
