@@ -275,14 +275,18 @@ Public Class Ver2400 : Inherits BaseCISFile
                 otherNode = otherPartyAddressNode
 
 
-                CaseManager_.PlaintiffInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("birthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                If Not datesNode Is Nothing Then
+                    CaseManager_.PlaintiffInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("birthDate").Value
+                    CaseManager_.DefendantInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                End If
             Case 2, 4
                 yourNode = otherPartyAddressNode
                 otherNode = yourAddressNode
 
-                CaseManager_.PlaintiffInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("otherBirthDate").Value
-                CaseManager_.DefendantInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("birthDate").Value
+                If Not datesNode Is Nothing Then
+                    CaseManager_.PlaintiffInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("otherBirthDate").Value
+                    CaseManager_.DefendantInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("birthDate").Value
+                End If
         End Select
 
         'Load Your Address based on the party
@@ -380,8 +384,8 @@ Public Class Ver2400 : Inherits BaseCISFile
 
             caseInfoNode = node.SelectSingleNode("caseinfo")
             litigantInfoNode = node.SelectSingleNode("litigantInfo")
-            attorneyInfoNode = caseInfoNode.SelectSingleNode("attorneyInfo")
-            litigantMothersInfoNode = litigantInfoNode.SelectSingleNode("litigant_mothersInfo")
+            If Not caseInfoNode Is Nothing Then attorneyInfoNode = caseInfoNode.SelectSingleNode("attorneyInfo")
+            If Not litigantInfoNode Is Nothing Then litigantMothersInfoNode = litigantInfoNode.SelectSingleNode("litigant_mothersInfo")
 
             If Not caseInfoNode Is Nothing Then
                 .CaseInfo.CS = caseInfoNode.Attributes.GetNamedItem("cs").Value
@@ -432,7 +436,7 @@ Public Class Ver2400 : Inherits BaseCISFile
             employmentInfoNode = node.SelectSingleNode("employmentinfo")
             dependantHealthInfoNode = node.SelectSingleNode("dependant_health_info")
             drivingInfoNode = node.SelectSingleNode("drivingInfo")
-            employerInfoNode = employmentInfoNode.SelectSingleNode("employer_info")
+            If Not employmentInfoNode Is Nothing Then employerInfoNode = employmentInfoNode.SelectSingleNode("employer_info")
 
             If Not employmentInfoNode Is Nothing Then
                 .EmploymentInfo.License1 = employmentInfoNode.Attributes.GetNamedItem("license1").Value
