@@ -72,7 +72,7 @@ Public Class WorkSheetCaseInfo
                     MarkDirty = True
                     IsDefault_ = value
                 End If
-                RaiseEvent DefaultChanged(value)
+                RaiseEvent DefaultChanged(IsDefault_)
             End If
         End Set
     End Property
