@@ -370,11 +370,11 @@ Public Class grpAttorney
                     Select Case Manager_.GroupAttorney.PlaintiffIs
                         Case 1
                             With Manager_.PlaintiffInfoBO
-                                sAns = Common.GetFullName(.Name1, .MaidenName, .Name2)
+                                sAns = Common.GetFullName(.Name1, .MiddleInitial, .Name2)
                             End With
                         Case 2
                             With Manager_.DefendantInfoBO
-                                sAns = Common.GetFullName(.Name1, .MaidenName, .Name2)
+                                sAns = Common.GetFullName(.Name1, .MiddleInitial, .Name2)
                             End With
                     End Select
 
