@@ -286,15 +286,16 @@ Namespace Controls
 
         Private Sub btnOvernight_CP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOvernight_CP.Click
             Try
-                ShowOvernightDialog(CustodialBO_, Income.LoadType.NonCustodial)
+                ShowOvernightDialog(CustodialBO_, Income.LoadType.Custodial)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End Sub
 
         Private Sub ShowOvernightDialog(ByVal ParentBO As ElbeZa.CIS.BO.MainParty, ByVal LoadFor As Income.LoadType)
-            Dim overnightForm As New Forms.frmOvernight(ParentBO, LoadFor)
-            overnightForm.ShowDialog()
+            Using overnightForm As New Forms.frmOvernight(ParentBO, LoadFor)
+                overnightForm.ShowDialog()
+            End Using
         End Sub
 
         Private Sub btnOvernight_NCP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOvernight_NCP.Click
