@@ -64,8 +64,14 @@ Public Class CommissionSummary
         CaseManager_ = moDataProvider_.CaseManager()
         'skip binding when there is no current case
         If CaseManager_ Is Nothing Then
-            ' When there is no current case, the earlier bindings stay in place, and the boxes
-            ' keep showing the previous case.
+            ' When there is no current case, the earlier bindings are removed and the boxes
+            ' are emptied.
+            txtCommissionBonus.DataBindings.Clear()
+            txtCommissionBonus.Text = String.Empty
+            txtComments.DataBindings.Clear()
+            txtComments.Text = String.Empty
+            txtNotes.DataBindings.Clear()
+            txtNotes.Text = String.Empty
             Exit Sub
         End If
 
