@@ -607,7 +607,7 @@ Partial Public Class PartA
             ' Underscores become dots, so "PartA_Summary_EN" gives the key "PartA.Summary.EN".
             ' RefreshButtonImage builds the key the same way, and the two must stay identical.
             Dim controlName As String = Name.Replace("_", ".")
-            Dim myNote As New frmEndNote
+            Using myNote As New frmEndNote
             With myNote
                 .init(controlName)
                 ' The image is refreshed only when the dialog returns OK. Cancelling leaves the
@@ -616,6 +616,7 @@ Partial Public Class PartA
                     RefreshButtonImage(btn)
                 End If
             End With
+            End Using
         Catch ex As Exception
             ' Any failure while opening or editing the note is shown to the user and not rethrown.
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
