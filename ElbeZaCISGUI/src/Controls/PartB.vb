@@ -234,6 +234,8 @@ Public Class PartB
 
     Private Sub SetImages()
 
+        If CaseManager_ Is Nothing Then Return
+
         RefreshButtonImage(PartB_Emp1_EN)
         RefreshButtonImage(PartB_Emp2_EN)
         RefreshButtonImage(PartB_Emp3_EN)
@@ -266,7 +268,7 @@ Public Class PartB
             ' "PartB_Emp1_EN" becomes "PartB.Emp1.EN". Renaming a button changes its key, so notes
             ' saved under the old name are no longer found.
             Dim ScreenName As String = Name.Replace("_", ".")
-            Dim frmEndNote As New GUI.frmEndNote()
+            Using frmEndNote As New GUI.frmEndNote()
             With frmEndNote
                 .init(ScreenName)
 
@@ -275,6 +277,7 @@ Public Class PartB
                     RefreshButtonImage(btn)
                 End If
             End With
+            End Using
 
         Catch ex As Exception
             ' Any failure while opening or saving the note is shown to the user and not rethrown.
