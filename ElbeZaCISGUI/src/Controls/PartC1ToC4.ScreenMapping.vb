@@ -80,6 +80,7 @@ Partial Public Class PartC1ToC4
         ' unearned income control in the panel.
         If pnlUnearnedIncome.Controls.Contains(UnEarnedIncomeCtrl_) Then
             pnlUnearnedIncome.Controls.Remove(UnEarnedIncomeCtrl_)
+            UnEarnedIncomeCtrl_.Dispose()
         End If
 
         Me.UnEarnedIncomeCtrl_ = New ucUnearnedIncome
@@ -133,6 +134,7 @@ Partial Public Class PartC1ToC4
         ' Modal. This dialog is opened without any case object.
         With IncomeTaxCtrl
             .ShowDialog()
+            .Dispose()
 
         End With
 
@@ -142,6 +144,7 @@ Partial Public Class PartC1ToC4
         Dim IncomeTaxCtrl As New frmIncomeCalculations(PartC2_BO_.YourIncomeCalc)
         With IncomeTaxCtrl
             .ShowDialog()
+            .Dispose()
         End With
 
 
@@ -151,6 +154,7 @@ Partial Public Class PartC1ToC4
         Dim IncomeTaxCtrl As New frmIncomeCalculations(PartC2_BO_.SpouseIncomeCalc)
         With IncomeTaxCtrl
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
