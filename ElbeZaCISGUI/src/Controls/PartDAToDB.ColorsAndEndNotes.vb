@@ -305,7 +305,7 @@ Namespace Controls
                 ' Builds the key the same way RefreshButtonImage does. If the two ever build it
                 ' differently, the dialog would edit one note while the icon reflects another.
                 Dim Qnum As String = Name.Replace("_", ".")
-                Dim endNote As New frmEndNote
+                Using endNote As New frmEndNote
 
 
                 With endNote
@@ -316,6 +316,7 @@ Namespace Controls
                         Me.RefreshButtonImage(btn)
                     End If
                 End With
+                End Using
             Catch ex As Exception
                 ' Any exception from opening or running the note dialog is shown to the user and
                 ' swallowed. The button image is then left untouched.
