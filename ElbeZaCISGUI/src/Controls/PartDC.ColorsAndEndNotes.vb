@@ -281,7 +281,7 @@ Partial Public Class PartDC
             ' This key must be built exactly as RefreshButtonImage builds it. Otherwise the editor
             ' would work on one key while the icon checks another.
             Dim Field As String = Name.Replace("_", ".")
-            Dim f As New frmEndNote
+            Using f As New frmEndNote
             With f
                 .init(Field)
                 ' The icon is refreshed only when the editor returns OK. A cancelled dialog leaves
@@ -290,6 +290,7 @@ Partial Public Class PartDC
                     RefreshButtonImage(btn)
                 End If
             End With
+            End Using
         Catch ex As Exception
             ' Any error while preparing or showing the editor is reported here and not rethrown,
             ' and the icon is left unchanged.
