@@ -360,7 +360,7 @@ Public Class PartF
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
-
+            If frm IsNot Nothing Then frm.Dispose()
         End Try
     End Sub
 
