@@ -379,6 +379,7 @@ Partial Public Class Share
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If frmODD IsNot Nothing Then frmODD.Dispose()
             Me.IsControlActive = True
             MapSoleShareCommon()
         End Try
@@ -393,6 +394,7 @@ Partial Public Class Share
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If frmODD IsNot Nothing Then frmODD.Dispose()
             Me.IsControlActive = True
             MapSoleShareCommon()
         End Try
@@ -413,6 +415,7 @@ Partial Public Class Share
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If frmChildCare IsNot Nothing Then frmChildCare.Dispose()
             Me.IsControlActive = True
             MapSoleShareCommon()
         End Try
@@ -428,6 +431,7 @@ Partial Public Class Share
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If frmHealthCare IsNot Nothing Then frmHealthCare.Dispose()
             Me.IsControlActive = True
             MapSoleShareCommon()
         End Try
@@ -442,6 +446,7 @@ Partial Public Class Share
             Dim frmIncome As Forms.frmIncome = Nothing
             frmIncome = New Forms.frmIncome(Me.WorkSheetBO_, Income.LoadType.Both)
             frmIncome.ShowDialog()
+            frmIncome.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
@@ -604,6 +609,7 @@ Partial Public Class Share
         Try
             Dim oForm As New Forms.frmHelp(Forms.frmHelp.HelpType.Withholding)
             oForm.ShowDialog()
+            oForm.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
