@@ -638,6 +638,7 @@ Namespace Controls
                 MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 IsControlActive = True
+                If frmN2_CP IsNot Nothing Then frmN2_CP.Dispose()
                 ' Rebinding in Finally makes the screen show whatever the dialog changed, and it
                 ' also runs after an error. Each Map routine clears its bindings first, so running
                 ' it again does not hit the WinForms error about two bindings on one property.
