@@ -299,11 +299,11 @@ Public Class ucAssets
 
     Private Sub grdAsset__AfterRowCollapsed(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles grdAsset_.AfterRowCollapsed
         ' The row's Tag records whether it is currently expanded.
-        Me.grdAsset_.ActiveRow.Tag = Me.grdAsset_.ActiveRow.Expanded
+        e.Row.Tag = e.Row.Expanded
     End Sub
 
     Private Sub grdAsset__AfterRowExpanded(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles grdAsset_.AfterRowExpanded
-        Me.grdAsset_.ActiveRow.Tag = Me.grdAsset_.ActiveRow.Expanded
+        e.Row.Tag = e.Row.Expanded
     End Sub
 
     Private Sub grdAsset__CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grdAsset_.CellChange
@@ -529,8 +529,8 @@ Public Class ucAssets
                         ' The group is captured before the delete, so the refresh reopens the
                         ' group the row belonged to.
                         CurrID = Me.GetCurrentID()
-                        Me.Group_ = CType(Me.grdAsset_.ActiveRow.Cells("GroupID").Value, Common.AssetGroup)
                         If CurrID <> Nothing Then
+                            Me.Group_ = CType(Me.grdAsset_.ActiveRow.Cells("GroupID").Value, Common.AssetGroup)
                             Me.CaseManager_.PartE.Assets().Delete(CurrID, False)
                             Me.RefreshAssetGrid()
                         End If
@@ -555,7 +555,7 @@ Public Class ucAssets
                         .Dock = DockStyle.Fill
                         .RefreshControl()
                     End With
-                    Dim Frm As New Form
+                    Using Frm As New Form
                     With Frm
                         .Width = 810
                         .Height = 590
@@ -566,6 +566,7 @@ Public Class ucAssets
                         oUC.Parent = Frm
                         .ShowDialog()
                     End With
+                    End Using
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -652,7 +653,7 @@ Public Class ucAssets
         'insure variables hold proper values
         Me.Group_ = CType(Me.grdAsset_.ActiveRow.Cells("GroupID").Value, Common.AssetGroup)
 
-        Dim oFrmEdit As frmAssetDetail
+        Dim oFrmEdit As frmAssetDetail = Nothing
 
         Try
 
@@ -675,6 +676,7 @@ Public Class ucAssets
             ' This runs even when the dialog is cancelled or fails, so InitializeRow re-applies
             ' the hidden-value rule and the end-note images to every row.
             Me.grdAsset_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
+            If oFrmEdit IsNot Nothing Then oFrmEdit.Dispose()
         End Try
 
     End Sub
