@@ -56,6 +56,7 @@ Public Class ucChildreInfo
         ' nothing is removed.
         If pnThisChildrenInfo.Controls.Contains(ThisPartyCtrl_) Then
             pnThisChildrenInfo.Controls.Remove(ThisPartyCtrl_)
+            ThisPartyCtrl_.Dispose()
         End If
 
         ThisPartyCtrl_ = New ucChildren(ChildParty.ThisParty)
@@ -70,6 +71,7 @@ Public Class ucChildreInfo
     Private Sub InitOtherPartyChildrenControl()
         If pnlOtherChildrenInfo.Controls.Contains(OtherPartyCtrl_) Then
             pnlOtherChildrenInfo.Controls.Remove(OtherPartyCtrl_)
+            OtherPartyCtrl_.Dispose()
         End If
 
         OtherPartyCtrl_ = New ucChildren(ChildParty.OtherParty)
