@@ -156,6 +156,7 @@ Public Class ucChildren
                         Row = CType(ChildrenDataBinder_.Current, DataRowView).Row
                         ChildID = CType(Row("ChildID"), Guid)
                         CaseManager_.PartA.Children.Delete(ChildID)
+                        RefreshChildrenGrid()
                     End If
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
