@@ -494,7 +494,7 @@ Public Class ucInsurance
                 Exit Sub
         End Select
         ' Open the detail form
-        Dim frm As New frmMiscInsurance(CurMiscInsDetail)
+        Using frm As New frmMiscInsurance(CurMiscInsDetail)
         With frm
             .init(bEdit)
             .ShowDialog()
@@ -505,6 +505,7 @@ Public Class ucInsurance
                 PositionGridRow(GetIDColumnName(), CurMiscInsDetail.MiscInsuranceID)
             End If
         End With
+        End Using
     End Sub
     Private Sub AddEditHealthInsurance(ByVal Key As String)
         Dim CurRow As DataRow = Nothing
