@@ -331,11 +331,11 @@ Public Class ucLiabilities
 
 
     Private Sub grdDebt__AfterRowCollapsed(ByVal sender As Object, ByVal e As RowEventArgs) Handles grdLiabilities_.AfterRowCollapsed
-        grdLiabilities_.ActiveRow.Tag = grdLiabilities_.ActiveRow.Expanded
+        e.Row.Tag = e.Row.Expanded
     End Sub
 
     Private Sub grdDebt__AfterRowExpanded(ByVal sender As Object, ByVal e As RowEventArgs) Handles grdLiabilities_.AfterRowExpanded
-        grdLiabilities_.ActiveRow.Tag = grdLiabilities_.ActiveRow.Expanded
+        e.Row.Tag = e.Row.Expanded
     End Sub
 
 
@@ -343,7 +343,7 @@ Public Class ucLiabilities
 
         ' Status and Exempt changes are committed at once, so a dropdown or checkbox change
         ' reaches the DataSet without leaving the row.
-        If e.Cell.Column.Key = "StatusID" Or e.Cell.Column.Key = "Exempt" Then e.Cell.Row.Update()
+        If e.Cell.Column.Key = "StatusID" Or e.Cell.Column.Key = "Exempt" Or e.Cell.Column.Key = "NonMatrialExempt" Then e.Cell.Row.Update()
 
     End Sub
 
@@ -651,7 +651,7 @@ Public Class ucLiabilities
                     End With
 
 
-                    Dim objForm As New System.Windows.Forms.Form
+                    Using objForm As New System.Windows.Forms.Form
 
                     With objForm
                         .Width = 810
@@ -663,6 +663,7 @@ Public Class ucLiabilities
                     End With
                     uc.Parent = objForm
                     objForm.ShowDialog()
+                    End Using
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -696,7 +697,7 @@ Public Class ucLiabilities
             ' "E_TotalLiabilities_EN" becomes "E.TotalLiabilities.EN". Renaming the button changes
             ' the key, and notes saved under the old name no longer appear.
             RecNum = Name.Replace("_", ".")
-            Dim frm As New frmEndNote
+            Using frm As New frmEndNote
             With frm
                 .init(RecNum)
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -704,6 +705,7 @@ Public Class ucLiabilities
                     RefreshButtonImage(btn)
                 End If
             End With
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
@@ -717,7 +719,7 @@ Public Class ucLiabilities
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
         Try
 
-            Dim frm As New frmEndNote
+            Using frm As New frmEndNote
             With frm
                 .init(RecID.ToString())
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -729,6 +731,7 @@ Public Class ucLiabilities
 
                 End If
             End With
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
@@ -771,7 +774,7 @@ Public Class ucLiabilities
 
         Try
 
-            Dim frm As New frmLiabilitiesDetail(CaseManager_)
+            Using frm As New frmLiabilitiesDetail(CaseManager_)
 
             With frm
                 .init(Group_, RecID)
@@ -782,6 +785,7 @@ Public Class ucLiabilities
 
                 End If
             End With
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
