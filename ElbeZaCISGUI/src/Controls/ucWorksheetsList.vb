@@ -80,6 +80,13 @@ Public Class ucWorksheetsList
     Private Sub ClearTabs()
         Dim Tab As System.Windows.Forms.TabPage
         For Each Tab In tabMain_.TabPages
+            For Index As Integer = Tab.Controls.Count - 1 To 0 Step -1
+                Dim OldCtrl As System.Windows.Forms.Control = Tab.Controls(Index)
+                If TypeOf (OldCtrl) Is ucWorksheet Then
+                    RemoveHandler DirectCast(OldCtrl, ucWorksheet).RefreshCaption, AddressOf Me.OnRefreshCaption
+                End If
+                OldCtrl.Dispose()
+            Next
             Tab.Controls.Clear()
         Next
 
@@ -238,6 +245,7 @@ Public Class ucWorksheetsList
                 Finally
                     If Not PrintForm Is Nothing Then
                         PrintForm.Close()
+                        PrintForm.Dispose()
                     End If
                 End Try
         End Select
