@@ -553,8 +553,9 @@ Partial Public Class frmODD
     Private Sub btnN1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnN4.Click, btnN1.Click
 
         Try
-            Dim _frmN1 As New frmIncome(WorkSheetBO_, LoadFor_)
-            _frmN1.ShowDialog()
+            Using _frmN1 As New frmIncome(WorkSheetBO_, LoadFor_)
+                _frmN1.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -569,8 +570,9 @@ Partial Public Class frmODD
             If GrpPartyBO_.NumOfChildren.GetAmount <= 0 Then
                 Throw New Exception("Please enter # of Children.")
             End If
-            Dim _frmChildCare As New frmChildCare(WorkSheetBO_, OrgParentBO_, GrpPartyBO_.NumOfChildren.GetAmount)
-            _frmChildCare.ShowDialog()
+            Using _frmChildCare As New frmChildCare(WorkSheetBO_, OrgParentBO_, GrpPartyBO_.NumOfChildren.GetAmount)
+                _frmChildCare.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -580,8 +582,9 @@ Partial Public Class frmODD
     Private Sub btnHealthCare_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHealthCare.Click
 
         Try
-            Dim _frmHealthCare As New frmHealthCare(OrgParentBO_)
-            _frmHealthCare.ShowDialog()
+            Using _frmHealthCare As New frmHealthCare(OrgParentBO_)
+                _frmHealthCare.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
