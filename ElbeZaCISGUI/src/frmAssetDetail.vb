@@ -206,8 +206,8 @@ Public Class frmAssetDetail
 
     ''' <summary>
     ''' Returns True when nothing changed or the user answers Yes or No. It returns False only on
-    ''' Cancel, which keeps the current record. "No" discards the pending edit through the currency
-    ''' manager before the move.
+    ''' Cancel or a failed save, which keep the current record. "No" discards the pending edit
+    ''' through the currency manager before the move.
     ''' </summary>
     Private Function goAhead()
         Dim lbln_Yes_No_Return = True
@@ -226,6 +226,7 @@ Public Class frmAssetDetail
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                lbln_Yes_No_Return = False
             Finally
             End Try
         Else
@@ -478,7 +479,7 @@ Public Class frmAssetDetail
     ''' This is a late-bound call on sender, so every handled control must expose SelectAll.
     ''' Selecting the whole value makes typing replace it rather than insert into the mask.
     ''' </summary>
-    Private Sub Amt_OnFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles uneDistribPer_H.GotFocus, uneDistribPer_W.GotFocus, uneDistribAmt_H.GotFocus, uneSubToDis.GotFocus, uneCurrentValue.GotFocus
+    Private Sub Amt_OnFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles uneDistribPer_H.GotFocus, uneDistribPer_W.GotFocus, uneDistribAmt_H.GotFocus, uneDistribAmt_W.GotFocus, uneSubToDis.GotFocus, uneCurrentValue.GotFocus
         sender.SelectAll()
     End Sub
 
