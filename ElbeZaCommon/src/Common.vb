@@ -54,12 +54,15 @@ Public Class Common
 
         ' A whole part is padded to nine digits and read as three groups. For example, "$1,234.5"
         ' gives groups 000, 001 and 234, and cents "50".
-        If input.IndexOf(".") > 0 Then
+        If input.IndexOf(".") >= 0 Then
             Number = input.Substring(0, input.IndexOf(".")).PadLeft(9, "0"c)
             cent = input.Substring(input.IndexOf(".") + 1).PadRight(2, "0"c)
         Else
             Number = input.PadLeft(9, "0"c)
             cent = "00"
+        End If
+        If Number.Length > 9 Then
+            Return "Error in input value"
         End If
 
         Dim millions As String = convertHundreds(CInt(Number.Substring(0, 3)))
@@ -131,7 +134,10 @@ Public Class Common
         'Open the Registry Sub Key
         key = Registry.CurrentUser.OpenSubKey(subkey)
         ' Returns an empty string when the key or value is missing.
-        If Not key Is Nothing Then mstrValue = key.GetValue(DEFAULT_FILE_FOLDER, "")
+        If Not key Is Nothing Then
+            mstrValue = key.GetValue(DEFAULT_FILE_FOLDER, "")
+            key.Close()
+        End If
         Return mstrValue
     End Function
 
