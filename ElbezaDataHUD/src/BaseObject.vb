@@ -155,7 +155,7 @@ Public Class Category
 
     ''' <summary>
     ''' Any failure rolls back pending changes; a SqlCeException naming Contacts_Category is
-    ''' rethrown as a readable message, while other SqlCeExceptions end here after the rollback.
+    ''' rethrown as a readable message, while other SqlCeExceptions are rethrown after the rollback.
     ''' </summary>
     Public Overloads Sub Update()
         Try
@@ -170,6 +170,7 @@ Public Class Category
             If hs.Count > 0 AndAlso hs.Contains("Constraint") AndAlso hs.Item("Constraint") = "Contacts_Category" Then
                 Throw New Exception("One or more Contact exist(s) for this Category. DB does not allow delete.")
             End If
+            Throw
         Catch ex As Exception
             table.RejectChanges()
             Throw
