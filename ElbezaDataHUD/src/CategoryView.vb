@@ -29,7 +29,7 @@ Public Class CategoryView
     Public Function GetCategoryDescription(ByVal CategoryID As String) As String
         Dim result As String = ""
         If Not DataTable Is Nothing Then
-            Dim drs() As DataRow = DataTable.Select("CategoryID='" & CategoryID & "'")
+            Dim drs() As DataRow = DataTable.Select("CategoryID='" & Replace(CategoryID, "'", "''") & "'")
             ' A description is returned only for exactly one match; otherwise an empty string.
             If drs.Length = 1 Then
                 result = drs(0).Item("Description")
