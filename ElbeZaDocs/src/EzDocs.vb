@@ -346,6 +346,8 @@ Public Class EzDocs
         End With
     End Sub
     Private Sub InitViewer()
+        If Not templateViewer_ Is Nothing Then templateViewer_.Dispose()
+        If Not tsTempViewer_ Is Nothing Then tsTempViewer_.Dispose()
         templateViewer_ = New ucTemplateViewer(Manager_, ZoomFactor_)
         templateViewer_.Dock = DockStyle.Fill
         With DocView_
@@ -409,11 +411,15 @@ Public Class EzDocs
     End Sub
 
     Private Sub SelectLastNode()
-        ' Reselects the previous template by its full-path key after a reload. Nothing is selected
+        ' Reselects the previous template by its node key after a reload. Nothing is selected
         ' if that key is gone.
         If Not SelectedNode_ Is Nothing AndAlso Not SelectedNode_.Tag Is Nothing AndAlso TypeOf (SelectedNode_.Tag) Is TemplateNode Then
             Dim loTemplateNode As TemplateNode = CType(SelectedNode_.Tag, TemplateNode)
-            SelectNode(loTemplateNode.TemplateFullPath)
+            If loTemplateNode.ParentGroup = TemplateNode.TemplateGroupType.File Then
+                SelectNode(loTemplateNode.KeyID.ToString)
+            Else
+                SelectNode(loTemplateNode.TemplateFullPath)
+            End If
         End If
     End Sub
     Private Sub SelectNode(ByVal NodeKey As String)
@@ -528,10 +534,14 @@ Public Class EzDocs
                     lsNodeText = lsDirectoryValue.Substring(lsDirectoryValue.LastIndexOf("\") + 1)
                     loNewNode = parentNode.Nodes.Add(lsDirectoryValue, lsNodeText)
 
-                    'Popluate the directory
-                    PopulateFolderNode(lsDirectoryValue, loNewNode)
-                    'Load the templates
-                    LoadTemplateNodes(lsDirectoryValue, loNewNode)
+                    Try
+                        'Popluate the directory
+                        PopulateFolderNode(lsDirectoryValue, loNewNode)
+                        'Load the templates
+                        LoadTemplateNodes(lsDirectoryValue, loNewNode)
+                    Catch ex As System.UnauthorizedAccessException
+                        ' PopulateFolderNode has already added the folder's "Access Denied" node.
+                    End Try
                 Next
             End If
 
@@ -694,7 +704,8 @@ Public Class EzDocs
                         templateViewer_.Enabled = True
                     End If
                 Catch ex As Exception
-                    lbFromFile = False
+                    templateViewer_.Enabled = False
+                    MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
 
                 If lbFromFile = False Then
@@ -848,10 +859,12 @@ Public Class EzDocs
                 If MessageBox.Show(lsMessage, "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
 
                     Manager_.Documents.DeleteDocumentData(loTemplateNode.KeyID)
-                    Call ClearTemplateView()
-                    ' Passing Nothing leaves every viewer and tree action disabled until another
-                    ' node is chosen.
-                    Call LoadSelectingNodeTemplate(Nothing, True)
+                    If NodeToRemove Is SelectedNode_ Then
+                        Call ClearTemplateView()
+                        ' Passing Nothing leaves every viewer and tree action disabled until another
+                        ' node is chosen.
+                        Call LoadSelectingNodeTemplate(Nothing, True)
+                    End If
                     Call LoadFileTemplates()
                 End If
             End If
@@ -1083,13 +1096,17 @@ Public Class EzDocs
                 Dim loDlgFrmTemplateDesigner As frmTemplateDesigner = Nothing
                 loDlgFrmTemplateDesigner = New frmTemplateDesigner(loTemplateNode.TemplateFullPath, UserTemplateLoc_)
 
-                With loDlgFrmTemplateDesigner
-                    .ShowDialog()
-                    ' The designer may have written a new file under the user location, so the
-                    ' user branch is reloaded and its result selected.
-                    Call LoadUserTemplates()
-                    SelectNode(.NewTemplateName)
-                End With
+                Try
+                    With loDlgFrmTemplateDesigner
+                        .ShowDialog()
+                        ' The designer may have written a new file under the user location, so the
+                        ' user branch is reloaded and its result selected.
+                        Call LoadUserTemplates()
+                        SelectNode(.NewTemplateName)
+                    End With
+                Finally
+                    loDlgFrmTemplateDesigner.Dispose()
+                End Try
             End If
         End If
     End Sub
@@ -1105,12 +1122,12 @@ Public Class EzDocs
 
             Case MnuSave
                 Try
-                    ' A literal passed ByRef goes through a temporary copy, so a Cancel set by
-                    ' SaveChanges, for example after a blank document name, is not seen here and
-                    ' the reload below still runs.
-                    Call SaveChanges(False)
+                    ' A Cancel set by SaveChanges, for example after a blank document name, skips
+                    ' the reload below so the edits stay in the viewer.
+                    Dim lbCancel As Boolean = False
+                    Call SaveChanges(lbCancel)
                     'Always load the file instance to avoid changes in previously created file.
-                    Call LoadSelectingNodeTemplate(SelectedNode_, True)
+                    If lbCancel = False Then Call LoadSelectingNodeTemplate(SelectedNode_, True)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -1196,6 +1213,7 @@ Public Class EzDocs
                         If IO.File.Exists(lsFileName) Then
                             Dim loMail As New ElbeZa.CIS.Email.Email(lsFileName, Manager_, ElbeZa.CIS.Email.Email.EmailDocType.Report)
                             loMail.ShowDialog()
+                            loMail.Dispose()
                         End If
 
                     End If
