@@ -250,11 +250,11 @@ Module Main
         'now either display checkmark, cross .. or the actual value
         If FieldFormat = CType(CIS.Common.FieldFormat.Check_Uncheck, CIS.Common.FieldFormat).ToString Then
             CheckVal = Boolean.FalseString
-            If FldValue.ToLower = "chk" Then CheckVal = Boolean.TrueString
+            If FldValue.ToLower = "check" Then CheckVal = Boolean.TrueString
             FldValue = Common.GetCheckBoxCharacter(CheckVal)
         ElseIf FieldFormat = CType(CIS.Common.FieldFormat.UnCheck_Check, CIS.Common.FieldFormat).ToString Then
             UnCheckVal = Boolean.TrueString
-            If FldValue.ToLower = "unchk" Then UnCheckVal = Boolean.FalseString
+            If FldValue.ToLower = "uncheck" Then UnCheckVal = Boolean.FalseString
             FldValue = Common.GetCheckBoxCharacter(UnCheckVal)
         End If
 
