@@ -237,6 +237,9 @@ Public Class ucTemplateViewer
         If Me.Controls.Contains(txTextHiddenControl_) Then
             Me.Controls.Remove(txTextHiddenControl_)
         End If
+        If txTextHiddenControl_ IsNot Nothing Then
+            txTextHiddenControl_.Dispose()
+        End If
 
         ' Any previous hidden control is replaced on each call. SendToBack keeps it behind the
         ' viewer while attached.
@@ -266,7 +269,9 @@ Public Class ucTemplateViewer
                 Angle = 320
             End If
             GR.RotateTransform(Angle)
-            GR.DrawString("DEMO", New Drawing.Font("Arial", 175, Drawing.FontStyle.Bold), Drawing.Brushes.Black, 0, 0)
+            Using WatermarkFont As New Drawing.Font("Arial", 175, Drawing.FontStyle.Bold)
+                GR.DrawString("DEMO", WatermarkFont, Drawing.Brushes.Black, 0, 0)
+            End Using
 
         End If
     End Sub
@@ -465,6 +470,8 @@ Public Class ucTemplateViewer
             With ChildrenTable.Cells
                 If Not ParentBO_.PartA.Children.IsBlankRow(dv(i).Row) Then
                     If HasBeenFilled Then
+                        txViewer_.Selection.Start = .GetItem(StartRowNum, 1).Start - 1
+                        txViewer_.Selection.Length = 0
                         RowAdded = ChildrenTable.Rows.Add(TXTextControl.TableAddPosition.Below, 1)
                         StartRowNum = StartRowNum + 1
                     End If
