@@ -140,7 +140,7 @@ Public MustInherit Class AssetDebtBase
         columns.Add("DistribPer_H", GetType(Short))
         columns.Add("DistribPer_W", GetType(Short))
         columns.Add("DistribAmt_H", GetType(Object))
-        columns.Add("DistribAmt_W", GetType(Short))
+        columns.Add("DistribAmt_W", GetType(Object))
         columns.Add("Notes", GetType(String))
         columns.Add("DistributionOptionID", GetType(Short))
         columns.Add("Details", GetType(String))
@@ -262,11 +262,11 @@ Public MustInherit Class AssetDebtBase
     ''' and Closed rows add nothing, because GetAmount returns 0 for them.
     ''' </summary>
     Private Sub UpdateTotals()
-        Dim Exempt As Integer
+        Dim Exempt As Long
         Dim Row As DataRow
-        Dim Current As Integer = 0
-        Dim TotalOwed As Integer = 0
-        Dim ExemptOwed As Integer
+        Dim Current As Long = 0
+        Dim TotalOwed As Long = 0
+        Dim ExemptOwed As Long
 
         Exempt = 0
         ExemptOwed = 0
@@ -294,7 +294,7 @@ Public MustInherit Class AssetDebtBase
     ''' or MonthlyPayments_W columns. Canceled and Closed rows add 0.
     ''' </summary>
     Private Sub CalTotalMonthlyPayment()
-        Dim TotalMonthlyPayment As Integer = 0
+        Dim TotalMonthlyPayment As Long = 0
         Dim Row As DataRow
 
         For Each Row In DataTable.Rows
