@@ -291,7 +291,7 @@ Public Class AssetDetail
                 If IsNumeric(Value) = False Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If NetValue_ Is DBNull.Value Then
+                    If NetValue_ Is DBNull.Value OrElse TypeOf NetValue_ Is String AndAlso NetValue_.ToString().Trim().Length = 0 Then
                         NetValue_ = Value
                         mbDataChanged = True
                         Me.NotifyPropertyChanged("NetValue")
@@ -489,7 +489,7 @@ Public Class Debt
 
         ' Add the required # of empty rows
         For idx = 1 To nRequiredRows
-            Me.AddNew(Common.DebtGroup.HomeDebt)
+            Me.AddNew(Group)
         Next
     End Sub
 
@@ -576,7 +576,7 @@ Public Class Debt
         ElseIf Type = AssetDebtBase.AmountType.CurrentValue Then ' Monthly Payment column actually
             If StatusID = 2 Or StatusID = 3 Then
                 If objAmount IsNot DBNull.Value AndAlso CLng(objAmount) > 0 Then
-                    System.Diagnostics.Debugger.Break()
+                    If System.Diagnostics.Debugger.IsAttached Then System.Diagnostics.Debugger.Break()
                 End If
                 Return "" ' status is unknown or tbd clear amount
             ElseIf objAmount Is DBNull.Value Then
