@@ -1601,7 +1601,6 @@ Public MustInherit Class BaseEzSuppAZFile
                 row.Item("Relationship to you") = memberNode.Attributes.GetNamedItem("relationshipwith").Value
                 If Not String.IsNullOrEmpty(memberNode.Attributes.GetNamedItem("income").Value) Then _
                     row.Item("Income") = memberNode.Attributes.GetNamedItem("income").Value
-                row.Item("Income") = memberNode.Attributes.GetNamedItem("income").Value
                 ' Date of birth is optional for household members.
                 If Not memberNode.Attributes.GetNamedItem("dob") Is Nothing Then _
                 row.Item("Date of Birth") = memberNode.Attributes.GetNamedItem("dob").Value
@@ -2516,9 +2515,9 @@ Public MustInherit Class BaseEzSuppAZFile
         If strTmp.Trim.Length > 0 Then
             Dim z As Long
             z = CLng(strTmp)
-            ' Same leading-zero rule as the phone format. "012345678" becomes 12345678 and
-            ' formats as "12-34-5678".
-            strTmp = Format(z, "###-##-####")
+            ' CLng drops leading zeros, and the 0 placeholders restore them. "012345678"
+            ' becomes 12345678 and formats as "012-34-5678".
+            strTmp = Format(z, "000-00-0000")
         End If
         GetFormattedSSNString = strTmp
     End Function
