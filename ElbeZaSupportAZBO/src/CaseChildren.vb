@@ -214,8 +214,12 @@ Public Class CaseChildren
 			Row("FName") = .FirstName
 			Row("MidInitials") = .MidInitial
 			Row("LName") = .LastName
-			' With no birth date, an existing row keeps whatever date it already had.
-			If .BirthDateExists Then Row("Date of Birth") = .BirthDate
+			' With no birth date, the row's date is set back to DBNull.
+			If .BirthDateExists Then
+				Row("Date of Birth") = .BirthDate
+			Else
+				Row("Date of Birth") = DBNull.Value
+			End If
 			Row("ResideWith") = .ResideWith
 			Row("Address1") = .Address.Address1
 			Row("City") = .Address.City
@@ -380,10 +384,9 @@ Public Class CaseChildren
 				DataRow = MinorChildColl(Cnt).Row
 				If DataRow.IsNull("Date of Birth") = False Then
 					BirthDate = CType(MinorChildColl(Cnt).Row("Date of Birth"), DateTime)
-					' DateDiff in years subtracts calendar years only. A child born in
-					' December and measured in January of the eighteenth year after gets 18
-					' and is not counted, though not yet eighteen.
-					If DateDiff(DateInterval.Year, BirthDate, PrepareDate) < 18 Then
+					' A child is a minor while the eighteenth birthday falls after the
+					' prepare date.
+					If BirthDate.AddYears(18) > PrepareDate Then
 						'-------
 						'we have a minor
 						MinorChildrenCount += 1
