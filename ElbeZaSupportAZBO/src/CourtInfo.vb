@@ -105,7 +105,7 @@ Public Class CourtInfo
 							GetFieldData = County
 						Case "Notes_Label"
 							GetFieldData = ""
-							If Notes.Trim.Length > 0 Then
+							If Notes IsNot Nothing AndAlso Notes.Trim.Length > 0 Then
 								GetFieldData = CourtInfoNotesLblValue & vbNewLine & Notes.Trim()
 							End If
 					End Select
