@@ -34,7 +34,7 @@ Public Class DebtDetail
     Private DistribPer_H_ As Int32 = 50
     Private DistribPer_W_ As Int32 = 50
     Private DistributionOption_ As Int32 = 2
-    Private DistribAmt_W_ As Int32
+    Private DistribAmt_W_ As Int32 = 50
     Private Notes_ As String = ""
     Private MonthlyPayment_H_ As Object
     Private MonthlyPayment_W_ As Object
@@ -477,12 +477,12 @@ Public Class DebtDetail
             ' Option 1 splits the total owed. With a total of 1000 and a husband amount of 400,
             ' the wife gets 600. The result goes into an Int32, so any fraction is rounded.
             Case 1
-                DistribAmt_W = Common.GetAmount(TotalOwed) - DistribAmt_H
+                DistribAmt_W = Common.GetAmount(TotalOwed) - Common.GetAmount(DistribAmt_H)
                 NotifyPropertyChanged("DistribAmt_W")
             ' Option 2 treats the husband amount as a percentage. A husband amount of 30 gives the
             ' wife 70.
             Case 2
-                DistribAmt_W = 100 - DistribAmt_H
+                DistribAmt_W = 100 - Common.GetAmount(DistribAmt_H)
                 NotifyPropertyChanged("DistribAmt_W")
         End Select
     End Sub
