@@ -300,6 +300,7 @@ Public Class EndNotes
         If Not Row Is Nothing Then
             DeleteRow = True
             PrintDataTable.Rows.Remove(Row)
+            DeleteRow = False
         End If
     End Sub
 
