@@ -780,7 +780,6 @@ Public Class FinanceChildrenExpenses
 
         'Save HeathInsMembers
         Manager_.HealthInsMembersBO.SaveData("healthinsmembers")
-        Manager_.DentalInsMembersBO.SaveData("dentalinsmembers")
 
         xw.WriteEndElement()
     End Sub
@@ -1128,7 +1127,7 @@ Public Class FinanceChildrenExpenses
                     ' Notes that are empty or only whitespace print blank. Otherwise the
                     ' header line comes first: "  paid late " prints the header, then a CRLF,
                     ' then "paid late".
-                    If Notes.Trim.Length > 0 Then
+                    If Notes IsNot Nothing AndAlso Notes.Trim.Length > 0 Then
                         fieldValue = ChildrenExpensNotesLblValue + vbCrLf + Notes.Trim
                     Else
                         fieldValue = ""
