@@ -626,7 +626,7 @@ Public Class FinancesEmployment
                 ' Only non-blank notes are printed. They are trimmed and placed below the section
                 ' label on a new line, and blank notes give an empty string.
                 Case "Notes_Label"
-                    If Notes.Trim.Length > 0 Then
+                    If Notes IsNot Nothing AndAlso Notes.Trim.Length > 0 Then
                         returnValue = EmploymentNotesLblValue & ControlChars.NewLine & Notes.Trim
                     Else
                         returnValue = ""
