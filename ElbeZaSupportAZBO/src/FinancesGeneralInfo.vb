@@ -220,7 +220,7 @@ Public Class FinancesGeneralInfo
 
                     GetFieldData = AttFee.GetPrintAmount
                 Case "AttFeeSource"
-                    GetFieldData = SourceOfFound.ToString
+                    GetFieldData = SourceOfFound & ""
                 Case "Notes_Label"
                     If Notes.Trim.Length > 0 Then
                         ' The fixed label and a CRLF are placed before the trimmed notes. Notes
