@@ -57,7 +57,7 @@ Public Class BusinessIncome
         End Set
     End Property
 
-    Private TypeOfBusinessEntity_ As String
+    Private TypeOfBusinessEntity_ As String = ""
     Public Property TypeOfBusinessEntity() As String
         Get
             Return TypeOfBusinessEntity_
