@@ -370,8 +370,8 @@ Public Class HouseExpenses
                     End If
 
                 Case "OtherDesc"
-                    ' The description prints as stored, with no blank substitution.
-                    retval = OtherDesc
+                    ' The description prints as stored, and a cleared description prints as blank.
+                    retval = OtherDesc & ""
 
                 Case "Other"
                     retval = Other.GetPrintAmount
