@@ -172,8 +172,8 @@ Public Class Address
             Dim leftLen, rightLen As Integer
             leftLen = TotalZipLen
             rightLen = strZip.Trim().Length() - TotalZipLen
-            formattedZip = strZip.Substring(0, leftLen) + "-" _
-              + strZip.Substring(leftLen, rightLen)
+            formattedZip = strZip.Trim().Substring(0, leftLen) + "-" _
+              + strZip.Trim().Substring(leftLen, rightLen)
             formattedZip = formattedZip.Trim()
         Else
             formattedZip = strZip.Trim()
