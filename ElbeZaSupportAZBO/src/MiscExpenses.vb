@@ -790,8 +790,8 @@ Public Class MiscExpenses
            ByVal FieldName As String) As String
         Get
             ' Nothing is the sign that no case matched. A matched case that yields Nothing
-            ' therefore also ends in the "Not a valid field tag" exception. This happens if a
-            ' description or the beneficiary was set to Nothing while it held text.
+            ' therefore also ends in the "Not a valid field tag" exception. A description or
+            ' the beneficiary that was set to Nothing is returned as blank.
             Dim ReturnValue As String = Nothing
 
             ' Tags are matched case-sensitively and exactly. Cost-type tags drop the
@@ -857,7 +857,7 @@ Public Class MiscExpenses
                         ReturnValue = ""
                     End If
                 Case "LifeInsBenficiary"
-                    ReturnValue = LifeInsBenficiary
+                    ReturnValue = LifeInsBenficiary & ""
                 Case "LifeIns"
                     ReturnValue = LifeIns.GetPrintAmount
                 Case "LifeInsCT"
@@ -929,7 +929,7 @@ Public Class MiscExpenses
                         ReturnValue = ""
                     End If
                 Case "Other1Desc"
-                    ReturnValue = Other1Desc
+                    ReturnValue = Other1Desc & ""
                 Case "Other1Amt"
                     ReturnValue = Other1.GetPrintAmount
                 Case "Other1CT"
@@ -938,7 +938,7 @@ Public Class MiscExpenses
                         ReturnValue = ""
                     End If
                 Case "Other2Desc"
-                    ReturnValue = Other2Desc
+                    ReturnValue = Other2Desc & ""
                 Case "Other2Amt"
                     ReturnValue = Other2.GetPrintAmount
                 Case "Other2CT"
@@ -947,7 +947,7 @@ Public Class MiscExpenses
                         ReturnValue = ""
                     End If
                 Case "Other3Desc"
-                    ReturnValue = Other3Desc
+                    ReturnValue = Other3Desc & ""
                 Case "Other3Amt"
                     ReturnValue = Other3.GetPrintAmount
                 Case "Other3CT"
@@ -956,7 +956,7 @@ Public Class MiscExpenses
                         ReturnValue = ""
                     End If
                 Case "Other4Desc"
-                    ReturnValue = Other4Desc
+                    ReturnValue = Other4Desc & ""
                 Case "Other4Amt"
                     ReturnValue = Other4.GetPrintAmount
                 Case "Other4CT"
