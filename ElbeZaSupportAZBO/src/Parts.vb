@@ -702,7 +702,7 @@ Public Class EducationalInfo
 		TimeThere_ = ""
 		Degreeearned_ = ""
 		Manager_ = Manager
-		type = EduInfoType_
+		EduInfoType_ = type
 		YearOfLastAttendance_ = New SupportAZNumericAmount(Manager_)
 	End Sub
 
