@@ -14,7 +14,7 @@ Public Class Print
     ''' what prints. 1500 gives "$1,500"; -1500 gives "($-1,500)".
     ''' </summary>
     Public Const MONEY_FORMAT_SIGN As String = "$#,##0;($-#,##0)"
-    Public Const SSN_FORMAT As String = "nnn-nn-nnnn;(nnn-nn-nnnn)"
+    Public Const SSN_FORMAT As String = "000-00-0000;(000-00-0000)"
     ''' <summary>
     ''' Same sections without the currency sign: 2500 gives "2,500" and -2500 gives "(-2,500)".
     ''' </summary>
@@ -797,7 +797,7 @@ Public Class Print
     Public ReadOnly Property IsAnyPrintValueSelected() As Boolean
         Get
             Dim IsSelected As Boolean = False
-            IsSelected = ChildSupportWS_ Or InternalCaseNotes_ Or TimeLog_ Or SupportWSAlerts_
+            IsSelected = ChildSupportWS_ Or InternalCaseNotes_ Or WSSummary_ Or TimeLog_ Or SupportWSAlerts_
             Return (IsSelected)
         End Get
     End Property
@@ -1018,8 +1018,11 @@ Public Class Print
             dtStatement = Date.Today
         End If
         diff = dtStatement - dob
-        'divide the total days by 365
-        Age = CType(diff.TotalDays / 365, Integer)
+        'count the whole years completed since the birth date
+        Age = dtStatement.Year - dob.Year
+        If dob.AddYears(Age) > dtStatement Then
+            Age -= 1
+        End If
 
         Return Age
     End Function
