@@ -571,7 +571,7 @@ Public Class AutomobileExpenses : Implements INotifyPropertyChanged
                     FareAndParkingFee_.GetAmount + _
                     Other.GetAmount
 
-        NotifyPropertyChanged("HE_Total")
+        NotifyPropertyChanged("AE_Total")
         RaiseEvent AE_TotalChanged(Nothing, Nothing)
     End Sub
 
