@@ -68,7 +68,7 @@ Public Class SupportAzReader
                 End If
 
                 SetFileReaderVersion(Version)
-                FileVerBO_.LoadFile(FileName)
+                FileVerBO_.LoadFile(FileName.Trim)
             End If
         Catch ioEx As IO.IOException
             ' Any IO error, including a missing file, is reported as the file being in use.
