@@ -965,10 +965,10 @@ Public Class SupportModification
                     Value = CStr(Me.IsDental_NE)
                 Case "IsVisionNE"
                     Value = CStr(Me.IsVision_NE)
-                ' These two boxes test the raw Obligor choice, while chkNewOBGR_H and chkNewOBGR_W
+                ' These two boxes test the derived ObligorIs, as chkNewOBGR_H and chkNewOBGR_W
                 ' test the derived NewObligorIs.
                 Case "chkOBGR_H"
-                    If Obligor = 1 Then
+                    If ObligorIs = PetitionerPartyType.Husband Then
                         Value = CStr(True)
                     Else
                         Value = CStr(False)
@@ -976,7 +976,7 @@ Public Class SupportModification
                 Case "chkOBGR_W"
 
 
-                    If Obligor = 2 Then
+                    If ObligorIs = PetitionerPartyType.Wife Then
                         Value = CStr(True)
                     Else
                         Value = CStr(False)
@@ -1118,17 +1118,17 @@ Public Class SupportModification
                         Value = CStr(True)
                     End If
                 Case "IsClient_Obgiler"
-                    ' A value comes only from AttorneyFor 1 combined with Obligor 2 or 3. Every
-                    ' other combination leaves Value as Nothing and ends in the invalid-tag
-                    ' exception below.
+                    ' AttorneyFor 1 gives True or False from Obligor 1, 2 or 3. Any other
+                    ' AttorneyFor prints blank.
                     Select Case Manager_.GeneralInfoBO.AttorneyFor
                         Case 1
                             If Obligor = 2 Then
                                 Value = CStr(True)
-                            ElseIf Obligor = 3 Then
+                            ElseIf Obligor = 1 OrElse Obligor = 3 Then
                                 Value = CStr(False)
                             End If
                         Case Else
+                            Value = ""
                     End Select
 
                 Case "IsClient_Obgliee"
@@ -1137,10 +1137,11 @@ Public Class SupportModification
                         Case 1
                             If Obligor = 2 Then
                                 Value = CStr(False)
-                            ElseIf Obligor = 3 Then
+                            ElseIf Obligor = 1 OrElse Obligor = 3 Then
                                 Value = CStr(True)
                             End If
                         Case Else
+                            Value = ""
                     End Select
 
                 ' When ObligorIs is neither party type, Value stays Nothing and the tag is
