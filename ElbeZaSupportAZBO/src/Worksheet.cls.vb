@@ -288,7 +288,9 @@ Public Class Worksheet
     Private Sub Wife__OnNumberOfOverNightsChanged() _
                             Handles WifeBO_.OnNumberOfOverNightsChanged
         BasicInfoBO_.CustodialParent()
-        WSCommonBO_.SetNCPOvernight()
+        If WSCommonBO_ IsNot Nothing Then
+            WSCommonBO_.SetNCPOvernight()
+        End If
     End Sub
     ''' <summary>
     ''' A refresh request from any of the four sub-objects rebuilds the whole warning table.
