@@ -76,7 +76,7 @@ Public Class WorkSheetBasicInfo
                     End If
                 End If
 
-                RaiseEvent DefaultWSChanged(Value)
+                RaiseEvent DefaultWSChanged(IsDefault_)
             End If
 
         End Set
@@ -299,6 +299,7 @@ Public Class WorkSheetBasicInfo
 
             ISEqualParenting = .ISEqualParenting
             Notes = .Notes
+            IncomeNotes = .IncomeNotes
         End With
     End Sub
 
