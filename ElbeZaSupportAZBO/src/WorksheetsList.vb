@@ -88,13 +88,13 @@ Public Class WorksheetsList
 
     Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As Object)
         Dim aWorksheet As Worksheet = CType(value, Worksheet)
-        aWorksheet.ParentList = Me
+        aWorksheet.ParentList = Nothing
         childSupWorksheetsBO_.MarkDirty = True
         OnListChanged(New System.ComponentModel.ListChangedEventArgs(System.ComponentModel.ListChangedType.ItemDeleted, index))
     End Sub
 
     Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As Object, ByVal newValue As Object)
-        If oldValue <> newValue Then
+        If oldValue IsNot newValue Then
             Dim oldWorksheet As Worksheet = CType(oldValue, Worksheet)
             Dim newWorksheet As Worksheet = CType(newValue, Worksheet)
             oldWorksheet.ParentList = Nothing
