@@ -577,10 +577,9 @@ Public Class CortOrderSupportMembers
     Private Sub table__ColumnChanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles table_.ColumnChanged
         Static SkipIncrement As Boolean = False
 
-        ' Only Name edits commit the row and mark the case dirty; a change to Relationship to
-        ' you alone does neither.
+        ' Name and Relationship to you edits commit the row and mark the case dirty.
         Select Case e.Column.ColumnName
-            Case "Name"
+            Case "Name", "Relationship to you"
                 If SkipIncrement Then
                     SkipIncrement = False
                 Else
