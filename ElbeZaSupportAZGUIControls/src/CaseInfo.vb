@@ -350,9 +350,10 @@ Public Class CaseInfo
         Try
             HusbandBO_ = WorkSheetBO_.Husband
             ' The dialog is modal and edits the party object directly.
-            Dim frm As New ElbeZa.SupportAZ.GUI.Forms.frmOvernight(HusbandBO_)
-            frm.Text = "Parenting Days With Father"
-            frm.ShowDialog()
+            Using frm As New ElbeZa.SupportAZ.GUI.Forms.frmOvernight(HusbandBO_)
+                frm.Text = "Parenting Days With Father"
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -361,9 +362,10 @@ Public Class CaseInfo
     Private Sub btnParentingDays_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnParentingDays_M.Click
         Try
             WifeBO_ = WorkSheetBO_.Wife
-            Dim frm As New ElbeZa.SupportAZ.GUI.Forms.frmOvernight(WifeBO_)
-            frm.Text = "Parenting Days With Mother"
-            frm.ShowDialog()
+            Using frm As New ElbeZa.SupportAZ.GUI.Forms.frmOvernight(WifeBO_)
+                frm.Text = "Parenting Days With Mother"
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
