@@ -441,15 +441,16 @@ Public Class Employment
             ' e.g. "TaxReturn1_EN" becomes "TaxReturn1.EN". Renaming a button changes its key
             ' and detaches it from notes already saved.
             Dim sKeyName As String = Name.Replace("_", ".")
-            Dim frmENEdit As New frmEndNote
-            With frmENEdit
-                .init(sKeyName)
-                ' The icon is refreshed only when the dialog returns OK; a cancelled edit
-                ' leaves it unchanged.
-                If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                    RefreshButtonImage(btn)
-                End If
-            End With
+            Using frmENEdit As New frmEndNote
+                With frmENEdit
+                    .init(sKeyName)
+                    ' The icon is refreshed only when the dialog returns OK; a cancelled edit
+                    ' leaves it unchanged.
+                    If .ShowDialog = Windows.Forms.DialogResult.OK Then
+                        RefreshButtonImage(btn)
+                    End If
+                End With
+            End Using
         Catch eOP As Exception
             ' Any failure while opening or saving the note is shown to the user instead of
             ' propagating to the caller.
