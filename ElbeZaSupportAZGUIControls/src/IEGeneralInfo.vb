@@ -168,14 +168,15 @@ Public Class IEGeneralInfo : Inherits System.Windows.Forms.UserControl
             ' example, "FinBasicInfo_AttFee_EN" becomes "FinBasicInfo.AttFee.EN". Renaming a
             ' button changes which note it opens.
             Dim endNoteId As String = Name.Replace("_", ".")
-            Dim ctrl As New frmEndNote
-            With ctrl
-                .init(endNoteId)
-                ' The image is refreshed only when the dialog returns OK.
-                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    RefreshButtonImage(btn)
-                End If
-            End With
+            Using ctrl As New frmEndNote
+                With ctrl
+                    .init(endNoteId)
+                    ' The image is refreshed only when the dialog returns OK.
+                    If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        RefreshButtonImage(btn)
+                    End If
+                End With
+            End Using
         Catch ex As Exception
             ' Any failure opening or saving the note is shown to the user and not rethrown.
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
