@@ -365,8 +365,9 @@ Partial Public Class MainWorksheet
     ''' </summary>
     Private Sub btnChildCareExpAdj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChildCareExpAdj.Click
         Try
-            Dim frm As New frmChildCare(WorksheetBO_, WorksheetBO_.BasicInfo.ChildThisGuidelines.GetAmount)
-            frm.ShowDialog()
+            Using frm As New frmChildCare(WorksheetBO_, WorksheetBO_.BasicInfo.ChildThisGuidelines.GetAmount)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -377,8 +378,9 @@ Partial Public Class MainWorksheet
     ''' </summary>
     Private Sub btnChildCareExpAdj1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChildCareExpAdj1.Click
         Try
-            Dim frm As New frmChildCare(WorksheetBO_, WorksheetBO_.BasicInfo.ChildThisGuidelines.GetAmount)
-            frm.ShowDialog()
+            Using frm As New frmChildCare(WorksheetBO_, WorksheetBO_.BasicInfo.ChildThisGuidelines.GetAmount)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
