@@ -466,7 +466,7 @@ Partial Public Class ucAssetDebt
                   Or Mode = Common.ALStatusType.Destroyed Then
 
             If Type_ = Common.AssetDebt.Asset Then
-                e.Row.Cells("CurrentValue").Hidden = True
+                e.Row.Cells("NetValue").Hidden = True
 
             End If
 
@@ -485,9 +485,12 @@ Partial Public Class ucAssetDebt
 
         Else
             ' InitializeRow fires again on every refresh, so a row whose status has moved away
-            ' from Missing or Destroyed must have both cells shown again here.
+            ' from Missing or Destroyed must have its value cells shown again here.
             e.Row.Cells("CurrentValue").Hidden = False
             e.Row.Cells("TotalOwed").Hidden = False
+            If Type_ = Common.AssetDebt.Asset Then
+                e.Row.Cells("NetValue").Hidden = False
+            End If
         End If
 
         Dim AssetDebtID As Guid = CType(e.Row.Cells("AssetDebtID").Value, Guid)
@@ -536,31 +539,34 @@ Partial Public Class ucAssetDebt
         ' Starts from a new, empty DebtDetail. The dialog gets init(False) here, against
         ' init(True) in EditDetails for existing records.
         Dim Item As New DebtDetail()
-        Dim Dialog As New frmDebtDetail(Item)
-        With Dialog
-            .init(False)
-            If .ShowDialog() = DialogResult.OK Then
-                ' FireInitializeRow re-runs InitializeRow for every row, so hidden cells and
-                ' end-note icons follow the saved changes.
-                grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
-            End If
-        End With
+        Using Dialog As New frmDebtDetail(Item)
+            With Dialog
+                .init(False)
+                If .ShowDialog() = DialogResult.OK Then
+                    ' FireInitializeRow re-runs InitializeRow for every row, so hidden cells and
+                    ' end-note icons follow the saved changes.
+                    grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
+                End If
+            End With
+        End Using
     End Sub
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As Infragistics.Win.UltraWinGrid.UltraGridCell)
         'Open EndNote
 
         Try
-            With New frmEndNote()
-                ' End notes are keyed by the record ID as text, the same key
-                ' RefreshButtonImage reads.
-                .init(RecID.ToString)
-                If .ShowDialog() = DialogResult.OK Then
-                    RefreshButtonImage(RecID, cell)
-                    ' Repaints the grid now so the changed button image shows as soon as the
-                    ' dialog closes.
-                    grdAssetDebt_.Update()
-                End If
-            End With
+            Using EndNoteDialog As New frmEndNote()
+                With EndNoteDialog
+                    ' End notes are keyed by the record ID as text, the same key
+                    ' RefreshButtonImage reads.
+                    .init(RecID.ToString)
+                    If .ShowDialog() = DialogResult.OK Then
+                        RefreshButtonImage(RecID, cell)
+                        ' Repaints the grid now so the changed button image shows as soon as the
+                        ' dialog closes.
+                        grdAssetDebt_.Update()
+                    End If
+                End With
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
@@ -584,15 +590,16 @@ Partial Public Class ucAssetDebt
                     ' An empty ID opens no dialog. Return inside Try leaves the method.
                     If RecID = Guid.Empty Then Return
                     Dim AssetDetails As New AssetDetail(RecID)
-                    Dim Dialog As New frmAssetDetail(AssetDetails)
-                    With Dialog
-                        .init(True)
-                        If .ShowDialog() = DialogResult.OK Then
-                            ' Re-runs InitializeRow so the row reflects the edited status and
-                            ' values.
-                            grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
-                        End If
-                    End With
+                    Using Dialog As New frmAssetDetail(AssetDetails)
+                        With Dialog
+                            .init(True)
+                            If .ShowDialog() = DialogResult.OK Then
+                                ' Re-runs InitializeRow so the row reflects the edited status and
+                                ' values.
+                                grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
+                            End If
+                        End With
+                    End Using
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 Finally
@@ -601,13 +608,14 @@ Partial Public Class ucAssetDebt
                 Try
                     If RecID = Guid.Empty Then Return
                     Dim DebtDetails As New DebtDetail(RecID)
-                    Dim Dialog As New frmDebtDetail(DebtDetails)
-                    With Dialog
-                        .init(True)
-                        If .ShowDialog() = DialogResult.OK Then
-                            grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
-                        End If
-                    End With
+                    Using Dialog As New frmDebtDetail(DebtDetails)
+                        With Dialog
+                            .init(True)
+                            If .ShowDialog() = DialogResult.OK Then
+                                grdAssetDebt_.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
+                            End If
+                        End With
+                    End Using
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 Finally
