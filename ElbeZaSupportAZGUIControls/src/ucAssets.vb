@@ -263,21 +263,23 @@ Public Class ucAssets
     End Sub
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)
+        Dim frm As frmEndNote = Nothing
         Try
             ' The button name is the end-note key, with underscores turned into dots, so
             ' E_TotalAssets_EN reads and writes the note "E.TotalAssets.EN". Renaming a button in
             ' the designer changes its key and loses the link to notes already saved.
             Dim UID As String = Name.Replace("_", ".")
-            Dim frm As New frmEndNote
+            frm = New frmEndNote
             frm.init(UID)
             ' The icon is refreshed only on OK; a cancelled dialog leaves it unchanged.
             If frm.ShowDialog() = DialogResult.OK Then
                 RefreshButtonImage(btn)
             End If
-            frm = Nothing
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If frm IsNot Nothing Then frm.Dispose()
+            frm = Nothing
 
         End Try
     End Sub
