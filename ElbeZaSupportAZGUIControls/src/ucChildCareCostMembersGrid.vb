@@ -288,7 +288,7 @@ Public Class ucChildCareCostMembersGrid
 
         Try
 
-            Dim eNote As New frmEndNote
+            Using eNote As New frmEndNote
 
             With eNote
                 .init(RecID.ToString)
@@ -299,6 +299,7 @@ Public Class ucChildCareCostMembersGrid
                     grdChildCareCostMembersInfo_.Update()
                 End If
             End With
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
