@@ -614,15 +614,16 @@ Partial Public Class ucChildrensExpense
             ' Uses the same name-to-key rule as RefreshButtonImage. The two must stay in step, or
             ' the dialog edits a note the button image never reflects.
             Dim lName As String = Name.Replace("_", ".")
-            Dim myEndNote As New frmEndNote
-            With myEndNote
-                myEndNote.init(lName)
-                ' The image is refreshed only when the dialog returns OK. A cancelled edit leaves
-                ' the icon as it was.
-                If .ShowDialog = DialogResult.OK Then
-                    RefreshButtonImage(btn)
-                End If
-            End With
+            Using myEndNote As New frmEndNote
+                With myEndNote
+                    myEndNote.init(lName)
+                    ' The image is refreshed only when the dialog returns OK. A cancelled edit leaves
+                    ' the icon as it was.
+                    If .ShowDialog = DialogResult.OK Then
+                        RefreshButtonImage(btn)
+                    End If
+                End With
+            End Using
 
         Catch loEx As Exception
             MessageBox.Show(loEx.Message, "Invalid", MessageBoxButtons.OK)
