@@ -221,7 +221,7 @@ Public Class ucCourtOrderdSupportMembersGrid
 
 #Region "Add Note"
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As Infragistics.Win.UltraWinGrid.UltraGridCell)
-        Dim frm As frmEndNote
+        Dim frm As frmEndNote = Nothing
         Try
             frm = New frmEndNote
             With frm
@@ -239,6 +239,7 @@ Public Class ucCourtOrderdSupportMembersGrid
         Catch exp As Exception
             MessageBox.Show(exp.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If frm IsNot Nothing Then frm.Dispose()
         End Try
 
     End Sub
