@@ -220,7 +220,7 @@ Public Class ucDentalInsGrid
 
 #Region "EndNotes"
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As Infragistics.Win.UltraWinGrid.UltraGridCell)
-        Dim fEndNotes As frmEndNote
+        Dim fEndNotes As frmEndNote = Nothing
         Try
             fEndNotes = New frmEndNote
             With fEndNotes
@@ -234,6 +234,7 @@ Public Class ucDentalInsGrid
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If fEndNotes IsNot Nothing Then fEndNotes.Dispose()
         End Try
     End Sub
 
