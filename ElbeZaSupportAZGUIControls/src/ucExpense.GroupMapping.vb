@@ -740,7 +740,7 @@ Partial Public Class ucExpense
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)
         Dim Field As String
-        Dim frm As frmEndNote
+        Dim frm As frmEndNote = Nothing
 
         Try
             ' Every underscore becomes a dot, for example HERent_EN gives HERent.EN. This must
@@ -763,7 +763,9 @@ Partial Public Class ucExpense
             ' rethrown, so the screen stays usable.
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
-
+            If frm IsNot Nothing Then
+                frm.Dispose()
+            End If
         End Try
     End Sub
 
