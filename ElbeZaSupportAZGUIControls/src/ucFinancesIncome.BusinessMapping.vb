@@ -243,15 +243,16 @@ Partial Public Class ucFinancesIncome
             ' Must build the key the same way as RefreshButtonImage, or the editor and the icon
             ' would refer to different notes.
             strName = Name.Replace("_", ".")
-            Dim FEN As New frmEndNote
-            With FEN
-                .init(strName)
-                ' The icon is redrawn only when the editor returns OK; any other result leaves the
-                ' icon as it was.
-                If (.ShowDialog = Windows.Forms.DialogResult.OK) Then
-                    RefreshButtonImage(btn)
-                End If
-            End With
+            Using FEN As New frmEndNote
+                With FEN
+                    .init(strName)
+                    ' The icon is redrawn only when the editor returns OK; any other result leaves the
+                    ' icon as it was.
+                    If (.ShowDialog = Windows.Forms.DialogResult.OK) Then
+                        RefreshButtonImage(btn)
+                    End If
+                End With
+            End Using
         Catch ex As Exception
             ' Any failure while building or showing the editor is reported here and not rethrown,
             ' so the click never escapes the screen.
