@@ -216,7 +216,7 @@ Public Partial Class ucHealthInsGrid
 #Region "EndNote"
 
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
-        Dim frmNote As frmEndNote
+        Dim frmNote As frmEndNote = Nothing
 
         Try
             frmNote = New frmEndNote
@@ -233,6 +233,9 @@ Public Partial Class ucHealthInsGrid
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If frmNote IsNot Nothing Then
+                frmNote.Dispose()
+            End If
         End Try
     End Sub 'AddEditEndNote
 
