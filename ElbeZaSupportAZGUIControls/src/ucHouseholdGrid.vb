@@ -289,7 +289,7 @@ Public Class ucHouseholdGrid
 #Region "End Note"
 
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
-        Dim frmEditEndNote As frmEndNote
+        Dim frmEditEndNote As frmEndNote = Nothing
 
         Try
             frmEditEndNote = New frmEndNote
@@ -305,7 +305,7 @@ Public Class ucHouseholdGrid
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
-
+            If frmEditEndNote IsNot Nothing Then frmEditEndNote.Dispose()
         End Try
 
     End Sub
