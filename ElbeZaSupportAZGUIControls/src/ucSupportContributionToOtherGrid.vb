@@ -306,7 +306,7 @@ Partial Public Class ucSupportContributionToOtherGrid
 
 
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
-        Dim lEndNote As frmEndNote
+        Dim lEndNote As frmEndNote = Nothing
 
         Try
             lEndNote = New frmEndNote
@@ -321,6 +321,7 @@ Partial Public Class ucSupportContributionToOtherGrid
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If lEndNote IsNot Nothing Then lEndNote.Dispose()
 
 
         End Try
