@@ -58,7 +58,7 @@ Public Class ucWorksheet
                     tabCtlWorkSheet_.SelectedIndex -= 1
                 End If
             Case ElbeZa.SupportAZ.Common.ChangeTabTo.MoveNext
-                If tabCtlWorkSheet_.SelectedIndex < tabCtlWorkSheet_.TabCount Then
+                If tabCtlWorkSheet_.SelectedIndex < tabCtlWorkSheet_.TabCount - 1 Then
                     tabCtlWorkSheet_.SelectedIndex += 1
                 End If
         End Select
