@@ -313,11 +313,14 @@ Partial Public Class Application
     End Sub
 
     Private Sub UpdateRecentFileList(ByVal CurrentFileName As String)
-        ' The list holds at most four entries and the newest goes on top. Below four, the name
-        ' is inserted at the top as is. At four, the existing entry for this file is removed,
+        ' The list holds at most four entries and the newest goes on top. Below four, any
+        ' existing entry for this file is removed and the name is inserted at the top. At four, the existing entry for this file is removed,
         ' or else the last one. Example: [A,B,C,D] then opening E gives [E,A,B,C]; opening C
         ' gives [C,A,B,D].
         If (FileListTool_.ListToolItems.Count < 4) Then
+            If (FileListTool_.ListToolItems.IndexOf(CurrentFileName) > -1) Then
+                FileListTool_.ListToolItems.Remove(FileListTool_.ListToolItems(FileListTool_.ListToolItems.IndexOf(CurrentFileName)))
+            End If
             FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
         Else
             Dim mItem As Infragistics.Win.UltraWinToolbars.ListToolItem = Nothing
@@ -1122,6 +1125,10 @@ Partial Public Class Application
                     retVal = CBool(oRegValue.ToString())
                 End If
             Catch ex As Exception
+            Finally
+                If Not oReg Is Nothing Then
+                    oReg.Close()
+                End If
             End Try
             Return retVal
         End Get
@@ -1131,6 +1138,10 @@ Partial Public Class Application
                 oReg = Common.GetRegKey("Software\ValdaLor\EzSupport\NY\Preference", True)
                 oReg.SetValue("ProductUpdate", value.ToString, Microsoft.Win32.RegistryValueKind.String)
             Catch ex As Exception
+            Finally
+                If Not oReg Is Nothing Then
+                    oReg.Close()
+                End If
             End Try
         End Set
     End Property
