@@ -173,7 +173,8 @@ Public Class Address
 	Friend Function GetFormattedZip(ByVal strZip As String)
 		Dim strFormattedZip As String = strZip
 		Dim intZIPFormatLength As Integer = 5
-		If strZip.Trim().Length > intZIPFormatLength Then
+		strZip = strZip.Trim()
+		If strZip.Length > intZIPFormatLength AndAlso strZip.Chars(intZIPFormatLength) <> "-"c Then
 			Dim Add As String
 			Dim AddExtPart As Integer = 0
 			Add = strZip.Substring(0, intZIPFormatLength)
