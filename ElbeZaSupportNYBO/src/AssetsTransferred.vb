@@ -284,7 +284,7 @@ Public Class AssetsTransferred
             If Row("Description").ToString.Trim.Length > 0 Or _
                Row("TransferredTo").ToString.Trim.Length > 0 Or _
                Row("TransferDate").ToString.Trim.Length > 0 Or _
-               Me.GetAmount(Row("Value")) <> 0 Or _
+               (Not Row("Value") Is DBNull.Value AndAlso CDbl(Row("Value")) <> 0) Or _
                Me.Manager_.EndNotes.GetNote(Row("AssetsTransferredID").ToString).Trim.Length > 0 Then
                 fIsBlank = False
             Else
