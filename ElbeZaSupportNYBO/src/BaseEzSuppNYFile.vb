@@ -2027,7 +2027,7 @@ Public MustInherit Class BaseEzSuppNYFile
         If ReturnValue.Trim.Length > 0 Then
             Dim tmpPhoneVal As Long
             tmpPhoneVal = CLng(ReturnValue)
-            ReturnValue = Format(tmpPhoneVal, "###-##-####")
+            ReturnValue = Format(tmpPhoneVal, "000-00-0000")
         End If
 
         Return ReturnValue
