@@ -240,6 +240,10 @@ Public MustInherit Class BaseSupportNYLite
                             LoadInsuranceInfo(CaseManager_.HusbandInfoBO, FieldName, FieldValue)
                         End If
 
+                    Case "Name"
+                        ' Do nothing here... Just a name block field which contains
+                        ' Parties name if they exists.
+
                     Case "MaidenName"
                         If CaseManager_.GeneralInfoBO.AttParty = Common.AttorneyParty.Husband Then
                             CaseManager_.WifeInfoBO.MaidenName = FieldValue
@@ -1216,7 +1220,7 @@ Public MustInherit Class BaseSupportNYLite
         Dim IntNumber As Object
         IntNumber = System.DBNull.Value
 
-        Number = Number.Replace(".", "")     ' Remove any decimal points.
+        Number = Number.Split("."c)(0)       ' Drop any fractional part.
         Number = Number.Replace(",", "")     ' Remove any commas.
         Number = Number.Replace("$", "")     ' Remove any dollar signs.
 
