@@ -57,7 +57,7 @@ Public Class BasicInfo
                     MarkDirty = True
                     IsDefault_ = Value
                 End If
-                RaiseEvent DefaultWSChanged(Value)
+                RaiseEvent DefaultWSChanged(IsDefault_)
             End If
         End Set
     End Property
