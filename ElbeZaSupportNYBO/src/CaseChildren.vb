@@ -437,10 +437,9 @@ Public Class CaseChildren
                 temprow = dv.Item(j).Row
                 If temprow.IsNull("DOB") = False Then
                     DataRowDate = CDate(dv(j).Row.Item("DOB"))
-                    ' DateDiff by year counts calendar-year boundaries between the two dates, not
-                    ' completed birthdays. Rows without a DOB are not counted, and with no
-                    ' prepared date the count is 0.
-                    If DateDiff(DateInterval.Year, DataRowDate, cutoffdate) < 18 Then
+                    ' Age is taken in completed years at the prepared date. Rows without a DOB are
+                    ' not counted, and with no prepared date the count is 0.
+                    If GetAge(DataRowDate, cutoffdate) < 18 Then
                         MinorChildrenCount += 1
                     End If
                 End If
