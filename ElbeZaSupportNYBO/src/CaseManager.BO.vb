@@ -45,7 +45,7 @@ Public Class MiscTextFlds
             ' assigning Nothing to an empty field is not a change either.
             If Fld1_ <> Value Then
                 MarkDirty = True
-                Fld1_ = Value
+                Fld1_ = If(Value, "")
             End If
         End Set
     End Property
@@ -56,7 +56,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld2_ <> Value Then
                 MarkDirty = True
-                Fld2_ = Value
+                Fld2_ = If(Value, "")
             End If
         End Set
     End Property
@@ -67,7 +67,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld3_ <> Value Then
                 MarkDirty = True
-                Fld3_ = Value
+                Fld3_ = If(Value, "")
             End If
         End Set
     End Property
@@ -78,7 +78,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld4_ <> Value Then
                 MarkDirty = True
-                Fld4_ = Value
+                Fld4_ = If(Value, "")
             End If
         End Set
     End Property
@@ -89,7 +89,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld5_ <> Value Then
                 MarkDirty = True
-                Fld5_ = Value
+                Fld5_ = If(Value, "")
             End If
         End Set
     End Property
@@ -100,7 +100,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld6_ <> Value Then
                 MarkDirty = True
-                Fld6_ = Value
+                Fld6_ = If(Value, "")
             End If
         End Set
     End Property
@@ -111,7 +111,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld7_ <> Value Then
                 MarkDirty = True
-                Fld7_ = Value
+                Fld7_ = If(Value, "")
             End If
         End Set
     End Property
@@ -122,7 +122,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld8_ <> Value Then
                 MarkDirty = True
-                Fld8_ = Value
+                Fld8_ = If(Value, "")
             End If
         End Set
     End Property
@@ -133,7 +133,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld9_ <> Value Then
                 MarkDirty = True
-                Fld9_ = Value
+                Fld9_ = If(Value, "")
             End If
         End Set
     End Property
@@ -144,7 +144,7 @@ Public Class MiscTextFlds
         Set(ByVal Value As String)
             If Fld10_ <> Value Then
                 MarkDirty = True
-                Fld10_ = Value
+                Fld10_ = If(Value, "")
             End If
         End Set
     End Property
