@@ -99,7 +99,7 @@ Public Class Debt
         Dim _drv As DataRowView
         For Each _drv In _dv
             _Row = _drv.Row
-            Me.Delete(_Row.Item("AssetDebtID"), False)
+            If Me.IsBlankRow(_Row) Then Me.Delete(_Row.Item("AssetDebtID"), False)
         Next
     End Sub
 
