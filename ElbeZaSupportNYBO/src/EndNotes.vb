@@ -304,6 +304,7 @@ Public Class EndNotes
     If Not Row Is Nothing Then
       DeleteRow = True
       PrintDataTable.Rows.Remove(Row)
+      DeleteRow = False
     End If
 
   End Sub 'DeletePrintRow
@@ -370,6 +371,7 @@ Public Class EndNotes
     Set(ByVal Value As Boolean)
       If PrintEndNotes_ <> Value Then
         PrintEndNotes_ = Value
+        CaseManager_.MarkDirty = True
       End If
     End Set
   End Property
