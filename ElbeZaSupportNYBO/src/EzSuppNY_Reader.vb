@@ -88,8 +88,8 @@ End If
 
 Catch IoEx As System.IO.IOException
 ' Every IOException, including one from secureRead or xmlDom.Load, is reported
-' with this single message.
-Throw New Exception(FileName & " is being used by other user.")
+' with its own message and kept as the inner exception.
+Throw New Exception(FileName & " could not be opened: " & IoEx.Message, IoEx)
 
 Catch Ex As Exception
 ' Rethrowing with a bare Throw keeps the original stack trace.
