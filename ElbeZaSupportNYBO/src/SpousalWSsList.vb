@@ -67,9 +67,7 @@ Public Class SpousalWSsList
     End Sub
 
     Protected Overridable Sub OnListChanged(ByVal ev As ListChangedEventArgs)
-        If (Not (onListChanged1) Is Nothing) Then
-            onListChanged1(Me, ev)
-        End If
+        RaiseEvent ListChanged(Me, ev)
     End Sub
 
     Protected Overrides Sub OnClear()
@@ -91,20 +89,20 @@ Public Class SpousalWSsList
 
     Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As [Object])
         Dim obj As SpousalWS = CType(value, SpousalWS)
-        obj.ParentList = Me
+        obj.ParentList = Nothing
         SpouseWorksheetsBO_.MarkDirty = True
         Me.OnListChanged(New ListChangedEventArgs(ListChangedType.ItemDeleted, index))
     End Sub
 
     Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As [Object], ByVal newValue As [Object])
-        If oldValue <> newValue Then
+        If Not oldValue Is newValue Then
             Dim little As SpousalWS = CType(oldValue, SpousalWS)
             Dim big As SpousalWS = CType(newValue, SpousalWS)
             ' Ownership moves with the slot: the replaced worksheet is detached and the new
             ' one points to this list.
             little.ParentList = Nothing
             big.ParentList = Me
-            Me.OnListChanged(New ListChangedEventArgs(ListChangedType.ItemAdded, index))
+            Me.OnListChanged(New ListChangedEventArgs(ListChangedType.ItemChanged, index))
         End If
     End Sub
 
