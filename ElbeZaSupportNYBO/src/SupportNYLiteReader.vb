@@ -68,6 +68,7 @@ Public Class SupportNYLiteReader
             If blnQuitWord_ = True Then
                 appWord_.Quit(False)
                 appWord_ = Nothing
+                blnQuitWord_ = False
             End If
         End Try
     End Sub
