@@ -315,7 +315,7 @@ Public Class Documents
         FormatedStr = Format(D8Val, "#,##0.00;(#,##0.00)")
       Case FieldFormat.DollarNumberFormat.ToString
         D8Val = CDbl(OrgValue)
-        FormatedStr = D8Val.ToString & "%"
+        FormatedStr = Format(D8Val, "$#,##0;($#,##0)")
     End Select
     Return FormatedStr
   End Function
