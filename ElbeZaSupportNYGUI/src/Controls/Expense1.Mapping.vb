@@ -467,7 +467,7 @@ Partial Public Class Expense1
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As System.Windows.Forms.Button)
         Dim sTmp As String
-        Dim frmEN As frmEndNote
+        Dim frmEN As frmEndNote = Nothing
         Try
             ' This must build the key the same way as RefreshButtonImage, or the dialog edits one
             ' note while the button image reflects another.
@@ -486,6 +486,9 @@ Partial Public Class Expense1
             ' click never raises past this handler.
             MessageBox.Show(Ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
+            If frmEN IsNot Nothing Then
+                frmEN.Dispose()
+            End If
         End Try
     End Sub
 
