@@ -52,6 +52,7 @@ Namespace Controls
       ' other-expense control.
       If pnlOtherExp.Controls.Contains(OtherExpCtrl_) Then
         pnlOtherExp.Controls.Remove(OtherExpCtrl_)
+        OtherExpCtrl_.Dispose()
       End If
       ' A new instance is built on every refresh, using whatever CaseManager_ holds at this
       ' moment.
