@@ -274,7 +274,7 @@ Partial Class Expense2
             Dim objName As String = Name.Replace("_", ".")
 
             '' add/edit endnote
-            Dim objEndNotes As New frmEndNote
+            Using objEndNotes As New frmEndNote
             With objEndNotes
                 .init(objName)
                 ' The icon is refreshed only when the dialog returns OK. Cancelling or closing it
@@ -283,6 +283,7 @@ Partial Class Expense2
                     RefreshButtonImage(btn)
                 End If
             End With
+            End Using
         Catch ex As Exception
             ' Any failure while building or showing the dialog is reported to the user and
             ' swallowed, so the click handler never passes an exception on.
@@ -331,11 +332,12 @@ Partial Class Expense2
     ''' </summary>
     Private Sub AddEditDetails(ByVal BO As SupportNY.BO.VehicleExpense)
         Try
-            Dim objfrmVehicleDetails As New frmVehicleDetails(BO)
+            Using objfrmVehicleDetails As New frmVehicleDetails(BO)
 
             With objfrmVehicleDetails
                 .ShowDialog()
             End With
+            End Using
         Catch ex As Exception
             ' As with endnotes, a failure is shown to the user and goes no further.
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
