@@ -332,7 +332,11 @@ Namespace Controls
                     Fin_Inc_TotalDivAndInt_EN.Click, Fin_Inc_REIncome_EN.Click, Fin_Inc_TrustIncome_EN.Click, _
                     Fin_Inc_PensionIncome_EN.Click, Fin_Inc_Awards_EN.Click, Fin_Inc_Legacies_EN.Click, _
                     Fin_Inc_Alimony_EN.Click, Fin_Inc_ChildSupFromPriorMarriage_EN.Click, Fin_Inc_DeferredComp_EN.Click, _
-                    Fin_Inc_WageLikeIncome_EN.Click, Fin_Inc_TotalIncomeFromOtherSources_EN.Click, Fin_Inc_CapGain_EN.Click
+                    Fin_Inc_WageLikeIncome_EN.Click, Fin_Inc_TotalIncomeFromOtherSources_EN.Click, Fin_Inc_CapGain_EN.Click, _
+                    Fin_Inc_Medicare_EN.Click, Fin_Inc_Depreciation_EN.Click, Fin_Inc_StockOptions_EN.Click, _
+                    Fin_Inc_LessAnnualTotal_EN.Click, Fin_Inc_SocialSecIncome_EN.Click, Fin_Inc_UnEmpComp_EN.Click, _
+                    Fin_Inc_DisabilityIncome_EN.Click, Fin_Inc_WorkersComp_EN.Click, Fin_Inc_DisabilityBenefits_EN.Click, _
+                    Fin_Inc_PublicAssistance_EN.Click, Fin_Inc_Other_EN.Click, Fin_Inc_TotalAnnualIncome_EN.Click
             ' The cast always succeeds because only Button Click events are wired to this handler.
             Dim btn As Button = CType(sender, Button)
             AddEditEndNote(btn.Name.ToString, btn)
