@@ -232,7 +232,7 @@ Namespace Controls
             dsetAssets_.Tables.Clear()
             dtAssetsGroup_ = moDataProvider_.GetAssetCategoryList()
             Dim PrimaryKeyCol(0) As DataColumn
-            PrimaryKeyCol(0) = dtAssetsGroup_.Columns("AssetDebtID")
+            PrimaryKeyCol(0) = dtAssetsGroup_.Columns("GroupID")
             dtAssetsGroup_.PrimaryKey = PrimaryKeyCol
             dsetAssets_.Tables.Add(dtAssetsGroup_)
 
@@ -585,6 +585,8 @@ Namespace Controls
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                Finally
+                    If frmEndNote_ IsNot Nothing Then frmEndNote_.Dispose()
                 End Try
             Finally
             End Try
@@ -606,6 +608,8 @@ Namespace Controls
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                Finally
+                    If frmEndNote_ IsNot Nothing Then frmEndNote_.Dispose()
                 End Try
             Finally
             End Try
@@ -647,6 +651,8 @@ Namespace Controls
                     End With
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                Finally
+                    If frm IsNot Nothing Then frm.Dispose()
                 End Try
             Finally
                 ' This runs even when the dialog is cancelled or fails. It re-applies the Balance
