@@ -318,7 +318,7 @@ Namespace Controls
 
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
         Try
-            Dim frmNote As New frmEndNote
+            Using frmNote As New frmEndNote
             With frmNote
                 ' Notes are keyed by the record ID as a string, the same key RefreshButtonImage
                 ' reads.
@@ -328,6 +328,7 @@ Namespace Controls
                     grdAssetsTransferred_.Update()
                 End If
             End With
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
