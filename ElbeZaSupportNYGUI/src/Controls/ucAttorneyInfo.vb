@@ -112,6 +112,7 @@ Public Class ucAttorneyInfo
         If CountyDT_ Is Nothing Then
             CountyDT_ = moDataProvider_.GetCountyList()
             If Not CountyDT_ Is Nothing Then
+                cboCounty.DataBindings.Clear()
                 cboCounty.DataSource = CountyDT_
                 With cboCounty
                     .DisplayMember = "Description"
