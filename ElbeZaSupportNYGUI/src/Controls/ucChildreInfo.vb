@@ -74,6 +74,7 @@ Namespace Controls
         Private Sub InitThisPartyChildrenControl()
             If pnThisChildrenInfo.Controls.Contains(ThisPartyCtrl_) Then
                 pnThisChildrenInfo.Controls.Remove(ThisPartyCtrl_)
+                ThisPartyCtrl_.Dispose()
             End If
 
             ThisPartyCtrl_ = New ucChildren(ChildParty.ThisParty)
@@ -87,6 +88,7 @@ Namespace Controls
         Private Sub InitOtherPartyChildrenControl()
             If pnlOtherChildrenInfo.Controls.Contains(OtherPartyCtrl_) Then
                 pnlOtherChildrenInfo.Controls.Remove(OtherPartyCtrl_)
+                OtherPartyCtrl_.Dispose()
             End If
 
             OtherPartyCtrl_ = New ucChildren(ChildParty.OtherParty)
