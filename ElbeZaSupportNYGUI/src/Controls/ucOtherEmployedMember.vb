@@ -278,7 +278,8 @@ Public Class ucOtherEmployedMember
 
     Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As UltraGridCell)
         Try
-            With New frmEndNote
+            Using loEndNoteForm As New frmEndNote
+            With loEndNoteForm
                 ' The note is keyed by the record ID string, which is the same key
                 ' RefreshButtonImage looks up.
                 .init(RecID.ToString)
@@ -290,6 +291,7 @@ Public Class ucOtherEmployedMember
                         grdOtherEmployedMember_.Update()
                 End Select
             End With
+            End Using
 
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
