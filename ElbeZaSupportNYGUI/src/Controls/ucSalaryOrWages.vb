@@ -340,7 +340,7 @@ Namespace Controls
         End Sub
 
         Private Sub AddEditEndNote(ByVal RecID As Guid, ByVal cell As Infragistics.Win.UltraWinGrid.UltraGridCell)
-            Dim lEndNoteForm As frmEndNote
+            Dim lEndNoteForm As frmEndNote = Nothing
 
             Try
                 lEndNoteForm = New frmEndNote
@@ -360,6 +360,8 @@ Namespace Controls
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
 
             Finally
+
+                If lEndNoteForm IsNot Nothing Then lEndNoteForm.Dispose()
 
             End Try
 
