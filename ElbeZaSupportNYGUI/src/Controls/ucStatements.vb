@@ -388,6 +388,7 @@ Namespace Controls
                 ' screen stays usable.
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
             Finally
+                If GUIEndNote IsNot Nothing Then GUIEndNote.Dispose()
 
             End Try
 
