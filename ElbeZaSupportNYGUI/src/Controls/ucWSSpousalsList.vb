@@ -113,10 +113,14 @@ Public Class ucWsSpousalsList
 
     Private Sub ClearTabs()
         Dim tab As TabPage
+        Dim oldTabs As New System.Collections.Generic.List(Of TabPage)
         For Each tab In tabMain_.TabPages
-            tab.Controls.Clear()
+            oldTabs.Add(tab)
         Next
         tabMain_.TabPages.Clear()
+        For Each tab In oldTabs
+            tab.Dispose()
+        Next
     End Sub
 
     Private Sub AddNewWorksheet()
@@ -125,11 +129,10 @@ Public Class ucWsSpousalsList
         Dim newWs As SpousalWS
         Dim WorksheetName As String
 
-        newWs = Manager_.AddNewWorkSheet()
-
         ' The copy source is the worksheet on the tab selected now. This must run before AddNewTab
         ' selects the new tab.
         ws = WorksheetsListBO_.Item(tabMain_.SelectedTab.Tag.ToString)
+        newWs = Manager_.AddNewWorkSheet()
         newWs.CopyCurrentWorkSheetData(ws)
 
         ' The number is the tab count plus one. With two tabs the copy is named "WorkSheet 3";
@@ -283,8 +286,11 @@ Public Class ucWsSpousalsList
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 Finally
-                    ' The Finally block also closes the form when building or showing it throws.
-                    If Not txtPrintFrm Is Nothing Then txtPrintFrm.Close()
+                    ' The Finally block also closes and disposes the form when building or showing it throws.
+                    If Not txtPrintFrm Is Nothing Then
+                        txtPrintFrm.Close()
+                        txtPrintFrm.Dispose()
+                    End If
                 End Try
         End Select
     End Sub
