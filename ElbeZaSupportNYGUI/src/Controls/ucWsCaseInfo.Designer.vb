@@ -209,7 +209,7 @@ Partial Class ucWsCaseInfo
         Me.cboPetitionerIs.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboPetitionerIs.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboPetitionerIs.FormattingEnabled = True
-        Me.cboPetitionerIs.Items.AddRange(New Object() {"Plaintiff", "Defendant", "Mediator"})
+        Me.cboPetitionerIs.Items.AddRange(New Object() {"Wife/Mother", "Husband/Father", "Other"})
         Me.cboPetitionerIs.Location = New System.Drawing.Point(173, 91)
         Me.cboPetitionerIs.Name = "cboPetitionerIs"
         Me.cboPetitionerIs.Size = New System.Drawing.Size(191, 23)
