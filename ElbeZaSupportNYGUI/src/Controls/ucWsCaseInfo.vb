@@ -401,8 +401,9 @@ Public Class ucWsCaseInfo
     Private Sub btnPlOtherDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlOtherDetails.Click
 
         Try
-            Dim PlaintiffInfoFrm As New frmOtherDetails(CaseManager_.PlaintiffOtherInfoBO)
-            PlaintiffInfoFrm.ShowDialog()
+            Using PlaintiffInfoFrm As New frmOtherDetails(CaseManager_.PlaintiffOtherInfoBO)
+                PlaintiffInfoFrm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
