@@ -110,6 +110,7 @@ Public Class frmDefaultSettings
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Dim bCancel As Boolean
         Try
+            Me.ValidateChildren()
             Call AskForSaveChanges(bCancel)
 
             If bCancel Then Exit Sub
@@ -124,7 +125,7 @@ Public Class frmDefaultSettings
     Private Sub frmDefaultSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim bCancel As Boolean = False
         Try
-            If mbOkToXout_ Then
+            If mbOkToXout_ AndAlso Not mbOkToClose_ Then
                 Call AskForSaveChanges(bCancel)
 
                 If bCancel Then
