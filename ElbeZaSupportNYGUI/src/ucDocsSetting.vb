@@ -69,7 +69,7 @@ Public Class ucDocsSetting
 
     Private Sub btnUserDocsLoc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUserDocsLoc.Click
 
-        Dim dlgFolder As New System.Windows.Forms.FolderBrowserDialog
+        Using dlgFolder As New System.Windows.Forms.FolderBrowserDialog
         With dlgFolder
             .ShowNewFolderButton = True
             ' Seeding with the current value opens the dialog at the folder already chosen.
@@ -79,6 +79,7 @@ Public Class ucDocsSetting
                 Exit Sub
             End If
         End With
+        End Using
 
     End Sub
 
@@ -123,7 +124,7 @@ Public Class ucDocsSetting
     Private Function GetFileToOpen() As String
 
         Dim sFileName As String = ""
-        Dim dlgFile As New System.Windows.Forms.OpenFileDialog
+        Using dlgFile As New System.Windows.Forms.OpenFileDialog
         With dlgFile
             .Filter = "Images (*.BMP;*.JPG;*.GIF)|*.BMP;*.JPG;*.GIF|All files (*.*)|*.*"
             .Multiselect = False
@@ -135,6 +136,7 @@ Public Class ucDocsSetting
                 sFileName = .FileName
             End If
         End With
+        End Using
         Return sFileName
 
     End Function
