@@ -512,8 +512,9 @@ Public Class Ledger
         If mLedgerLicStatus = HUDKey.clsMain.HUDModStatus.Demo Then MessageBox.Show(LEDGER_DEMO_MSG, "License Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim rptViewer As New ReportViewer(LedgerBO_, ReportViewer.LedgerReportName.Summary, mLedgerLicStatus)
-            rptViewer.ShowDialog()
+            Using rptViewer As New ReportViewer(LedgerBO_, ReportViewer.LedgerReportName.Summary, mLedgerLicStatus)
+                rptViewer.ShowDialog()
+            End Using
         Catch ex As Exception
             Throw
         Finally
@@ -725,9 +726,10 @@ Public Class Ledger
     Private Sub SelectAllChecksToPrint()
         Dim Row_ As Infragistics.Win.UltraWinGrid.UltraGridRow
         For Each Row_ In grdTransactions_.Rows
-            ' Picks checks with a blank reference number and counts each one it ticks.
+            ' Picks non-wire checks with a blank reference number and counts each one it ticks.
             If Row_.Cells.Item("transType").Value = Transactions.TransType.Check And _
-                ((Row_.Cells.Item("refNum").Value Is DBNull.Value) Or (Row_.Cells.Item("refNum").Value.ToString.Trim.Length = 0)) Then
+                ((Row_.Cells.Item("refNum").Value Is DBNull.Value) Or (Row_.Cells.Item("refNum").Value.ToString.Trim.Length = 0)) And _
+                (Not Row_.Cells.Item("wireFlag").Value) Then
                 Row_.Cells(colSelect).Value = True
                 SelectedRecordCount = SelectedRecordCount + 1
             End If
