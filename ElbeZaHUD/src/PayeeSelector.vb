@@ -110,6 +110,9 @@ Public Class PayeeSelector
 	Private Sub FillReturnPayeeData()
 		' Reads the row the binding source points at; the grid and the address labels share this
 		' source, so it is the row the user sees.
+		If PayeeBinderSource.Current Is Nothing Then
+			Return
+		End If
 		Dim row As DataRow = CType(PayeeBinderSource.Current, DataRowView).Row
 		With msPayee
 			' Null columns become empty strings, so a filled PayeeDetail never holds Nothing or
