@@ -33,6 +33,7 @@ Public Class Category
                     Throw New Exception("One or more Contact exist(s) for this Category. DB does not allow delete.")
                 End If
             End If
+            Throw
         Catch ex As Exception
             ' Any other failure also discards pending edits before rethrowing.
             table.RejectChanges()
