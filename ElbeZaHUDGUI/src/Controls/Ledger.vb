@@ -573,9 +573,9 @@ Public Class Ledger
             Cursor.Current = Cursors.WaitCursor
 
             Dim userCtrl As Print.IucTxControl = New Print.ucLedgerStatement(ParentBO_, mLedgerLicStatus)
-            Dim frm = New Print.frmTemplateTextControl(userCtrl)
-
-            frm.ShowDialog()
+            Using frm = New Print.frmTemplateTextControl(userCtrl)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             Throw
         Finally
@@ -803,10 +803,11 @@ Public Class Ledger
     Private Sub SelectAllChecksToPrint()
         Dim row_ As UltraGridRow
         For Each row_ In grdTransactions_.Rows
-            ' This ticks every payment whose refNum is null or blank and adds one to the count per
-            ' row.
+            ' This ticks every non-wire payment whose refNum is null or blank and adds one to the
+            ' count per row.
             If row_.Cells("transType").Value = Constants.TransType.Debit _
-                     And (row_.Cells("refNum").Value Is DBNull.Value Or row_.Cells("refNum").Value.ToString.Trim.Length = 0) Then
+                     And (row_.Cells("refNum").Value Is DBNull.Value Or row_.Cells("refNum").Value.ToString.Trim.Length = 0) _
+                     And Not row_.Cells("wireFlag").Value Then
                 row_.Cells(colSelect).Value = True
                 SelectedRecordCount = SelectedRecordCount + 1
             End If
