@@ -154,6 +154,24 @@ Public Class LedgerTabTests
         Assert.Equal(150.25, Bo.LedgerBO.Transactions.TotalPaymentsAmount)
     End Sub
 
+    ''' <summary>Select All leaves out a wire payment (it has no Select box): one check picked, so Split and not Combine.</summary>
+    <Fact>
+    Public Sub SelectAllLeavesOutWirePayments()
+        Dim Bo As Purchase = NewPurchase()
+        Dim Ledger As GUI.Controls.Ledger = OpenLedger(Bo)
+        Dim Wire As Action(Of Form) = Sub(f)
+                                          Dialogs.Find(Of CheckBox)(f, "chkWire").Checked = True
+                                          Dialogs.Find(Of CheckBox)(f, "chkWire").DataBindings("Checked").WriteValue()
+                                          Fill("First Bank", "75.00")(f)
+                                      End Sub
+        Using Answers As New Dialogs(Fill("Title Co", "100.00"), Wire)
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+            Dialogs.ClickItem(Strip(Ledger).Items("New"))
+        End Using
+        Assert.False(Pick(Ledger).Items("Combine").Enabled)
+        Assert.True(Strip(Ledger).Items("Split Check").Enabled)
+    End Sub
+
     <Fact>
     Public Sub SplitCheckSavesTheChecksWhenTheyAddUpToTheOriginal()
         Dim Bo As Purchase = NewPurchase()
