@@ -408,6 +408,7 @@ Public Class ChildSupportCalculator
 
     Private Function SetReceiverAlimonyAmount(ByVal AlimonyReceiverBudget As Double, ByVal PayingParty As CDFEnum.PartyType, ByVal Payor_Org_AlimonyPaid As Double, ByVal Receiver_Org_AlimonyPaid As Double) As Double
         Dim Increment As Double
+        Dim SignedIncrement As Double
         Dim ReceiverIncome As Double
         Dim i As Integer
         Dim dr As DataRowView = Nothing
@@ -416,15 +417,15 @@ Public Class ChildSupportCalculator
         ' as Double; otherwise it throws after 250 passes.
         For i = 0 To 249
             If PayingParty = CDFEnum.PartyType.Payor Then
-                Increment = Increment
+                SignedIncrement = Increment
             Else
-                Increment = Increment * -1
+                SignedIncrement = Increment * -1
             End If
 
             dr = ParentBO_.DataItemsObject.GetDataItemRow(DataItems.DataItem.AlimonyPaidPriorMarriage)
             If Not dr Is Nothing Then
-                dr("PayorValue") = Payor_Org_AlimonyPaid + Increment
-                dr("ReceiverValue") = Receiver_Org_AlimonyPaid - Increment
+                dr("PayorValue") = Payor_Org_AlimonyPaid + SignedIncrement
+                dr("ReceiverValue") = Receiver_Org_AlimonyPaid - SignedIncrement
             End If
 
             If PayingParty = CDFEnum.PartyType.Payor Then
