@@ -112,6 +112,21 @@ Public Class ReportTests
         Assert.Equal(Before, Items45And60(Manager))
     End Sub
 
+    ''' <summary>Yearly budgets of 40,000 to 60,000 for the payor, the alimony paid by the receiver.</summary>
+    Private Shared Function ReceiverPays() As AliCSPaymentReport.PaymentCase
+        Return New AliCSPaymentReport.PaymentCase With {.Frequency = CDFEnum.PaymentFrequency.Yearly, .PayingParty = CDFEnum.PartyType.Receiver, .Value = {40000, 45000, 50000, 55000, 60000}}
+    End Function
+
+    <Fact>
+    Public Sub ReceiverBudget_ReceiverPays_ScenarioReportConverges()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 30000, 100000)
+        Dim CS As New AliCSPaymentReport.PaymentCase With {.Frequency = CDFEnum.PaymentFrequency.Yearly, .PayingParty = CDFEnum.PartyType.Receiver, .Value = {5000, 5000, 5000, 5000, 5000}}
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.AlimonyChildPayCaseReport(CS, ReceiverPays(), CDFEnum.AliVsCSReport.Ali_Rec_PaySummary)
+        Assert.NotEmpty(ReportTables(Viewer)(1).Rows)
+    End Sub
+
     <Fact>
     Public Sub TradeOff_AutoCalculatedChildSupport_StepsTable()
         Dim Manager As CaseManager = CaseWithChildren()
