@@ -128,6 +128,15 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ReceiverBudget_ReceiverPays_AutoCalculatedChildSupportConverges()
+        Dim Manager As CaseManager = NewCase()
+        SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 30000, 100000)
+        Manager.NumChildrenBelow12 = 2
+        Dim CS As AliCSPaymentReport.PaymentCase = Manager.ChildSupportCalculatorBO.GetChildSupportAmount(CDFEnum.AliVsCSReport.AlimonyByChildSupport, ReceiverPays(), "")
+        Assert.True(CS.Value(0) > 0)
+    End Sub
+
+    <Fact>
     Public Sub TradeOff_AutoCalculatedChildSupport_StepsTable()
         Dim Manager As CaseManager = CaseWithChildren()
         Dim Before() As Double = Items45And60(Manager)
