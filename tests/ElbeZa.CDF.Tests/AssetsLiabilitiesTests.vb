@@ -48,6 +48,18 @@ Public Class AssetsLiabilitiesTests
     End Sub
 
     <Fact>
+    Public Sub Report_DollarDistributionShownAsPercentOfTheSubjectAmount()
+        Dim Manager As CaseManager = NewCase()
+        Dim House As DataRow = AddAsset(Manager, "House", 10000)
+        House(AssetLiabilityBase.colEquitableDistributionTypeID) = CDFEnum.DistributionType.Dollar
+        House(AssetLiabilityBase.colEquitableDistributionValue) = 2500
+        Dim Viewer As New ElbeZa.CDF.ReportViewer.ReportViewer
+        Viewer.LoadAssetsLiabilitiesReport()
+        Dim Row As DataRow = ReportTables(Viewer)(1).Rows.Cast(Of DataRow).First(Function(r) r.ItemArray.Contains("House"))
+        Assert.Equal({"(25%)", "(75%)"}, {Row("HusbandEquiDistribPct"), Row("WifeEquiDistribPct")})
+    End Sub
+
+    <Fact>
     Public Sub ExportToCIS_IncomeAssetsAndLifeStyleNodes()
         Dim Manager As CaseManager = NewCase()
         SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 52000, 26000)
