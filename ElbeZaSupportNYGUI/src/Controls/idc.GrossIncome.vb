@@ -351,7 +351,7 @@ Namespace Controls
             Try
                 Dim NoteName As String
                 NoteName = Name.Replace("_", ".")
-                Dim f As New frmEndNote
+                Using f As New frmEndNote
 
                 With f
                     .init(NoteName)
@@ -361,6 +361,7 @@ Namespace Controls
                         RefreshButtonImage(btn)
                     End If
                 End With
+                End Using
             Catch ex As Exception
                 ' Any error from the dialog is shown to the user and not rethrown, so the screen
                 ' stays open.
