@@ -75,7 +75,7 @@ Public Class ucDocsSetting
     End Sub
 
     Private Sub btnUserDocsLoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUserDocsLoc.Click
-        Dim odlgFolder As New FolderBrowserDialog
+        Using odlgFolder As New FolderBrowserDialog
         Dim selectedFolder As DialogResult
 
         With odlgFolder
@@ -88,6 +88,7 @@ Public Class ucDocsSetting
                 txtUserDocsLoc.Text = .SelectedPath
             End If
         End With
+        End Using
     End Sub
 
     Private Sub btnLogoLoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogoLoc.Click
@@ -130,7 +131,7 @@ Public Class ucDocsSetting
     ''' </summary>
     Private Function GetFileToOpen() As String
         Dim lsRetFile As String = ""
-        Dim odlgFile As New OpenFileDialog
+        Using odlgFile As New OpenFileDialog
 
         With odlgFile
             .Filter = "Images (*.BMP;*.JPG;*.GIF)|*.BMP;*.JPG;*.GIF|All files (*.*)|*.*"
@@ -144,6 +145,7 @@ Public Class ucDocsSetting
                 lsRetFile = .FileName
             End If
         End With
+        End Using
 
         Return lsRetFile
     End Function
