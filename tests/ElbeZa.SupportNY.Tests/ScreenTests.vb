@@ -283,4 +283,23 @@ Public Class ScreenTests
         Assert.Equal(CInt(AttForType.Respondent), CInt(Lists(1).SelectedValue))
         Assert.Equal(CInt(PlaintiffIs.Wife), CInt(Lists(2).SelectedValue))
     End Sub
+
+    ''' <summary>Gross Income: the Medicare line's note button opens its end note, and the note is kept with the case.</summary>
+    <Fact>
+    Public Sub GrossIncome_MedicareNoteButtonKeepsItsNote()
+        Dim Manager As CaseManager = Provider().CaseManager
+        Dim Page As New ElbeZa.SupportNY.GUI.Controls.GrossIncome
+        Shown(Page)
+        Page.RefreshControl()
+        Dim Answer As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler Answer.Tick, Sub()
+                                    For Each Note As ElbeZa.SupportNY.GUI.frmEndNote In System.Windows.Forms.Application.OpenForms.OfType(Of ElbeZa.SupportNY.GUI.frmEndNote).ToList()
+                                        Note.Controls.Find("txtEndNote", True)(0).Text = "paid by employer"
+                                        CType(Note.Controls.Find("btnSave", True)(0), Button).PerformClick()
+                                    Next
+                                End Sub
+        CType(Page.Controls.Find("Fin_Inc_Medicare_EN", True)(0), Button).PerformClick()
+        Answer.Stop()
+        Assert.Equal("paid by employer", Manager.EndNotes.GetNote("Fin.Inc.Medicare.EN"))
+    End Sub
 End Class
