@@ -479,7 +479,7 @@ Public Class AssetDetail
                 End If
 
                 'check if data is null and assign if required
-                If CurrentValue_ Is DBNull.Value Then
+                If CurrentValue_ Is DBNull.Value OrElse (TypeOf CurrentValue_ Is String AndAlso CStr(CurrentValue_).Trim.Length = 0) Then
                     CurrentValue_ = Value
                     If Not mbLoadingData Then
                         SubToDistAmt = Value
@@ -520,7 +520,7 @@ Public Class AssetDetail
                 End If
 
                 'check if data is null and assign if required
-                If SubToDistAmt_ Is DBNull.Value Then
+                If SubToDistAmt_ Is DBNull.Value OrElse (TypeOf SubToDistAmt_ Is String AndAlso CStr(SubToDistAmt_).Trim.Length = 0) Then
                     SubToDistAmt_ = Value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
@@ -631,7 +631,7 @@ Public Class AssetDetail
 
 
                 'check if data is null and assign if required
-                If DistribAmt_D_ Is DBNull.Value Then
+                If DistribAmt_D_ Is DBNull.Value OrElse (TypeOf DistribAmt_D_ Is String AndAlso CStr(DistribAmt_D_).Trim.Length = 0) Then
                     DistribAmt_D_ = Value
                     mbDataChanged = True
                     CalculateDistributionAmounts()
