@@ -268,7 +268,7 @@ Public Class DebtDetail
                 If Not IsNumeric(value) Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If MonthlyValue_ Is DBNull.Value Then
+                    If MonthlyValue_ Is DBNull.Value OrElse (TypeOf MonthlyValue_ Is String AndAlso CStr(MonthlyValue_).Trim.Length = 0) Then
                         MonthlyValue_ = value
                         mbDataChanged = True
                     Else
@@ -302,7 +302,7 @@ Public Class DebtDetail
                 If Not IsNumeric(value) Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If TotalOwed_ Is DBNull.Value Then
+                    If TotalOwed_ Is DBNull.Value OrElse (TypeOf TotalOwed_ Is String AndAlso CStr(TotalOwed_).Trim.Length = 0) Then
                         TotalOwed_ = value
                         mbDataChanged = True
                         NotifyPropertyChanged("TotalOwed")
@@ -335,7 +335,7 @@ Public Class DebtDetail
                 If Not IsNumeric(value) Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If NetValue_ Is DBNull.Value Then
+                    If NetValue_ Is DBNull.Value OrElse (TypeOf NetValue_ Is String AndAlso CStr(NetValue_).Trim.Length = 0) Then
                         NetValue_ = value
                         mbDataChanged = True
                         NotifyPropertyChanged("NetValue")
@@ -412,7 +412,7 @@ Public Class DebtDetail
                 If Not IsNumeric(value) Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If MonthlyPayment_H_ Is DBNull.Value Then
+                    If MonthlyPayment_H_ Is DBNull.Value OrElse (TypeOf MonthlyPayment_H_ Is String AndAlso CStr(MonthlyPayment_H_).Trim.Length = 0) Then
                         MonthlyPayment_H_ = value
                         mbDataChanged = True
                     Else
@@ -441,7 +441,7 @@ Public Class DebtDetail
                 If Not IsNumeric(value) Then
                     Throw New Exception("Value must be numeric.")
                 Else
-                    If MonthlyPayment_W_ Is DBNull.Value Then
+                    If MonthlyPayment_W_ Is DBNull.Value OrElse (TypeOf MonthlyPayment_W_ Is String AndAlso CStr(MonthlyPayment_W_).Trim.Length = 0) Then
                         MonthlyPayment_W_ = value
                         mbDataChanged = True
                     Else
