@@ -172,7 +172,7 @@ Public Class Address
             Dim subLength2 As Integer
             strTemp = strZip.Trim.Substring(0, subLength)
             subLength2 = strZip.Trim.Length - subLength
-            strTemp = strTemp & "-" & strZip.Trim.Substring(subLength, subLength2)
+            strTemp = strTemp & "-" & strZip.Trim.Substring(subLength, subLength2).TrimStart("-"c)
             rtnZip = strTemp.Trim
         Else
             rtnZip = strZip.Trim
