@@ -913,7 +913,7 @@ Public Module Common
     ''' <summary>A zip longer than five characters gets a dash after the fifth: "123456789" gives "12345-6789".</summary>
     Public Function GetFormattedZip(ByVal Zip As String) As String
         Zip = Zip.Trim
-        If Zip.Length > 5 Then Return Zip.Substring(0, 5) & "-" & Zip.Substring(5)
+        If Zip.Length > 5 Then Return Zip.Substring(0, 5) & "-" & Zip.Substring(5).TrimStart("-"c)
         Return Zip
     End Function
 
