@@ -173,7 +173,7 @@ Public Class Address
             leftLen = TotalZipLen
             rightLen = strZip.Trim().Length() - TotalZipLen
             formattedZip = strZip.Trim().Substring(0, leftLen) + "-" _
-              + strZip.Trim().Substring(leftLen, rightLen)
+              + strZip.Trim().Substring(leftLen, rightLen).TrimStart("-"c)
             formattedZip = formattedZip.Trim()
         Else
             formattedZip = strZip.Trim()
