@@ -1416,7 +1416,7 @@ Public Class Print
             ' The remainder length comes from the trimmed text, so trailing spaces are dropped:
             ' "12207123  " gives "12207-123".
             LengthOfRemainingZip = strZip.Trim.Length - ZipCodeLength
-            sZip = sZip & "-" + strZip.Substring(ZipCodeLength, LengthOfRemainingZip)
+            sZip = sZip & "-" + strZip.Substring(ZipCodeLength, LengthOfRemainingZip).TrimStart("-"c)
             FormattedZip = sZip.Trim
         Else
             FormattedZip = strZip.Trim
