@@ -372,10 +372,16 @@ Public Class OvernightCalculator
 
     ''' <summary>
     ''' Copies through the property setters, so each value is recalculated and checked against
-    ''' the 366 cap in the order listed. A value equal to the current one is ignored, and one
-    ''' that would push the running total over the cap is skipped without error.
+    ''' the 366 cap in the order listed. The current counts are cleared first, so the check runs
+    ''' against the imported values rather than the ones this object held before.
     ''' </summary>
     Friend Sub ImportData(ByVal overnightBO As OvernightCalculator)
+        Weekly3to5hr = 0
+        Weekly6to11hr = 0
+        Weekly12to24hr = 0
+        BiWeeklyFullDays = 0
+        MonthlyFullDays = 0
+        AdditionalAnnulaDays = 0
         With overnightBO
             Weekly3to5hr = .Weekly3to5hr
             Weekly6to11hr = .Weekly6to11hr
