@@ -44,7 +44,7 @@ Public Class Sole
             ' mark the case dirty.
             If Notes_ <> value Then
                 MarkDirty = True
-                Notes_ = value
+                Notes_ = If(value, "")
             End If
         End Set
     End Property
