@@ -353,13 +353,13 @@ Public Class PartD
                         Case "Notes_Label"
                             ' Empty notes give an empty string, not Nothing, so a blank note
                             ' prints nothing instead of throwing below.
-                            If Notes.Trim.Length > 0 Then
-                                Result = "CIS: Part D, A-B" & vbCrLf & Notes.Trim
+                            If Trim(Notes).Length > 0 Then
+                                Result = "CIS: Part D, A-B" & vbCrLf & Trim(Notes)
                             Else
                                 Result = ""
                             End If
                         Case "Notes"
-                            Result = Notes.Trim
+                            Result = Trim(Notes)
                     End Select
             End Select
 
