@@ -103,6 +103,22 @@ Public Class CaseTests
         Assert.Equal("Ann Lee", cm.AttorneyInfoBO.Name1)
     End Sub
 
+    <Theory>
+    <InlineData(2200)>
+    <InlineData(2300)>
+    <InlineData(2400)>
+    Public Sub OlderLayoutWithoutPartADatesOpens(ByVal version As Integer)
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        System.IO.File.WriteAllText(file, "<valdalor><cis docVersion=""" & version & """><attorneyInfo attfor=""1"" plaintiff_is=""1"" docketNo=""FM-" & version & """ attorneys=""Ann Lee"" address1=""1 Main St"" city=""Newark"" state=""NJ"" zip=""07102"" county=""1"">" &
+            "<plaintiff FirstName=""Mary"" MiddleName=""J"" LastName=""Roe"" /><defendent FirstName=""John"" MiddleName=""K"" LastName=""Roe"" /></attorneyInfo><part_a notes=""Call on Fridays"" /></cis></valdalor>")
+        Dim security As New ElbeZa.FileSecurity.Security
+        security.secureWrite(file, "<file-security-key>")
+
+        cm.LoadFile(file)
+        Assert.Equal("Call on Fridays", cm.PartA.Notes)
+    End Sub
+
     <Fact>
     Public Sub IncomeExportedByCDFIsMergedOnOpen()
         Dim cm As CaseManager = NewCase()
