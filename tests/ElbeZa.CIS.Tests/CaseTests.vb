@@ -120,6 +120,16 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub DebtSavedTwiceFromItsDialogStaysOneDebt()
+        Dim cm As CaseManager = NewCase()
+        Dim debt As New LiabilityDetail With {.GroupID = LibilityGroup.Mortgages, .Description = "Home loan", .TotalOwed = 1000}
+        cm.PartE.Liabilities.SaveToCache(debt)
+        debt.TotalOwed = 1500
+        cm.PartE.Liabilities.SaveToCache(debt)
+        Assert.Equal(1, cm.PartE.Liabilities.GetDataView().Count)
+    End Sub
+
+    <Fact>
     Public Sub IncomeExportedByCDFIsMergedOnOpen()
         Dim cm As CaseManager = NewCase()
         Dim file As String = TempCaseFile()
