@@ -130,6 +130,17 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub WorksheetCopiedOverAnotherTakesItsOvernights()
+        Dim cm As CaseManager = NewCase()
+        Dim source As Worksheet = cm.ChildSupportWorksheets.WorksheetsList(0)
+        Dim target As Worksheet = cm.AddNewWorkSheet()
+        target.Custodial.Overnight.MonthlyOvernights = 10
+        source.Custodial.Overnight.WeeklyOvernights = 5
+        target.CopyCurrentWorkSheetData(source)
+        Assert.Equal(260, target.Custodial.Overnight.Total)
+    End Sub
+
+    <Fact>
     Public Sub IncomeExportedByCDFIsMergedOnOpen()
         Dim cm As CaseManager = NewCase()
         Dim file As String = TempCaseFile()
