@@ -62,4 +62,18 @@ Public Class CaseFileTests
         Assert.Equal("", Manager.GeneralInfoBO.CaseNo)
         Assert.Equal("", Manager.LoadedFileName)
     End Sub
+
+    <Fact>
+    Public Sub SaveAndOpen_ChildSSNWithLeadingZero_KeepsTheZero()
+        Dim FileName As String = TempFile("ssn.cis")
+        Dim Manager As CaseManager = NewCase()
+        Dim Child As DataRow = Manager.ChildrenBO.AddNew(ChildParty.Husand)
+        Child("FName") = "Ann" : Child("SSN") = "012-34-5678"
+        Manager.SaveFile(FileName)
+        Manager.CreateNew()
+        Dim Again As CaseManager = NewCase()
+        Again.LoadFile(FileName)
+        Assert.Equal("012-34-5678", Again.ChildrenBO.GetDataView(ChildParty.Husand).Cast(Of DataRowView).Single(Function(r) CStr(r("FName")) = "Ann")("SSN"))
+        Again.CreateNew()
+    End Sub
 End Class
