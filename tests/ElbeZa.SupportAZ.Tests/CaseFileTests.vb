@@ -76,4 +76,12 @@ Public Class CaseFileTests
         Assert.Equal("012-34-5678", Again.ChildrenBO.GetDataView(ChildParty.Husand).Cast(Of DataRowView).Single(Function(r) CStr(r("FName")) = "Ann")("SSN"))
         Again.CreateNew()
     End Sub
+
+    <Fact>
+    Public Sub CourtOrderedSupportMember_RelationshipEditedAlone_MarksTheCaseChanged()
+        Dim Manager As CaseManager = NewCase()
+        Assert.False(Manager.IsDirty)
+        Manager.Court_Odered_Support_MemberBO.DataTable.Rows(0)("Relationship to you") = "Son"
+        Assert.True(Manager.IsDirty)
+    End Sub
 End Class
