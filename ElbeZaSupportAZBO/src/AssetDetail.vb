@@ -18,7 +18,7 @@ Public Class AssetDetail
     Private DistribPer_H_ As Integer = 50
     Private DistribPer_W_ As Integer = 50
     Private DistributionOption_ As Integer = 2
-    Private DistribAmt_W_ As Integer
+    Private DistribAmt_W_ As Integer = 50
     Private Notes_ As String = ""
 
     ''' <summary>
