@@ -82,7 +82,7 @@ If FileName.Trim.Length > 0 Then
 	' any case data is loaded.
 	SetFileReaderVersion(FileVersion)
 	'---- Load File
-	Me.FileVerBO_.LoadFile(FileName)
+	Me.FileVerBO_.LoadFile(FileName.Trim)
 
 End If
 
