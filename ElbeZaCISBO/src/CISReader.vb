@@ -105,7 +105,7 @@ Public Class CISReader
                     FileVer = CType(CISVerNode.Attributes.GetNamedItem("docVersion").Value, Common.CISFileVersion)
                 End If
                 SetFileReaderVersion(FileVer)
-                FileVerBO_.LoadFile(FileName)
+                FileVerBO_.LoadFile(FileName.Trim)
                 ' Cleared here so a warning from an earlier load does not carry over.
                 Message_ = ""
                 ' The first node found, checked in the order ExportIncome, ExportAL,
