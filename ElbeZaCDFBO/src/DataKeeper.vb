@@ -63,7 +63,7 @@ Public Class DataKeeper
                 ' This document only serves to pick the version. The reader loads the file again
                 ' itself in LoadFile.
                 XmlDoc = New System.Xml.XmlDocument
-                XmlDoc.Load(FileName)
+                XmlDoc.Load(FileName.Trim)
                 Dim ElbeZaNode As XmlNode = XmlDoc.SelectSingleNode("valdalor")
 
                 ' Detection works in this order. With no root dfs node, the file is VER_400,
@@ -103,7 +103,7 @@ Public Class DataKeeper
                     End If
                 End If
                 SetDFDataReaderOject(SupportedVersion)
-                DFReader_.LoadFile(FileName)
+                DFReader_.LoadFile(FileName.Trim)
 
                 ' FileVersion is only non-empty in the cis-only case, so only those files get
                 ' AskForBackup and the docVersion rewrite. The rewrite edits the reader's
