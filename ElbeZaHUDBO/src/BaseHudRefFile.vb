@@ -31,7 +31,7 @@ Public MustInherit Class BaseHudRefFile
         If FileName.Length > 0 Then
             ' Load throws for a missing file or malformed XML, and that exception escapes the
             ' constructor.
-            xmlDoc_.Load(FileName) 'can throw exceptions.
+            xmlDoc_.Load(FileName.Trim) 'can throw exceptions.
         End If
 
     End Sub
