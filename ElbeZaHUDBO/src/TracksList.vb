@@ -102,7 +102,7 @@ Public Class TracksList
     Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As Object)
         Dim oldObject As Track = CType(value, Track)
         Dim adpt As ReleaseTrack
-        oldObject.ParentList = Me
+        oldObject.ParentList = Nothing
         ' could screen for ReadOnly here as well
         adpt = RTrackBO_
         adpt.MarkDirty = True
