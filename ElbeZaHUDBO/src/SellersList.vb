@@ -74,7 +74,7 @@ Public Class SellersList
     End Sub
     Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As Object)
         Dim Seller As Seller = CType(value, Seller)
-        Seller.ParentList = Me
+        Seller.ParentList = Nothing
         ' Removing a seller marks the filing dirty. Adding one is marked dirty in AddNew.
         s1099BO_.MarkDirty = True
         OnListChanged(New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.ItemDeleted, index))
