@@ -119,7 +119,7 @@ Public Class SellersList
         ' neither.
         sel.DeleteNode()
 
-        sel.ParentList = Me
+        sel.ParentList = Nothing
         ParentBO_.MarkDirty = True
         OnListChanged(New ListChangedEventArgs(ListChangedType.ItemDeleted, index))
     End Sub
@@ -129,7 +129,7 @@ Public Class SellersList
     ''' and the new one attached.
     ''' </summary>
     Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As Object, ByVal newValue As Object)
-        If oldValue <> newValue Then
+        If oldValue IsNot newValue Then
             Dim removed As Seller = CType(oldValue, Seller)
             Dim added As Seller = CType(newValue, Seller)
             removed.ParentList = Nothing
