@@ -1410,13 +1410,14 @@ Public Class Print
     Friend Function GetFormattedZip(ByVal strZip As String)
         Dim ZipCodeLength As Integer = 5
         Dim FormattedZip As String = strZip
-        If strZip.Trim.Length > ZipCodeLength Then
-            Dim sZip As String = strZip.Trim.Substring(0, ZipCodeLength)
+        strZip = strZip.Trim
+        If strZip.Length > ZipCodeLength AndAlso strZip.Chars(ZipCodeLength) <> "-"c Then
+            Dim sZip As String = strZip.Substring(0, ZipCodeLength)
             Dim LengthOfRemainingZip As Integer
             ' The remainder length comes from the trimmed text, so trailing spaces are dropped:
             ' "12207123  " gives "12207-123".
             LengthOfRemainingZip = strZip.Trim.Length - ZipCodeLength
-            sZip = sZip & "-" + strZip.Trim.Substring(ZipCodeLength, LengthOfRemainingZip).TrimStart("-"c)
+            sZip = sZip & "-" + strZip.Substring(ZipCodeLength, LengthOfRemainingZip)
             FormattedZip = sZip.Trim
         Else
             FormattedZip = strZip.Trim
