@@ -3042,7 +3042,7 @@ Public MustInherit Class BaseCISFile
         If strTmp.Length <> MAX_SSN_LENGTH Then strTmp = ""
         If strTmp.Trim.Length > 0 Then
             Dim SSN As Long = CLng(strTmp)
-            strTmp = Format(SSN, "###-##-####")
+            strTmp = Format(SSN, "000-00-0000")
         End If
         Return strTmp
     End Function
