@@ -271,11 +271,11 @@ Partial Public Class Application
     End Sub
 
     Private Sub UpdateRecentFileList(ByVal CurrentFileName As String)
-        ' The list is capped at four entries. Below four, the file is only inserted at the top. At
-        ' four or more, one entry is removed first: the existing entry for this file if there is
+        ' The list is capped at four entries. Below four, a file not yet listed is only inserted at
+        ' the top. Otherwise one entry is removed first: the existing entry for this file if there is
         ' one, otherwise the last (oldest) one. For example, [A,B,C,D] opening E gives [E,A,B,C],
         ' and opening C gives [C,A,B,D].
-        If FileListTool_.ListToolItems.Count < 4 Then
+        If FileListTool_.ListToolItems.Count < 4 AndAlso FileListTool_.ListToolItems.IndexOf(CurrentFileName) = -1 Then
             FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
         Else
             Dim toolItemDelete As ListToolItem = Nothing
@@ -889,7 +889,7 @@ Partial Public Class Application
             Catch ex As Exception
 
             Finally
-
+                If ProductRegUpdateKey IsNot Nothing Then ProductRegUpdateKey.Close()
             End Try
             Return RetValue
         End Get
@@ -901,7 +901,7 @@ Partial Public Class Application
             Catch ex As Exception
 
             Finally
-
+                If ProductUpdate IsNot Nothing Then ProductUpdate.Close()
             End Try
         End Set
     End Property
