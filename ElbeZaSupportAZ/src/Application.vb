@@ -980,6 +980,8 @@ Partial Public Class Application
                 value = hrKey.GetValue("ProductUpdate")
                 If Not value Is Nothing Then boolval = CBool(value.ToString())
             Catch ex As Exception
+            Finally
+                If Not hrKey Is Nothing Then hrKey.Close()
             End Try
             ProductRegUpdateValue = boolval
         End Get
@@ -990,6 +992,8 @@ Partial Public Class Application
                 hrKey.SetValue("ProductUpdate", Value.ToString(), Microsoft.Win32.RegistryValueKind.String)
             Catch ex As Exception
 
+            Finally
+                If Not hrKey Is Nothing Then hrKey.Close()
             End Try
         End Set
     End Property
