@@ -512,6 +512,8 @@ Public Class DefaultSettings
             Next
         Catch
 
+        Finally
+            If Not rk Is Nothing Then rk.Close()
         End Try
         Return FileList
     End Function
@@ -533,6 +535,8 @@ Public Class DefaultSettings
             End If
         Catch
 
+        Finally
+            If Not rk Is Nothing Then rk.Close()
         End Try
 
 
@@ -580,6 +584,8 @@ Public Class DefaultSettings
             ' A missing Preference key is created first, then reopened writable just below.
             If key Is Nothing Then
                 key = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\EzSupport\AZ\Preference")
+                key.Close()
+            Else
                 key.Close()
             End If
             key = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\EzSupport\AZ\Preference", True)
