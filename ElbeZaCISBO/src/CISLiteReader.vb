@@ -43,9 +43,8 @@ Public Class CISLiteReader
                 FileVerBO_.Load(docWord_)
             End If
         Catch ioo As System.IO.IOException
-            ' An IOException while opening is reported as the file being in use by another
-            ' user.
-            Throw New Exception(FileName & " is being used by other user.")
+            ' An IOException while opening is reported with its own message.
+            Throw New Exception(FileName & " could not be opened: " & ioo.Message, ioo)
         Catch ex As Exception
             Throw
         Finally
@@ -58,6 +57,7 @@ Public Class CISLiteReader
             If blnQuitWord_ Then
                 appWord_.Quit(False)
                 appWord_ = Nothing
+                blnQuitWord_ = False
             End If
         End Try
     End Sub
