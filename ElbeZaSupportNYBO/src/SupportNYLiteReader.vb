@@ -52,9 +52,9 @@ Public Class SupportNYLiteReader
             End If
 
         Catch fex As IO.IOException
-            ' A file lock surfaces as an IOException and is reported as in use by another
-            ' user.
-            Throw New System.Exception(FileName & " is being used by other user.")
+            ' An IOException (a lock, a missing file or folder, a read error) is reported with
+            ' its own message and kept as the inner exception.
+            Throw New System.Exception(FileName & " could not be opened: " & fex.Message, fex)
         Catch ex As Exception
             Throw
         Finally
