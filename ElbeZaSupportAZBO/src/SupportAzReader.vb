@@ -71,8 +71,8 @@ Public Class SupportAzReader
                 FileVerBO_.LoadFile(FileName.Trim)
             End If
         Catch ioEx As IO.IOException
-            ' Any IO error, including a missing file, is reported as the file being in use.
-            Throw New Exception(FileName & " is being used by other user.")
+            ' Any IO error, including a missing file, is reported with its own message.
+            Throw New Exception(FileName & " could not be opened: " & ioEx.Message, ioEx)
         Catch ex As Exception
             Throw
         Finally
