@@ -115,8 +115,8 @@ Public Class DataKeeper
             End If
         Catch ex1 As System.IO.IOException
             ' Any IOException raised while opening, loading or detecting the version is reported
-            ' with this message.
-            Throw New Exception(FileName & " is being used by other user.")
+            ' with its own message.
+            Throw New Exception(FileName & " could not be opened: " & ex1.Message, ex1)
         Catch ex As Exception
             Throw
         Finally
