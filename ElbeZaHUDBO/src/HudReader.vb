@@ -134,8 +134,8 @@ Public Class HudRefReader
         Catch ioEx As IO.IOException
             ' IOException must be caught before Exception, or the general handler would take
             ' it. FileNotFoundException and DirectoryNotFoundException also derive from
-            ' IOException, so a missing file gets this same message.
-            Throw New Exception(FileName + " is being used by other user.")
+            ' IOException, so a missing file gets its own message here too.
+            Throw New Exception(FileName + " could not be opened: " + ioEx.Message, ioEx)
         Catch ex As Exception
             ' Messages thrown above, such as the version and type errors, arrive here and gain
             ' the "Error Reading File." prefix. The original exception is not kept as
