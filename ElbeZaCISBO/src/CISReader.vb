@@ -157,9 +157,8 @@ Public Class CISReader
 
             End If
         Catch ex As System.IO.IOException
-            ' Any IOException, including one from secureRead, is reported as the file being in
-            ' use.
-            Throw New Exception(FileName & " is being used by other user.")
+            ' Any IOException, including one from secureRead, is reported with its own message.
+            Throw New Exception(FileName & " could not be opened: " & ex.Message, ex)
 
         Catch ex As Exception
             Throw
@@ -249,7 +248,7 @@ Public Class CISReader
             End If
 
         Catch ex As System.IO.IOException
-            Throw New Exception(FileName & " is being used by other user.")
+            Throw New Exception(FileName & " could not be opened: " & ex.Message, ex)
 
         Catch ex As Exception
             ' Every failure other than an IOException, including a missing or unconvertible
