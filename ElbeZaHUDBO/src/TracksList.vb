@@ -64,9 +64,7 @@ Public Class TracksList
 #Region " IBindingList casted item needs these methods "
 
     Protected Overridable Sub OnListChanged(ByVal ev As System.ComponentModel.ListChangedEventArgs)
-        If Not (onListChanged1 Is Nothing) Then
-            onListChanged1(Me, ev)
-        End If
+        RaiseEvent ListChanged(Me, ev)
     End Sub
 
     ''' <summary>
@@ -117,7 +115,7 @@ Public Class TracksList
             oldBo.ParentList = Nothing
             newBo.ParentList = Me
             OnListChanged(New _
-            ListChangedEventArgs(ListChangedType.ItemAdded, index))
+            ListChangedEventArgs(ListChangedType.ItemChanged, index))
         End If
     End Sub
 #End Region
