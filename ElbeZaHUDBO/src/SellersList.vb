@@ -53,9 +53,7 @@ Public Class SellersList
     End Sub
 
     Protected Overridable Sub OnListChanged(ByVal ev As ComponentModel.ListChangedEventArgs)
-        If Not (onListChanged1 Is Nothing) Then
-            onListChanged1(Me, ev)
-        End If
+        RaiseEvent ListChanged(Me, ev)
     End Sub
     Protected Overrides Sub OnClear()
         For Each SellerBO As Seller In MyBase.List
@@ -86,7 +84,7 @@ Public Class SellersList
             Dim newSeller As Seller = CType(newValue, Seller)
             oldSeller.ParentList = Nothing
             newSeller.ParentList = Me
-            OnListChanged(New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.ItemAdded, index))
+            OnListChanged(New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.ItemChanged, index))
         End If
     End Sub
 
