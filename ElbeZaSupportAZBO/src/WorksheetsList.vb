@@ -99,8 +99,7 @@ Public Class WorksheetsList
             Dim newWorksheet As Worksheet = CType(newValue, Worksheet)
             oldWorksheet.ParentList = Nothing
             newWorksheet.ParentList = Me
-            ' Bound views get ItemAdded at the replaced index, not ItemChanged.
-            OnListChanged(New System.ComponentModel.ListChangedEventArgs(System.ComponentModel.ListChangedType.ItemAdded, index))
+            OnListChanged(New System.ComponentModel.ListChangedEventArgs(System.ComponentModel.ListChangedType.ItemChanged, index))
         End If
     End Sub
 #End Region
