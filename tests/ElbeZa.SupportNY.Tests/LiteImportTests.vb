@@ -43,6 +43,15 @@ Public Class LiteImportTests
     End Sub
 
     <Fact>
+    Public Sub AmountWithCents_ImportsItsDollars()
+        Dim FileName As String = FilledForm(New Dictionary(Of String, String) From {{"Exp_Home_Rent_Amt", "$1,200.50"}})
+        Dim Manager As CaseManager = ImportingCase()
+        Manager.LoadSupportNYLite(FileName)
+        Assert.Equal(1200, CInt(Manager.FinancesExpense.HousingExp.Rent.Amount.Amount))
+        File.Delete(FileName)
+    End Sub
+
+    <Fact>
     Public Sub FormWithoutVersionField_GivesTheVersionMessageAndABlankCase()
         Dim FileName As String = FilledForm(New Dictionary(Of String, String) From {{"CI_YP_FName", "John"}}, False)
         Dim Manager As CaseManager = ImportingCase()
