@@ -66,6 +66,14 @@ Public Class CaseFileTests
     End Sub
 
     <Fact>
+    Public Sub ChildTurningEighteenLaterThatYear_PrintsAsAMinor()
+        Dim Manager As CaseManager = NewCase()
+        Manager.GeneralInfoBO.PreparedDate = "3/1/2011"
+        Manager.ChildrenBO.AddNew(ChildParty.ThisParty)("DOB") = #10/1/1993#
+        Assert.Equal("1", Manager.PrintBO.GetFieldData("CaseChildren..MinorChildCnt"))
+    End Sub
+
+    <Fact>
     Public Sub OpeningAFileThatIsNoCase_FailsAndLeavesABlankCase()
         Dim FileName As String = TempFile(".cis")
         File.WriteAllText(FileName, "not a case")
