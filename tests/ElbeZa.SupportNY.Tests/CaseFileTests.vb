@@ -66,6 +66,22 @@ Public Class CaseFileTests
     End Sub
 
     <Fact>
+    Public Sub SaveAndOpen_KeepsTheLeadingZeroOfAChildsSSN()
+        Dim FileName As String = TempFile(".cis")
+        Dim Saved As CaseManager = NewCase()
+        Dim Child As DataRow = Saved.ChildrenBO.AddNew(ChildParty.ThisParty)
+        Child("FName") = "Kim"
+        Child("SSN") = "012-34-5678"
+        Saved.SaveFile(FileName)
+        Saved.CreateNew()
+        Dim Opened As CaseManager = NewCase()
+        Opened.LoadFile(FileName)
+        Assert.Equal("012-34-5678", Opened.ChildrenBO.GetDataView(ChildParty.ThisParty)(0)("SSN"))
+        Opened.CreateNew()
+        File.Delete(FileName)
+    End Sub
+
+    <Fact>
     Public Sub ChildTurningEighteenLaterThatYear_PrintsAsAMinor()
         Dim Manager As CaseManager = NewCase()
         Manager.GeneralInfoBO.PreparedDate = "3/1/2011"
