@@ -1904,6 +1904,7 @@ Public Class Print
     Friend Function GetFormattedZip(ByVal strZip As String)
         Dim FZip As String = strZip
         Dim ZipLength As Integer = 5
+        strZip = strZip.Trim
         ' A zip longer than five characters after trimming gets a dash after the fifth
         ' character. Example: "123456789" becomes "12345-6789". Five characters or fewer are
         ' returned trimmed and unchanged.
