@@ -1751,11 +1751,7 @@ Public MustInherit Class BaseEzSuppAZFile
             .Notes = CourtNode.Attributes.GetNamedItem("Notes").Value
             Dim JudgeNode As XmlNode
             JudgeNode = CourtNode.SelectSingleNode("JudgeInfo")
-            ' If JudgeInfo is absent, the method returns before ClerkInfo is read. A clerk
-            ' stored without a judge is therefore never loaded. County and Notes above are
-            ' already set by then.
-            If JudgeNode Is Nothing Then Exit Sub
-            LoadOtherPartyInfo(.JudgeInfoBO, JudgeNode)
+            If JudgeNode IsNot Nothing Then LoadOtherPartyInfo(.JudgeInfoBO, JudgeNode)
 
             Dim clerkNode As XmlNode
             clerkNode = CourtNode.SelectSingleNode("ClerkInfo")
