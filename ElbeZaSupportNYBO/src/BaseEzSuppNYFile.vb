@@ -361,10 +361,7 @@ Public MustInherit Class BaseEzSuppNYFile
             .County = CourtInfoNode.Attributes.GetNamedItem("County").Value
             '
             JudgeNode = CourtInfoNode.SelectSingleNode("JudgeInfo")
-            If JudgeNode Is Nothing Then Exit Sub
-            ' When JudgeInfo is absent the method returns here, so ClerkInfo is read only when
-            ' JudgeInfo is present.
-            LoadOtherPartyInfo(.JudgeInfoBO, JudgeNode)
+            If JudgeNode IsNot Nothing Then LoadOtherPartyInfo(.JudgeInfoBO, JudgeNode)
             '
             ClerkNode = CourtInfoNode.SelectSingleNode("ClerkInfo")
             If ClerkNode Is Nothing Then Exit Sub
