@@ -173,6 +173,17 @@ Public Class CaseTests
         Assert.Equal("", cm.LoadedFileName)
     End Sub
 
+    ''' <summary>A defendant amount typed on an asset row of the distribution grid counts in the effectuated totals at once.</summary>
+    <Fact>
+    Public Sub DefendantAmountTypedOnAnAssetRowReachesTheTotals()
+        Dim cm As CaseManager = NewCase()
+        Dim asset As DataRow = cm.PartE.Assets.AddNew(AssetGroup.BankAccounts)
+        asset("CurrentValue") = 10000
+        cm.PartE.Assets.UpdateDisturabtion(CType(asset("AssetLiabilityID"), Guid))
+        asset("DistribAmt_D") = 70
+        Assert.Equal(7000L, cm.PartE.NetEffectuationgDistributionAmttoDefendant)
+    End Sub
+
     <Fact>
     Public Sub SoleWorksheetGivesASupportAmount()
         Dim cm As CaseManager = NewCase()
