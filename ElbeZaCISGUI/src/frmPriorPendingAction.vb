@@ -176,7 +176,7 @@ Public Class frmPriorPendingAction
     End Function
 
     ''' <summary>
-    ''' Returns False only when the user picks Cancel. An unchanged detail returns True.
+    ''' Returns False when the user picks Cancel or the save fails. An unchanged detail returns True.
     ''' </summary>
     Private Function goAhead()
         If PriorPendingActionDetailBO_.IsDataChanged Then
@@ -200,6 +200,7 @@ Public Class frmPriorPendingAction
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                Return False
             Finally
 
             End Try
