@@ -299,11 +299,11 @@ Namespace Controls
         End Sub
 
         Private Sub grdAsset__AfterRowCollapsed(sender As Object, e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles grdAsset_.AfterRowCollapsed
-            grdAsset_.ActiveRow.Tag = grdAsset_.ActiveRow.Expanded
+            e.Row.Tag = e.Row.Expanded
         End Sub
 
         Private Sub grdAsset__AfterRowExpanded(sender As Object, e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles grdAsset_.AfterRowExpanded
-            grdAsset_.ActiveRow.Tag = grdAsset_.ActiveRow.Expanded
+            e.Row.Tag = e.Row.Expanded
         End Sub
 
         Private Sub grdAsset__ClickCellButton(sender As Object, e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grdAsset_.ClickCellButton
