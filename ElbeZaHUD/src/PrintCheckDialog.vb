@@ -82,6 +82,7 @@ Public Class PrintCheckDialog
             strChkPrnType = PrintCheckType.CCC.ToString
         Else
             strChkPrnType = rk_app.GetValue("CheckType", PrintCheckType.CSS.ToString)
+            rk_app.Close()
         End If
 
         ' A stored value matching neither layout checks no option, so mChkType keeps its initial
