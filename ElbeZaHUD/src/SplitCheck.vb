@@ -47,7 +47,7 @@ Public Class SplitCheck
         CopyRowDataToNewRow()
 
         ' Initialize check amount info
-        lblOrgAmt.Text = Format(Math.Abs(CDbl(OriginalRow("amount").ToString)), "#,##0.00;(#,##0.00)")
+        lblOrgAmt.Text = Format(If(OriginalRow Is Nothing, 0.0, Math.Abs(CDbl(OriginalRow("amount").ToString))), "#,##0.00;(#,##0.00)")
         ' The single copied row holds the full amount, so the total starts equal to the original
         ' and the difference starts at zero.
         lblTotChkAmt.Text = lblOrgAmt.Text
