@@ -364,7 +364,8 @@ Public Class TransDetail
                 btnPayee.Visible = False
                 Throw New Exception("Easy HUD Database Not Found.")
             End If
-            With New PayeeSelector()
+            Using Selector As New PayeeSelector()
+            With Selector
                 .ShowDialog()
                 If .PayeeSelected Then
                     Dim Payee As PayeeSelector.PayeeDetail = .GetSelectedPayeeDetail
@@ -376,6 +377,7 @@ Public Class TransDetail
                     txtZip.Text = Payee.Zip
                 End If
             End With
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
