@@ -81,6 +81,7 @@ Public Class frmPreview
             ' Removing a control from Controls does not dispose it, so the old preview is released
             ' here.
             ctrlPreview_.Dispose()
+            bbTop_.Visible = False
         End If
 
         ctrlPreview_ = New ucPreview(PurchaseBO_, PaperType, LoadType_)
@@ -170,8 +171,9 @@ Public Class frmPreview
                 ' The email dialog opens only if the PDF is actually on disk.
                 If IO.File.Exists(strFileName) Then
 
-                    Dim email As New ElbeZa.HUD.Email.Email(strFileName)
-                    email.ShowDialog()
+                    Using email As New ElbeZa.HUD.Email.Email(strFileName)
+                        email.ShowDialog()
+                    End Using
 
                 End If
 
