@@ -91,13 +91,12 @@ Public Class frmTemplateTextControl
 
          TXControl_.TxControl.Save(FileName, StreamType.AdobePDF, svSet)
 
-         'Reset Fields background to LightGray
-         Main.SetFieldsBackColor(TXControl_.TxControl, Color.LightGray)
-
       Catch ex As Exception
          ' Rethrowing keeps the original stack, and the Finally block still restores the cursor.
          Throw
       Finally
+         'Reset Fields background to LightGray
+         Main.SetFieldsBackColor(TXControl_.TxControl, Color.LightGray)
          Me.Cursor = System.Windows.Forms.Cursors.Default
       End Try
    End Sub
@@ -182,6 +181,7 @@ Public Class frmTemplateTextControl
 
          ' The hidden control is taken off the form whether the save succeeds or fails.
          If Me.Controls.Contains(txTextHiddenControl_) Then Me.Controls.Remove(txTextHiddenControl_)
+         If txTextHiddenControl_ IsNot Nothing Then txTextHiddenControl_.Dispose()
 
       End Try
    End Sub
@@ -268,8 +268,9 @@ Public Class frmTemplateTextControl
 
                ' The mail window opens only if the PDF is actually on disk.
                If System.IO.File.Exists(file) Then
-                  Dim objEmail As New ElbeZa.HUD.Email.Email(file)
-                  objEmail.ShowDialog()
+                  Using objEmail As New ElbeZa.HUD.Email.Email(file)
+                     objEmail.ShowDialog()
+                  End Using
                End If
 
             End If
