@@ -1686,6 +1686,9 @@ Partial Public Class ucPreview
             If Me.Controls.Contains(txTextRTFControl_) Then
                 Me.Controls.Remove(txTextRTFControl_)
             End If
+            If txTextRTFControl_ IsNot Nothing Then
+                txTextRTFControl_.Dispose()
+            End If
         End Try
     End Sub
 
@@ -1725,9 +1728,11 @@ Partial Public Class ucPreview
             End If
 
             g.RotateTransform(lw)
-            g.DrawString("DEMO", _
-                New Font("Arial", 175, FontStyle.Bold), _
-                Brushes.Black, 0, 0)
+            Using demoFont As New Font("Arial", 175, FontStyle.Bold)
+                g.DrawString("DEMO", _
+                    demoFont, _
+                    Brushes.Black, 0, 0)
+            End Using
         ElseIf Me.PurchaseBO_.GroupB.StatusID <> Constants.StatusType.Official Then
             Dim strWaterMark As String
             strWaterMark = Me.GetWaterMarkText(CType(Me.PurchaseBO_.GroupB.StatusID, Constants.StatusType))
@@ -1742,9 +1747,12 @@ Partial Public Class ucPreview
             End If
 
             g.RotateTransform(lw)
-            g.DrawString(strWaterMark, _
-                New Font("Arial", 100, FontStyle.Bold), _
-                New SolidBrush(Color.FromArgb(20, Color.Black)), 0, 0)
+            Using markFont As New Font("Arial", 100, FontStyle.Bold), _
+                markBrush As New SolidBrush(Color.FromArgb(20, Color.Black))
+                g.DrawString(strWaterMark, _
+                    markFont, _
+                    markBrush, 0, 0)
+            End Using
         End If
 
 
