@@ -739,17 +739,17 @@ Public Class ucTextControl
                 Case "Caselog.Borro2"
                     fld.Text = ""
                     If Not CaseLogRow Is Nothing Then
-                        fld.Text = CaseLogRow("BuyerName2")
+                        fld.Text = CaseLogRow("BuyerName2").ToString
                     End If
                 Case "Caselog.Seller1"
                     fld.Text = ""
                     If Not CaseLogRow Is Nothing Then
-                        fld.Text = CaseLogRow("SellerName1")
+                        fld.Text = CaseLogRow("SellerName1").ToString
                     End If
                 Case "Caselog.Seller2"
                     fld.Text = ""
                     If Not CaseLogRow Is Nothing Then
-                        fld.Text = CaseLogRow("SellerName2")
+                        fld.Text = CaseLogRow("SellerName2").ToString
                     End If
                 Case "Caselog.PropAddress"
                     fld.Text = ""
@@ -794,18 +794,18 @@ Public Class ucTextControl
         Next
     End Sub
     ''' <summary>
-    ''' Every PropAddress, PropCity, PropState and PropZip column is assigned to a String, so a
-    ''' DBNull in any of them throws.
+    ''' Every PropAddress, PropCity, PropState and PropZip column is converted with ToString, so a
+    ''' DBNull in any of them becomes an empty string.
     ''' </summary>
     Private Function GetPropertyAddress(ByVal CaseLogRow As DataRow) As String
 
         Dim strAddress1, strAddress2, strCity As String
         Dim result As String = ""
-        strAddress1 = CaseLogRow("PropAddress1")
-        strAddress2 = CaseLogRow("PropAddress2")
-        strCity = CaseLogRow("PropCity")
-        Dim strState As String = CaseLogRow("PropState")
-        Dim strZip As String = CaseLogRow("PropZip")
+        strAddress1 = CaseLogRow("PropAddress1").ToString
+        strAddress2 = CaseLogRow("PropAddress2").ToString
+        strCity = CaseLogRow("PropCity").ToString
+        Dim strState As String = CaseLogRow("PropState").ToString
+        Dim strZip As String = CaseLogRow("PropZip").ToString
         result = PurchaseBO_.PrintBO.getFullAddress(strAddress1, strAddress2, strCity, strState, strZip, Constants.AddressCombinedType.Address1_2City_State_Zip)
 
         Return result
@@ -843,7 +843,7 @@ Public Class ucTextControl
                             table.Cells.GetItem(RowNum, 5).Text = CType(myRow.Item(myColumn.ColumnName), Date).ToShortDateString
                         End If
                     Case "Notes"
-                        table.Cells.GetItem(RowNum, 6).Text = myRow.Item(myColumn.ColumnName)
+                        table.Cells.GetItem(RowNum, 6).Text = myRow.Item(myColumn.ColumnName).ToString
 
 
                 End Select
@@ -1638,8 +1638,9 @@ Public Class ucTextControl
         Catch ex As Exception
             Throw
         Finally
-            ' The helper control is removed whether the save succeeds or throws.
+            ' The helper control is removed and disposed whether the save succeeds or throws.
             If Me.Controls.Contains(txTextRTFControl_) Then Me.Controls.Remove(txTextRTFControl_)
+            If txTextRTFControl_ IsNot Nothing Then txTextRTFControl_.Dispose()
         End Try
     End Sub
 
