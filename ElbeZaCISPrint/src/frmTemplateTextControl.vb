@@ -178,8 +178,9 @@ Public Class frmTemplateTextControl
                 textCtrl_.SaveAsPDF(strFile)
                 ' The email window opens only if the PDF file exists after saving.
                 If IO.File.Exists(strFile) Then
-                    Dim Email As New ElbeZa.CIS.Email.Email(strFile, Manager_, ElbeZa.CIS.Email.Email.EmailDocType.None)
-                    Email.ShowDialog()
+                    Using Email As New ElbeZa.CIS.Email.Email(strFile, Manager_, ElbeZa.CIS.Email.Email.EmailDocType.None)
+                        Email.ShowDialog()
+                    End Using
                 End If
             End If
 
