@@ -103,6 +103,13 @@ Public Class ucTemplateTextControl
             ' On reload, the previous editor is taken off the control before a new one replaces
             ' it.
             If Me.Controls.Contains(txTextControl_) Then Me.Controls.Remove(txTextControl_)
+            If txTextControl_ IsNot Nothing Then
+                RemoveHandler txTextControl_.Changed, AddressOf txTextControl__Changed
+                RemoveHandler txTextControl_.TextFieldChanged, AddressOf txTextControl__TextFieldChanged
+                RemoveHandler txTextControl_.TextFieldEntered, AddressOf txTextControl__TextFieldEntered
+                RemoveHandler txTextControl_.TextFieldLeft, AddressOf txTextControl__TextFieldLeft
+                txTextControl_.Dispose()
+            End If
 
             txTextControl_ = New TXTextControl.TextControl
             AddHandler txTextControl_.Changed, AddressOf txTextControl__Changed
@@ -476,11 +483,11 @@ Public Class ucTemplateTextControl
 
             SetFieldsBackColor(txTextControl_, SystemColors.Window)
             txTextControl_.Save(FileName, StreamType.AdobePDF, SaveSett)
-            SetFieldsBackColor(txTextControl_, ElbeZa.TxTextField.TxCommon.FldShadeColor)
 
         Catch Ex As System.Exception
             Throw
         Finally
+            SetFieldsBackColor(txTextControl_, ElbeZa.TxTextField.TxCommon.FldShadeColor)
             Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
     End Sub
@@ -530,6 +537,7 @@ Public Class ucTemplateTextControl
             Throw
         Finally
             If Me.Controls.Contains(txTextRTFControl_) Then Me.Controls.Remove(txTextRTFControl_)
+            If txTextRTFControl_ IsNot Nothing Then txTextRTFControl_.Dispose()
         End Try
     End Sub
 
@@ -579,9 +587,9 @@ Public Class ucTemplateTextControl
     End Sub
 
     Friend Sub StartSpellCheck()
-        ' Spell-check wiring happens on the first call only. The dialog shares the as-you-type
+        ' Spell-check wiring happens whenever the current editor is not yet bound. The dialog shares the as-you-type
         ' user dictionary, and the coupler links the two.
-        If RapidSpellAsYouType1.TextControl Is Nothing Then
+        If RapidSpellAsYouType1.TextControl IsNot txTextControl_ Then
             With RapidSpellAsYouType1
                 .TextControl = txTextControl_
                 .UserDictionaryFile = GetUserDictionaryFileName()
