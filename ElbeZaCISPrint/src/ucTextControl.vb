@@ -608,8 +608,6 @@ Partial Public Class ucTextControl
 
             End With
 
-            rowAdded = True
-
         Next
 
     End Sub
