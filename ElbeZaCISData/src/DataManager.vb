@@ -23,10 +23,8 @@ Public Class DataManager
     ''' </remarks>
     Public Shared Function Instance() As DataManager
         If _this Is Nothing Then
-            ' _this is set before the engine starts, so a failed start is never retried; every
-            ' later call returns this same instance.
-            _this = New DataManager
-
+            ' _this is set only after the engine starts, so a failed start is retried on the
+            ' next call.
             Dim dbServer As IDataServer
             Dim dataProvider As IDataProvider = Nothing
 
@@ -38,10 +36,14 @@ Public Class DataManager
                         AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False)
 
             ' Only a zero result hands the engine over; on any other result the provider gets
-            ' no server, yet the instance is still returned.
+            ' no server and no instance is cached or returned.
             If result = 0 Then
                 ' Provide the DBMS engine the data provider
                 dataProvider.DbServer = dbServer
+                _this = New DataManager
+            Else
+                Throw New System.InvalidOperationException( _
+                    "The database engine failed to start (result " & result.ToString() & ").")
             End If
         End If
         Return _this
