@@ -90,7 +90,7 @@ Public Class ucCalcAmount
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim Dialog As frmCalcAmount
+        Dim Dialog As frmCalcAmount = Nothing
         Try
             Dialog = New frmCalcAmount(CalAmtBO_)
 
@@ -99,6 +99,10 @@ Public Class ucCalcAmount
             End With
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Dialog IsNot Nothing Then
+                Dialog.Dispose()
+            End If
         End Try
     End Sub
 
