@@ -143,6 +143,7 @@ Public Class PrintCheck
             CheckAdditionalInfo = _
                 keyCheckAddInfo.GetValue("CheckAddInfo", _
                            Constants.CheckAdditionalInfo.NamesAndAddresses)
+            keyCheckAddInfo.Close()
         End If
 
         Select Case CheckAdditionalInfo.ToString
