@@ -106,8 +106,9 @@ Public Class PrintReport
     Private Sub PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
 
         ' Run resets m_currentPageIndex before printing, so the first call draws page one.
-        Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
-        ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        Using pageImage As New Metafile(m_streams(m_currentPageIndex))
+            ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        End Using
 
         m_currentPageIndex += 1
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
@@ -126,9 +127,9 @@ Public Class PrintReport
         Dim printDoc As New PrintDocument()
         Dim ps As New PrinterSettings()
         ps.PrinterName = PrinterName
-        ' The tray is set through the default page settings, which apply to every page.
-        ps.DefaultPageSettings.PaperSource = docPaperSource
         printDoc.PrinterSettings = ps
+        ' The tray is set through the default page settings, which apply to every page.
+        printDoc.DefaultPageSettings.PaperSource = docPaperSource
         If (Not printDoc.PrinterSettings.IsValid) Then
             Dim msg As String = String.Format("Can't find printer ""{0}"".", PrinterName)
             Throw New Exception(msg)
