@@ -63,6 +63,8 @@ Public Class CaseLogGrid
     Dim WithEvents TasksBinderSource As BindingSource
     Dim CaseLogTaskListBO_ As CaseLogTaskList
     Dim SelectedCaseType As Constants.CaseType
+    'the case type and active filter set by SetGridFilter
+    Dim GridBaseFilter_ As String = Nothing
     Dim igroup As UltraGroupBox
 #Region "Form Load"
     Private Sub CaseLogGrid_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -441,8 +443,9 @@ Public Class CaseLogGrid
 
     'clear the filter 
     Private Sub ClearFilter(ByVal gridDataSource As BindingSource, ByVal grd As UltraGrid)
-        ' A Nothing filter removes the filter expression from the binding source.
-        Dim strFilter As String = Nothing
+        ' The case-type and Show filter set by SetGridFilter is kept, and a Nothing filter
+        ' removes the filter expression from the binding source.
+        Dim strFilter As String = GridBaseFilter_
         If gridDataSource Is Nothing = False Then
             gridDataSource.Filter = strFilter
             grd.DataSource = gridDataSource
@@ -479,6 +482,11 @@ Public Class CaseLogGrid
                 ' For other types the value is not quoted or spaced. For example, a numeric column
                 ' with ">=" and 5 gives "Col>=5".
                 strFilter = DataColumnName & OperatorStr & SearchVal
+            End If
+
+            ' The search is added to the case-type and Show filter set by SetGridFilter.
+            If GridBaseFilter_ Is Nothing = False Then
+                strFilter = "(" & GridBaseFilter_ & ") AND (" & strFilter & ")"
             End If
 
             'apply filter
@@ -566,6 +574,7 @@ Public Class CaseLogGrid
             End If
         End If
 
+        GridBaseFilter_ = strFilter
         MainBinderSource.Filter = strFilter
         grdMain_.DataSource = MainBinderSource
         ' The filter can change the current row, so the task grid is reloaded afterwards.
@@ -736,7 +745,11 @@ Public Class CaseLogGrid
                 With Me.ToolStripSrchCombo
                     ' Find runs only when a field, an operator and a value are all given.
                     If .SelectedIndex > -1 AndAlso ToolStripSrchText.Text.Trim.Length > 0 AndAlso ToolStripSrchOperatorCombo.Text.Trim.Length > 0 Then
-                        FilterRecord(MainBinderSource, grdMain_, CType(.SelectedItem("CaseSrchID"), String), ToolStripSrchOperatorCombo.Text, ToolStripSrchText.Text)
+                        Try
+                            FilterRecord(MainBinderSource, grdMain_, CType(.SelectedItem("CaseSrchID"), String), ToolStripSrchOperatorCombo.Text, ToolStripSrchText.Text)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     End If
                 End With
 
@@ -792,6 +805,7 @@ Public Class CaseLogGrid
             Cursor.Current = Cursors.WaitCursor
             Dim _frmPrintPreview As New Print.frmTextControl(dt, Type)
             _frmPrintPreview.ShowDialog()
+            _frmPrintPreview.Dispose()
         Catch ex As Exception
             Throw
         Finally
