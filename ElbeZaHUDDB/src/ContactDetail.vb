@@ -288,6 +288,7 @@ Partial Class ContactDetail
             ' clears an earlier True; the category combo is not reloaded here.
             mbContactCategoryNeedRefresh = .CallerNeedRefresh
         End With
+        ECat.Dispose()
     End Sub
 
 End Class
