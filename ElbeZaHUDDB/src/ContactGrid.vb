@@ -230,8 +230,9 @@ Public Class ContactGrid
             ' No label form opens when there are no address rows.
             If dtAddressLabel.Rows.Count > 0 Then
                 Dim ucLabelForm As HUD.Print.IucTxControl = New HUD.Print.ucLabel(dtAddressLabel)
-                Dim frm As New HUD.Print.frmTemplateTextControl(ucLabelForm)
-                frm.ShowDialog()
+                Using frm As New HUD.Print.frmTemplateTextControl(ucLabelForm)
+                    frm.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             ' The cursor is reset before the message so it does not stay busy.
