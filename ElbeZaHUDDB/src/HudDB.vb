@@ -36,6 +36,9 @@ Public Class HudDB
         ' throws and AfterSelect reports it in a message box.
         Dim SelectedHudNode As HudNavNode = CurrentNode
 
+        Dim PreviousControls(spMain.Panel2.Controls.Count - 1) As Control
+        spMain.Panel2.Controls.CopyTo(PreviousControls, 0)
+
         Select Case SelectedHudNode.NodeGroupType
 
             Case Main.GroupType.CaseLog
@@ -60,6 +63,11 @@ Public Class HudDB
                 End If
 
         End Select
+
+        ' Notices taken out of the panel are released; the grids are kept for reuse.
+        For Each PreviousControl As Control In PreviousControls
+            If TypeOf PreviousControl Is Label AndAlso Not spMain.Panel2.Controls.Contains(PreviousControl) Then PreviousControl.Dispose()
+        Next
 
         ' Set only after loading, because each Load*Control method compares the new node's group
         ' with this previous node to decide whether to swap the panel contents.
@@ -89,7 +97,7 @@ Public Class HudDB
             spMain.Panel2.Controls.Add(CaseLogGrid_)
         Else
             ' Within the same group the grid already shown is kept and only its filter changes.
-            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) Then
+            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) OrElse Not spMain.Panel2.Controls.Contains(CaseLogGrid_) Then
                 spMain.Panel2.Controls.Clear()
                 spMain.Panel2.Controls.Add(CaseLogGrid_)
             End If
@@ -117,7 +125,7 @@ Public Class HudDB
             spMain.Panel2.Controls.Clear()
             spMain.Panel2.Controls.Add(ContactGrid_)
         Else
-            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) Then
+            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) OrElse Not spMain.Panel2.Controls.Contains(ContactGrid_) Then
                 spMain.Panel2.Controls.Clear()
                 spMain.Panel2.Controls.Add(ContactGrid_)
             End If
@@ -139,7 +147,7 @@ Public Class HudDB
             spMain.Panel2.Controls.Add(MasterTaskListGrid_)
 
         Else
-            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) Then
+            If (CType(LastSelectedNode, HudNavNode).NodeGroupType <> SelectedHUDNode.NodeGroupType) OrElse Not spMain.Panel2.Controls.Contains(MasterTaskListGrid_) Then
                 spMain.Panel2.Controls.Clear()
                 spMain.Panel2.Controls.Add(MasterTaskListGrid_)
             End If
@@ -192,6 +200,8 @@ Public Class HudDB
             ' The case log and contact grids are dropped so the next selection builds fresh ones.
             ' MasterTaskListGrid_ is not reset, so it survives a refresh and SaveData still
             ' reaches it.
+            If CaseLogGrid_ IsNot Nothing Then Me.BeginInvoke(New MethodInvoker(AddressOf CaseLogGrid_.Dispose))
+            If ContactGrid_ IsNot Nothing Then Me.BeginInvoke(New MethodInvoker(AddressOf ContactGrid_.Dispose))
             CaseLogGrid_ = Nothing
             ContactGrid_ = Nothing
 
@@ -223,6 +233,8 @@ Public Class HudDB
             AddTaskListChild(tvMain, Main.GroupType.PurchaseTaskList, Constants.CaseType.HUD, "Purchase Task List")
             AddTaskListChild(tvMain, Main.GroupType.RefinanceTaskList, Constants.CaseType.REF, "Refinance Task List")
 
+            ' A node from before the rebuild is matched to its counterpart in the new tree.
+            If DefaultSelectNode IsNot Nothing Then DefaultSelectNode = FindHudNode(.Nodes, CType(DefaultSelectNode, HudNavNode))
             If DefaultSelectNode Is Nothing Then DefaultSelectNode = caseLog
 
             .HideSelection = False
@@ -272,6 +284,16 @@ Public Class HudDB
         tvMain.Nodes.Add(child)
 
     End Sub
+
+    Private Function FindHudNode(ByVal Nodes As TreeNodeCollection, ByVal Target As HudNavNode) As TreeNode
+        For Each Node As TreeNode In Nodes
+            Dim HudNode As HudNavNode = CType(Node, HudNavNode)
+            If HudNode.NodeGroupType = Target.NodeGroupType AndAlso HudNode.NodeFilter = Target.NodeFilter Then Return Node
+            Dim Found As TreeNode = FindHudNode(Node.Nodes, Target)
+            If Found IsNot Nothing Then Return Found
+        Next
+        Return Nothing
+    End Function
 
     Private Sub ContactGrid__TreeNeedRefresh() Handles ContactGrid_.TreeNeedRefresh
         ' Rebuilds the tree and passes the last selection as the node to select.
