@@ -124,23 +124,27 @@ Public Class Security
         Dim DESalg As DESCryptoServiceProvider
         Dim fin As New FileStream(InputFilename, FileMode.Open, FileAccess.Read)
         Dim Output As Byte()
-        Dim fout As New FileStream(OutputFilename, FileMode.Create, FileAccess.Write)
+        Dim fout As FileStream = Nothing
+        Try
+            fout = New FileStream(OutputFilename, FileMode.Create, FileAccess.Write)
 
-        ' Create the objects used to perform encryption
-        DESalg = New DESCryptoServiceProvider()
-        DESalg.Key = Encoding.ASCII.GetBytes(KeyValue)
-        DESalg.IV = Encoding.ASCII.GetBytes(KeyValue)
-        Dim desencrypt As ICryptoTransform = DESalg.CreateEncryptor()
-        ' CryptoStream to process the encryption
-        Dim cryptostream As New CryptoStream(fout, desencrypt, CryptoStreamMode.Write)
+            ' Create the objects used to perform encryption
+            DESalg = New DESCryptoServiceProvider()
+            DESalg.Key = Encoding.ASCII.GetBytes(KeyValue)
+            DESalg.IV = Encoding.ASCII.GetBytes(KeyValue)
+            Dim desencrypt As ICryptoTransform = DESalg.CreateEncryptor()
+            ' CryptoStream to process the encryption
+            Dim cryptostream As New CryptoStream(fout, desencrypt, CryptoStreamMode.Write)
 
-        ReDim Output(CInt(fin.Length) - 1)
-        fin.Read(Output, 0, Output.Length)
-        cryptostream.Write(Output, 0, Output.Length)
-        ' Flush the buffer and close the streams
-        cryptostream.Close()
-        fin.Close()
-        fout.Close()
+            ReDim Output(CInt(fin.Length) - 1)
+            fin.Read(Output, 0, Output.Length)
+            cryptostream.Write(Output, 0, Output.Length)
+            ' Flush the buffer and close the streams
+            cryptostream.Close()
+        Finally
+            fin.Close()
+            If fout IsNot Nothing Then fout.Close()
+        End Try
     End Sub
 
     ' DES file decryption
@@ -152,16 +156,18 @@ Public Class Security
 
         ' Create the crypto stream
         Dim fin As New FileStream(InputFilename, FileMode.Open, FileAccess.Read)
-        Dim desdencrypt As ICryptoTransform = DESalg.CreateDecryptor()
-        Dim cryptostreamDecr As New CryptoStream(fin, desdencrypt, CryptoStreamMode.Read)
-        ' Create ther writer for the file content 
-        Dim fdecrypt As New StreamWriter(OutputFilename)
-        fdecrypt.Write(New StreamReader(cryptostreamDecr).ReadToEnd())
-        ' flush and close the stream
-        fdecrypt.Flush()
-        fdecrypt.Close()
-        cryptostreamDecr.Close()
-        fin.Close()
+        Try
+            Dim desdencrypt As ICryptoTransform = DESalg.CreateDecryptor()
+            Dim cryptostreamDecr As New CryptoStream(fin, desdencrypt, CryptoStreamMode.Read)
+            ' Read the decrypted bytes, then write the file content
+            Dim plain As New MemoryStream()
+            cryptostreamDecr.CopyTo(plain)
+            File.WriteAllBytes(OutputFilename, plain.ToArray())
+            ' close the stream
+            cryptostreamDecr.Close()
+        Finally
+            fin.Close()
+        End Try
     End Sub
 
     ' TRIPLE DES
