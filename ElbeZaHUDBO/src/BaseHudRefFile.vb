@@ -1344,6 +1344,11 @@ Public MustInherit Class BaseHudRefFile
                     Reference = .GetNamedItem("Reference").Value.ToString
                     LineNum = .GetNamedItem("LineNum").Value.ToString()
 
+                    GFEAmount = 0
+                    POCAmount = 0
+                    HUDAmount = 0
+                    SortID = 0
+
                     ' The length check keeps empty text away from CDbl, which throws
                     ' InvalidCastException on it.
                     If .GetNamedItem("GFEAmount").Value.ToString.Trim.Length > 0 Then
@@ -1414,6 +1419,8 @@ Public MustInherit Class BaseHudRefFile
                     GFEToleranceType = CType(CInt(.GetNamedItem("ToleranceID").Value), grpGFE.ToleranceType)
                     Description = .GetNamedItem("Description").Value.ToString
                     LineNum = .GetNamedItem("LineNum").Value.ToString()
+                    GFEAmount = 0
+                    HUDAmount = 0
 
                     If .GetNamedItem("GFEAmount").Value.ToString.Trim.Length > 0 Then
                         GFEAmount = CDbl(.GetNamedItem("GFEAmount").Value)
@@ -1545,6 +1552,7 @@ Public MustInherit Class BaseHudRefFile
                 ' previous row's party.
                 PayPartyID = SetOffs.PartyID.None
                 ResponsiblePartyID = SetOffs.PartyID.None
+                Amount = 0
                 ItemNode = SetOffsNode.ChildNodes(CInt(j))
                 Dim xmlAttribColl As XmlAttributeCollection = ItemNode.Attributes
                 With xmlAttribColl
@@ -1599,6 +1607,7 @@ Public MustInherit Class BaseHudRefFile
             For g = 0 To ItemCount - 1
 
                 ItemNode = MiscItemsNode.ChildNodes(CInt(g))
+                Amount = 0
                 Dim xmlAttribColl As XmlAttributeCollection = ItemNode.Attributes
                 With xmlAttribColl
 
@@ -2725,6 +2734,7 @@ Public MustInherit Class BaseHudRefFile
             For n = 0 To ItemCount - 1
 
                 ItemNode = LenderItemsNode.ChildNodes(CInt(n))
+                Amount = 0
                 Dim xmlAttribColl As XmlAttributeCollection = ItemNode.Attributes
                 With xmlAttribColl
                     LineID = .GetNamedItem("LineID").Value.ToString()
