@@ -62,7 +62,7 @@ Public Class CaseLogTaskList
     ''' </summary>
     Public Sub ClearTasks(ByVal CaseLogID As Guid)
 
-        For Each dr As DataRow In DataTable.Rows
+        For Each dr As DataRow In DataTable.Select()
             If CType(dr.Item("CaseLogID"), Guid) = CaseLogID Then
                 dr.Delete()
             End If
