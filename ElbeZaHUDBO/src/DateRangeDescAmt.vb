@@ -178,7 +178,7 @@ Public Class DateRangeDescAmt
     ''' Declared Overloads, not Overrides, so a call through a DescAmt reference runs the base
     ''' version and writes no dates.
     ''' </summary>
-    Public Overloads Sub SaveCompAttributes(Optional ByVal AmtDesc As String = "amount", Optional ByVal DescDesc As String = "description", Optional ByVal FromDtDesc As String = "amount", Optional ByVal ToDtDesc As String = "description")
+    Public Overloads Sub SaveCompAttributes(Optional ByVal AmtDesc As String = "amount", Optional ByVal DescDesc As String = "description", Optional ByVal FromDtDesc As String = "from", Optional ByVal ToDtDesc As String = "to")
         Dim writer As XmlTextWriter
         writer = ParentBO_.Manager.TextWriter
 
