@@ -335,6 +335,8 @@ Public Class DefaultFirm
                 ' Creating the registry key.
                 moRegKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference\Firm")
                 moRegKey.Close()
+            Else
+                moRegKey.Close()
             End If
 
             ' Setting registry values.
@@ -426,6 +428,10 @@ Public Class DefaultFirm
             Catch ex As Exception
                 CombineMessage(lsMessage, ex.Message)
             End Try
+
+            If lsMessage <> "" Then
+                Throw New Exception(lsMessage)
+            End If
 
         Catch ex As Exception
             Throw
