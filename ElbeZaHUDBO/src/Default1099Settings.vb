@@ -430,7 +430,7 @@ Public Class Default1099Settings
 #Region "FedIDType"
             Try
                 Dim nValue As Integer = FedIDType_
-                regKey.SetValue(FilerKey.FedIDType.ToString, nValue, Microsoft.Win32.RegistryValueKind.String)
+                regKey.SetValue(FilerKey.FedIDType.ToString, CStr(nValue), Microsoft.Win32.RegistryValueKind.String)
             Catch ex As Exception
                 Msg &= "Error Saving FED ID Type." & vbCrLf
             End Try
@@ -477,6 +477,7 @@ Public Class Default1099Settings
 #End Region '/Email
 
 
+            If Msg.Length > 0 Then Throw New Exception(Msg)
             DataChanged = False
         Catch ex As Exception
             Throw
@@ -517,6 +518,7 @@ Public Class Default1099Settings
                 Msg &= "Error Saving Email." & vbCrLf
             End Try
 #End Region '/RememberMe
+            If Msg.Length > 0 Then Throw New Exception(Msg)
 
 
         Catch ex As Exception
