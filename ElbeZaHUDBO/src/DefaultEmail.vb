@@ -22,7 +22,7 @@ Public Class DefaultEmail
     End Sub
     Private WriteOnly Property MarkDirty() As Boolean
         Set(ByVal Value As Boolean)
-            ParentBO_.MarkDirty = Value
+            If Not LoadingData Then ParentBO_.MarkDirty = Value
         End Set
     End Property
     Private Property LoadingData() As Boolean
@@ -229,15 +229,15 @@ Public Class DefaultEmail
                 Common.CombineMessage(msg, ex.Message)
             End Try
             Try
-                keyInfo.SetValue("Port", Port, RegistryValueKind.String)
+                keyInfo.SetValue("Port", CStr(Port), RegistryValueKind.String)
             Catch ex As Exception
                 Common.CombineMessage(msg, ex.Message)
             End Try
             Try
                 If Authenticate = True Then
-                    keyInfo.SetValue("Authenticate", 1, RegistryValueKind.String)
+                    keyInfo.SetValue("Authenticate", "1", RegistryValueKind.String)
                 Else
-                    keyInfo.SetValue("Authenticate", 0, RegistryValueKind.String)
+                    keyInfo.SetValue("Authenticate", "0", RegistryValueKind.String)
                 End If
             Catch ex As Exception
                 Common.CombineMessage(msg, ex.Message)
@@ -256,6 +256,7 @@ Public Class DefaultEmail
             Catch ex As Exception
                 Common.CombineMessage(msg, ex.Message)
             End Try
+            If msg.Length > 0 Then Throw New Exception(msg)
 
         Catch ex As Exception
             Throw
