@@ -307,6 +307,7 @@ Public Class DefaultSettings
             Try
                 RegValue = DefaultPrefRegKey.GetValue("DefaultDbLocation")
                 If RegValue Is Nothing Then
+                    DbLoc_ = DefaultHudFilesFolder_
                     SaveDbLocation(DefaultPrefRegKey, DefaultHudFilesFolder_)
                 Else
                     DbLoc_ = RegValue.ToString
@@ -334,7 +335,8 @@ Public Class DefaultSettings
             Try
                 RegValue = DefaultPrefRegKey.GetValue("901ToDate")
                 If RegValue Is Nothing Then
-                    DefaultPrefRegKey.SetValue("901ToDate", GetProration901DefaultValue, RegistryValueKind.String)
+                    Pro901_ = GetProration901DefaultValue()
+                    DefaultPrefRegKey.SetValue("901ToDate", Pro901_, RegistryValueKind.String)
                 Else
                     Pro901_ = RegValue.ToString
                 End If
@@ -343,6 +345,7 @@ Public Class DefaultSettings
             Try
                 RegValue = DefaultPrefRegKey.GetValue("DefaultTemplatePath")
                 If RegValue Is Nothing Then
+                    DefTempLoc_ = DefaultHudFilesFolder_
                     DefaultPrefRegKey.SetValue("DefaultTemplatePath", DefaultHudFilesFolder_, RegistryValueKind.String)
                     MakeSureFolderExists(DefaultHudFilesFolder_)
                 Else
@@ -408,7 +411,8 @@ Public Class DefaultSettings
             Try
                 RegValue = DefaultPrefRegKey.GetValue("TaxProExp")
                 If RegValue Is Nothing Then
-                    DefaultPrefRegKey.SetValue("TaxProExp", GetTaxProExpDefaultValue, RegistryValueKind.String)
+                    TaxProExp_ = GetTaxProExpDefaultValue()
+                    DefaultPrefRegKey.SetValue("TaxProExp", TaxProExp_, RegistryValueKind.String)
                 Else
                     TaxProExp_ = RegValue.ToString
                 End If
@@ -547,6 +551,10 @@ Public Class DefaultSettings
                 End If
             Next
         Catch ex As Exception
+        Finally
+            If Not (RecentListRegKey Is Nothing) Then
+                RecentListRegKey.Close()
+            End If
         End Try
 
         Return RetList
@@ -568,6 +576,10 @@ Public Class DefaultSettings
                 Next
             End If
         Catch ex As Exception
+        Finally
+            If Not (RecentListRegKey Is Nothing) Then
+                RecentListRegKey.Close()
+            End If
         End Try
     End Sub
 #End Region
@@ -600,6 +612,7 @@ Public Class DefaultSettings
         DefaultPrefRegKey = GetRegKey("Software\ValdaLor\HUD\Preference", False)
         If Not DefaultPrefRegKey Is Nothing Then
             RetVal = DefaultPrefRegKey.GetValue("DocsVersion", "")
+            DefaultPrefRegKey.Close()
         End If
 
         Return RetVal
@@ -700,6 +713,8 @@ Public Class DefaultSettings
             If PrefRegKey Is Nothing Then
                 'Create Key
                 PrefRegKey = Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference") 'create new key.
+                PrefRegKey.Close()
+            Else
                 PrefRegKey.Close()
             End If
             PrefRegKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\HUD\Preference", True) 'open the key just created. 
