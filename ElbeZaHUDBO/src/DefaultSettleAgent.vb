@@ -389,6 +389,7 @@ Public Class DefaultSettleAgent
             End If
 
             ' More Efficient Way To Open A Writeable Key.
+            If Not VarKey Is Nothing Then VarKey.Close()
             VarKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\HUD\Preference\SettlementAgent", True)
 
             ' Each write is tried alone. A failure is appended to VarErr, and the remaining
@@ -452,6 +453,8 @@ Public Class DefaultSettleAgent
 
             ' Save the Settlement Place Information.
             Me.SaveSettlementPlace(VarErr)
+
+            If VarErr.Length > 0 Then Throw New Exception(VarErr)
 
         Catch ex As Exception
             Throw
