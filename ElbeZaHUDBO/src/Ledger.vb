@@ -185,12 +185,16 @@ Public Class Ledger
                 If .SettlementDateExists Then dtSettlement = CType(.SettlementDate, Date)
                 If dtSettlement = Date.MinValue Then
                     row.Item(colSettlementDate) = System.DBNull.Value
+                Else
+                    row.Item(colSettlementDate) = CStr(dtSettlement)
                 End If
 
                 Dim dtFunding As Date = Date.MinValue
                 If .FundingDateExists Then dtFunding = CType(.FundingDate, Date)
                 If dtFunding = Date.MinValue Then
                     row.Item(colFundingDate) = System.DBNull.Value
+                Else
+                    row.Item(colFundingDate) = CStr(dtFunding)
                 End If
             End With
 
