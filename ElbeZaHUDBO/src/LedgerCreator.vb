@@ -586,8 +586,10 @@ Public MustInherit Class LedgerCreator
         Dim Payor As String = ""
         Dim CurrAmt As Double = 0.0
         Dim DR As DataRow
-        ' Rows are read from DV.Table, so a RowFilter on the view has no effect here.
-        For Each DR In DV.Table.Rows
+        Dim DRV As DataRowView
+        ' Rows are read through the view, so its RowFilter and row-state filter apply here.
+        For Each DRV In DV
+            DR = DRV.Row
             BorrowerAmt = 0.0
             SellerAmt = 0.0
             Net = False
