@@ -211,7 +211,7 @@ Public Class LenderItems
             Dim LenderItemName As String
             Dim LenderItemCount As Integer = 0
             For Each drLender As DataRow In table_.Rows
-                If IsRowBlank(drLender) = False Then
+                If drLender.RowState <> DataRowState.Deleted AndAlso IsRowBlank(drLender) = False Then
                     LenderItemCount += 1
                     ' Numbering counts only saved rows, so a blank row leaves no gap:
                     ' LenderItem1, LenderItem2, and so on.
