@@ -171,8 +171,8 @@ Public Class MiscTextFlds
 #Region " Private Methods "
 
 	''' <summary>
-	''' Accepted tags are "Fld1" to "Fld10" and "Notes", with exact case. Any other tag leaves
-	''' Value as Nothing and throws.
+	''' Accepted tags are "Fld1" to "Fld10" and "Notes", with exact case. Any other tag throws;
+	''' a field holding Nothing gives "".
 	''' </summary>
 	Default Friend ReadOnly Property GetFieldData(ByVal FieldName As String) As String
 		Get
@@ -201,9 +201,10 @@ Public Class MiscTextFlds
 					Value = Me.Field10
 				Case "Notes"
 					Value = Me.Notes
+				Case Else
+					Throw New System.Exception(FieldName & " Not an valid field tag.")
 			End Select
-			If Value Is Nothing Then Throw New System.Exception(FieldName & " Not an valid field tag.")
-			Return Value
+			Return Value & ""
 		End Get
 	End Property
 
