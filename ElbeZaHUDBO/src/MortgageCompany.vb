@@ -422,11 +422,11 @@ Public Class MortgageCompany
 	Public Sub SaveToMainCache(ByVal BO As MortgageCompany)
 		Try
 			BO.RequestDate = ReqDt_
-			BO.RequestDateExists = ReqDtExists_
+			BO.RequestDateExists = RequestDateExists
 			BO.StmtAmt = StmtAmt_
 			BO.PerDiem = PerDiem_
 			BO.GoodthroughDate = GoodThruDt_
-			BO.GoodthroughDateExists = GoodThruDtExists_
+			BO.GoodthroughDateExists = GoodthroughDateExists
 			BO.PaymentReceiptDate = PaymentReceiptDt_
 			BO.PaymentReceiptDtExists_ = PaymentReceiptDtExists_
 			BO.FinalAmt = FinalAmt_
