@@ -254,6 +254,7 @@ Public MustInherit Class DescAmountMoreBase
             tw.WriteStartElement("More")
             i = 0
             For Each row In MoreDT_.Rows
+                If row.RowState = DataRowState.Deleted Then Continue For
 
                 i += 1
                 LinesName = "More" & i.ToString
