@@ -258,11 +258,11 @@ Public MustInherit Class OtherFeeBase
             '              else calculate using t2UnitRate and t2UnitSize
             Dim dTaxAmt As Double
             Dim TaxBlockGTLimit As Boolean = False
-            Dim nUnitSplitRate As Single
+            Dim nUnitSplitRate As Double
             Dim nInput As Double
             Dim nTaxUnitsSplit As Integer
             Dim dTaxAmtSplit As Double = 0
-            Dim nUnitRateRem As Single
+            Dim nUnitRateRem As Double
             Dim dInputRem As Double
             Dim nTaxUnitsRem As Integer
             Dim dTaxAmtRem As Double = 0
@@ -314,7 +314,7 @@ Public MustInherit Class OtherFeeBase
             End If
 
             If nAmtLimit = 1 Then
-                If amtLimit < inputAmt Then
+                If amtLimit > 0 And amtLimit < inputAmt Then
                     ' Example with a limit of 100,000 on 150,000: tier 1 prices 100,000 and
                     ' tier 2 prices the 50,000 remainder.
                     dInputRem = inputAmt - amtLimit
