@@ -303,7 +303,7 @@ Public Class grpBorrower
                         Case "WitnessTitle"
                             FieldValue = WitnessTitle()
                         Case "Notes"
-                            FieldValue = Notes()
+                            FieldValue = Notes() & ""
                         Case "MarriageDate"
                             ' An unset date is held as Date.MinValue, which would print as a
                             ' real date, so it is returned as an empty string.
@@ -752,7 +752,7 @@ Public Class grpLinkedDocs
                 DataTable.Rows.Add(AddNew)
 
                 With AddNew
-                    .Item("LinkedDocID") = System.Guid.NewGuid
+                    .Item("LinkedDocID") = New System.Guid(LinkedDocID)
                     .Item("Name") = Name
                     ' A blank DocDate keeps the TableNewRow default of today's date. A
                     ' non-date string fails the column's DateTime conversion and throws.
