@@ -286,7 +286,7 @@ Public Class Survey
         End Set
     End Property
 
-    Private Notes_ As String
+    Private Notes_ As String = ""
     Public Property Notes() As String
         Get
             Return Notes_
@@ -547,7 +547,7 @@ Public Class Title
             End If
         End Set
     End Property
-    Private Notes_ As String
+    Private Notes_ As String = ""
     Public Property Notes() As String
         Get
             Return Notes_
