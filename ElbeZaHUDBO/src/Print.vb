@@ -411,7 +411,7 @@ Public MustInherit Class PrintBase
         ' The loop checks the first member before testing the bound, so all members from
         ' gLTgAmtPrinIncluded through LastOne are compared.
         Do
-            If fname = CType(cbk, CheckBoxField).ToString Then
+            If fname <> "LastOne" AndAlso [Enum].IsDefined(GetType(CheckBoxField), fname) Then
                 Return True
             End If
             cbk += 1
