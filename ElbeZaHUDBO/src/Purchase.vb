@@ -945,7 +945,7 @@ Public Class Purchase
 
                 With .SettlementPlace
                     .Address1 = Defaults.SettlementAgent.SettlementPlace.Address1
-                    .Address1 = Defaults.SettlementAgent.SettlementPlace.Address1
+                    .Address2 = Defaults.SettlementAgent.SettlementPlace.Address2
                     .City = Defaults.SettlementAgent.SettlementPlace.City
                     .State = Defaults.SettlementAgent.SettlementPlace.State
                     .Zip = Defaults.SettlementAgent.SettlementPlace.Zip
