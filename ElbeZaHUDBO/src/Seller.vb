@@ -201,6 +201,9 @@ Public Class Seller
         End If
         ' The result is rounded to two decimals and converted back to Double. For example, an
         ' allocation of 50000 against proceeds of 200000 gives 25.00.
+        If s1099BO_.TransInfo.GrossProceed = 0 Then
+            Exit Sub
+        End If
         GrossAllocationPct_ = Format((GrossAllocation / s1099BO_.TransInfo.GrossProceed) * 100, "0.00")
         RaiseEvent GrossAllocationPctChanged(Me, EventArgs.Empty)
     End Sub
