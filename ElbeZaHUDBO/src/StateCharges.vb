@@ -1081,23 +1081,15 @@ Public Class StateCharges
                 If strAmtAfterP3.Length > 0 Then
                     Dim dAmt3 As Double = CDbl(strAmtAfterP3)
                     If dAmt3 > 0 AndAlso strAmtAfterP2.Length > 0 Then
-                        ' A leading zero is dropped before adding one and restored afterwards, so
-                        ' "04" becomes "05" and the result stays 12.05 rather than 12.5.
-                        If strAmtAfterP2(0) = "0" Then
-                            strAmtAfterP2 = strAmtAfterP2.Substring(1, 1)
-                            roundedAmt = CDbl(strAmtAfterP2)
-                            If roundedAmt > 0 Then
-                                roundedAmt += 1
-                            End If
-                            strAmtAfterP2 = "0" & roundedAmt.ToString
-                        Else
-                            roundedAmt = CDbl(strAmtAfterP2)
-                            If roundedAmt > 0 Then
-                                roundedAmt += 1
-                            End If
-                            strAmtAfterP2 = roundedAmt.ToString
-
+                        ' The cents are raised by one and kept at two digits, so "04" becomes
+                        ' "05" and the result stays 12.05 rather than 12.5. Cents of 100 carry
+                        ' into the whole part.
+                        roundedAmt = CDbl(strAmtAfterP2) + 1
+                        If roundedAmt >= 100 Then
+                            roundedAmt -= 100
+                            strAmtBefore = (CDbl(strAmtBefore) + If(strAmtBefore.StartsWith("-"), -1, 1)).ToString
                         End If
+                        strAmtAfterP2 = roundedAmt.ToString("00")
                     End If
                 End If
             End If
