@@ -97,7 +97,7 @@ Public Class TransactionInfo
         Set(ByVal Value As String)
             ' Only the date parts are compared. A value that can't be converted to Date raises
             ' an exception here.
-            If CloseDt_.ToShortDateString <> CType(Value, Date).ToShortDateString Then
+            If CloseDt_.ToShortDateString <> CType(Value, Date).ToShortDateString AndAlso s1099BO_.CanModifyData Then
                 DataChanged = True
                 ' The round trip through the short date string drops any time part.
                 CloseDt_ = CType(CType(Value, Date).ToShortDateString, Date)
@@ -111,7 +111,7 @@ Public Class TransactionInfo
             Return Not CloseDt_.ToShortDateString = CType(Nothing, Date).ToShortDateString
         End Get
         Set(ByVal Value As Boolean)
-            If CloseDtExists_ <> Value Then
+            If CloseDtExists_ <> Value AndAlso s1099BO_.CanModifyData Then
                 DataChanged = True
                 CloseDtExists_ = Value
             End If
