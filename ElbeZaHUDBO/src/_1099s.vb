@@ -191,7 +191,8 @@ Public Class _1099s
             GetFiler1099sSubmissionData = Filer1099s
 
         Catch ex As System.Web.Services.Protocols.SoapException
-            ' The SOAP fault detail text replaces the generic fault message for the caller.
+            ' When present, the SOAP fault detail text replaces the generic fault message for the caller.
+            If ex.Detail Is Nothing Then Throw New Exception(ex.Message)
             Throw New Exception(ex.Detail.InnerText)
         Catch ex As Exception
             ' Other errors are rethrown unchanged, keeping their stack trace.
