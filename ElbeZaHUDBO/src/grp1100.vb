@@ -720,10 +720,11 @@ Public Class grp1100
         Payoe = Common.GetCleanPayeeValue(Line1.Payor)
         DestRow.Item("description") = Desc
         If Payoe.Length > 0 Then DestRow.Item("description") = Desc & " " & Payoe
-        ' The buyer charge is Line1 minus Line2's borrower amount, because Line2 gets its own
-        ' closing fee row below. For example, 850 and 250 show as 600. The row is added when
+        ' When Line2 is included in Line1, the buyer charge is Line1 minus Line2's borrower
+        ' amount, because Line2 gets its own closing fee row below.
+        ' For example, 850 and 250 show as 600. The row is added when
         ' either Line1 amount is non-zero.
-        If Line1.BorrowerAmt <> 0 Then DestRow.Item("BuyerCharge") = Line1.BorrowerAmt - Line2.BorrowerAmt
+        If Line1.BorrowerAmt <> 0 Then DestRow.Item("BuyerCharge") = Line1.BorrowerAmt - CDbl(IIf(Line2.Include, Line2.BorrowerAmt, 0))
         If Line1.SellerAmt <> 0 Then DestRow.Item("SellerCharge") = Line1.SellerAmt
         If Line1.BorrowerAmt = 0 And Line1.SellerAmt = 0 Then
         Else
@@ -752,7 +753,7 @@ Public Class grp1100
         If grp1100More_.DataTable.Rows.Count > 0 Then
             Append1100MoreSummaryItems(dt)
         Else
-            AppendSummaryProrationIncludedItems(dt, Desc, Line11)
+            AppendSummaryProrationIncludedItems(dt, "", Line11)
         End If
     End Sub
 
