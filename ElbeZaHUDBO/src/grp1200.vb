@@ -583,7 +583,7 @@ Public Class grp1200
         If Line1.Net And dblAmount <> 0 Then
             dr = dt.NewRow
             dr("Description") = "Government recording charges " _
-            + Common.GetCleanPayeeValue(Me.Line2.Payor)
+            + Common.GetCleanPayeeValue(Me.Line1.Payor)
 
             dr("colAmount") = dblAmount
             dt.Rows.Add(dr)
