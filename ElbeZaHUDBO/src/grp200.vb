@@ -615,16 +615,19 @@ Public Class grp200
         If ParentBO_.Manager.LoadingData Then Exit Sub
 
         ParentBO_.Group500.Line12.Description() = Line12.Description()
+        RaiseEvent UserNeedRefresh()
     End Sub
     Private Sub Line12__FromDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line12_.FromDateChanged
         If ParentBO_.Manager.LoadingData Then Exit Sub
 
         ParentBO_.Group500.Line12.FromDate() = Line12.FromDate()
+        RaiseEvent UserNeedRefresh()
     End Sub
     Private Sub Line12__ToDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line12_.ToDateChanged
         If ParentBO_.Manager.LoadingData Then Exit Sub
 
         ParentBO_.Group500.Line12.ToDate() = Line12.ToDate()
+        RaiseEvent UserNeedRefresh()
     End Sub
 
     '\ Desc/Amt Change ====== L13, L14, L15
