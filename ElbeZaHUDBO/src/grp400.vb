@@ -183,7 +183,7 @@ Public Class grp400
         End If
     End Sub
 
-    Private Sub Line__DescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line6_.DescriptionChanged, Line7_.DescriptionChanged, Line8_.DescriptionChanged, Line9_.DescriptionChanged, Line10_.DescriptionChanged, Line11_.DescriptionChanged, Line12_.DescriptionChanged
+    Private Sub Line__DescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line3_.DescriptionChanged, Line4_.DescriptionChanged, Line5_.DescriptionChanged, Line6_.DescriptionChanged, Line7_.DescriptionChanged, Line8_.DescriptionChanged, Line9_.DescriptionChanged, Line10_.DescriptionChanged, Line11_.DescriptionChanged, Line12_.DescriptionChanged
         If Not ParentBO_.Manager.LoadingData Then
             RaiseEvent UserNeedRefresh()
         End If
