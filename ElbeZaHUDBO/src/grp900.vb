@@ -189,7 +189,7 @@ Public Class grp900
 
         ' AddMonths clamps to the month's end, so 1/31 becomes 2/28 before the day is set to 01.
         _SettlementDate = NewDate.AddMonths(1)
-        _SettlementDate = CDate(_SettlementDate.Month & "/01/" & _SettlementDate.Year).ToShortDateString
+        _SettlementDate = New Date(_SettlementDate.Year, _SettlementDate.Month, 1)
 
         objDefaultSettings = New DefaultSettings
         If objDefaultSettings.Proration901 = 2 Then
