@@ -699,7 +699,7 @@ Public Class grpB
                     ' This is used to extract further data form the party group.
                     BaseParty = Nothing
                     Select Case RepType_
-                        Case CaseRepresentType.BORROWER
+                        Case CaseRepresentType.BORROWER, CaseRepresentType.BOTH
                             BaseParty = ParentBO_.Borrower
                         Case CaseRepresentType.SELLER
                             BaseParty = ParentBO_.Seller
