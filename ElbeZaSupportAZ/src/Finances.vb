@@ -121,8 +121,8 @@ Public Class Finances
 
     Private Sub InitControls()
         InitNavigatorControl()
-        InitReportToolStrip()
         InitFinancesTabs()
+        InitReportToolStrip()
     End Sub
 
     Private Sub InitFinancesTabs()
