@@ -80,7 +80,9 @@ Public Class frmPrintOptions
             ' be created.
             If frmPrintControl IsNot Nothing Then
                 frmPrintControl.Close()
+                frmPrintControl.Dispose()
             End If
+            ploPrintControl.Dispose()
         End Try
     End Sub
 
