@@ -148,8 +148,9 @@ Public Class frmTextControl
         textCtrl_.SaveAsPDF(fileName)
         ' The email dialog opens only if the PDF exists on disk after saving.
         If System.IO.File.Exists(fileName) Then
-          Dim objEmail As New ElbeZa.SupportAZ.Email.Email(fileName, Me.Manager_, ElbeZa.SupportAZ.Email.Email.EmailDocType.Word_To_PDF_Document)
-          objEmail.ShowDialog()
+          Using objEmail As New ElbeZa.SupportAZ.Email.Email(fileName, Me.Manager_, ElbeZa.SupportAZ.Email.Email.EmailDocType.Word_To_PDF_Document)
+            objEmail.ShowDialog()
+          End Using
         End If
       End If
     Catch ex As Exception
