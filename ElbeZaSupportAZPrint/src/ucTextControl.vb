@@ -114,6 +114,7 @@ Partial Public Class ucTextControl
         ' The previous control is removed before the new one is added, so repeated loads do not
         ' stack controls.
         Me.Controls.Remove(txTextControl_)
+        txTextControl_.Dispose()
       End If
       txTextControl_ = New TextControl()
       AddHandler txTextControl_.Changed, AddressOf txTextControl__Changed
@@ -744,17 +745,17 @@ Partial Public Class ucTextControl
               ' "$#,##0;($-#,##0)" rounds to whole dollars with thousands separators. Negatives go
               ' in parentheses with a literal minus: 1234.6 gives "$1,235" and -1234 gives
               ' "($-1,234)".
-              .GetItem(CSWkSSummaryPartyRowNum.GI, wifeRow).Text = Format(Item.Husband.GrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.GI, hubandRow).Text = Format(Item.Wife.GrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.AGI, wifeRow).Text = Format(Item.Husband.AdjustedGrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.AGI, hubandRow).Text = Format(Item.Wife.AdjustedGrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, wifeRow).Text = Item.Husband.PerShareOfIncome.ToString() + " %"
-              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, hubandRow).Text = Item.Wife.PerShareOfIncome.ToString() + " %"
+              .GetItem(CSWkSSummaryPartyRowNum.GI, wifeRow).Text = Format(Item.Wife.GrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.GI, hubandRow).Text = Format(Item.Husband.GrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.AGI, wifeRow).Text = Format(Item.Wife.AdjustedGrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.AGI, hubandRow).Text = Format(Item.Husband.AdjustedGrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, wifeRow).Text = Item.Wife.PerShareOfIncome.ToString() + " %"
+              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, hubandRow).Text = Item.Husband.PerShareOfIncome.ToString() + " %"
 
-              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, wifeRow).Text = Item.Husband.NumOfOverNights.ToString()
-              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, hubandRow).Text = Item.Wife.NumOfOverNights.ToString()
-              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, wifeRow).Text = Format(Item.Husband.SupportToBeOrder, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, hubandRow).Text = Format(Item.Wife.SupportToBeOrder, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, wifeRow).Text = Item.Wife.NumOfOverNights.ToString()
+              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, hubandRow).Text = Item.Husband.NumOfOverNights.ToString()
+              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, wifeRow).Text = Format(Item.Wife.SupportToBeOrder, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, hubandRow).Text = Format(Item.Husband.SupportToBeOrder, "$#,##0;($-#,##0)")
           End Select
           worksheetCount += 1
           husbandCol = husbandCol + 1
@@ -892,6 +893,7 @@ Partial Public Class ucTextControl
       ' The helper control is removed even when loading or saving fails.
       If Me.Controls.Contains(txTextRTFControl_) Then
         Me.Controls.Remove(txTextRTFControl_)
+        txTextRTFControl_.Dispose()
       End If
     End Try
 
