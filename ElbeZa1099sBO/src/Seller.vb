@@ -333,11 +333,12 @@ Public Class Seller
             Name2 = .getNodePropertyValue(ParentBO_.UriPrefix & HUDSellerUri, c_Name2) & ""
 
             ' SET GROSS ALLOCATION IF ANY AVAILABLE. + GROSS ALLOCATION PERCENT.
-            strTmp = .getNodePropertyValue(ParentBO_.UriPrefix & HUD100Uri, c_n101)
+            strTmp = .getNodePropertyValue(ParentBO_.UriPrefix & HUD100Uri, c_n101) & ""
 
             If strTmp.Trim.Length > 0 Then
-                ' Only the amount is set. GrossAllocationPct_ keeps its current value.
+                ' The amount is set and the percent is recalculated from it.
                 GrossAllocation_ = Format(CDbl(strTmp), "0.00")
+                CalcGrossAllocationPct()
             End If
 
             ' LOAD SELLER SSN/TAXID.
@@ -580,7 +581,7 @@ Public Class Seller
         Dim tmpDOC As Xml.XmlDocument = Nothing, strNodeString As String = ""
 
         ' WHEN PARENT NODE IS NOT AVAILABLE EXIT.
-        If ParentBO_.HUDDATAPROVIDER.isNodeExist(ParentUri) = 0 Then Return vbNullString
+        If ParentBO_.HUDDATAPROVIDER.isNodeExist(ParentUri) = 0 Then Return ""
 
         strNodeString = ParentBO_.HUDDATAPROVIDER.findChildNodeByProperty(ParentUri, PropName, value)
         Dim strReturn As String = ""
