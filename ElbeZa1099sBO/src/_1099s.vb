@@ -64,6 +64,7 @@ Public Class _1099s
             End If
         Catch ex As Exception
             CurrentFileName_ = ""
+            HUDDATAPROVIDER.Dispose()
             Throw
         End Try
 
