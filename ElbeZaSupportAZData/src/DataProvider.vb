@@ -166,7 +166,6 @@ Public Class DataProvider
         ' cases keep these numbers, so add new counties at the end rather than renumbering.
         AddDataRow(retDT, "CountyID", 1, "")
         AddDataRow(retDT, "CountyID", 2, "Apache")
-        AddDataRow(retDT, "CountyID", 3, "Belknap")
         AddDataRow(retDT, "CountyID", 4, "Cochise")
         AddDataRow(retDT, "CountyID", 5, "Coconino")
         AddDataRow(retDT, "CountyID", 6, "Gila")
