@@ -427,6 +427,9 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
     Private Sub UpdateRecentFileList(ByVal CurrentFileName As String)
         If CurrentFileName.Trim.Length > 0 Then
             If FileListTool_.ListToolItems.Count < 4 Then
+                If FileListTool_.ListToolItems.IndexOf(CurrentFileName) > -1 Then
+                    FileListTool_.ListToolItems.Remove(FileListTool_.ListToolItems(FileListTool_.ListToolItems.IndexOf(CurrentFileName)))
+                End If
                 FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
             Else
                 Dim ItemToDel As Infragistics.Win.UltraWinToolbars.ListToolItem = Nothing
