@@ -166,8 +166,8 @@ Public Class ChildSupportWorksheets : Inherits ElbeZa.Plugin
 
     Private Sub InitControls()
         InitNavigatorControl()
-        InitReportToolStrip()
         InitChildSupportWorksheetsTabs()
+        InitReportToolStrip()
     End Sub
 
     Private Sub InitChildSupportWorksheetsTabs()
@@ -175,8 +175,8 @@ Public Class ChildSupportWorksheets : Inherits ElbeZa.Plugin
         WorkSheetsList_ = New GUI.Controls.ucWorksheetsList(Manager_)
         WorkSheetsList_.Dock = DockStyle.Fill
         With ChildSupportWorksheets_
-            ' Clear removes any controls added to PanelGrid earlier, leaving the worksheet list as
-            ' the only child.
+            ' Clear removes any controls added to PanelGrid earlier; InitControls adds the report
+            ' tool strip after the worksheet list.
             .PanelGrid.Controls.Clear()
             .DetailHeightPercentage = CDbl("0")
             .PanelGrid.Controls.Add(WorkSheetsList_)
