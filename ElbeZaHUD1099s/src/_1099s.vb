@@ -88,8 +88,9 @@ Public Class _1099s
 
     Private Sub ShowDefaultSettings(ByVal SaveOnly As Boolean)
         Try
-            Dim dlg As New frmDefaultSettings(SaveOnly, _1099sBO_)
-            dlg.ShowDialog()
+            Using dlg As New frmDefaultSettings(SaveOnly, _1099sBO_)
+                dlg.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -124,8 +125,9 @@ Public Class _1099s
     Private Sub tsEditFiler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsEditFiler.Click
 
         Try
-            Dim dlg As New frmDefaultSettings(False, _1099sBO_)
-            dlg.ShowDialog()
+            Using dlg As New frmDefaultSettings(False, _1099sBO_)
+                dlg.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
