@@ -94,6 +94,8 @@ Public Class ucFiler
         ' A submitted filing disables the whole control, tool strip included.
         If _1099sBO_.Is1099Submitted Then
             Me.Enabled = False
+        Else
+            Me.Enabled = True
         End If
 
         With Me.txtName1
