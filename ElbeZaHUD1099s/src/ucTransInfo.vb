@@ -60,6 +60,10 @@ Public Class ucTransInfo
             ' submitted values.
             Me.Enabled = False
 
+        Else
+
+            Me.Enabled = True
+
         End If
 
         With Me.txtFileNum
