@@ -8,15 +8,18 @@ Public Class DataManager
 
     Public Shared Function Instance() As DataManager
         If mInstance Is Nothing Then
-            ' Cached before the server starts, so a failed start is never retried.
-            mInstance = New DataManager
+            ' Cached only after the server starts, so a failed start is retried on the next call.
+            Dim manager As New DataManager
             Dim dataProvider As IDataProvider = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.HUD.Data.DataProvider")
             Dim scDS As IDataServer = GetDataServer()
-            ' Only a return of 0 hands the server to the provider; any other result leaves the
-            ' provider without it.
+            ' Only a return of 0 hands the server to the provider; any other result is raised
+            ' as an error.
             If (scDS.startServer(Application.StartupPath, SC_DB_NAME, SC_DB_PWD, False) = 0) Then
                 dataProvider.StateChargeDataServer = scDS
+            Else
+                Throw New System.InvalidOperationException("The data server could not be started.")
             End If
+            mInstance = manager
         End If
         Return mInstance
 
