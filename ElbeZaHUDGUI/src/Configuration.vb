@@ -218,6 +218,7 @@ Public Class Configuration
                 txtDBLoc.Text = .SelectedPath
             End If
         End With
+        DlgBrowse.Dispose()
 
     End Sub
 
@@ -233,6 +234,7 @@ Public Class Configuration
                 txtFileLocation.Text = .SelectedPath
             End If
         End With
+        DlgBrowse.Dispose()
 
     End Sub
 
@@ -242,7 +244,7 @@ Public Class Configuration
         Dim result As DialogResult
 
         With DlgBrowse
-            .InitialDirectory = DefSettingBO_.DefaultHudFilesFolder
+            .InitialDirectory = DefSettingBO_.DefaultTemplateLocation
 
             'default options
             .DefaultExt = "hudt"
@@ -256,6 +258,7 @@ Public Class Configuration
                 txtHUDTemplate.Text = .FileName
             End If
         End With
+        DlgBrowse.Dispose()
 
     End Sub
 
@@ -265,7 +268,7 @@ Public Class Configuration
         Dim result As DialogResult
 
         With DlgBrowse
-            .InitialDirectory = DefSettingBO_.DefaultHudFilesFolder
+            .InitialDirectory = DefSettingBO_.DefaultTemplateLocation
 
             'default options
             .DefaultExt = "reft"
@@ -279,6 +282,7 @@ Public Class Configuration
                 txtREFTemplate.Text = .FileName
             End If
         End With
+        DlgBrowse.Dispose()
 
     End Sub
 
@@ -295,6 +299,7 @@ Public Class Configuration
                 txtTemplateLoc.Text = .SelectedPath
             End If
         End With
+        DlgBrowse.Dispose()
 
     End Sub
 
