@@ -17,10 +17,14 @@ Namespace Controls
                 Dim frmGBC As ElbeZa.HUD.Print.frmTemplateTextControl
                 Dim ucGBC As ElbeZa.HUD.Print.IucTxControl = New ElbeZa.HUD.Print.uc1101Report(PurchaseBO_, HUDKey.clsMain.HUDModStatus.Rpt)
 
-                frmGBC = New ElbeZa.HUD.Print.frmTemplateTextControl(ucGBC)
+                Using TryCast(ucGBC, IDisposable)
+                    frmGBC = New ElbeZa.HUD.Print.frmTemplateTextControl(ucGBC)
 
-                ' Modal, so this handler waits here until the report window closes.
-                frmGBC.ShowDialog()
+                    Using frmGBC
+                        ' Modal, so this handler waits here until the report window closes.
+                        frmGBC.ShowDialog()
+                    End Using
+                End Using
 
             Catch exp As Exception
 
