@@ -41,6 +41,7 @@ Namespace Controls
         Public ReadOnly Property IsSmartDocumentDirty() As Boolean Implements IHudRefControl.IsSmartDocumentDirty
 
             Get
+                If DocVwCtrl_ Is Nothing Then Return False
                 Return DocVwCtrl_.DataChanged
             End Get
         End Property
@@ -52,6 +53,7 @@ Namespace Controls
         Public ReadOnly Property IsNotesDirty() As Boolean Implements IHudRefControl.IsNotesDirty
 
             Get
+                If TaskDocsCtrl_ Is Nothing Then Return False
                 Return TaskDocsCtrl_.DataChanged
             End Get
         End Property
@@ -223,6 +225,7 @@ Namespace Controls
         Private Sub LoadLedgerControl()
             If tbLedger.Controls.Contains(Me.LedCtrl_) Then
                 tbLedger.Controls.Remove(Me.LedCtrl_)
+                Me.LedCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -241,6 +244,7 @@ Namespace Controls
         Private Sub Load1099sControl()
             If tb1099s.Controls.Contains(Me.s1099Ctrl_) Then
                 tb1099s.Controls.Remove(Me.s1099Ctrl_)
+                Me.s1099Ctrl_.Dispose()
             End If
             ''---------------------------------------------------------''
             s1099Ctrl_ = New _1099s(PurchaseBO_)
@@ -255,6 +259,7 @@ Namespace Controls
         Private Sub LoadReleaseTrackControl()
             If tbReleaseTrack.Controls.Contains(Me.ReleaseTrackCtrl_) Then
                 tbReleaseTrack.Controls.Remove(Me.ReleaseTrackCtrl_)
+                Me.ReleaseTrackCtrl_.Dispose()
             End If
             ''---------------------------------------------------------''
             ReleaseTrackCtrl_ = New ReleaseTrack(PurchaseBO_)
@@ -269,6 +274,7 @@ Namespace Controls
         Private Sub LoadGFEControl()
             If pnlGFE_.Controls.Contains(Me.GFECtrl_) Then
                 pnlGFE_.Controls.Remove(Me.GFECtrl_)
+                Me.GFECtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -284,6 +290,7 @@ Namespace Controls
         Private Sub LoadManualGFEControl()
             If tabManualGFE_.Controls.Contains(Me.GFEManualCtrl_) Then
                 tabManualGFE_.Controls.Remove(Me.GFEManualCtrl_)
+                Me.GFEManualCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -299,6 +306,7 @@ Namespace Controls
         Private Sub LoadLTControl()
             If grpLoanTerm_.Controls.Contains(Me.LTCtrl_) Then
                 grpLoanTerm_.Controls.Remove(Me.LTCtrl_)
+                Me.LTCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -314,6 +322,7 @@ Namespace Controls
         Private Sub LoadDocViewerControl()
             If tbDocs.Controls.Contains(Me.DocVwCtrl_) Then
                 tbDocs.Controls.Remove(Me.DocVwCtrl_)
+                Me.DocVwCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -329,6 +338,7 @@ Namespace Controls
         Private Sub LoadCaseInfoControl()
             If tbCaseInfo.Controls.Contains(Me.CaseInfoCtrl_) Then
                 tbCaseInfo.Controls.Remove(Me.CaseInfoCtrl_)
+                Me.CaseInfoCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
@@ -344,6 +354,7 @@ Namespace Controls
         Private Sub LoadTasksDocsControl()
             If tbTasksDocs.Controls.Contains(Me.TaskDocsCtrl_) Then
                 tbTasksDocs.Controls.Remove(Me.TaskDocsCtrl_)
+                Me.TaskDocsCtrl_.Dispose()
             End If
 
             ''---------------------------------------------------------''
