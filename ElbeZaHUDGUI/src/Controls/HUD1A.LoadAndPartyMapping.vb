@@ -315,6 +315,7 @@ Partial Public Class HUD1A
         ' nothing is removed.
         If tbLedger.Controls.Contains(LedCtrl_) Then
             tbLedger.Controls.Remove(LedCtrl_)
+            LedCtrl_.Dispose()
         End If
 
         ' The ledger gets PurchaseBO_ through its constructor, so each mapping builds a fresh one
