@@ -53,6 +53,7 @@ Namespace Controls
                     ucSimplifiedGfe.Parent = pnl
 
                     pnl.ShowDialog()
+                    pnl.Dispose()
 
                 Catch exp As Exception
                     MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -112,6 +113,7 @@ Namespace Controls
                 uc = New uc1101Report(PurchaseBO_, HUDKey.clsMain.HUDModStatus.Update)
                 frm = New Print.frmTemplateTextControl(uc)
                 frm.ShowDialog()
+                frm.Dispose()
             Catch exp As Exception
                 MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
