@@ -244,6 +244,7 @@ Public Class TaskListGrid
             frmPrint = New ElbeZa.HUD.Print.frmTextControl(moDataProvider_.CaseManager.PurchaseBO.GroupTasks.GetDataTable, ElbeZa.HUD.BO.PrintBase.PrintType.TaskList)
             With frmPrint
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
             ' Rethrown so the toolbar handler shows the message. Finally still restores the
