@@ -388,9 +388,9 @@ Public Class frmMiscItems
     Try
       Cursor.Current = Cursors.WaitCursor
       Dim TextControl As Print.IucTxControl = New Print.ucMiscItems(Me.ParentBO_, Me.GrpNum_, Me.LineFor_)
-      With New Print.frmTemplateTextControl(TextControl)
-        .ShowDialog()
-      End With
+      Using frmPreview As New Print.frmTemplateTextControl(TextControl)
+        frmPreview.ShowDialog()
+      End Using
     Catch ex As Exception
       ' Reset before the message box so that the wait cursor is not shown over it.
       Cursor.Current = Cursors.Default
@@ -405,9 +405,9 @@ Public Class frmMiscItems
       Cursor.Current = Cursors.WaitCursor
       ' Uses a fixed template and the whole purchase, not this dialog's group and party.
       Dim TextControl As Print.IucTxControl = New Print.ucMiscItems(Me.ParentBO_, "801-VA-Itemization.rtf")
-      With New Print.frmTemplateTextControl(TextControl)
-        .ShowDialog()
-      End With
+      Using frmPreview As New Print.frmTemplateTextControl(TextControl)
+        frmPreview.ShowDialog()
+      End Using
     Catch ex As Exception
       Cursor.Current = Cursors.Default
       MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
