@@ -146,7 +146,7 @@ Public Class frmMoreBuySellLines
                 Exit Sub
         End Select
 
-        Dim frm As New frmMoreBuySellLineDetail(EditBO)
+        Using frm As New frmMoreBuySellLineDetail(EditBO)
         With frm
             .ShowDialog()
             ' The change only goes to the cache here. The flag makes closing ask whether to call
@@ -160,6 +160,7 @@ Public Class frmMoreBuySellLines
                 PositionGridRow("LineID", EditBO.RowID)
             End If
         End With
+        End Using
     End Sub
 
     Private Sub PositionGridRow(ByVal DataColumnName As String, ByVal SearchVal As Object)
