@@ -36,7 +36,7 @@ Public Class frmMoreDescMthsRateAmtDetail
     End Sub
 
     Private Sub SetTextExtent()
-        ctrMore = New TextExtentController.TextExtentController(txtDesc)
+        ctrMore = New TextExtentController.TextExtentController(txtDescription)
         ctrMore.SetMaxLength(MaxLength_)
     End Sub
 
