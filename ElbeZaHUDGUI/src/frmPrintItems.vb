@@ -249,8 +249,11 @@ Public Class frmPrintItems
             ' The whole table goes to the print control, unticked rows included; the Select column
             ' carries the user's choice and LineID says which itemization each row is.
             Dim loPrintUserControl As ElbeZa.HUD.Print.IucTxControl = New ElbeZa.HUD.Print.ucCombMiscItems(ParentBO_, MiscItemsDT_, licStatus_)
-            Dim loPrintFrame As New ElbeZa.HUD.Print.frmTemplateTextControl(loPrintUserControl)
-            loPrintFrame.ShowDialog()
+            Using loPrintFrame As New ElbeZa.HUD.Print.frmTemplateTextControl(loPrintUserControl)
+                loPrintFrame.ShowDialog()
+            End Using
+            Dim loDisposable As IDisposable = TryCast(loPrintUserControl, IDisposable)
+            If loDisposable IsNot Nothing Then loDisposable.Dispose()
         Catch ex As Exception
             ' The cursor is reset before the message box so the error is not shown under a wait
             ' cursor; Finally resets it on success too.
