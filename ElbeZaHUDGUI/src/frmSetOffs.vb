@@ -328,8 +328,9 @@ Public Partial Class frmSetOffs
 
             Dim TextControl_ As Print.IucTxControl = New Print.ucSetOffs(ParentBO_)
 
-            Dim frmTray_ As New Print.frmTemplateTextControl(TextControl_)
-            frmTray_.ShowDialog()
+            Using frmTray_ As New Print.frmTemplateTextControl(TextControl_)
+                frmTray_.ShowDialog()
+            End Using
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default
