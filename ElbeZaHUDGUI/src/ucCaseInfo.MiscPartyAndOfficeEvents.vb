@@ -22,7 +22,7 @@ Partial Public Class ucCaseInfo
   ''' </summary>
   Private Sub btnMisc1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMisc1List.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -32,6 +32,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapMiscParty1Controls()
       End If
+      End Using
 
     Catch ex As Exception
       ' Errors from the dialog or the copy are shown to the user and never rethrown out of the
@@ -41,7 +42,7 @@ Partial Public Class ucCaseInfo
   End Sub
   Private Sub btnMisc2List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMisc2List.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -49,6 +50,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapMiscParty2Controls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -56,7 +58,7 @@ Partial Public Class ucCaseInfo
   End Sub
   Private Sub btnMisc3List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMisc3List.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -64,6 +66,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapMiscParty3Controls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -74,7 +77,7 @@ Partial Public Class ucCaseInfo
 
   Private Sub btnRecOffice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecOffice.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -82,6 +85,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapRecordingOfficeControls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -91,7 +95,7 @@ Partial Public Class ucCaseInfo
 
   Private Sub btnTaxOffice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTaxOffice.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -99,6 +103,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapTaxOfficeControls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -148,7 +153,7 @@ Partial Public Class ucCaseInfo
 
   Private Sub btnSurveyContactList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSurveyContactList.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -157,6 +162,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapPropertyGrpScreenControls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -166,7 +172,7 @@ Partial Public Class ucCaseInfo
 
   Private Sub btnMortBrokerList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMortBrokerList.Click
     Try
-      Dim frm As New frmContacts
+      Using frm As New frmContacts
       frm.ShowDialog()
 
       If Not frm.SelectedRow Is Nothing Then
@@ -175,6 +181,7 @@ Partial Public Class ucCaseInfo
         '' Reload Screen Controls
         MapMainLenderControls()
       End If
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
