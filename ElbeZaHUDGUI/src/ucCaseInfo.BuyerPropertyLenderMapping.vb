@@ -351,7 +351,7 @@ Partial Public Class ucCaseInfo
         End With
         With txtTitleNotes
             .DataBindings.Clear()
-            .DataBindings.Add("Text", SurveyBO_, "Notes", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", TitleBO_, "Notes", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
     End Sub
