@@ -599,7 +599,7 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnBuyer1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuyer1List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             ' ShowDialog blocks until the list closes, so SelectedRow is read only after the user
             ' is done.
             frm.ShowDialog()
@@ -611,6 +611,7 @@ Partial Public Class ucCaseInfo
                 ' business object, not the screen.
                 MapBuyersControls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
