@@ -90,8 +90,10 @@ Public Class ucGFESimplified
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim UCTemplate As Print.IucTxControl = New Print.ucHudGfe(ParentBO_, mAppLicStatus)
-            Dim GFETemplate As Form = New Print.frmTemplateTextControl(UCTemplate)
-            GFETemplate.ShowDialog()
+            Using GFETemplate As Form = New Print.frmTemplateTextControl(UCTemplate)
+                GFETemplate.ShowDialog()
+            End Using
+            If TypeOf UCTemplate Is IDisposable Then DirectCast(UCTemplate, IDisposable).Dispose()
 
         Catch ex As Exception
             Windows.Forms.Cursor.Current = Cursors.Default
