@@ -300,8 +300,8 @@ Public Class ucHudDocsViewer
     End Sub
 
     Private Sub LoadUserTemplates()
-        ' The user root is found by its key, the configured user folder path, not by UserNodePos.
-        Dim currentNode As TreeNode = tvDocs_.Nodes(UserTemplateLoc_)
+        ' The user root is found by its position, since the configured user folder path may be empty.
+        Dim currentNode As TreeNode = tvDocs_.Nodes(UserNodePos)
         currentNode.Nodes.Clear()
 
 
@@ -505,7 +505,11 @@ Public Class ucHudDocsViewer
                         templateViewer_.Enabled = True
                     End If
                 Catch Exp As Exception
-                    bLoadFromFile = False
+                    If tmpNode.ParentGroup = TemplateNode.TemplateGroupType.File Then
+                        MessageBox.Show(Exp.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        bLoadFromFile = False
+                    End If
                 End Try
 
                 If (bLoadFromFile = False) Then
@@ -867,6 +871,7 @@ Public Class ucHudDocsViewer
                         ' then selects the name the designer reports.
                         LoadUserTemplates()
                         SelectNode(.NewTemplateName)
+                        .Dispose()
                     End With
 
                 End If
@@ -978,6 +983,7 @@ Public Class ucHudDocsViewer
                         frmMail = New Email.Email(strFilePath)
 
                         frmMail.ShowDialog()
+                        frmMail.Dispose()
                     End If
                 End If
             Catch ex As Exception
