@@ -631,6 +631,7 @@ Public Class ucLinkedDocs
             frmObj = New Print.frmTextControl(moDataProvider_.CaseManager.PurchaseBO.GroupLinkedDocs.GetDataTable(), PrintBase.PrintType.LinkedDocuments)
 
             frmObj.ShowDialog()
+            frmObj.Dispose()
 
         Catch ex As Exception
             ' The error is rethrown for the caller to show. Finally restores the cursor either
