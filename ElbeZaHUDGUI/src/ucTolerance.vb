@@ -334,7 +334,10 @@ Public Class ucTolerance
 
         ' Delete is an unbound button column. Its key must match ColDelete, which ClickCellButton
         ' and SetRowCells look up.
-        With oColumns.Insert(0, Me.ColDelete)
+        If Not oColumns.Exists(Me.ColDelete) Then
+            oColumns.Insert(0, Me.ColDelete)
+        End If
+        With oColumns(Me.ColDelete)
             .Header.Caption = " "
             .Header.VisiblePosition = 0
             .Style = UltraWinGrid.ColumnStyle.Button
