@@ -77,8 +77,9 @@ Public Class frmAmountCalc
 
     Private Sub btnYTDCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYTDCalc.Click
         Try
-            Dim YTDCalc As New frmYearToDateCalc(CalcAmtBO_)
-            YTDCalc.ShowDialog()
+            Using YTDCalc As New frmYearToDateCalc(CalcAmtBO_)
+                YTDCalc.ShowDialog()
+            End Using
         Catch ex As Exception
             ' Any failure opening the year-to-date calculator is shown here, not rethrown.
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
