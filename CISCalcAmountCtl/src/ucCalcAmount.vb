@@ -137,8 +137,9 @@ Public Class ucCalcAmount
         Try
             'Calc Amount window doesn't refresh if no detail is added
 
-            Dim objfrmAmountCalc As New frmAmountCalc(CISCalAmtBO_)
-            objfrmAmountCalc.ShowDialog()
+            Using objfrmAmountCalc As New frmAmountCalc(CISCalAmtBO_)
+                objfrmAmountCalc.ShowDialog()
+            End Using
             ' The icon is refreshed after the dialog closes, whatever its result.
             SetCalcButtonImage()
 
