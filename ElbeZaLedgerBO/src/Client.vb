@@ -170,6 +170,9 @@ Public Class Client
         Try
             With ParentBO_.HUDDATAPROVIDER
                 retVal = .setNodePropertyValue(ParentBO_.UriPrefix & "ledger", NodeSubAcctNum, CStr(ClientDT_.Rows(0).Item(colSubAcctNo)))
+                If retVal <> 0 Then
+                    Throw New System.Exception("Error saving ledger.")
+                End If
                 retVal = .writeHUD(ParentBO_.FileName)
                 If retVal <> 0 Then
                     Throw New System.Exception("Error saving ledger.")
