@@ -101,11 +101,13 @@ Public Class Ledger
                 Case Else
                     Throw New Exception(FileName & " is not a HUD or REF file.")
             End Select
-            ' Data is loaded only when readHUD returns 0. Any other result leaves both tables
-            ' empty without raising an error.
+            ' Data is loaded only when readHUD returns 0. Any other result raises an error and
+            ' the ledger is closed.
             Dim res As Long = HUDDATAPROVIDER.readHUD(FileName)
             If res = 0 Then
                 LoadData()
+            Else
+                Throw New Exception(FileName & " could not be read. Ledger is being closed.")
             End If
         Catch ex As Exception
             ' On any failure the name is cleared and the provider is disposed before
