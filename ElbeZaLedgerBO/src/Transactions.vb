@@ -265,7 +265,12 @@ Public Class Transactions
                     If Not Row Is Nothing Then
                         ' Runs in cache mode too; only writeHUD below is skipped when
                         ' SaveDataToFile is False.
-                        Ret = ParentBO_.HUDDATAPROVIDER.removeChildNode(ParentBO_.UriPrefix & TransUri, TransNodeUri, colTransID & "=" & Row(colTransID).ToString)
+                        If Row.RowState = DataRowState.Added Then
+                            ' A row still pending from the cache has no node to remove yet.
+                            Ret = 0
+                        Else
+                            Ret = ParentBO_.HUDDATAPROVIDER.removeChildNode(ParentBO_.UriPrefix & TransUri, TransNodeUri, colTransID & "=" & Row(colTransID).ToString)
+                        End If
                         ' A nonzero return is taken as failure.
                         If Ret <> 0 Then
                             Throw New Exception("Error deleting transaction.")
@@ -283,9 +288,11 @@ Public Class Transactions
                     Throw New Exception("Error saving ledger.")
                 End If
             End If
-            ' Clears every pending change and removes the rows marked deleted above, so the
-            ' next GetChanges starts empty.
-            TransDT_.AcceptChanges()
+            If SaveDataToFile Then
+                ' Clears every pending change and removes the rows marked deleted above, so the
+                ' next GetChanges starts empty; in cache mode the changes stay pending for Update.
+                TransDT_.AcceptChanges()
+            End If
             If SaveDataToFile Then
                 ' Totals are refreshed only when the file is written.
                 UpdateTotals()
