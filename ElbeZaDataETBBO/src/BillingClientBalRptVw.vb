@@ -1,5 +1,6 @@
 Imports System
 Imports System.Data
+Imports System.Globalization
 
 ''' <summary>
 ''' Per-matter unpaid and unbilled amounts counting only activity dated on or before
@@ -43,7 +44,7 @@ Public Class BillingClientBalRptVw
             strSQL &= "And m.ClientID ='" + ClientID.ToString + "' "
         End If
         ' The cutoff includes BalanceTillDate itself.
-        strSQL &= "And i.InvoiceDate <= '" & BalanceTillDate.ToShortDateString & "' "
+        strSQL &= "And i.InvoiceDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
         strSQL &= "GROUP BY i.matterID"
         InvAmtDt = DataUtils.ExecuteQuery(server, strSQL).Copy()
         InvAmtDt.TableName = "InvAmtDt"
@@ -60,10 +61,10 @@ Public Class BillingClientBalRptVw
         If ClientID <> Guid.Empty Then
             strSQL &= "And m.ClientID ='" + ClientID.ToString + "' "
         End If
-        strSQL &= "And i.InvoiceDate <= '" & BalanceTillDate.ToShortDateString & "' "
+        strSQL &= "And i.InvoiceDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
         ' A payment counts only when both its invoice and its transaction fall on or before the
         ' cutoff.
-        strSQL &= "AND t.TransDate <= '" & BalanceTillDate.ToShortDateString & "' "
+        strSQL &= "AND t.TransDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
         strSQL &= "GROUP BY m.matterID"
 
         InvPaidAmtDt = DataUtils.ExecuteQuery(server, strSQL).Copy()
@@ -76,7 +77,7 @@ Public Class BillingClientBalRptVw
         "From Matter m Join TimeExpenseCard tc on m.matterID = tc.matterID " + _
         "AND tc.BillingStatusID =" & CInt(DataSetEnumeration.BillingStatus.UnBilled) & " " + _
         "AND tc.CardStatusID =" & CInt(DataSetEnumeration.CardStatus.ApprovedforBilling) & " " + _
-        "AND tc.TimeExpenseDate <= '" & BalanceTillDate.ToShortDateString() & "' "
+        "AND tc.TimeExpenseDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
         If ClientID <> Guid.Empty Then
             strSQL &= "Where m.ClientID ='" + ClientID.ToString + "' "
         End If
