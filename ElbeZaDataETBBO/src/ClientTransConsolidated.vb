@@ -65,10 +65,11 @@ Public Class ClientTransConsolidated
             "From Matter m Join Invoice i on m.matterID = i.matterID " & _
             "And i.InvoiceTypeID = " & _
             CStr(1) & " And i.InvoiceDate BETWEEN '" & _
-            fromDate.ToString() & _
-            "' AND '" & toDate.ToString() & "' "
+            fromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
+            "' AND '" & toDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
+        sQuery &= "WHERE m.InactiveFlag = 0 "
         If ClientID <> Guid.Empty Then
-            sQuery &= "Where m.ClientID = '" & _
+            sQuery &= "And m.ClientID = '" & _
                 ClientID.ToString() & _
                 "' "
         End If
@@ -85,8 +86,8 @@ Public Class ClientTransConsolidated
              "FROM Matter m  JOIN Transactions t on " & _
              "m.MatterID = t.MatterID " & _
              "And t.TransDate BETWEEN '" & _
-            fromDate.ToString() & _
-            "' AND '" & toDate.ToString() & "' "
+            fromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
+            "' AND '" & toDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
         sQuery &= "WHERE m.InactiveFlag = 0 "
         If ClientID <> Guid.Empty Then
             sQuery &= "And m.ClientID = '" & _
