@@ -42,6 +42,7 @@ Public Class DefaultEmailSettings
             Throw
         Finally
             LoadingData = False
+            MarkDirty = False
         End Try
 
     End Sub
@@ -424,6 +425,10 @@ Public Class DefaultEmailSettings
             Catch ex As Exception
                 ElbeZa.ETB.Common.CombineMessage(sMessage, ex.Message)
             End Try
+
+            If sMessage.Length > 0 Then
+                Throw New Exception(sMessage)
+            End If
 
         Catch ex As Exception
             Throw
