@@ -953,14 +953,14 @@ Public Class DefaultSettings
 
         ' KeyID holds the FirmSettingsOptions member name. The row is inserted for FirmID_ with
         ' KeyValue 1 and SortOrder 25; the task-description row below uses 3 and 26.
-        strQuery = "SELECT * FROM FirmSettings Where KeyID = '" & FirmSettings.FirmSettingsOptions.PrintFundsRecd.ToString & "'"
+        strQuery = "SELECT * FROM FirmSettings Where KeyID = '" & FirmSettings.FirmSettingsOptions.PrintFundsRecd.ToString & "' AND FirmID = '" & FirmID_.ToString & "'"
         dt = DataUtils.ExecuteQuery(idata, strQuery)
         If dt.Rows.Count = 0 Then
             strQuery = "insert into FirmSettings(FirmSettingsID, FirmID, KeyID, Description, KeyValue, SortOrder) Values(NewID(), '" & FirmID_.ToString & "','" & FirmSettings.FirmSettingsOptions.PrintFundsRecd.ToString & "', 'Print Funds Received', 1, 25)"
             DataUtils.ExecuteDMLQuery(idata, strQuery)
         End If
 
-        strQuery = "SELECT * FROM FirmSettings Where KeyID = '" & FirmSettings.FirmSettingsOptions.PrintTaskDescOption.ToString & "'"
+        strQuery = "SELECT * FROM FirmSettings Where KeyID = '" & FirmSettings.FirmSettingsOptions.PrintTaskDescOption.ToString & "' AND FirmID = '" & FirmID_.ToString & "'"
         dt = DataUtils.ExecuteQuery(idata, strQuery)
         If dt.Rows.Count = 0 Then
             strQuery = "insert into FirmSettings(FirmSettingsID, FirmID, KeyID, Description, KeyValue, SortOrder) Values(NewID(), '" & FirmID_.ToString & "','" & FirmSettings.FirmSettingsOptions.PrintTaskDescOption.ToString & "', 'Print Task Description Option', 3, 26)"
