@@ -129,6 +129,7 @@ Public Class MatterDefaultBillingRptVw
 							RateLevelName = CType(RateLevelID, TimeKeeperRate.RateLevel).ToString
 						End If
 
+						lDecRate = 0
 						dt = DataUtils.ExecuteQuery(server, query)
 						If dt.Rows.Count > 0 Then
 							If Not dt.Rows(0).IsNull(c_Rate) Then
