@@ -1,4 +1,5 @@
 Imports System.Data
+Imports System.Globalization
 
 Imports ElbeZa.Data.ETB.Helper
 Imports ElbeZa.Common
@@ -47,7 +48,7 @@ Public Class MatterTransConsolidated
 		' The inner join leaves out matters with no invoice in range. Their total becomes 0
 		' through the expression column. BETWEEN includes both end dates.
 		query = "Select i.matterID, CASE WHEN SUM(i.InvoiceAmount) IS NULL THEN 0 ELSE SUM(i.InvoiceAmount) END as TotalInvAmt From Matter m " & _
-				"Join Invoice i on m.matterID = i.matterID And i.InvoiceTypeID = " & 1 & " And i.InvoiceDate BETWEEN '" & fromDate.ToString() & "' AND '" & toDate.ToString() & "' "
+				"Join Invoice i on m.matterID = i.matterID And i.InvoiceTypeID = " & 1 & " And i.InvoiceDate BETWEEN '" & fromDate.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' AND '" & toDate.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
 		' These filters must match the matter query. Every child MatterID has to exist in the
 		' parent, or adding the relation fails its foreign key check.
 		query &= "Where m.InactiveFlag = 0 "
@@ -60,7 +61,7 @@ Public Class MatterTransConsolidated
 
 		' This sums every transaction in range for the matter, whatever the bank or sign.
 		query = "Select m.MatterID, CASE WHEN SUM(t.Amount) IS NULL THEN 0 ELSE SUM(t.Amount) END as TotalTransAmt FROM Matter m " & _
-				" JOIN Transactions t on m.MatterID = t.MatterID And t.TransDate BETWEEN '" & fromDate.ToString() & "' AND '" & toDate.ToString() & "' "
+				" JOIN Transactions t on m.MatterID = t.MatterID And t.TransDate BETWEEN '" & fromDate.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' AND '" & toDate.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "' "
 		query &= "WHERE m.InactiveFlag = 0 "
 
 		If MatterID <> Guid.Empty Then query &= "And m.MatterID = '" & MatterID.ToString() & "' "
