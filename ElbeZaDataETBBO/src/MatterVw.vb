@@ -1,4 +1,5 @@
 Imports ElbeZa.Data.ETB.Helper
+Imports System.Globalization
 
 ''' <summary>
 ''' Builds a DataSet holding one Matter table plus one aggregate table per balance source.
@@ -55,7 +56,7 @@ Public Class MatterVw
         If filter <> ActiveFilterOptions.All Then
             Dim filterTxt As Integer = 0
             If filter = ActiveFilterOptions.InActive Then filterTxt = 1
-            query &= "Where m.InactiveFlag = " & filterTxt
+            query &= "Where m.InactiveFlag = " & filterTxt & " "
         End If
         query &= "GROUP BY i.matterID"
         unpaidDt = DataUtils.ExecuteQuery(server, query).Copy
@@ -73,7 +74,7 @@ Public Class MatterVw
         If filter <> ActiveFilterOptions.All Then
             Dim filterTxt As Integer = 0
             If filter = ActiveFilterOptions.InActive Then filterTxt = 1
-            query &= "Where m.InactiveFlag = " & filterTxt
+            query &= "Where m.InactiveFlag = " & filterTxt & " "
         End If
         query &= "GROUP BY tc.matterID"
         unbilledDt = DataUtils.ExecuteQuery(server, query).Copy
@@ -328,7 +329,7 @@ Public Class MatterVw
         query = "Select m.MatterID, CASE WHEN SUM(t.Amount) IS NULL THEN 0 ELSE SUM(t.Amount) END as TransAmt " & _
                 "FROM Matter m  JOIN Transactions t on m.MatterID = t.MatterID " & _
                 "JOIN Bank b on t.BankID = b.BankID Where m.MatterID = '" & MatterID.ToString & _
-                "' AND b.TrustAcctFlag = 0 AND t.TransDate <= '" & BalanceTillDate.ToShortDateString & _
+                "' AND b.TrustAcctFlag = 0 AND t.TransDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & _
                 "' GROUP BY m.MatterID"
         opbank = DataUtils.ExecuteQuery(server, query).Copy
         opbank.TableName = "OpBank"
@@ -341,8 +342,8 @@ Public Class MatterVw
                 "JOIN Bank b on t.BankID = b.BankID JOIN Payment_Invoice p on t.TransactionsID = p.TransactionsID " & _
                 "JOIN Invoice i on p.InvoiceID = i.InvoiceID " & _
                 "Where m.MatterID = '" & MatterID.ToString & _
-                "' AND b.TrustAcctFlag = 0 AND t.TransDate <= '" & BalanceTillDate.ToShortDateString & _
-                "' AND i.InvoiceDate <= '" & BalanceTillDate.ToShortDateString & _
+                "' AND b.TrustAcctFlag = 0 AND t.TransDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & _
+                "' AND i.InvoiceDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & _
                 "' GROUP BY m.MatterID"
         invpaid = DataUtils.ExecuteQuery(server, query).Copy
         invpaid.TableName = "InvPaid"
@@ -351,7 +352,7 @@ Public Class MatterVw
         query = "Select m.MatterID, CASE WHEN SUM(t.Amount) IS NULL THEN 0 ELSE SUM(t.Amount) END as BalAmt " & _
                 "FROM Matter m  JOIN Transactions t on m.MatterID = t.MatterID AND t.BankID = m.TrustBankID " & _
                 "JOIN Bank b on t.BankID = b.BankID Where m.MatterID = '" & MatterID.ToString & _
-                "' AND b.TrustAcctFlag = 1 AND t.TransDate <= '" & BalanceTillDate.ToShortDateString & _
+                "' AND b.TrustAcctFlag = 1 AND t.TransDate <= '" & BalanceTillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & _
                 "' GROUP BY m.MatterID"
         escbank = DataUtils.ExecuteQuery(server, query).Copy
         escbank.TableName = "EscBank"
