@@ -28,7 +28,8 @@ Public Class SalesTaxRptVw
                 "i.DueDate, CASE WHEN (i.InvoiceAmount - i.PaidAmount) > 0 THEN 'Open' ELSE 'Paid' END as Status " & _
                 "FROM Invoice i JOIN Client c on i.ClientID = c.ClientID " & _
                 "JOIN Matter m on i.MatterID = m.MatterID WHERE i.InvoiceDate BETWEEN '" & _
-                FromDate.ToShortDateString & "' AND '" & ToDate.ToShortDateString & _
+                FromDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & _
+                ToDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
                 "' And i.InvoiceTypeID = " & CType(Invoice.InvoiceType.Statement, Integer)
 
         query &= " Order By i.InvoiceDate, Client, m.MatterName "
