@@ -62,7 +62,7 @@ Public Class TimeExpFlagRptVw
                 "JOIN Matter m on tc.MatterID = m.MatterID JOIN Client c on m.ClientID = c.ClientID " & _
                 "Left JOIN Invoice i on tc.InvoiceID = i.InvoiceID And i.InvoiceTypeID = " & CType(Invoice.InvoiceType.Statement, Integer) & _
                 "WHERE tc.TimeExpenseDate BETWEEN '" & _
-                FromDate.ToShortDateString & "' AND '" & ToDate.ToShortDateString & "' "
+                FromDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
         If TimeKeeperID <> System.Guid.Empty Then
             query = query & " AND tc.TimekeeperID ='" & _
