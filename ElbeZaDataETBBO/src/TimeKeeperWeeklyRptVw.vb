@@ -60,8 +60,8 @@ Public Class TimekeeperWeeklyRptVw
     ' DayOfWeek counts Sunday as 0, so for a Wednesday (3) SundayDate is 3 days back and
     ' NextSundayDate 4 days ahead; the query keeps dates from SundayDate up to but not including
     ' NextSundayDate.
-    Dim SundayDate As Date = spdate.AddDays(-1 * spdate.DayOfWeek)
-    Dim NextSundayDate As Date = spdate.AddDays(7 - 1 * spdate.DayOfWeek)
+    Dim SundayDate As Date = spdate.Date.AddDays(-1 * spdate.DayOfWeek)
+    Dim NextSundayDate As Date = spdate.Date.AddDays(7 - 1 * spdate.DayOfWeek)
 
     Dim SQLString1 As String
     Dim SQLString2 As String = ""
