@@ -104,7 +104,7 @@ Namespace ZalnoDorEClearing
                 Dim y As Integer = 0
                 Dim tAmount As Double
                 Dim tTDate As Date
-                For X = 0 To tHead.Count - 1
+                For X = tHead.Count - 1 To 0 Step -1
                     If Not tHead(X).Item("ClearFlag") Then
                         ' Signs can differ between the two sides, so amounts are compared as
                         ' absolute values, e.g. -250.00 pairs with 250.00.
@@ -116,11 +116,11 @@ Namespace ZalnoDorEClearing
                                     ' This is an exact Date comparison, time part included, unlike
                                     ' the calendar-day test in MatchRow.
                                     If tTDate = tHighFC(y).Item("TransDate") Then
-                                        tHead(X).Item("ClearFlag") = True
                                         tHead(X).Item("ErrDesc") = ErrDescValue
+                                        tHead(X).Item("ClearFlag") = True
 
-                                        tHighFC(y).Item("ClearFlag") = True
                                         tHighFC(y).Item("ErrDesc") = ErrDescValue
+                                        tHighFC(y).Item("ClearFlag") = True
                                         ' Each outer row clears at most one partner, so two equal
                                         ' transfers on one date pair one-to-one.
                                         Exit For
