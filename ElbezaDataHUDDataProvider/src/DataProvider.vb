@@ -23,7 +23,7 @@ Public Class DataProvider
     Private Function ConnectServerDB() As Boolean
 
         Try
-            Dim DBKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\HUD\Preference")
+            Using DBKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\ValdaLor\HUD\Preference")
             If DBKey Is Nothing Then
                 Return False
 
@@ -46,6 +46,7 @@ Public Class DataProvider
                         Return True
                     End If
                 End If
+            End Using
 
         Catch ex As Exception
             Return False
