@@ -135,6 +135,7 @@ Public Class frmRTMoreBuySellLines
         End Select
 
         loForm = New frmRTMoreBorroSellLineDetail(loCurrentRec)
+        Using loForm
         With loForm
             .ShowDialog()
             If .CallerNeedRefresh Then
@@ -150,6 +151,7 @@ Public Class frmRTMoreBuySellLines
                 PositionGridRow("LineID", loCurrentRec.RowID)
             End If
         End With
+        End Using
     End Sub
 
     Private Sub PositionGridRow(ByVal DataColumnName As String, ByVal SearchVal As Object)
