@@ -186,8 +186,9 @@ Public Class ucOrderInfo
 
     Private Sub btnBorrMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrMore.Click
         Try
-            Dim MoreBorr As New frmRTMoreBuySellLines(OrderBO_.MoreBorrowers)
-            MoreBorr.ShowDialog()
+            Using MoreBorr As New frmRTMoreBuySellLines(OrderBO_.MoreBorrowers)
+                MoreBorr.ShowDialog()
+            End Using
 
         Catch ex As Exception
             ' Errors from opening the dialog are shown to the user and not rethrown.
@@ -198,8 +199,9 @@ Public Class ucOrderInfo
 
     Private Sub btnSellerMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSellerMore.Click
         Try
-            Dim MoreBorr As New frmRTMoreBuySellLines(OrderBO_.MoreSellers)
-            MoreBorr.ShowDialog()
+            Using MoreBorr As New frmRTMoreBuySellLines(OrderBO_.MoreSellers)
+                MoreBorr.ShowDialog()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK)
