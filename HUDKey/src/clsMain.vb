@@ -119,8 +119,9 @@ Public Class clsMain
                 ' licence does not allow updates.
                 dtVersions = dsVersions.Tables("REDocsVersions")
             Catch ex As Web.Services.Protocols.SoapException
-                ' Only the SOAP fault's detail text is passed on, as a plain Exception.
-                Throw New Exception(ex.Detail.InnerText)
+                ' Only the SOAP fault's detail text, or its message when it has no detail, is passed
+                ' on, as a plain Exception.
+                Throw New Exception(If(ex.Detail Is Nothing, ex.Message, ex.Detail.InnerText))
             Catch ex As Exception
                 Throw
             End Try
