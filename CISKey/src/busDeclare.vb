@@ -55,7 +55,7 @@ Public Module busDeclare
 
         If Not myFolderInfo.Exists Then
             'Recursively check each parent node & create it if it does not exist
-            MakeSureFolderExists(myFolderInfo.FullName.Replace(myFolderInfo.Name, ""))
+            MakeSureFolderExists(myFolderInfo.Parent.FullName)
             myFolderInfo.Create()
         End If
     End Sub
