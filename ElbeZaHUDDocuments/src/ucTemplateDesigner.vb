@@ -382,7 +382,7 @@ Public Class ucTemplateDesigner
 
     Private Function GetFileName(ByVal ExistingFileName As String) As String
         Dim lFileName As String = ""
-        Dim lsFD As New SaveFileDialog
+        Using lsFD As New SaveFileDialog
         With lsFD
             .DefaultExt = "rtf"
             .RestoreDirectory = True
@@ -398,6 +398,7 @@ Public Class ucTemplateDesigner
                 End If
             End If
         End With
+        End Using
         Return lFileName
     End Function
 
@@ -588,12 +589,14 @@ Public Class ucTemplateDesigner
                             frm = New frmMergeDropdownProperties(lAppField)
                             AddHandler frm.OnUpdate, AddressOf FieldPropertyChanged
                             frm.ShowDialog()
+                            frm.Dispose()
 
                         Case Else
                             Dim frm As frmMergeTextProperties = Nothing
                             frm = New frmMergeTextProperties(lAppField)
                             AddHandler frm.OnUpdate, AddressOf FieldPropertyChanged
                             frm.ShowDialog()
+                            frm.Dispose()
                     End Select
                 End If
             End If
