@@ -237,6 +237,10 @@ Partial Public Class ucTemplateViewer
             Controls.Remove(txTextHiddenControl_)
         End If
 
+        If txTextHiddenControl_ IsNot Nothing Then
+            txTextHiddenControl_.Dispose()
+        End If
+
         txTextHiddenControl_ = New TextControl
         With txTextHiddenControl_
             .Name = "txTextHiddenControl_"
@@ -596,6 +600,7 @@ Partial Public Class ucTemplateViewer
 
                     'Start replace with actual merge data
                     'Remove Chk box
+                    .Select(StartPos - 1, txField.Length)
                     afntFontFamily = (.Selection.FontName)
                     aptPointSize = .Selection.FontSize
 
