@@ -34,14 +34,13 @@ Public Class ClientTransactionsRptVw
     Private Sub Init(ByVal server As IDataServer, ByVal FromDate As DateTime, ByVal ToDate As DateTime, ByVal ClientID As Guid)
         Dim Query As String = ""
 
-        ' The dates are embedded through DateTime.ToString, so the literal follows the current
-        ' culture's date format.
+        ' The dates are embedded in the fixed form yyyy-MM-dd HH:mm:ss, whatever the culture.
         Query = "SELECT 1 as GrpID, 'Invoice' as GrpDesc, c.ClientID, m.MatterID, " & DataUtils.GetPrintClientFieldName(server) & " as ClientName, m.MatterName as MatterName, m.MatterFileNo, " & _
                 "'Invoice' as TransType, i.InvoiceDate as TransDate, ' ' as BankName, i.InvoiceNum as RefNum, i.InvoiceAmount as TransAmt " & _
                 "FROM Client c Join Invoice i on c.ClientID = i.ClientID " & _
                 "Join Matter m on i.MatterID = m.MatterID " & _
                 "Where i.InvoiceTypeID = 1 And i.InvoiceDate BETWEEN '" & _
-                 FromDate.ToString & "' AND '" & ToDate.ToString & "' "
+                 FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
         ' The invoice branch already has a WHERE, so the client condition is appended with And.
         If ClientID <> Guid.Empty Then
@@ -66,13 +65,13 @@ Public Class ClientTransactionsRptVw
             Query = Query & _
                         "Where c.ClientID = '" & _
                          ClientID.ToString & "' And t.TransDate BETWEEN '" & _
-                         FromDate.ToString & "' AND '" & _
-                         ToDate.ToString & "' "
+                         FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & _
+                         ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
         Else
             Query = Query & _
                         "Where t.TransDate BETWEEN '" & _
-                         FromDate.ToString & "' AND '" & _
-                         ToDate.ToString & "' "
+                         FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & _
+                         ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
         End If
 
         ' This ORDER BY sorts the whole union, not just the second SELECT.
