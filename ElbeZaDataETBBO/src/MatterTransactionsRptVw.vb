@@ -25,7 +25,7 @@ Public Class MatterTransactionsRptVw
         str = "SELECT 1 as GrpID, 'Invoice' as GrpDesc, c.ClientID, m.MatterID, m.MatterName as MatterName, m.MatterFileNo, 'Invoice' as TransType, i.InvoiceDate as TransDate, ' ' as BankName, i.InvoiceNum as RefNum, i.InvoiceAmount as TransAmt, "
         str = str & DataUtils.GetPrintClientFieldName(server) & " as ClientName "
         ' BETWEEN includes both FromDate and ToDate.
-        str = str & "FROM Client c Join Invoice i on c.ClientID = i.ClientID Join Matter m on i.MatterID = m.MatterID Where i.InvoiceTypeID = " & 1 & " And i.InvoiceDate BETWEEN '" & FromDate.ToString & "' AND '" & ToDate.ToString & "' "
+        str = str & "FROM Client c Join Invoice i on c.ClientID = i.ClientID Join Matter m on i.MatterID = m.MatterID Where i.InvoiceTypeID = " & 1 & " And i.InvoiceDate BETWEEN '" & FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
         ' Guid.Empty means no filter for matter or attorney.
         If MatterID <> System.Guid.Empty Then
@@ -45,9 +45,9 @@ Public Class MatterTransactionsRptVw
         ' Both branches open the WHERE clause, so the attorney filter below can always begin with
         ' And.
         If MatterID <> System.Guid.Empty Then
-            str = str & "Where m.MatterID = '" & MatterID.ToString & "' And t.TransDate BETWEEN '" & FromDate.ToString & "' AND '" & ToDate.ToString & "' "
+            str = str & "Where m.MatterID = '" & MatterID.ToString & "' And t.TransDate BETWEEN '" & FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
         Else
-            str = str & "Where t.TransDate BETWEEN '" & FromDate.ToString & "' AND '" & ToDate.ToString & "' "
+            str = str & "Where t.TransDate BETWEEN '" & FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
         End If
 
         If AttorneyID <> System.Guid.Empty Then
