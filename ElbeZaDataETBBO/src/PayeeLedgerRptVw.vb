@@ -31,9 +31,9 @@ Public Class PayeeLedgerRptVw
 		query = "Select t.Payee as PayeeName, tt.Description as TransType, t.TransDate as TransDate, b.BankName, t.RefNo as RefNum, t.Amount as TransAmt FROM Transactions t Join TransactionType tt on t.TransactionTypeID = tt.TransactionTypeID Join Bank b on t.BankID = b.BankID "
 		If BankID <> Guid.Empty Then
 			' Passing Guid.Empty lists transactions from every bank.
-			query &= "Where t.BankID = '" & BankID.ToString & "'And t.TransDate BETWEEN '" & FromDate.ToString() & "' AND '" & ToDate.ToString() & "' "
+			query &= "Where t.BankID = '" & BankID.ToString & "'And t.TransDate BETWEEN '" & FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 		Else
-			query &= "Where t.TransDate BETWEEN '" & FromDate.ToString() & "' AND '" & ToDate.ToString() & "' "
+			query &= "Where t.TransDate BETWEEN '" & FromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 		End If
 		' A blank or whitespace-only payee lists all payees. Otherwise the trimmed name must
 		' match exactly, after passing through DataUtils.FixSQLStrVariable.
