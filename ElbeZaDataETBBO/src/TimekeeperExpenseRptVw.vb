@@ -48,7 +48,7 @@ Public Class TimekeeperExpenseRptVw
                 "JOIN Matter m on tc.MatterID = m.MatterID JOIN Client c on m.ClientID = c.ClientID " & _
                 "Left JOIN Invoice i on tc.InvoiceID = i.InvoiceID And i.InvoiceTypeID = " & CType(Invoice.InvoiceType.Statement, Integer) & _
                 "WHERE tc.TimeExpenseDate BETWEEN '" & _
-                FromDate.ToShortDateString & "' AND '" & ToDate.ToShortDateString & _
+                FromDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & ToDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
                 "' AND tc.CardTypeID = " & CType(TimeExpenseCard.CardType.Expense, Integer)
 
         If TimekeeperID <> System.Guid.Empty Then
