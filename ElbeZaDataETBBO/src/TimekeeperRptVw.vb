@@ -69,8 +69,8 @@ Public Class TimekeeperRptVw
                 " JOIN Matter m on tc.MatterID = m.MatterID" & _
                 " JOIN Client c on m.ClientID = c.ClientID" & _
                 " Left JOIN Invoice i on tc.InvoiceID = i.InvoiceID And i.InvoiceTypeID = " & EInvoiceType.BillInvoice & _
-                "WHERE tc.TimeExpenseDate BETWEEN '" & FromDate.ToShortDateString & _
-                "' AND '" & ToDate.ToShortDateString & _
+                "WHERE tc.TimeExpenseDate BETWEEN '" & FromDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
+                "' AND '" & ToDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
                 "' AND tc.CardTypeID = " & ECardType.TimeCard
     If TimekeeperID <> Guid.Empty Then
       SQLString += " AND tc.TimekeeperID ='" & TimekeeperID.ToString & "' "
