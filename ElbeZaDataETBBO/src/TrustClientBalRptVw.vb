@@ -60,7 +60,7 @@ Public Class TrustClientBalRptVw
 
 
 		SQLString = SQLString & " AND b.TrustAcctFlag = 1 " & _
-				"And t.TransDate <= '" & TillDate.ToShortDateString() & "' " & _
+				"And t.TransDate <= '" & TillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' " & _
 				" GROUP BY m.MatterID"
 
 		EscBankDT = DataUtils.ExecuteQuery(server, SQLString).Copy()
@@ -117,7 +117,7 @@ Public Class TrustClientBalRptVw
 						"AND m.InactiveFlag = " & CInt(False)
 
 		SQLString = SQLString & " AND b.TrustAcctFlag = 1 " & _
-				"And t.TransDate <= '" & TillDate.ToShortDateString() & "' " & _
+				"And t.TransDate <= '" & TillDate.Date.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' " & _
 				" GROUP BY m.MatterID"
 
 		EscBankDT = DataUtils.ExecuteQuery(server, SQLString).Copy()
