@@ -76,8 +76,8 @@ Public Class TimekeeperWeeklyRptVw
 
 
     SQLString1 += "JOIN TimeExpenseCard tc on tk.TimeKeeperID = tc.TimeKeeperID AND tc.CardTypeID = " & ECardType.TimeCard & _
-        "AND tc.TimeExpenseDate >= '" & SundayDate & _
-        "' AND tc.TimeExpenseDate < '" & NextSundayDate & _
+        "AND tc.TimeExpenseDate >= '" & SundayDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
+        "' AND tc.TimeExpenseDate < '" & NextSundayDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & _
         "' Left JOIN Invoice i on tc.InvoiceID = i.InvoiceID And i.InvoiceTypeID = " & EInvoiceType.BillInvoice
 
     ' An include type not listed here leaves SQLString2 empty, so every time card in the week is
