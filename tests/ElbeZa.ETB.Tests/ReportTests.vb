@@ -119,4 +119,18 @@ Public Class ReportTests
         Assert.Equal(150, CDbl(Matter(New MatterDefaultBillingRptVw(server, Guid.Empty).DataTable, "Baker estate")("Rate")))
     End Sub
 
+    ''' <summary>Under a day-first culture 9 Dec is not read as 12 Sep (nor 7 Dec as 12 Jul).</summary>
+    <Fact>
+    Public Sub DatesHoldUnderADayFirstCulture()
+        Dim server As IDataServer = EtbDb.Upgraded()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal(45, CDbl(Matter(New BillingClientBalRptVw(server, EtbDb.Baker, #12/9/2026#).DataTable, "Baker estate")("UnBilledAmount")), 2)
+            Assert.Equal(5, New TimeExpFlagRptVw(server, #12/7/2026#, #12/9/2026#, Guid.Empty, 2).DataTable.Rows.Count)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
 End Class
