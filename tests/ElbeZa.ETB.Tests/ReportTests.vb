@@ -133,4 +133,12 @@ Public Class ReportTests
         End Try
     End Sub
 
+    ''' <summary>An inactive matter's invoice in the range stays out with its matter.</summary>
+    <Fact>
+    Public Sub ConsolidatedClientReportLeavesOutAnInactiveMattersInvoice()
+        Dim server As IDataServer = EtbDb.Upgraded()
+        EtbDb.AddRow(server, "Invoice", "InvoiceID", Guid.NewGuid(), "ClientID", EtbDb.OldClient, "MatterID", EtbDb.OldMatter, "InvoiceNum", "1003", "InvoiceTypeID", 1, "InvoiceDate", #12/4/2026#, "InvoiceAmount", 90)
+        Assert.Equal(2, New ClientTransConsolidated(server, #12/1/2026#, #12/7/2026#).DataTable.Rows.Count)
+    End Sub
+
 End Class
