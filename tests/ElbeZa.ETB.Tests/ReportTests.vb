@@ -141,4 +141,13 @@ Public Class ReportTests
         Assert.Equal(2, New ClientTransConsolidated(server, #12/1/2026#, #12/7/2026#).DataTable.Rows.Count)
     End Sub
 
+    ''' <summary>A timekeeper with no rate at the matter's level gets 0, not the rate of the one before.</summary>
+    <Fact>
+    Public Sub MatterRateOfATimekeeperWithoutARateAtTheLevelIsZero()
+        Dim server As IDataServer = EtbDb.Upgraded()
+        EtbDb.AddRow(server, "TimeKeeper", "TimeKeeperID", Guid.NewGuid(), "TimeKeeperName", "Zoe Poe", "Initials", "ZP")
+        Dim rates As DataTable = New MatterDefaultBillingRptVw(server, Guid.Empty).DataTable
+        Assert.Equal(0, CDbl(rates.Select("MatterName = 'Acme lease' AND TimeKeeper = 'Zoe Poe'")(0)("Rate")))
+    End Sub
+
 End Class
