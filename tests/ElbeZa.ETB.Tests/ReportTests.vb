@@ -150,4 +150,15 @@ Public Class ReportTests
         Assert.Equal(0, CDbl(rates.Select("MatterName = 'Acme lease' AND TimeKeeper = 'Zoe Poe'")(0)("Rate")))
     End Sub
 
+    ''' <summary>A date with a time of day still gives the week from Sunday midnight.</summary>
+    <Fact>
+    Public Sub WeekOfADateWithATimeOfDayStartsAtSundayMidnight()
+        Dim server As IDataServer = EtbDb.WithData()
+        EtbDb.AddRow(server, "TimeExpenseCard", "TimeExpenseCardID", Guid.NewGuid(), "ClientID", EtbDb.Acme, "MatterID", EtbDb.AcmeLease, "TimeKeeperID", EtbDb.Jane, "TimeExpenseDate", #12/6/2026#, "TaskExpDesc", "Work",
+                     "CardTypeID", 1, "CardStatusID", 1, "BillingStatusID", 1, "BilledHrs", 2)
+        EtbDb.Upgrade(server)
+        Dim jane As DataRow = New TimekeeperWeeklyRptVw(server, #12/9/2026 3:00:00 PM#, DataUtils.TimeKeeperWeeklyIncludeType.OnlyBillable).DataTable.Rows(0)
+        Assert.Equal(2, CInt(jane("SunHrs")))
+    End Sub
+
 End Class
