@@ -270,6 +270,7 @@ Partial Public Class HUD1
                 ' Screen controls are remapped because the copy changes only the business object.
                 MapLenderGrpScreenControls()
             End If
+            frmContacts.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -285,6 +286,7 @@ Partial Public Class HUD1
                 grpSellerBO_.CopyContactData(frmContacts.SelectedRow)
                 MapSellerGrpScreenControls()
             End If
+            frmContacts.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -300,6 +302,7 @@ Partial Public Class HUD1
                 grpBorrowerBO_.CopyContactData(frmContacts.SelectedRow)
                 MapBorrowerGrpScreenControls()
             End If
+            frmContacts.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -522,6 +525,7 @@ Partial Public Class HUD1
                 ' the client area at whatever size was chosen.
                 ucGfe.Parent = frmGfe
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
