@@ -417,6 +417,7 @@ Partial Public Class HUD1A
                 grpLenderBO_.CopyContactData(CType(oContactsFrm.SelectedRow, DataRow))
                 MapLenderGrpScreenControls()
             End If
+            oContactsFrm.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -433,6 +434,7 @@ Partial Public Class HUD1A
                 grpBorrowerBO_.CopyContactData(CType(oContactsFrm.SelectedRow, DataRow))
                 MapBorrowerGrpScreenControls()
             End If
+            oContactsFrm.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
