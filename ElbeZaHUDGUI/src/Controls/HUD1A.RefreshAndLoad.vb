@@ -28,6 +28,7 @@ Partial Public Class HUD1A
         Get
             ' The aggregate dirty state comes entirely from DocVwCtrl_; this control keeps no flag
             ' of its own.
+            If DocVwCtrl_ Is Nothing Then Return False
             Return DocVwCtrl_.DataChanged
         End Get
     End Property
@@ -35,6 +36,7 @@ Partial Public Class HUD1A
     Public ReadOnly Property IsNotesDirty() As Boolean Implements IHudRefControl.IsNotesDirty
         Get
             ' Only TasksCtrl_ decides whether notes are reported as unsaved.
+            If TasksCtrl_ Is Nothing Then Return False
             Return TasksCtrl_.DataChanged
         End Get
     End Property
