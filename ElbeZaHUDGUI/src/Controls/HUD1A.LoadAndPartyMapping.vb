@@ -339,6 +339,7 @@ Partial Public Class HUD1A
         ' follow the same pattern.
         If pnlGFE_.Controls.Contains(GFECtrl_) Then
             pnlGFE_.Controls.Remove(GFECtrl_)
+            GFECtrl_.Dispose()
         End If
 
         GFECtrl_ = New ucGFE(PurchaseBO_)
@@ -356,6 +357,7 @@ Partial Public Class HUD1A
 
         If tabManualGFE_.Controls.Contains(GFEManualCtrl_) Then
             tabManualGFE_.Controls.Remove(GFEManualCtrl_)
+            GFEManualCtrl_.Dispose()
         End If
 
         GFEManualCtrl_ = New ucGFEManual(PurchaseBO_)
@@ -371,6 +373,7 @@ Partial Public Class HUD1A
     Private Sub LoadLTControl()
         If grpLoanTerm_.Controls.Contains(LTCtrl_) Then
             grpLoanTerm_.Controls.Remove(LTCtrl_)
+            LTCtrl_.Dispose()
         End If
 
         LTCtrl_ = New ucLoanTerm(PurchaseBO_)
@@ -386,6 +389,7 @@ Partial Public Class HUD1A
     Private Sub LoadCaseInfoControl()
         If Me.tbCaseInfo.Controls.Contains(CaseInfoCtrl_) Then
             Me.tbCaseInfo.Controls.Remove(CaseInfoCtrl_)
+            CaseInfoCtrl_.Dispose()
         End If
 
         CaseInfoCtrl_ = New ucCaseInfo(PurchaseBO_)
@@ -402,6 +406,7 @@ Partial Public Class HUD1A
     Private Sub LoadDocViewerControl()
         If Me.tbDocs.Controls.Contains(DocVwCtrl_) Then
             Me.tbDocs.Controls.Remove(DocVwCtrl_)
+            DocVwCtrl_.Dispose()
         End If
 
         DocVwCtrl_ = New ucHudDocsViewer(PurchaseBO_)
@@ -417,6 +422,7 @@ Partial Public Class HUD1A
     Private Sub LoadTasksControl()
         If Me.tbTasksDocs.Controls.Contains(TasksCtrl_) Then
             Me.tbTasksDocs.Controls.Remove(TasksCtrl_)
+            TasksCtrl_.Dispose()
         End If
 
         TasksCtrl_ = New ucDocsTasks(PurchaseBO_)
