@@ -623,13 +623,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnSeller1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSeller1List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 grpSellerBO_.CopyContactData(frm.SelectedRow)
                 MapSellersControls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -641,13 +642,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnLener1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLener1List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 grpLenderBO_.CopyContactData(frm.SelectedRow)
                 MapMainLenderControls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -659,13 +661,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnLener2List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLener2List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 CaseLenderBO_.CopyContactData(frm.SelectedRow)
                 MapCaseLender2Controls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -681,13 +684,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnPay1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPay1List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 PaymentMC1BO_.CopyContactData(frm.SelectedRow)
                 MapPayment1Controls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -699,13 +703,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnPay2List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPay2List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 PaymentMC2BO_.CopyContactData(frm.SelectedRow)
                 MapPayment2Controls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -721,13 +726,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnAttorneyList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAttorneyList.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 AttorneyBO_.CopyContactData(frm.SelectedRow)
                 MapOtherAttorneyControls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -737,7 +743,7 @@ Partial Public Class ucCaseInfo
 
     Private Sub btnRealtor1List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRealtor1List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
@@ -746,6 +752,7 @@ Partial Public Class ucCaseInfo
                 CType(Realtor1BO_, OtherParty).CopyContactData(frm.SelectedRow)
                 MapRealtor1Controls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -754,7 +761,7 @@ Partial Public Class ucCaseInfo
 
     Private Sub btnRealtor2List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRealtor2List.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
@@ -762,6 +769,7 @@ Partial Public Class ucCaseInfo
                 CType(Realtor2BO_, OtherParty).CopyContactData(frm.SelectedRow)
                 MapRealtor2Controls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -778,13 +786,14 @@ Partial Public Class ucCaseInfo
     ''' </summary>
     Private Sub btnTitleList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTitleList.Click
         Try
-            Dim frm As New frmContacts
+            Using frm As New frmContacts
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
                 TitleBO_.CopyContactData(frm.SelectedRow)
                 MapTitleControls()
             End If
+            End Using
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
