@@ -387,6 +387,7 @@ Public Class TransDetail
                     txtZip.Text = .Item("Zip").ToString
                 End With
             End If
+            Contacts.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
         Finally
