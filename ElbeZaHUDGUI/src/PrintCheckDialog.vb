@@ -76,6 +76,7 @@ Public Class PrintCheckDialog
             ChkType = Constants.PrintCheckType.Continuous
         Else
             ChkType = CStr(PrefKey.GetValue("CheckType", Constants.PrintCheckType.CheckSheetSingle))
+            PrefKey.Close()
         End If
         ' If the value matches neither name, no option is checked and mChkType stays None. Print
         ' then refuses until the user picks one.
