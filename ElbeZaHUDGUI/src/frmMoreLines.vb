@@ -373,6 +373,7 @@ Public Class frmMoreLines
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Try
             MoreBO_.CancelChanges()
+            mbDataChanged = False
             Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
