@@ -98,6 +98,7 @@ Public Class Ledger
         Try
             Dim de As HUD.ExportToQB.frmExportToQB = New HUD.ExportToQB.frmExportToQB(ParentBO_)
             de.ShowDialog()
+            de.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -340,7 +341,7 @@ Public Class Ledger
     Private Sub InitTransactionsGrid()
         ' A new grid replaces the old one on each refresh. InitializeLayout therefore runs again
         ' and re-adds the unbound columns.
-        If pnlTransactions.Controls.Contains(grdTransactions_) Then pnlTransactions.Controls.Remove(grdTransactions_)
+        If pnlTransactions.Controls.Contains(grdTransactions_) Then pnlTransactions.Controls.Remove(grdTransactions_) : grdTransactions_.Dispose()
 
         grdTransactions_ = New UltraGrid
         InitGrid(grdTransactions_)
