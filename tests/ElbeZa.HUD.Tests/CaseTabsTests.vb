@@ -206,6 +206,25 @@ Public Class CaseTabsTests
         End Using
     End Sub
 
+    ''' <summary>Case Info: title notes typed on the Title tab after the contract price (which remaps the property fields) go to the title, not the survey.</summary>
+    <Fact>
+    Public Sub TitleNotesTypedAfterTheContractPriceAreKeptInTheTitle()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim info As New ucCaseInfo(t.Manager.PurchaseBO)
+            info.RefreshControl()
+            Using f As Form = Shown(info)
+                t.Manager.PurchaseBO.Group100.Line1Amount = 250000
+                Dim title As TabPage = Find(Of TabPage)(info, "tbTitle_")
+                CType(title.Parent, TabControl).SelectedTab = title
+                Application.DoEvents()
+                Find(Of TextBox)(info, "txtTitleNotes").Text = "Policy to follow"
+            End Using
+            Assert.Equal("Policy to follow", t.Manager.PurchaseBO.CaseTitle.Notes)
+            Assert.Equal("", If(t.Manager.PurchaseBO.Survey.Notes, ""))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Case Info shown, then File, New: Case Info shows the new case (no error from the Transaction
     ''' Type drop-down) and a field after that drop-down edits it.
