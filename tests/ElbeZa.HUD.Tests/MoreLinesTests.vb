@@ -48,6 +48,45 @@ Public Class MoreLinesTests
         Assert.Equal("Survey credit", Edited)
     End Sub
 
+    ''' <summary>Section 200's More: Cancel after an add drops the line without asking to save it.</summary>
+    <Fact>
+    Public Sub MoreLinesOfSection200_CancelAfterAnAdd_DropsTheLineWithoutAsking()
+        Dim Bo As Purchase = NewPurchase()
+        Dim More As Action(Of Form) = Sub(f)
+                                          Dialogs.ClickItem(Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items("New"))
+                                          Dialogs.Find(Of Button)(f, "btnCancel").PerformClick()
+                                      End Sub
+        Using Answers As New Dialogs(More, Line("Repair credit", 1500), "Yes")
+            Dialogs.Find(Of Button)(Page(), "btn200More").PerformClick()
+            Assert.DoesNotContain("Save Changes", Answers.Text)
+        End Using
+        Assert.Equal(0.0, Bo.Group200.Line20Amount)
+    End Sub
+
+    ''' <summary>Section 1000's More: a description typed past the 80 characters the dialog allows is cut to 80.</summary>
+    <Fact>
+    Public Sub MoreLinesOfSection1000_LongDescriptionIsCutToItsLimit()
+        NewPurchase()
+        Dim Typed As Integer = -1
+        Dim More As Action(Of Form) = Sub(f)
+                                          Dialogs.ClickItem(Dialogs.AllControls(f).OfType(Of ToolStrip)().First().Items("New"))
+                                          f.Close()
+                                      End Sub
+        Dim Detail As Action(Of Form) = Sub(f)
+                                            Dim Box As TextBox = Dialogs.Find(Of TextBox)(f, "txtDescription")
+                                            Box.Text = New String("x"c, 100)
+                                            GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.X)})
+                                            Typed = Box.Text.Length
+                                            f.Close()
+                                        End Sub
+        Dim Tabs As TabControl = Dialogs.Find(Of TabControl)(Page(), "tabMain")
+        Tabs.SelectedTab = Tabs.TabPages(ElbeZa.HUD.Constants.HudTabs.Page2.ToString)
+        Using Answers As New Dialogs(More, Detail, "No", "No")
+            Dialogs.Find(Of Button)(Page(), "btn1000More").PerformClick()
+        End Using
+        Assert.Equal(80, Typed)
+    End Sub
+
     ''' <summary>The answer to a More dialog's line dialog: the description and amount typed, then OK.</summary>
     Private Shared Function Line(ByVal Description As String, ByVal Amount As Double) As Action(Of Form)
         Return Sub(f)
