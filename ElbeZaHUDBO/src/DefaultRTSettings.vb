@@ -306,11 +306,12 @@ Public Class DefaultRTSettings
             End Try
             Try
                 Dim ValInt As Integer = FedIDType_
-                RegKey.SetValue(FilerKey.FedIDType.ToString, ValInt, Microsoft.Win32.RegistryValueKind.String)
+                RegKey.SetValue(FilerKey.FedIDType.ToString, CStr(ValInt), Microsoft.Win32.RegistryValueKind.String)
             Catch ex As Exception
                 MyErrMsg &= "Error Saving FED ID Type." & vbCrLf
             End Try
 
+            If MyErrMsg.Length > 0 Then Throw New Exception(MyErrMsg)
             DataChanged = False
         Catch ex As Exception
             Throw
@@ -349,6 +350,7 @@ Public Class DefaultRTSettings
             Catch ex As Exception
                 MyErrMsg &= "Error Saving Email." & vbCrLf
             End Try
+            If MyErrMsg.Length > 0 Then Throw New Exception(MyErrMsg)
 
         Catch ex As Exception
             Throw
