@@ -272,6 +272,7 @@ Public Class DefaultSettings
                 Response += "Error Saving Sync Divorce Financials Data with NJ's CIS Program value." & vbNewLine
             End Try
 
+            If Response.Length > 0 Then Throw New Exception(Response)
             DataChanged = False
 
         Catch Ex As Exception
