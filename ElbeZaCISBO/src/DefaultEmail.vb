@@ -342,6 +342,7 @@ Public Class DefaultEmail
             Catch ex As Exception
                 Common.CombineMessage(sError, ex.Message)
             End Try
+            If sError.Length > 0 Then Throw New Exception(sError)
 
 
         Catch ex As Exception
