@@ -286,6 +286,7 @@ Public Class DefaultEmail
             Catch ex As Exception
                 Common.CombineMessage(errMessage, ex.Message)
             End Try
+            If errMessage.Length > 0 Then Throw New Exception(errMessage)
         Catch ex As Exception
             Throw
         Finally
