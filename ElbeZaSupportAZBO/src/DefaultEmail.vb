@@ -297,6 +297,7 @@ Public Class DefaultEmail
             Catch ex As Exception
                 CombineMessage(ErrMsg, ex.Message)
             End Try
+            If ErrMsg.Length > 0 Then Throw New Exception(ErrMsg)
         Catch
             Throw
         Finally
