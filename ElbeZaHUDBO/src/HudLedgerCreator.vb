@@ -94,9 +94,7 @@ Public Class HudLedgerCreator
             End With
             Process200Row(NetFlag, AmountToProcess, Description, PayToMemo)
         Next
-        ' This loops over the underlying table's rows, while the count above comes from the
-        ' DataView.
-        For Each MoreRow As DataRow In ParentBO_.Group200.More.DataView.Table.Rows
+        For Each MoreRow As DataRowView In ParentBO_.Group200.More.DataView
             Process200Row(CBool(MoreRow("NetFlag")), CDbl(MoreRow("amount")), "", MoreRow("Description").ToString)
         Next
 
@@ -228,7 +226,7 @@ Public Class HudLedgerCreator
             ' The line description is passed as the payee, and no memo is set for these rows.
             Process506To509AndMoreRow(NetFlag, AmountToProcess, Description)
         Next
-        For Each MoreRow As DataRow In ParentBO_.Group500.More.DataView.Table.Rows
+        For Each MoreRow As DataRowView In ParentBO_.Group500.More.DataView
             Process506To509AndMoreRow(CBool(MoreRow("NetFlag")), CDbl(MoreRow("amount")), MoreRow("Description").ToString)
         Next
 #End Region
