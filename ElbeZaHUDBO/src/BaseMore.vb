@@ -344,6 +344,7 @@ Public MustInherit Class BaseMore
             .WriteStartElement("More")
             count = 0
             For Each Item In MoreDT_.Rows
+                If Item.RowState = DataRowState.Deleted Then Continue For
                 count = count + 1
                 ' Elements are named by position (More1, More2, and so on).
                 dataID = "More" & count.ToString
