@@ -127,9 +127,8 @@ Public MustInherit Class BuySellMoreBase
 
     End Sub
     ''' <summary>
-    ''' Rows marked deleted but not yet accepted cannot be read, so Update should run before
-    ''' this. Nothing is written when the table is empty, and rows are written as More1, More2,
-    ''' and so on, in table order.
+    ''' Rows marked deleted but not yet accepted are skipped. Nothing is written when the table
+    ''' is empty, and rows are written as More1, More2, and so on, in table order.
     ''' </summary>
     Public Sub Save()
         Dim Tag As String, i As Integer
@@ -142,6 +141,7 @@ Public MustInherit Class BuySellMoreBase
                     .WriteStartElement("More")
                     i = 0
                     For Each Row In MoreBSDT_.Rows
+                        If Row.RowState = DataRowState.Deleted Then Continue For
                         i += 1
                         TagRow = "More" & i.ToString
                         .WriteStartElement(TagRow)
