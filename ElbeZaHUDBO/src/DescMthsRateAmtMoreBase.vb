@@ -240,8 +240,8 @@ Public MustInherit Class DescMthsRateAmtMoreBase
     End Sub
 
     ''' <summary>
-    ''' Rows marked deleted but not yet accepted cannot be read, so Update should run before
-    ''' this. Rows are written as More1, More2, and so on, in table order.
+    ''' Rows marked deleted but not yet accepted are skipped. Rows are written as More1, More2,
+    ''' and so on, in table order.
     ''' </summary>
     Public Sub Save()
 
@@ -252,6 +252,7 @@ Public MustInherit Class DescMthsRateAmtMoreBase
                 .WriteStartElement("More")
                 i = 0
                 For Each Row In MoreDT_.Rows
+                    If Row.RowState = DataRowState.Deleted Then Continue For
                     i += 1
                     TagRow = "More" & i.ToString
                     .WriteStartElement(TagRow)
