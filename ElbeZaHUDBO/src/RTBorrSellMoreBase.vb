@@ -94,6 +94,7 @@ Protected ParentBO_ As Purchase
             .WriteStartElement(NodeTag)
             Mycount = 0
             For Each MyRow In MoreBSDT_.Rows
+                If MyRow.RowState = DataRowState.Deleted Then Continue For
                 Mycount += 1
                 MyTag = "More" + Mycount.ToString()
                 .WriteStartElement(MyTag)
