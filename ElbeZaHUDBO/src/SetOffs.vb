@@ -341,13 +341,13 @@ Public Class SetOffs
         Dim cnt As Integer
         Dim DMY As String
         Dim tw As System.Xml.XmlTextWriter
-        ' An empty table writes no SetOffs element. Rows still marked deleted throw when read, so
-        ' pending deletes must be accepted first.
+        ' An empty table writes no SetOffs element. Rows still marked deleted are skipped.
         If table_.Rows.Count > 0 Then
             tw = ParentBO_.Manager.TextWriter
             tw.WriteStartElement("SetOffs")
             cnt = 0
             For Each row In table_.Rows
+                If row.RowState = DataRowState.Deleted Then Continue For
                 cnt = cnt + 1
                 ' Child elements are named by position (GFE1, GFE2, …); line identity is kept in
                 ' the LineID attribute.
