@@ -407,6 +407,7 @@ Public Class MiscItems
             .WriteStartElement("MiscItems")
             count = 0
             For Each Item In table_.Rows
+                If Item.RowState = DataRowState.Deleted Then Continue For
                 count = count + 1
                 ' Elements are named by position (GFE1, GFE2, and so on), so the names are not
                 ' stable across saves.
