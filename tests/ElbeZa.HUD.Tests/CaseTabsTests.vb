@@ -341,4 +341,23 @@ Public Class CaseTabsTests
         End Using
     End Sub
 
+    ''' <summary>A lender item left without an amount opens without the amount of the item before it.</summary>
+    <Fact>
+    Public Sub LenderItemWithoutAnAmountOpensWithoutTheAmountBeforeIt()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO.GroupLenderItems
+                Dim fee As DataRow = .AddNew()
+                fee(LenderItems.colDescription) = "Appraisal"
+                fee(LenderItems.colAmount) = 450
+                Dim cert As DataRow = .AddNew()
+                cert(LenderItems.colDescription) = "Flood certificate"
+                cert(LenderItems.colAmount) = DBNull.Value
+            End With
+            Dim items As System.Data.DataView = SavedAndOpened(t, "Lender.hud").GroupLenderItems.GetDataView()
+            Assert.Equal("Flood certificate", items(1)(LenderItems.colDescription))
+            Assert.Equal(0.0, CDbl(items(1)(LenderItems.colAmount)))
+        End Using
+    End Sub
+
 End Class
