@@ -360,4 +360,19 @@ Public Class CaseTabsTests
         End Using
     End Sub
 
+    ''' <summary>OK in line 504's calculator keeps the payoff request date the company already had.</summary>
+    <Fact>
+    Public Sub PayoffCalculatorKeepsTheRequestDate()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim bo As Purchase = t.Manager.PurchaseBO
+            bo.CaseMortgageCompany1.RequestDate = "02/20/2026"
+            Using calc As New GUI.Forms.frmMorPayoffCalc(bo, bo.CaseMortgageCompany1)
+                calc.Show()
+                calc.AcceptButton.PerformClick()
+            End Using
+            Assert.Equal(CDate("02/20/2026").ToShortDateString, bo.CaseMortgageCompany1.RequestDate)
+        End Using
+    End Sub
+
 End Class
