@@ -181,4 +181,27 @@ Public Class CalculationTests
         Assert.Equal({"4/1/2026", "5/1/2026"}, Kept)
     End Sub
 
+    ''' <summary>
+    ''' A line 1202 fee priced "for the first" amount with no limit entered prices the sale once,
+    ''' by tier 1, and counts a started unit even when the sale has cents.
+    ''' </summary>
+    <Fact>
+    Public Sub OtherFeeForTheFirstAmountWithoutALimitPricesTheSaleOnceByTier1()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim charges As New StateCharges(t.Manager.PurchaseBO)
+            With charges.BO1202
+                .Tier1AmtLimitTypeID = OtherFeeBase.AmtLimitEnum.ForFirst
+                .Tier1UnitSize.Deed = 500
+                .Tier1UnitRate.Deed = 2
+                .Tier2UnitSize.Deed = 500
+                .Tier2UnitRate.Deed = 3
+            End With
+            charges.SaleAmt = 100000
+            Assert.Equal(400.0, charges.BO1202.TotalAmount.Deed)
+            charges.SaleAmt = 2000000.05
+            Assert.Equal(8002.0, charges.BO1202.TotalAmount.Deed)
+        End Using
+    End Sub
+
 End Class
