@@ -63,4 +63,21 @@ Public Class SettlementDefaultsTests
         End Try
     End Sub
 
+    ''' <summary>A first start, with no proration or tax expense choice stored, offers the defaults it stores.</summary>
+    <Fact>
+    Public Sub FirstStartOffersTheProrationAndTaxExpenseDefaults()
+        Const PrefKey As String = "Software\ValdaLor\HUD\Preference"
+        Dim stored As Object() = {Registry.CurrentUser.CreateSubKey(PrefKey).GetValue("901ToDate"), Registry.CurrentUser.CreateSubKey(PrefKey).GetValue("TaxProExp")}
+        Try
+            Registry.CurrentUser.CreateSubKey(PrefKey).DeleteValue("901ToDate", False)
+            Registry.CurrentUser.CreateSubKey(PrefKey).DeleteValue("TaxProExp", False)
+            Dim settings As New BO.DefaultSettings
+            Assert.Equal("1", settings.Proration901)
+            Assert.Equal("1", settings.DefaultTaxProExpense)
+        Finally
+            If stored(0) IsNot Nothing Then Registry.CurrentUser.CreateSubKey(PrefKey).SetValue("901ToDate", stored(0))
+            If stored(1) IsNot Nothing Then Registry.CurrentUser.CreateSubKey(PrefKey).SetValue("TaxProExp", stored(1))
+        End Try
+    End Sub
+
 End Class
