@@ -260,4 +260,20 @@ Public Class LedgerRuleTests
         End Using
     End Sub
 
+    ''' <summary>The ledger report's client row shows the case's settlement and funding dates.</summary>
+    <Fact>
+    Public Sub LedgerReportShowsTheSettlementAndFundingDates()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO
+                .CreateLedger()
+                .SettlementAgent.SettlementDate = "03/15/2026"
+                .SettlementAgent.FundingDate = "03/17/2026"
+                Dim client As DataRow = .LedgerBO.ClientDataTable.Rows(0)
+                Assert.Equal(CDate("03/15/2026").ToShortDateString, client("SettlementDate"))
+                Assert.Equal(CDate("03/17/2026").ToShortDateString, client("FundingDate"))
+            End With
+        End Using
+    End Sub
+
 End Class
