@@ -313,9 +313,9 @@ Public Class ucTemplateDesigner
                 ' shows the ticked character.
                 lIsCheck = (lTxFld.Text = TxCommon.TickedChar)
 
-                ' The current selection font is read before the box is removed and reapplied after
-                ' the caret moves, so the merge field uses it rather than the font at the new
-                ' position.
+                ' The box's own font is read before the box is removed and reapplied after the
+                ' caret moves, so the merge field keeps the font of the box it replaces.
+                txDesigner_.Select(lFldStart - 1, lTxFld.Length)
                 Dim lFntName As String = txDesigner_.Selection.FontName
                 Dim lFntSize As Integer = txDesigner_.Selection.FontSize
 
