@@ -147,8 +147,9 @@ Partial Public Class frmTextControl
                 textCtrl_.SaveAsPDF(sFileName)
                 ' The email form opens only if the PDF file exists after the save.
                 If (System.IO.File.Exists(sFileName)) Then
-                    Dim frm As New ElbeZa.HUD.Email.Email(sFileName)
-                    frm.ShowDialog()
+                    Using frm As New ElbeZa.HUD.Email.Email(sFileName)
+                        frm.ShowDialog()
+                    End Using
                 End If
             End If
         Catch ex As Exception
