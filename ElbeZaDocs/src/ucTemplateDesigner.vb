@@ -313,9 +313,9 @@ Public Class ucTemplateDesigner
                 ' shows the ticked character.
                 lIsCheck = (lTxFld.Text = TxCommon.TickedChar)
 
-                ' The current selection font is read before the box is removed and reapplied after
-                ' the caret moves, so the merge field uses it rather than the font at the new
-                ' position.
+                ' The box's own font is read before the box is removed and reapplied after the
+                ' caret moves, so the merge field keeps the font of the box it replaces.
+                txDesigner_.Select(lFldStart - 1, lTxFld.Length)
                 Dim lFntName As String = txDesigner_.Selection.FontName
                 Dim lFntSize As Integer = txDesigner_.Selection.FontSize
 
@@ -382,7 +382,7 @@ Public Class ucTemplateDesigner
 
     Private Function GetFileName(ByVal ExistingFileName As String) As String
         Dim lFileName As String = ""
-        Dim lsFD As New SaveFileDialog
+        Using lsFD As New SaveFileDialog
         With lsFD
             .DefaultExt = "rtf"
             .RestoreDirectory = True
@@ -398,6 +398,7 @@ Public Class ucTemplateDesigner
                 End If
             End If
         End With
+        End Using
         Return lFileName
     End Function
 
@@ -588,12 +589,14 @@ Public Class ucTemplateDesigner
                             frm = New frmMergeDropdownProperties(lAppField)
                             AddHandler frm.OnUpdate, AddressOf FieldPropertyChanged
                             frm.ShowDialog()
+                            frm.Dispose()
 
                         Case Else
                             Dim frm As frmMergeTextProperties = Nothing
                             frm = New frmMergeTextProperties(lAppField)
                             AddHandler frm.OnUpdate, AddressOf FieldPropertyChanged
                             frm.ShowDialog()
+                            frm.Dispose()
                     End Select
                 End If
             End If
