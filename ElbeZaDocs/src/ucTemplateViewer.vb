@@ -656,8 +656,9 @@ Public Class ucTemplateViewer
                 Start = TF.Start
                 Text = (TF.Text = TxCommon.TickedChar)
                 With txViewer_
-                    ' The font at the caret is read before the text field is removed and set again
-                    ' at the insert point, so the re-added merge field keeps that font.
+                    ' The box's own font is read before the text field is removed and set again at
+                    ' the insert point, so the re-added merge field keeps that font.
+                    .Select(Start - 1, TF.Length)
                     Dim FN As String = .Selection.FontName
                     Dim FS As Integer = .Selection.FontSize
                     removed = .TextFields.Remove(.TextFields.GetItem(AF.ID))
