@@ -323,7 +323,7 @@ Public Class frmMergeDropdownProperties
     Private Sub SetDefaultToFalse(ByVal ExcludeRowID As Guid)
         Dim DtRow As DataRow
         For Each DtRow In ListDT_.Rows
-            If DtRow.RowState <> DataRowState.Deleted Then
+            If DtRow.RowState <> DataRowState.Deleted AndAlso Not ExcludeRowID.Equals(DtRow.Item(ListColName.ListID.ToString)) Then
                 DtRow.Item(ListColName.DefaultFlag.ToString) = False
             End If
         Next
