@@ -139,6 +139,7 @@ Public Class frmMergeTextProperties
         ' Without a change nothing is written and OnUpdate is not raised.
         If mbDataChanged_ = True Then
             Dim sMrgFld As String = txtFldText.Text
+            If IsSystemField AndAlso fldType_ = FieldNode.FieldType.Chk.ToString Then GetChkSelectedFormat()
             If Not sMrgFld.StartsWith("«") Then sMrgFld = "«" & sMrgFld
             If Not sMrgFld.EndsWith("»") Then sMrgFld = sMrgFld & "»"
             CType(AppFld_, TXTextControl.TextField).Text = sMrgFld
