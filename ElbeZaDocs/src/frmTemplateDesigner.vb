@@ -42,6 +42,7 @@ Public Class frmTemplateDesigner
             ' The error is shown only while closing has not been cancelled.
             If e.Cancel = False Then
                 MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
+                e.Cancel = True
             End If
         End Try
     End Sub
