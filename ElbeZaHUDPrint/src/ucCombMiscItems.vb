@@ -106,7 +106,9 @@ Public Class ucCombMiscItems
             End If
 
             GraphicsObj.RotateTransform(angle)
-            GraphicsObj.DrawString("DEMO", New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+                GraphicsObj.DrawString("DEMO", DemoFont, Brushes.Black, 0, 0)
+            End Using
 
         End If
 
