@@ -96,7 +96,9 @@ Public Class ucLedgerStatement
             End If
 
             g.RotateTransform(degree)
-            g.DrawString("DEMO", New System.Drawing.Font("Arial", 175, FontStyle.Bold), System.Drawing.Brushes.Black, 0, 0)
+            Using DemoFont As New System.Drawing.Font("Arial", 175, FontStyle.Bold)
+                g.DrawString("DEMO", DemoFont, System.Drawing.Brushes.Black, 0, 0)
+            End Using
         End If
     End Sub
 
