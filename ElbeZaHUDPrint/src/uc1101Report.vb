@@ -65,7 +65,9 @@ Public Class uc1101Report
                 angle = 320
             End If
             g.RotateTransform(angle)
-            g.DrawString("DEMO", New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+                g.DrawString("DEMO", DemoFont, Brushes.Black, 0, 0)
+            End Using
         End If
     End Sub
 #End Region
