@@ -68,7 +68,9 @@ Public Class ucHudGfe
 
             g.RotateTransform(angle)
 
-            g.DrawString("DEMO", New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+                g.DrawString("DEMO", DemoFont, Brushes.Black, 0, 0)
+            End Using
         End If
     End Sub
 
