@@ -1670,8 +1670,10 @@ Public Class ucTextControl
             ' RotateTransform takes clockwise degrees, so 320 tilts the text 40 degrees upward
             ' from the translated origin; landscape pages use 290.
             g.RotateTransform(LandscapeRotate)
-            g.DrawString("DEMO", _
-               New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+                g.DrawString("DEMO", _
+                   DemoFont, Brushes.Black, 0, 0)
+            End Using
         End If
 
 
