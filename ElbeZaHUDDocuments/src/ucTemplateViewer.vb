@@ -284,7 +284,9 @@ Partial Public Class ucTemplateViewer
             ' right, and 290 tilts it 70 degrees.
             Graphics.RotateTransform(angle)
             ' Alpha 20 out of 255 gives about 8% opacity, so the page content stays readable.
-            Graphics.DrawString("DEMO", New Font("Arial", 100, FontStyle.Bold), New SolidBrush(Color.FromArgb(20, Color.Black)), 0, 0)
+            Using DemoFont As New Font("Arial", 100, FontStyle.Bold), DemoBrush As New SolidBrush(Color.FromArgb(20, Color.Black))
+                Graphics.DrawString("DEMO", DemoFont, DemoBrush, 0, 0)
+            End Using
 
         End If
 
