@@ -1570,15 +1570,15 @@ Public Class ucTextControl
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
             ' The fields lose their grey shading so it does not appear in the PDF; it is put back
-            ' after a successful save.
+            ' after the save, also when the save fails.
             Main.SetFieldsBackColor(txTextControl_, SystemColors.Window)
             Me.txTextControl_.Save(FileName, TXTextControl.StreamType.AdobePDF, settings)
 
 
-            Main.SetFieldsBackColor(txTextControl_, Color.LightGray)
         Catch ex As Exception
             Throw
         Finally
+            Main.SetFieldsBackColor(txTextControl_, Color.LightGray)
 
             ' The wait cursor is reset even when Save throws.
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
