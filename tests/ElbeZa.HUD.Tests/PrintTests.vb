@@ -161,4 +161,32 @@ Public Class PrintTests
             End Using
         End Using
     End Sub
+
+    ''' <summary>Case Management's task report of a case logged with one buyer and one seller, no second address line and a task without notes (nulls in the case database).</summary>
+    <Fact>
+    Public Sub CaseTaskReportListsACaseWithOneBuyerAndATaskWithoutNotes()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim file As String = Path.Combine(t.Folder, "Jones.hud")
+            Dim log As CaseLog = t.Provider.GetCaseLogBO(ActiveFilterOptions.All)
+            log.AddEdit(file, Constants.CaseType.HUD, "Mary Jones", "", "Bob Lee", "", "me", "F-1", "", "1 Elm St", "", "Hartford", "CT", "06101")
+            For Each col As String In New String() {"BuyerName2", "SellerName2", "PropAddress2"}
+                log.DataTable.Rows(0)(col) = DBNull.Value
+            Next
+            log.Update()
+            Dim tasks As CaseLogTaskList = t.Provider.GetCaseLogTaskListBO(t.Provider.GetCaseLogID(file))
+            Dim task As DataRow = tasks.DataTable.NewRow
+            task("CaseLogID") = t.Provider.GetCaseLogID(file)
+            task("Description") = "Order survey"
+            task("Notes") = DBNull.Value
+            tasks.DataTable.Rows.Add(task)
+            Dim uc As New Print.ucTextControl(tasks.DataTable, PrintBase.PrintType.CaselogTaskList)
+            Using f As Form = Shown(uc)
+                Dim text As String = uc.Controls.OfType(Of TXTextControl.TextControl)().Single().Text
+                Assert.Contains("Mary Jones", text)
+                Assert.Contains("1 Elm St", text)
+                Assert.Contains("Order survey", text)
+            End Using
+        End Using
+    End Sub
 End Class
