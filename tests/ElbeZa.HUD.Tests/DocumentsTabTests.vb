@@ -90,4 +90,29 @@ Public Class DocumentsTabTests
         Application.DoEvents()
         Assert.Contains("Dear Bob Buyer,", Dialogs.Find(Of TXTextControl.TextControl)(Page(), "txViewer_").Text)
     End Sub
+
+    ''' <summary>Closing the designer with changes, Yes to save, and the save fails (its folder is gone): the designer stays open, so the edits are not lost.</summary>
+    <Fact>
+    Public Sub DesignerStaysOpenWhenSavingOnCloseFails()
+        Using t As New HudTestCase, registered As New RegisteredProvider(t.Provider)
+            Dim userFolder As String = Path.Combine(t.Folder, "HUD Templates")
+            Directory.CreateDirectory(userFolder)
+            File.WriteAllText(Path.Combine(userFolder, "Deed.rtf"), "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard Deed of sale\par}")
+            Dim designer As New frmTemplateDesigner(Path.Combine(userFolder, "Deed.rtf"), userFolder)
+            Dim openAfterFailedSave As Boolean
+            Dim editAndClose As Action(Of Form) =
+                Sub(f)
+                    Dialogs.Find(Of TXTextControl.TextControl)(f, "txDesigner_").Selection.Text = "Draft "
+                    Directory.Delete(userFolder, True)
+                    f.Close()
+                    openAfterFailedSave = f.Visible
+                    f.Close()
+                End Sub
+            Using answers As New Dialogs(editAndClose, "Yes", "OK", "No")
+                designer.ShowDialog()
+                Assert.Contains("Invalid", answers.Text)
+            End Using
+            Assert.True(openAfterFailedSave)
+        End Using
+    End Sub
 End Class
