@@ -115,4 +115,20 @@ Public Class DocumentsTabTests
             Assert.True(openAfterFailedSave)
         End Using
     End Sub
+
+    ''' <summary>Check box field properties: a true value with "_" is refused on Ok, and Cancel then leaves the field's text as it was.</summary>
+    <Fact>
+    Public Sub RefusedCheckBoxValueLeavesTheFieldAsItWasAfterCancel()
+        Dim field As New TXTextControl.ApplicationField(TXTextControl.ApplicationFieldFormat.MSWord, "MERGEFIELD", "Owner", {"es|n:Owner|t:Chk|f:Yes_No|"})
+        Using properties As New frmMergeTextProperties(field), answers As New Dialogs
+            properties.Show()
+            Application.DoEvents()
+            Dialogs.Find(Of TextBox)(properties, "txtFldText").Text = "Owner occupied"
+            Dialogs.Find(Of TextBox)(properties, "txtTrueVal").Text = "Y_es"
+            Dialogs.Find(Of Button)(properties, "btnOk").PerformClick()
+            Dialogs.Find(Of Button)(properties, "btnCancel").PerformClick()
+            Assert.Contains("Merge value can not have _.", answers.Text)
+        End Using
+        Assert.Equal("Owner", field.Text)
+    End Sub
 End Class
