@@ -209,9 +209,9 @@ Public Class SupportOrder
     Private Sub InitControls()
         InitNavigatorControl()
 
-        InitReportToolStrip()
-
         InitSupportOrderTabs()
+
+        InitReportToolStrip()
     End Sub
 
 
