@@ -16,11 +16,13 @@ Public Class DataManager
 
     Public Shared Function Instance() As DataManager
         If _this Is Nothing Then
-            _this = New DataManager
             Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.CDF.Data.DataProvider"), IDataProvider)
             Dim dbServer As IDataServer = New SqlCeServer
             If dbServer.startServer(AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False) = 0 Then
                 dataProvider.DbServer = dbServer
+                _this = New DataManager
+            Else
+                Throw New System.InvalidOperationException("The database engine failed to start.")
             End If
         End If
         Return _this
