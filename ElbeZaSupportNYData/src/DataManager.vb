@@ -20,14 +20,15 @@ Public Class DataManager
 #Region "Singleton Constructor"
     Public Shared Function Instance() As DataManager
         If _this Is Nothing Then
-            _this = New DataManager
-
             Dim dbServer As IDataServer = New SqlCeServer
             Dim dataProvider As IDataProvider = CType(Registrar.Instance().GetPlugin("ElbeZa.SupportNY.Data.DataProvider"), IDataProvider)
 
             ' Only a zero result hands the engine over to the provider.
             If dbServer.startServer(AppDomain.CurrentDomain.BaseDirectory, DB_NAME, DB_PWD, False) = 0 Then
                 dataProvider.DbServer = dbServer
+                _this = New DataManager
+            Else
+                Throw New System.InvalidOperationException("The database engine failed to start.")
             End If
         End If
         Return _this
