@@ -127,6 +127,7 @@ Partial Public Class ucTextControl
             Me.Visible = False
             If Me.Controls.Contains(txTextControl_) Then
                 Me.Controls.Remove(txTextControl_)
+                txTextControl_.Dispose()
             End If
 
             ' A new text control is built on every LoadData so the templates are appended to an
@@ -1094,9 +1095,9 @@ Partial Public Class ucTextControl
                     .GetItem(lastRecordRowNum, 2).Text = Manager_.PriorPendingActionsSummary.PriorPendingActions.GetFieldData(dv(I), "county")
                     .GetItem(lastRecordRowNum, 3).Text = Manager_.PriorPendingActionsSummary.PriorPendingActions.GetFieldData(dv(I), "State")
                     .GetItem(lastRecordRowNum, 4).Text = Manager_.PriorPendingActionsSummary.PriorPendingActions.GetFieldData(dv(I), "disposition")
+                    FirstTime = True
                 End If
             End With
-            FirstTime = True
         Next
 
     End Sub
@@ -2349,6 +2350,7 @@ Partial Public Class ucTextControl
             ' among the visible controls.
             If Me.Controls.Contains(txTextRTFControl_) Then
                 Me.Controls.Remove(txTextRTFControl_)
+                txTextRTFControl_.Dispose()
             End If
 
 
