@@ -265,7 +265,9 @@ Public Class frmPrintOptions
       ' Also closes the preview when ShowDialog or the constructor path throws.
       If (frmTextControl_ IsNot Nothing) Then
         frmTextControl_.Close()
+        frmTextControl_.Dispose()
       End If
+      ucTextControl_.Dispose()
     End Try
 
   End Sub
