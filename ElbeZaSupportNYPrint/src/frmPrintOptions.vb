@@ -60,6 +60,7 @@ Public Class frmPrintOptions
             MessageBox.Show(ex.Message)
         Finally
             If frmPrintControl IsNot Nothing Then frmPrintControl.Close()
+            If frmPrintControl IsNot Nothing Then frmPrintControl.Dispose()
         End Try
     End Sub
 
