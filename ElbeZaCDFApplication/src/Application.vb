@@ -554,7 +554,7 @@ Partial Public Class Application
             End If
             UpdatePath = easyDFKey_.GetProductUpdatePath
         Catch ex As Exception
-
+            Throw
         End Try
         Return False
     End Function
@@ -716,6 +716,7 @@ Partial Public Class Application
                 Case Windows.Forms.DialogResult.Yes
                     Try
                         OnFileSave(moDataProvider_.CaseManager.LoadedFileName.Trim)
+                        If moDataProvider_.CaseManager.IsDirty Then Cancel = True
                     Catch ex As Exception
                         Cancel = True
                         MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
