@@ -631,7 +631,7 @@ Partial Public Class Application
             easySupportAZKey_.GetProductUpdatePath()
             Return False
         Catch ex As Exception
-
+            Throw
         End Try
         Return False
     End Function
@@ -779,6 +779,7 @@ Partial Public Class Application
                 Case DialogResult.Yes
                     Try
                         OnFileSave(moDataProvider_.CaseManager.LoadedFileName.Trim())
+                        If moDataProvider_.CaseManager.IsDirty Then Cancel = True
                     Catch ex As Exception
                         Cancel = True
                         MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
