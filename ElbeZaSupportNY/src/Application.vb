@@ -728,10 +728,11 @@ Partial Public Class Application
                 easySupportNYKey_ = New EzSupportNYKey.clsMain
             End If
             ' Callers look at UpdatePath_, which only the OnUpdatePathFound handler sets. This
-            ' function always returns False and swallows every error.
+            ' function always returns False and passes errors on to its caller.
             easySupportNYKey_.GetProductUpdatePath()
             Return False
         Catch ex As Exception
+            Throw
         End Try
         Return False
     End Function
@@ -877,6 +878,7 @@ Partial Public Class Application
                 Case DialogResult.Yes
                     Try
                         OnFileSave(moDataProvider_.CaseManager.LoadedFileName.Trim)
+                        If moDataProvider_.CaseManager.IsDirty Then Cancel = True
                     Catch ex As Exception
                         Cancel = True
                         MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
