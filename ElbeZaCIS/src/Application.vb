@@ -197,6 +197,7 @@ Public Class Application
             Case DialogResult.Yes
                 Try
                     OnFileSave(moDataProvider_.CaseManager.LoadedFileName.Trim)
+                    If moDataProvider_.CaseManager.IsDirty Then Cancel = True
                 Catch ex As Exception
                     Cancel = True
                     MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
