@@ -41,6 +41,19 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub YesToSaveThenCancellingTheSaveDialogKeepsTheCase()
+        Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
+        CISProgram.NewCase()
+        Data.CaseManager.GroupAttorney.DocketNo = "FM-21-7"
+        Using Answers As New Dialogs("Yes", "Cancel")
+            CISProgram.ClickFile("mnuNewCase")
+            Assert.Equal(2, Answers.Seen.Count)
+        End Using
+        Assert.Equal("FM-21-7", Data.CaseManager.GroupAttorney.DocketNo)
+        CISProgram.NewCase()
+    End Sub
+
+    <Fact>
     Public Sub EachChildrenListShowsOnlyItsOwnChildren()
         Dim Data As ElbeZa.CIS.Data.IDataProvider = CISProgram.Provider()
         Data.CaseManager.PartA.Children.AddNew(ChildParty.ThisParty)("FName") = "Anna"
