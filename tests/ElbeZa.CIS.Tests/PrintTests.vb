@@ -73,6 +73,15 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub BlankFirstChildLeavesNoEmptyRowInTheChildrenTable()
+        Dim cm As CaseManager = NewCase()
+        cm.PartA.Children.AddNew(ChildParty.ThisParty)
+        cm.PartA.Children.AddNew(ChildParty.ThisParty)("FName") = "Anna"
+        cm.PrintBO.CISPages = True
+        Assert.Contains("Resides with" & vbLf & "Anna" & vbTab, Preview(cm))
+    End Sub
+
+    <Fact>
     Public Sub ConfidentialLitigantTicksTheSideOfTheAttorney()
         Dim cm As CaseManager = NewCase()
         cm.GroupAttorney.AttorneyFor = AttForType.Defendant
