@@ -322,6 +322,13 @@ Public Class AppTests
     End Sub
 
     <Fact>
+    Public Sub CountyList_OffersTheFifteenArizonaCountiesOnly()
+        Dim Counties As String() = NewProvider().GetCountyList().Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Description"))).Where(Function(d) d <> "").ToArray
+        Assert.DoesNotContain("Belknap", Counties)
+        Assert.Equal(15, Counties.Length)
+    End Sub
+
+    <Fact>
     Public Sub CaseInfoChildren_AddMakesAChildOfThatGrid_KeysNotShown()
         App.MenuItem("ElbeZa.SupportAZ.CaseInfo").PerformClick()
         Dim Page As TabPage = Tabs("Children").TabPages("Children")
