@@ -2262,7 +2262,9 @@ Partial Public Class ucTextControl
                 angle = 320
             End If
             gfx.RotateTransform(angle)
-            gfx.DrawString("DEMO", New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+            Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+                gfx.DrawString("DEMO", DemoFont, Brushes.Black, 0, 0)
+            End Using
         End If
 
     End Sub
