@@ -812,7 +812,9 @@ Partial Public Class ucTextControl
           angle = 320
         End If
         graphics.RotateTransform(angle)
-        graphics.DrawString("DEMO", New Font("Arial", 175, FontStyle.Bold), Brushes.Black, 0, 0)
+        Using DemoFont As New Font("Arial", 175, FontStyle.Bold)
+          graphics.DrawString("DEMO", DemoFont, Brushes.Black, 0, 0)
+        End Using
       End If
     End With
   End Sub
