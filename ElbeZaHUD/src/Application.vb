@@ -1294,6 +1294,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
                     Try
                         filename = moDataProvider_.CaseManager.LoadedFileName
                         OnFileSave(False, False, filename.Trim)
+                        If moDataProvider_.CaseManager.IsDirty Then Cancel = True
                     Catch ex As Exception
                         Cancel = True
                         MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
