@@ -327,7 +327,9 @@ Public Class ReleaseTrack
             Return OrderStatus
 
         Catch ex As Web.Services.Protocols.SoapException
-            ' The fault's detail node text becomes the message the caller sees.
+            ' The fault's detail node text, or its message when it has no detail, becomes the
+            ' message the caller sees.
+            If ex.Detail Is Nothing Then Throw New Exception(ex.Message)
             Throw New Exception(ex.Detail.InnerText)
         Catch ex As Exception
             Throw
@@ -370,6 +372,7 @@ Public Class ReleaseTrack
             Return OrderStatus
 
         Catch ex As Web.Services.Protocols.SoapException
+            If ex.Detail Is Nothing Then Throw New Exception(ex.Message)
             Throw New Exception(ex.Detail.InnerText)
         Catch ex As Exception
             Throw
