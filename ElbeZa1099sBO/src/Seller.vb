@@ -232,6 +232,7 @@ Public Class Seller
         ' Format rounds to two decimals and returns a string, which is converted back to Double on
         ' assignment. Example: allocation 25000 of proceeds 100000 gives 25.00. Writing the
         ' backing field keeps the two setters from triggering each other.
+        If ParentBO_.TransInfo.GrossProceed = 0 Then Exit Sub
         GrossAllocationPct_ = Format(GrossAllocation / ParentBO_.TransInfo.GrossProceed * 100, "0.00")
     End Sub
 
