@@ -77,13 +77,8 @@ Public Class SellersList
 
 #Region " Overridable Methods "
 
-    ''' <summary>
-    ''' Only the stored handler is invoked. Nothing happens when it is Nothing.
-    ''' </summary>
     Protected Overridable Sub OnListChanged(ByVal ev As ListChangedEventArgs)
-        If listChangedHandler IsNot Nothing Then
-            listChangedHandler.Invoke(Me, ev)
-        End If
+        RaiseEvent ListChanged(Me, ev)
     End Sub
 
 #End Region
@@ -125,7 +120,7 @@ Public Class SellersList
     End Sub
 
     ''' <summary>
-    ''' A replaced item is reported as ItemAdded at the same index. The old seller is detached
+    ''' A replaced item is reported as ItemChanged at the same index. The old seller is detached
     ''' and the new one attached.
     ''' </summary>
     Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As Object, ByVal newValue As Object)
@@ -134,7 +129,7 @@ Public Class SellersList
             Dim added As Seller = CType(newValue, Seller)
             removed.ParentList = Nothing
             added.ParentList = Me
-            OnListChanged(New ListChangedEventArgs(ListChangedType.ItemAdded, index))
+            OnListChanged(New ListChangedEventArgs(ListChangedType.ItemChanged, index))
         End If
     End Sub
 
@@ -346,6 +341,7 @@ Public Class SellersList
             ' which is less than a gross proceed of 100.00 and throws.
             AllocationTotal += Format(SellerBOs.GrossAllocation, "0.00")
         Next
+        AllocationTotal = Math.Round(AllocationTotal, 2)
 
         ErrMsg = ""
         If AllocationTotal < Format(ParentBO_.TransInfo.GrossProceed, "0.00") Then
