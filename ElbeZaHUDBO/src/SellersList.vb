@@ -211,7 +211,7 @@ Public Class SellersList
                 ' sellers at 66666.67 total 200000.01.
                 TotalAmount += Format(SellerBO.GrossAllocation, "0.00")
             Next
-            Return TotalAmount
+            Return Math.Round(TotalAmount, 2)
         End Get
     End Property
     Private Sub ValidateTotalAloocatedAmount(ByRef StopProceed As Boolean)
