@@ -398,22 +398,22 @@ Public Class TaxProGrp
             Case Constants.TaxPeriodType.CalendarYear
                 StartDt = CDate(CDate("01/01/" & CloseDt.Year).ToShortDateString)
             Case Constants.TaxPeriodType.CalendarMonth
-                StartDt = CDate(CDate(CloseDt.Month & "/01/" & CloseDt.Year).ToShortDateString)
+                StartDt = New Date(CloseDt.Year, CloseDt.Month, 1)
             Case Constants.TaxPeriodType.HalfYear
                 If CloseDt.Month <= 6 Then
                     StartDt = CDate(CDate("01/01/" & CloseDt.Year).ToShortDateString)
                 Else
-                    StartDt = CDate(CDate("07/01/" & CloseDt.Year).ToShortDateString)
+                    StartDt = New Date(CloseDt.Year, 7, 1)
                 End If
             Case Constants.TaxPeriodType.Quarter
                 If CloseDt.Month <= 3 Then
                     StartDt = CDate(CDate("01/01/" & CloseDt.Year).ToShortDateString)
                 ElseIf CloseDt.Month > 3 And CloseDt.Month <= 6 Then
-                    StartDt = CDate(CDate("04/01/" & CloseDt.Year).ToShortDateString)
+                    StartDt = New Date(CloseDt.Year, 4, 1)
                 ElseIf CloseDt.Month > 6 And CloseDt.Month <= 9 Then
-                    StartDt = CDate(CDate("07/01/" & CloseDt.Year).ToShortDateString)
+                    StartDt = New Date(CloseDt.Year, 7, 1)
                 Else
-                    StartDt = CDate(CDate("10/01/" & CloseDt.Year).ToShortDateString)
+                    StartDt = New Date(CloseDt.Year, 10, 1)
                 End If
         End Select
 
