@@ -71,6 +71,17 @@ Public Class CalculationTests
         End Using
     End Sub
 
+    ''' <summary>A buyer's share with more than two decimals is raised to the next cent, carrying into the dollars.</summary>
+    <Fact>
+    Public Sub BuyerShareIsRoundedUpToTheNextCent()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim charges As New StateCharges(t.Manager.PurchaseBO)
+            Assert.Equal(12.1, charges.GetRoundedAmount(12.095))
+            Assert.Equal(13.0, charges.GetRoundedAmount(12.995))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A calendar-year tax of 3650 paid by the seller, closing on June 30 with the closing day
     ''' charged to the seller: 181 days at 10 a day are the seller's, the rest is over-paid.
