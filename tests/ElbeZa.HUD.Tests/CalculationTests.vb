@@ -82,6 +82,22 @@ Public Class CalculationTests
         End Using
     End Sub
 
+    ''' <summary>Three sellers' 1099-S allocations that add up to the gross proceeds pass the check a save makes.</summary>
+    <Fact>
+    Public Sub SellersAllocationsThatAddUpToTheProceedsCanBeSaved()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            t.Manager.PurchaseBO.ReCreate1099()
+            Dim s1099 As BO._1099s = t.Manager.PurchaseBO._1099sBO
+            s1099.FilerBO.Name1 = "Title Firm"
+            s1099.TransInfo.GrossProceed = 203092.07
+            s1099.SellersList(0).GrossAllocation = 161295.06
+            s1099.SellersList.Add().GrossAllocation = 19356.71
+            s1099.SellersList.Add().GrossAllocation = 22440.3
+            s1099.ValidateSavingData()
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A calendar-year tax of 3650 paid by the seller, closing on June 30 with the closing day
     ''' charged to the seller: 181 days at 10 a day are the seller's, the rest is over-paid.
