@@ -98,6 +98,18 @@ Public Class CalculationTests
         End Using
     End Sub
 
+    ''' <summary>A seller's allocation typed while the 1099-S gross proceeds are still 0 leaves a usable percent.</summary>
+    <Fact>
+    Public Sub AllocationTypedBeforeTheProceedsKeepsANumberPercent()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            t.Manager.PurchaseBO.ReCreate1099()
+            Dim seller As Seller = t.Manager.PurchaseBO._1099sBO.SellersList(0)
+            seller.GrossAllocation = 50000
+            Assert.Equal(100.0, seller.GrossAllocationPct)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A calendar-year tax of 3650 paid by the seller, closing on June 30 with the closing day
     ''' charged to the seller: 181 days at 10 a day are the seller's, the rest is over-paid.
