@@ -87,6 +87,22 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>A closing fee (1102) not included in line 1101 is not taken off the title services row of the buyer's summary.</summary>
+    <Fact>
+    Public Sub BuyerSummaryKeepsTitleServicesWhenTheClosingFeeIsNotIncluded()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With t.Manager.PurchaseBO.Group1100
+                .Line2.Include = False
+                .Line2.BorrowerAmt = 250
+                .Line4.BorrowerAmt = 500
+                Assert.Equal(500.0, .Line1.BorrowerAmt)
+            End With
+            Dim buyer As String = Report(t.Manager.PurchaseBO, PrintBase.PrintType.SummaryBuyer)
+            Assert.Contains("Title services" & vbTab & "500.00", buyer)
+        End Using
+    End Sub
+
     ''' <summary>Itemizations: the chosen group with its items and total; a group not chosen is left out.</summary>
     <Fact>
     Public Sub ItemizationsPrintTheChosenGroupsOnly()
