@@ -230,7 +230,7 @@ Public Class grp100
     End Property
 #End Region
 
-    Private Sub GrpLine_AmountChange(ByVal sender As Object, ByVal e As EventArgs) Handles Line4_.AmountChanged, Line5_.AmountChanged
+    Private Sub GrpLine_AmountChange(ByVal sender As Object, ByVal e As EventArgs) Handles Line4_.AmountChanged, Line5_.AmountChanged, Line4_.DescriptionChanged, Line5_.DescriptionChanged
 
         If ParentBO_.Manager.LoadingData = False Then
             RaiseEvent UserNeedRefresh()
