@@ -54,7 +54,7 @@ Public Class grp500
         If ParentBO_.Manager.LoadingData Then Exit Sub
         RaiseEvent UserNeedRefresh()
     End Sub
-    Private Sub Line__DescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line10_.DescriptionChanged, Line11_.DescriptionChanged, Line12_.DescriptionChanged, Line13_.DescriptionChanged, Line14_.DescriptionChanged, Line15_.DescriptionChanged, Line16_.DescriptionChanged, Line17_.DescriptionChanged, Line18_.DescriptionChanged, Line19_.DescriptionChanged
+    Private Sub Line__DescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Line6_.DescriptionChanged, Line7_.DescriptionChanged, Line8_.DescriptionChanged, Line9_.DescriptionChanged, Line10_.DescriptionChanged, Line11_.DescriptionChanged, Line12_.DescriptionChanged, Line13_.DescriptionChanged, Line14_.DescriptionChanged, Line15_.DescriptionChanged, Line16_.DescriptionChanged, Line17_.DescriptionChanged, Line18_.DescriptionChanged, Line19_.DescriptionChanged
         If ParentBO_.Manager.LoadingData Then Exit Sub
         RaiseEvent UserNeedRefresh()
     End Sub
