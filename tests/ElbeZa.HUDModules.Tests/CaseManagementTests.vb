@@ -54,6 +54,28 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CaseLogShowsAgainWhenTheDatabaseIsBackForAnotherCaseType()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim frm As New frmCaseManagement
+            frm.Show()
+            Application.DoEvents()
+            Dim tv As TreeView = All(frm).OfType(Of TreeView)().First()
+            Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ValdaLor\HUD\Preference")
+                key.SetValue("DefaultDbLocation", Path.Combine(t.Folder, "none"))
+                tv.SelectedNode = tv.Nodes(0).Nodes(0)
+                Assert.Single(All(frm).OfType(Of Label)().Where(Function(l) l.Text.EndsWith(" database Not available.")))
+                key.SetValue("DefaultDbLocation", t.Folder)
+            End Using
+            tv.SelectedNode = tv.Nodes(0).Nodes(1)
+            Application.DoEvents()
+            Assert.Empty(All(frm).OfType(Of Label)().Where(Function(l) l.Text.EndsWith(" database Not available.")))
+            Assert.Single(All(frm).OfType(Of CaseLogGrid)())
+            frm.Close()
+        End Using
+    End Sub
+
     Private Shared Function Click(ByVal parent As Control, ByVal text As String) As Boolean
         All(parent).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
         Return True
