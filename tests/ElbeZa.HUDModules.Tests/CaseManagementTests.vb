@@ -306,4 +306,57 @@ Public Class CaseManagementTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The case log of a Purchase file and two Refinance files closing on 5/1/2024, filtered to a
+    ''' case type as the tree does, its search bar set to a field, an operator and a value.
+    ''' </summary>
+    Private Shared Function SearchCaseLog(ByVal t As HudTestCase, ByVal caseType As Constants.CaseType, ByVal field As Integer, ByVal op As String, ByVal value As String) As CaseLogGrid
+        Dim log As BO.CaseLog = t.Provider.GetCaseLogBO(BO.ActiveFilterOptions.All)
+        log.AddEdit(Path.Combine(t.Folder, "Smith.hud"), Constants.CaseType.HUD, "John Smith", "", "", "", "me", "F-1", "5/1/2024", "", "", "Newark", "NJ", "")
+        log.AddEdit(Path.Combine(t.Folder, "Smith.ref"), Constants.CaseType.REF, "Ann Smith", "", "", "", "me", "F-2", "5/1/2024", "", "", "Newark", "NJ", "")
+        log.AddEdit(Path.Combine(t.Folder, "Jones.ref"), Constants.CaseType.REF, "Bob Jones", "", "", "", "me", "F-3", "5/1/2024", "", "", "Trenton", "NJ", "")
+        Dim host As New Form
+        Dim grid As New CaseLogGrid
+        host.Controls.Add(grid)
+        host.Show()
+        grid.SetGridFilter(caseType)
+        Dim search As ToolStripItem() = All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find")).Items.Cast(Of ToolStripItem)().Where(Function(i) TypeOf i Is ToolStripControlHost).ToArray()
+        CType(search(0), ToolStripComboBox).SelectedIndex = field
+        CType(search(1), ToolStripComboBox).SelectedItem = op
+        CType(search(2), ToolStripTextBox).Text = value
+        Return grid
+    End Function
+
+    Private Shared Function CaseRows(ByVal grid As CaseLogGrid) As Integer
+        Application.DoEvents()
+        Return All(Dialogs.Find(Of Panel)(grid, "pnlCaseLog_")).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First().Rows.Count
+    End Function
+
+    <Fact>
+    Public Sub CaseLogFindAndClearKeepTheCaseTypeChosen()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim grid As CaseLogGrid = SearchCaseLog(t, Constants.CaseType.REF, 1, "LIKE", "Smith")
+            Dim strip As ToolStrip = All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find"))
+            Assert.Equal(2, CaseRows(grid))
+            Dialogs.ClickItem(strip.Items("Find"))
+            Assert.Equal(1, CaseRows(grid))
+            Dialogs.ClickItem(strip.Items("Clear"))
+            Assert.Equal(2, CaseRows(grid))
+            grid.FindForm().Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CaseLogFindOfAClosingDateThatIsNoDateSaysSo()
+        Using t As New HudTestCase, answers As New Dialogs
+            RegisterProvider()
+            Dim grid As CaseLogGrid = SearchCaseLog(t, 0, 4, "=", "soon")
+            Dialogs.ClickItem(All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find")).Items("Find"))
+            Assert.StartsWith("Invalid: ", answers.Text)
+            Assert.Equal(3, CaseRows(grid))
+            grid.FindForm().Close()
+        End Using
+    End Sub
+
 End Class
