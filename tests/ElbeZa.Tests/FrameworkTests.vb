@@ -131,4 +131,18 @@ Public Class FrameworkTests
         IO.File.Delete(file)
     End Sub
 
+    <Fact>
+    Public Sub FileEncryptedWithDesDecryptsToTheSameBytes()
+        Dim plain As String = IO.Path.GetTempFileName(), secured As String = IO.Path.GetTempFileName()
+        Dim bytes As Byte() = {&H89, &H50, &H4E, &H47, 0, &HFF, &HC3, &HA}
+        IO.File.WriteAllBytes(plain, bytes)
+        Dim security As New ElbeZa.FileSecurity.Security()
+        security.EncryptFile(plain, secured, "Key12345")
+        IO.File.Delete(plain)
+        security.DecryptFile(secured, plain, "Key12345")
+        Assert.Equal(bytes, IO.File.ReadAllBytes(plain))
+        IO.File.Delete(plain)
+        IO.File.Delete(secured)
+    End Sub
+
 End Class
