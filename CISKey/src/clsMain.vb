@@ -365,8 +365,8 @@ Public Class clsMain
                 dt = ds.Tables("REDocsVersions")
 
             Catch soapEx As SoapException
-                ' Rethrows using only the SOAP fault detail text.
-                Throw New System.Exception(soapEx.Detail.InnerText)
+                ' Rethrows using only the SOAP fault detail text, or its message when it has no detail.
+                Throw New System.Exception(If(soapEx.Detail Is Nothing, soapEx.Message, soapEx.Detail.InnerText))
             Catch ex As Exception
                 Throw
             End Try
