@@ -549,11 +549,15 @@ Public Class ucLinkedDocs
                 With ToolStripSrchCombo
                     If .SelectedIndex > -1 AndAlso (ToolStripSrchText.Text.Trim.Length > 0) _
                         AndAlso (ToolStripSrchOperatorCombo.Text.Trim.Length > 0) Then
-                        FilterRecord(BinderSource, _
-                                     grdMain, _
-                                     .SelectedItem("CaseSrchID"), _
-                                     ToolStripSrchOperatorCombo.Text, _
-                                     ToolStripSrchText.Text)
+                        Try
+                            FilterRecord(BinderSource, _
+                                         grdMain, _
+                                         .SelectedItem("CaseSrchID"), _
+                                         ToolStripSrchOperatorCombo.Text, _
+                                         ToolStripSrchText.Text)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     End If
                 End With
             Case SrchClear
