@@ -252,8 +252,6 @@ Public Class frmPrintItems
             Using loPrintFrame As New ElbeZa.HUD.Print.frmTemplateTextControl(loPrintUserControl)
                 loPrintFrame.ShowDialog()
             End Using
-            Dim loDisposable As IDisposable = TryCast(loPrintUserControl, IDisposable)
-            If loDisposable IsNot Nothing Then loDisposable.Dispose()
         Catch ex As Exception
             ' The cursor is reset before the message box so the error is not shown under a wait
             ' cursor; Finally resets it on success too.

@@ -93,7 +93,6 @@ Public Class ucGFESimplified
             Using GFETemplate As Form = New Print.frmTemplateTextControl(UCTemplate)
                 GFETemplate.ShowDialog()
             End Using
-            If TypeOf UCTemplate Is IDisposable Then DirectCast(UCTemplate, IDisposable).Dispose()
 
         Catch ex As Exception
             Windows.Forms.Cursor.Current = Cursors.Default

@@ -17,13 +17,11 @@ Namespace Controls
                 Dim frmGBC As ElbeZa.HUD.Print.frmTemplateTextControl
                 Dim ucGBC As ElbeZa.HUD.Print.IucTxControl = New ElbeZa.HUD.Print.uc1101Report(PurchaseBO_, HUDKey.clsMain.HUDModStatus.Rpt)
 
-                Using TryCast(ucGBC, IDisposable)
-                    frmGBC = New ElbeZa.HUD.Print.frmTemplateTextControl(ucGBC)
+                frmGBC = New ElbeZa.HUD.Print.frmTemplateTextControl(ucGBC)
 
-                    Using frmGBC
-                        ' Modal, so this handler waits here until the report window closes.
-                        frmGBC.ShowDialog()
-                    End Using
+                ' Modal, so this handler waits here until the report window closes.
+                Using frmGBC
+                    frmGBC.ShowDialog()
                 End Using
 
             Catch exp As Exception
