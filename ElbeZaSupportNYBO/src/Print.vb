@@ -1218,9 +1218,7 @@ Public Class Print
             ' This check runs before the dispatch, so an "EN" last part under any object name is
             ' looked up by the whole tag text rather than by its parts.
             If FldName = EN Then
-                Dim Temp As String = ""
-                Temp = Manager_.EndNotes.GetIndexValue(FullFieldName)
-                Return Temp
+                Return Manager_.EndNotes.GetIndexValue(FullFieldName)
             End If
             Return GetFieldData(ObjName, SubObjName1, SubObjName2, FldName)
         End Get
