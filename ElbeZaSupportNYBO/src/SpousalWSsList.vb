@@ -96,12 +96,12 @@ Public Class SpousalWSsList
 
     Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As [Object], ByVal newValue As [Object])
         If Not oldValue Is newValue Then
-            Dim little As SpousalWS = CType(oldValue, SpousalWS)
-            Dim big As SpousalWS = CType(newValue, SpousalWS)
+            Dim oldWs As SpousalWS = CType(oldValue, SpousalWS)
+            Dim newWs As SpousalWS = CType(newValue, SpousalWS)
             ' Ownership moves with the slot: the replaced worksheet is detached and the new
             ' one points to this list.
-            little.ParentList = Nothing
-            big.ParentList = Me
+            oldWs.ParentList = Nothing
+            newWs.ParentList = Me
             Me.OnListChanged(New ListChangedEventArgs(ListChangedType.ItemChanged, index))
         End If
     End Sub
