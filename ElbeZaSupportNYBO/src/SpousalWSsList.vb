@@ -16,7 +16,6 @@ Public Class SpousalWSsList
     ''' One Reset args instance is reused for every Clear notification.
     ''' </summary>
     Private resetEvent As New ListChangedEventArgs(ListChangedType.Reset, -1)
-    Private onListChanged1 As ListChangedEventHandler
     Dim Manager_ As CaseManager
     Dim SpouseWorksheetsBO_ As SpousalWorksheets
 
