@@ -412,8 +412,7 @@ Public MustInherit Class BaseEzSuppNYFile
                 .Field7 = MiscTextNode.Attributes.GetNamedItem("fld" & 7).Value
                 .Field8 = MiscTextNode.Attributes.GetNamedItem("fld" & 8).Value
                 .Field9 = MiscTextNode.Attributes.GetNamedItem("fld" & 9).Value
-                ' MAX_PHONE_LENGTH is 10, so this reads attribute "fld10", the tenth field.
-                .Field10 = MiscTextNode.Attributes.GetNamedItem("fld" & MAX_PHONE_LENGTH).Value
+                .Field10 = MiscTextNode.Attributes.GetNamedItem("fld" & 10).Value
 
             End With
         End If
@@ -439,8 +438,7 @@ Public MustInherit Class BaseEzSuppNYFile
                 .Field7 = MiscNumberNode.Attributes.GetNamedItem("fld" & 7).Value
                 .Field8 = MiscNumberNode.Attributes.GetNamedItem("fld" & 8).Value
                 .Field9 = MiscNumberNode.Attributes.GetNamedItem("fld" & 9).Value
-                ' MAX_PHONE_LENGTH is 10, so this reads attribute "fld10", the tenth field.
-                .Field10 = MiscNumberNode.Attributes.GetNamedItem("fld" & MAX_PHONE_LENGTH).Value
+                .Field10 = MiscNumberNode.Attributes.GetNamedItem("fld" & 10).Value
             End With
         End If
     End Sub
@@ -465,8 +463,7 @@ Public MustInherit Class BaseEzSuppNYFile
                 .Field7Date = MiscDateNode.Attributes.GetNamedItem("fld" & 7).Value
                 .Field8Date = MiscDateNode.Attributes.GetNamedItem("fld" & 8).Value
                 .Field9Date = MiscDateNode.Attributes.GetNamedItem("fld" & 9).Value
-                ' MAX_PHONE_LENGTH is 10, so this reads attribute "fld10", the tenth field.
-                .Field10Date = MiscDateNode.Attributes.GetNamedItem("fld" & MAX_PHONE_LENGTH).Value
+                .Field10Date = MiscDateNode.Attributes.GetNamedItem("fld" & 10).Value
             End With
         End If
     End Sub
