@@ -30,7 +30,7 @@ Public Class frmDebt
     ''' </summary>
     Public Sub init(ByVal group As DebtGroup, ByVal ID As Guid)
         Me.Group_ = group
-        Dim text1 As String = ""
+        Dim Title As String = ""
         Select Case group
             Case DebtGroup.AccountsPayable, DebtGroup.NotesPayable, DebtGroup.InstallmentAcctsPayable, DebtGroup.OtherLiabilities
                 ' The panel is added before its init runs, so ControlAdded sizes the form from
@@ -64,11 +64,11 @@ Public Class frmDebt
         ' Next and Save do nothing.
         If (Not Me.debtDetailCtrl_ Is Nothing) Then
             If (ID = Guid.Empty) Then
-                text1 = "Add " + Me.GetCaption(Me.Group_)
+                Title = "Add " + Me.GetCaption(Me.Group_)
             Else
-                text1 = "Edit " + Me.GetCaption(Me.Group_)
+                Title = "Edit " + Me.GetCaption(Me.Group_)
             End If
-            Me.Text = text1
+            Me.Text = Title
         End If
     End Sub
 
@@ -77,37 +77,37 @@ Public Class frmDebt
     ''' title.
     ''' </summary>
     Private Function GetCaption(ByVal Group As DebtGroup) As String
-        Dim text1 As String = ""
+        Dim Caption As String = ""
         Select Case Group
             Case DebtGroup.AccountsPayable
-                text1 = "Accounts Payable"
+                Caption = "Accounts Payable"
                 Exit Select
             Case DebtGroup.NotesPayable
-                text1 = "Notes Payable"
+                Caption = "Notes Payable"
                 Exit Select
             Case DebtGroup.InstallmentAcctsPayable
-                text1 = "Installment Accts Payable (security arrangements, chattel mortgages)"
+                Caption = "Installment Accts Payable (security arrangements, chattel mortgages)"
                 Exit Select
             Case DebtGroup.BrokersMarginAccts
-                text1 = "Broker’s Margin Accounts"
+                Caption = "Broker’s Margin Accounts"
                 Exit Select
             Case DebtGroup.MortgagePayable
-                text1 = "Mortgage Payable on Real Estate"
+                Caption = "Mortgage Payable on Real Estate"
                 Exit Select
             Case DebtGroup.InterestPayable
-                text1 = "Interest Payable"
+                Caption = "Interest Payable"
                 Exit Select
             Case DebtGroup.TaxesPayable
-                text1 = "Taxes Payable"
+                Caption = "Taxes Payable"
                 Exit Select
             Case DebtGroup.LoansOnLifeInsPol
-                text1 = "Loan’s on Life Insurance Policies"
+                Caption = "Loan’s on Life Insurance Policies"
                 Exit Select
             Case DebtGroup.OtherLiabilities
-                text1 = "(i) Other Liabilities"
+                Caption = "(i) Other Liabilities"
                 Exit Select
         End Select
-        Return text1
+        Return Caption
     End Function
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
@@ -197,16 +197,16 @@ Public Class frmDebt
     End Sub
 
     Private Sub panelDetail_ControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles panelDetail.ControlAdded
-        Dim num1 As Integer = e.Control.Height
-        Dim num2 As Integer = e.Control.Width
+        Dim PanelHeight As Integer = e.Control.Height
+        Dim PanelWidth As Integer = e.Control.Width
         ' &H32 is 50 pixels of room for the title bar and borders. For example, a 554 by 227
         ' panel with 28 pixel buttons gives a 564 by 305 form.
-        Me.Size = New Size((num2 + 10), ((num1 + Me.pnlButtons.Height) + &H32))
-        Me.panelDetail.Size = New Size(num2, num1)
+        Me.Size = New Size((PanelWidth + 10), ((PanelHeight + Me.pnlButtons.Height) + &H32))
+        Me.panelDetail.Size = New Size(PanelWidth, PanelHeight)
         Me.pnlButtons.Width = Me.panelDetail.Width
         ' This places the buttons 10 pixels below the detail panel, which starts near the top
         ' edge.
-        Me.pnlButtons.Top = (num1 + 10)
+        Me.pnlButtons.Top = (PanelHeight + 10)
     End Sub
 
 End Class
