@@ -220,17 +220,17 @@ Public Class frmTimer
                 ' Tabbing skips the delete buttons.
                 columnDelete.TabStop = False
 
-                Dim column1 As UltraGridColumn
+                Dim columnDate As UltraGridColumn
 
                 ' The keys Date, TimeSpent, UserName and Description must exist in the data view.
-                column1 = .Item("Date")
-                column1.Header.Caption = "Date"
-                column1.Header.VisiblePosition = 1
-                column1.Header.Appearance.FontData.Name = "Arial"
-                column1.Header.Appearance.FontData.SizeInPoints = 9
-                column1.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-                column1.Hidden = False
-                column1.Width = 90
+                columnDate = .Item("Date")
+                columnDate.Header.Caption = "Date"
+                columnDate.Header.VisiblePosition = 1
+                columnDate.Header.Appearance.FontData.Name = "Arial"
+                columnDate.Header.Appearance.FontData.SizeInPoints = 9
+                columnDate.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+                columnDate.Hidden = False
+                columnDate.Width = 90
 
                 Dim columnTimeSpent As UltraGridColumn
 
@@ -253,27 +253,27 @@ Public Class frmTimer
                 ' With a null prompt character, empty mask positions show nothing.
                 columnTimeSpent.PromptChar = ControlChars.NullChar
 
-                Dim column2 As UltraGridColumn
+                Dim columnUserName As UltraGridColumn
 
-                column2 = .Item("UserName")
-                column2.Header.Caption = "User Name"
-                column2.Header.VisiblePosition = 3
-                column2.Header.Appearance.FontData.Name = "Arial"
-                column2.Header.Appearance.FontData.SizeInPoints = 9
-                column2.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-                column2.Hidden = False
-                column2.Width = 120
+                columnUserName = .Item("UserName")
+                columnUserName.Header.Caption = "User Name"
+                columnUserName.Header.VisiblePosition = 3
+                columnUserName.Header.Appearance.FontData.Name = "Arial"
+                columnUserName.Header.Appearance.FontData.SizeInPoints = 9
+                columnUserName.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+                columnUserName.Hidden = False
+                columnUserName.Width = 120
 
-                Dim column3 As UltraGridColumn
+                Dim columnDescription As UltraGridColumn
 
-                column3 = .Item("Description")
-                column3.Header.Caption = "Description"
-                column3.Header.VisiblePosition = 4
-                column3.Header.Appearance.FontData.Name = "Arial"
-                column3.Header.Appearance.FontData.SizeInPoints = 9
-                column3.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-                column3.Hidden = False
-                column3.Width = 170
+                columnDescription = .Item("Description")
+                columnDescription.Header.Caption = "Description"
+                columnDescription.Header.VisiblePosition = 4
+                columnDescription.Header.Appearance.FontData.Name = "Arial"
+                columnDescription.Header.Appearance.FontData.SizeInPoints = 9
+                columnDescription.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+                columnDescription.Hidden = False
+                columnDescription.Width = 170
 
             End With
 
