@@ -4,7 +4,7 @@ Namespace Controls
         Inherits System.Windows.Forms.UserControl
 
 
-#Region " Windows Controls/Variables Copy 1 "
+#Region " Section Totals "
 
 
         ''' <summary>
