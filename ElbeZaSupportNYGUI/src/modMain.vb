@@ -64,7 +64,7 @@ Public Module modMain
         Parent.Controls.Add(Ctrl)
         Ctrl.DataBindings.Add(Prop, DataSource, Member, False, DataSourceUpdateMode.OnValidation)
         ' Text the value cannot take is given up for the bound value, as .NET's binding gives it up:
-        ' Mono keeps it and holds the focus there, so the window took no more clicks.
+        ' Mono keeps it and holds the focus there, so the window would take no more clicks.
         AddHandler Ctrl.Validating, Sub(sender As Object, e As System.ComponentModel.CancelEventArgs)
                                         If e.Cancel Then Ctrl.DataBindings(0).ReadValue() : e.Cancel = False
                                     End Sub
