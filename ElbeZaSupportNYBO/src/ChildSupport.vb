@@ -481,7 +481,7 @@ Public Class ChildSupport
                 FatherBO_ = WorksheetBO_.Defendant
         End Select
         ' Figure who is the custodian and set NonCustodialLine_
-        If WorksheetBO_.CustodialParentIs = 2 Then ' 2=Wife is custody parent
+        If WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Wife_is_Custodian Then
             Manager_.WifeInfoBO.CP_NCP_Status = Common.CustNonCustType.Custodial.ToString()
             Manager_.HusbandInfoBO.CP_NCP_Status = Common.CustNonCustType.NonCustodial.ToString()
             ' The label follows the NCP: "Line E" when the husband is noncustodial, "Line F" when
@@ -497,7 +497,7 @@ Public Class ChildSupport
                     CustodialBO_ = WorksheetBO_.Plaintiff
                     NonCustBO_ = WorksheetBO_.Defendant
             End Select
-        ElseIf WorksheetBO_.CustodialParentIs = 1 Then ' 1=Husband is custodial parent
+        ElseIf WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Husb_is_Custodian Then
             Manager_.HusbandInfoBO.CP_NCP_Status = Common.CustNonCustType.Custodial.ToString()
             Manager_.WifeInfoBO.CP_NCP_Status = Common.CustNonCustType.NonCustodial.ToString()
             NonCustodialLine_ = "Line F"
@@ -706,13 +706,13 @@ Public Class ChildSupport
                             Select Case Manager_.GeneralInfoBO.AttorneyFor()
                                 Case Common.AttorneyForType.Husband
                                     If enmPlaintiff = Common.PlaintiffIs.Wife Then
-                                        If WorksheetBO_.CustodialParentIs = 2 Then
+                                        If WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Wife_is_Custodian Then
                                             s = "Custodial"
                                         Else
                                             s = "Noncustodial"
                                         End If
                                     ElseIf enmPlaintiff = Common.PlaintiffIs.Husband Then
-                                        If WorksheetBO_.CustodialParentIs = 1 Then
+                                        If WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Husb_is_Custodian Then
                                             s = "Custodial"
                                         Else
                                             s = "Noncustodial"
@@ -720,13 +720,13 @@ Public Class ChildSupport
                                     End If
                                 Case Common.AttorneyForType.Wife
                                     If enmPlaintiff = Common.PlaintiffIs.Wife Then
-                                        If WorksheetBO_.CustodialParentIs = 1 Then
+                                        If WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Husb_is_Custodian Then
                                             s = "Custodial"
                                         Else
                                             s = "Noncustodial"
                                         End If
                                     ElseIf enmPlaintiff = Common.PlaintiffIs.Husband Then
-                                        If WorksheetBO_.CustodialParentIs = 2 Then
+                                        If WorksheetBO_.CustodialParentIs = Common.CustodialParentIs.Wife_is_Custodian Then
                                             s = "Custodial"
                                         Else
                                             s = "Noncustodial"
