@@ -568,8 +568,7 @@ namespace ElbeZa.CDF
             int childCount = node.ChildNodes.Count;
             if(toParentUri == assetParent) {
                 if(IgnoreMainLastNode == true && node.Name.StartsWith("more") == false) {
-                    int groupIdStr= Convert.ToInt32(groupId);
-                    GroupItem group = assetGroup[((CDFEnum.AssetGroup)groupIdStr)];
+                    GroupItem group = assetGroup[((CDFEnum.AssetGroup)Convert.ToInt32(groupId))];
                     // When the group's "more" section already holds items, the main section is cut
                     // to one below its allowed count. For real property, allowed 3 main, only the
                     // first 2 main children are copied. This reading calls the indexer on
@@ -1018,7 +1017,7 @@ namespace ElbeZa.CDF
             // The annual figure is rounded first, then divided by 52 and rounded again. For
             // example 50,000 gives 961.54, which becomes 962. Math.Round rounds halves to even, so
             // 2.5 becomes 2 and 3.5 becomes 4.
-            double weeklyIncome = (double)income / 52;
+            double weeklyIncome = income / 52;
 
             // Need to round properly
             weeklyIncome = Math.Round(weeklyIncome);
