@@ -104,16 +104,16 @@ Public Class ExportLSAToCIS
 		' because the Boolean is concatenated as its text.
 		ExpFilter_ = "Category = '" & CatID & _
 					"' AND TransType = " & CType(Trans_Type, Integer) & _
-					" AND ExemptFlag = " & CType(False, Boolean)
+					" AND ExemptFlag = " & False
 		Months_ = Manager_.LifeStyleAnalyzerBO.TotalStatMonths
-		RetVal = CType(TransDT.Compute("Sum(Amount)", ExpFilter_), Object)
+		RetVal = TransDT.Compute("Sum(Amount)", ExpFilter_)
 		If Months_ > 0 Then
-			If IsDBNull(CType(RetVal, Object)) Then
+			If IsDBNull(RetVal) Then
 				RetVal = 0
 			End If
 			RetVal = RetVal / Months_
 		End If
-		If IsDBNull(CType(RetVal, Object)) Then
+		If IsDBNull(RetVal) Then
 			RetVal = 0
 		End If
 
