@@ -37,7 +37,7 @@ Dim Writer_ As XmlTextWriter = Manager_.DataKeeper.TextWriter()
 
 Writer_.WriteStartElement("ExportAL")
 
-Writer_.WriteAttributeString("ExportedBy", CStr(2))
+Writer_.WriteAttributeString("ExportedBy", CStr(CInt(Global.ElbeZa.CIS.Common.ExportedByType.CDF)))
 Writer_.WriteAttributeString("docVersion", CStr(3000))
 
 ' The assets group is always written before the liabilities group.

@@ -28,7 +28,7 @@ Public Class ExportIncomeToCIS
 		Dim Writer_ As XmlTextWriter = Manager_.DataKeeper.TextWriter()
 
 		Writer_.WriteStartElement("ExportIncome")
-		Writer_.WriteAttributeString("ExportedBy", CStr(2))
+		Writer_.WriteAttributeString("ExportedBy", CStr(CInt(Global.ElbeZa.CIS.Common.ExportedByType.CDF)))
 		Writer_.WriteAttributeString("docVersion", CStr(3000))
 
 		Me.ExportIncomesToCIS()

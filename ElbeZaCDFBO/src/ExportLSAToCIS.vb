@@ -32,7 +32,7 @@ Public Class ExportLSAToCIS
 	Friend Sub Save()
 		Dim Writer_ As XmlTextWriter = Manager_.DataKeeper.TextWriter()
 		Writer_.WriteStartElement("ExportExpenses")
-		Writer_.WriteAttributeString("ExportedBy", CStr(2))
+		Writer_.WriteAttributeString("ExportedBy", CStr(CInt(Global.ElbeZa.CIS.Common.ExportedByType.CDF)))
 		Writer_.WriteAttributeString("docVersion", CStr(3000))
 
 		Dim ExpenseType As Global.ElbeZa.CIS.Common.ExpenseFor
