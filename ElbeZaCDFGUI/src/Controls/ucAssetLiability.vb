@@ -316,15 +316,15 @@ Public Class ucAssetLiability
                     sMessage &= "Current value is less than Amount Subject to Distribution."
                 End If
                 ' The amount comparisons against the distribution values run only when the
-                ' distribution type is 1. With any other type the distribution value is not
+                ' distribution type is Amount. With any other type the distribution value is not
                 ' compared with an amount.
-                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value < e.Cell.Row.Cells("EquitableDistributionValue").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Current value is less than Equitable Distribution Amount."
                     End If
                 End If
-                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value < e.Cell.Row.Cells("EffectuatingDistributionValue").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Current value is less than Effectuating Distribution Amount."
@@ -335,20 +335,20 @@ Public Class ucAssetLiability
                     If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                     sMessage &= "Amount Subject to Distribution is more than Current value."
                 End If
-                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value < e.Cell.Row.Cells("EquitableDistributionValue").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Amount Subject to Distribution is less than Equitable Distribution Amount."
                     End If
                 End If
-                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value < e.Cell.Row.Cells("EffectuatingDistributionValue").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Amount Subject to Distribution is less than Effectuating Distribution Amount."
                     End If
                 End If
             Case "EquitableDistributionValue"
-                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EquitableDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value > e.Cell.Row.Cells("AmtSubjectToDisburse").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Equitable Distribution Amount is more than Amount Subject to Distribution."
@@ -359,7 +359,7 @@ Public Class ucAssetLiability
                     End If
                 End If
             Case "EffectuatingDistributionValue"
-                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 1 Then
+                If CType(e.Cell.Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Value > e.Cell.Row.Cells("AmtSubjectToDisburse").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Effectuating Distribution Amount is more than Amount Subject to Distribution."
@@ -369,11 +369,11 @@ Public Class ucAssetLiability
                         sMessage &= "Effectuating Distribution Amount is more than Current value."
                     End If
                 End If
-            ' Switching the type to 1 rechecks the value that is already stored. That value may
+            ' Switching the type to Amount rechecks the value that is already stored. That value may
             ' have been entered while another type was selected, so it was never checked against
             ' the amounts.
             Case "EquitableDistributionTypeID"
-                If CType(e.Cell.Value, Integer) = 1 Then
+                If CType(e.Cell.Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Row.Cells("EquitableDistributionValue").Value > e.Cell.Row.Cells("AmtSubjectToDisburse").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Equitable Distribution Amount is more than Amount Subject to Distribution."
@@ -384,7 +384,7 @@ Public Class ucAssetLiability
                     End If
                 End If
             Case "EffectuatingDistributionTypeID"
-                If CType(e.Cell.Value, Integer) = 1 Then
+                If CType(e.Cell.Value, Integer) = DistributionType.Amount Then
                     If e.Cell.Row.Cells("EffectuatingDistributionValue").Value > e.Cell.Row.Cells("AmtSubjectToDisburse").Value Then
                         If sMessage.Trim.Length > 0 Then sMessage &= vbNewLine
                         sMessage &= "Effectuating Distribution Amount is more than Amount Subject to Distribution."
@@ -811,17 +811,17 @@ Public Class ucAssetLiability
     End Sub
 
     Private Sub SetDistributionValueLimits(ByVal Row As UltraGridRow)
-        If CType(Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = 2 Then
-            ' Type 2 limits the effectuating value column to 100. Any other type clears the
-            ' limit.
+        If CType(Row.Cells("EffectuatingDistributionTypeID").Value, Integer) = DistributionType.Percentage Then
+            ' The Percentage type limits the effectuating value column to 100. Any other type
+            ' clears the limit.
             Row.Cells("EffectuatingDistributionValue").Column.MaxValue = 100
         Else
             Row.Cells("EffectuatingDistributionValue").Column.MaxValue = Nothing
         End If
 
-        ' The same rule applies to the equitable value column: type 2 limits it to 100, and
-        ' any other type clears the limit.
-        If CType(Row.Cells("EquitableDistributionTypeID").Value, Integer) = 2 Then
+        ' The same rule applies to the equitable value column: Percentage limits it to 100,
+        ' and any other type clears the limit.
+        If CType(Row.Cells("EquitableDistributionTypeID").Value, Integer) = DistributionType.Percentage Then
             Row.Cells("EquitableDistributionValue").Column.MaxValue = 100
         Else
             Row.Cells("EquitableDistributionValue").Column.MaxValue = Nothing
