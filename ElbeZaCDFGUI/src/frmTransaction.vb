@@ -243,7 +243,7 @@ Public Class frmTransaction
         mbDataChanged_ = True
     End Sub
 
-    Private Sub lblMemo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemo.TextChanged
+    Private Sub txtMemo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemo.TextChanged
         mbDataChanged_ = True
     End Sub
 
