@@ -116,22 +116,22 @@ Public Class Ver400
     ''' node, then loads whichever of the two nodes exist with that same version object.
     ''' </summary>
     Friend Overrides Sub ImportCISData()
-        Dim xNode1 As XmlNode
-        Dim xNode2 As XmlNode
+        Dim IncomeNode As XmlNode
+        Dim AssetLiabilityNode As XmlNode
         Dim ReadNode As XmlNode
         Dim ValdaLorNode As XmlNode
         Dim CISBoVer As BaseImportFromCIS
 
         ValdaLorNode = xmlDoc.SelectSingleNode(VALDALOR_NODE)
-        xNode1 = Nothing
-        xNode2 = Nothing
+        IncomeNode = Nothing
+        AssetLiabilityNode = Nothing
         ReadNode = Nothing
 
-        xNode1 = ValdaLorNode.SelectSingleNode("ExportIncome")
-        ReadNode = xNode1
-        xNode2 = ValdaLorNode.SelectSingleNode("ExportAL")
+        IncomeNode = ValdaLorNode.SelectSingleNode("ExportIncome")
+        ReadNode = IncomeNode
+        AssetLiabilityNode = ValdaLorNode.SelectSingleNode("ExportAL")
         If ReadNode Is Nothing Then
-            ReadNode = xNode2
+            ReadNode = AssetLiabilityNode
         End If
 
         If Not ReadNode Is Nothing Then
@@ -140,16 +140,16 @@ Public Class Ver400
             ' When no version object is returned, nothing is loaded and both export nodes stay
             ' in the document.
             If Not CISBoVer Is Nothing Then
-                If Not xNode1 Is Nothing Then
-                    CISBoVer.LoadIncome(xNode1)
+                If Not IncomeNode Is Nothing Then
+                    CISBoVer.LoadIncome(IncomeNode)
                     ' Each export node is removed once loaded, so later reads of xmlDoc no
                     ' longer see it.
-                    ValdaLorNode.RemoveChild(xNode1)
+                    ValdaLorNode.RemoveChild(IncomeNode)
                 End If
 
-                If Not xNode2 Is Nothing Then
-                    CISBoVer.LoadAssetLiability(xNode2)
-                    ValdaLorNode.RemoveChild(xNode2)
+                If Not AssetLiabilityNode Is Nothing Then
+                    CISBoVer.LoadAssetLiability(AssetLiabilityNode)
+                    ValdaLorNode.RemoveChild(AssetLiabilityNode)
                 End If
             End If
         End If
