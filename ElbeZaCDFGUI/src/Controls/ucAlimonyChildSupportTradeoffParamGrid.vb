@@ -48,14 +48,14 @@ Public Class ucAlimonyChildSupportTradeoffParamGrid
 
     Public ReadOnly Property AlimonyData() As UserCase
         Get
-            Dim tmpChildData As New UserCase
+            Dim tmpAlimonyData As New UserCase
             'Populate Alimony Info
             With moDataProvider_.CaseManager().AlimonyChildTradeoffBO()
-                tmpChildData.PayingParty = PartyType.NONEJERSEY
-                tmpChildData.Frequency = .AlimonyPayFrequencyID
-                tmpChildData.Value = .AlimonyAmt
+                tmpAlimonyData.PayingParty = PartyType.NONEJERSEY
+                tmpAlimonyData.Frequency = .AlimonyPayFrequencyID
+                tmpAlimonyData.Value = .AlimonyAmt
             End With
-            Return tmpChildData
+            Return tmpAlimonyData
         End Get
     End Property
 
