@@ -165,9 +165,9 @@ Public Class TimekeeperWeeklyRptVw
     DayHrs += BilledHrs
     DayMins += BilledMins
     If DayMins >= 60 Then
-      Dim tmp As Integer = CInt(Fix(DayMins / 60))
-      DayMins -= tmp * 60
-      DayHrs += tmp
+      Dim WholeHrs As Integer = CInt(Fix(DayMins / 60))
+      DayMins -= WholeHrs * 60
+      DayHrs += WholeHrs
     End If
   End Sub
 
