@@ -112,7 +112,7 @@ Namespace ZalnoDorEClearing
                         tTDate = tHead(X).Item("TransDate")
                         For y = 0 To tHighFC.Count - 1
                             If Not tHighFC(y).Item("ClearFlag") Then
-                                If CDbl(tAmount) = Math.Abs(tHighFC(y).Item("Amount")) Then
+                                If tAmount = Math.Abs(tHighFC(y).Item("Amount")) Then
                                     ' This is an exact Date comparison, time part included, unlike
                                     ' the calendar-day test in MatchRow.
                                     If tTDate = tHighFC(y).Item("TransDate") Then
