@@ -275,7 +275,7 @@ Partial Public Class Application
         ' the top. Otherwise one entry is removed first: the existing entry for this file if there is
         ' one, otherwise the last (oldest) one. For example, [A,B,C,D] opening E gives [E,A,B,C],
         ' and opening C gives [C,A,B,D].
-        If FileListTool_.ListToolItems.Count < 4 AndAlso FileListTool_.ListToolItems.IndexOf(CurrentFileName) = -1 Then
+        If FileListTool_.ListToolItems.Count < CDFEnum.MaxRecentFileAllowed AndAlso FileListTool_.ListToolItems.IndexOf(CurrentFileName) = -1 Then
             FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
         Else
             Dim toolItemDelete As ListToolItem = Nothing
