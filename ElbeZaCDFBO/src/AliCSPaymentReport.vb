@@ -319,7 +319,7 @@ Public Class AliCSPaymentReport
         ' 12000 and a disposable income of 30000 that stays the same between passes, the first
         ' pass moves the guess from 0 to 0 - 18000 = -18000, and the second pass matches
         ' exactly.
-        Do While I < 250
+        Do While I < CDFEnum.MaxLoopCnt
             With ParentBO_
                 If Alimony_.PayingParty = CDFEnum.PartyType.Payor Then
                     SignedAlimonyValue = CalculatedAlimonyValue
@@ -353,7 +353,7 @@ Public Class AliCSPaymentReport
             I += 1
         Loop
 
-        If (I = 250) Then
+        If (I = CDFEnum.MaxLoopCnt) Then
             Throw New Exception("Error calculating values.")
         End If
 

@@ -365,7 +365,7 @@ Public Class ChildSupportCalculator
 
                     ' Repeats until the alimony value returned equals the previous one. After 250
                     ' passes without a repeat, iter is 250 and the method throws.
-                    For iter = 0 To 249
+                    For iter = 0 To CDFEnum.MaxLoopCnt - 1
                         PayorValue = SetReceiverAlimonyAmount((ReceiverAlimonyBudget - CSAmount), Alimony.PayingParty, Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid)
                         CSAmount = GetChildSupportFromDb(Alimony.PayingParty, PayorValue, OverTableLimit)
                         If PrevCSAmount = PayorValue Then
@@ -374,7 +374,7 @@ Public Class ChildSupportCalculator
                         PrevCSAmount = PayorValue
                     Next
 
-                    If iter = 250 Then
+                    If iter = CDFEnum.MaxLoopCnt Then
                         SetAlimonyAmount(Payor_Org_AlimonyPaid, Receiver_Org_AlimonyPaid, 0.0, Alimony.PayingParty)
                         Throw New Exception("Error computing child support. Please check data entered.")
                     End If
@@ -415,7 +415,7 @@ Public Class ChildSupportCalculator
 
         ' Increment starts at 0. The loop ends only when budget and income compare exactly equal
         ' as Double; otherwise it throws after 250 passes.
-        For i = 0 To 249
+        For i = 0 To CDFEnum.MaxLoopCnt - 1
             If PayingParty = CDFEnum.PartyType.Payor Then
                 SignedIncrement = Increment
             Else
@@ -443,7 +443,7 @@ Public Class ChildSupportCalculator
             End If
         Next
 
-        If i = 250 Then
+        If i = CDFEnum.MaxLoopCnt Then
             Throw New Exception("Error calculating values.")
         End If
 
