@@ -803,9 +803,9 @@ Public Class AliCSPaymentReport
 
         Select Case Alimony_.Frequency
             Case CDFEnum.PaymentFrequency.Weekly
-                RetVal = Format(Alimony_.Value(CaseNum - 1) * 52, "0")
+                RetVal = Format(Alimony_.Value(CaseNum - 1) * CDFEnum.NumOfWeeksInYear, "0")
             Case CDFEnum.PaymentFrequency.Monthly
-                RetVal = Format(Alimony_.Value(CaseNum - 1) * 12, "0")
+                RetVal = Format(Alimony_.Value(CaseNum - 1) * CDFEnum.NumOfMonthsInYear, "0")
             Case Else
                 RetVal = Alimony_.Value(CaseNum - 1)
         End Select
@@ -822,9 +822,9 @@ Public Class AliCSPaymentReport
 
         Select Case CS_Data_.Frequency
             Case CDFEnum.PaymentFrequency.Weekly
-                RetVal = Format(CS_Data_.Value(CaseNum - 1) * 52, "0")
+                RetVal = Format(CS_Data_.Value(CaseNum - 1) * CDFEnum.NumOfWeeksInYear, "0")
             Case CDFEnum.PaymentFrequency.Monthly
-                RetVal = Format(CS_Data_.Value(CaseNum - 1) * 12, "0")
+                RetVal = Format(CS_Data_.Value(CaseNum - 1) * CDFEnum.NumOfMonthsInYear, "0")
             Case Else
                 RetVal = CS_Data_.Value(CaseNum - 1)
         End Select

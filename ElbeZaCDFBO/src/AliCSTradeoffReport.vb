@@ -276,9 +276,9 @@ Public Class AliCSTradeoffReport
 
         Select Case CS_Data_.Frequency
             Case CDFEnum.PaymentFrequency.Weekly
-                ChildSupportValue = CDbl(Format(CS_Data_.Value * 52, "0"))
+                ChildSupportValue = CDbl(Format(CS_Data_.Value * CDFEnum.NumOfWeeksInYear, "0"))
             Case CDFEnum.PaymentFrequency.Monthly
-                ChildSupportValue = CDbl(Format(CS_Data_.Value * 12, "0"))
+                ChildSupportValue = CDbl(Format(CS_Data_.Value * CDFEnum.NumOfMonthsInYear, "0"))
             Case Else
                 ChildSupportValue = CS_Data_.Value
         End Select
@@ -293,9 +293,9 @@ Public Class AliCSTradeoffReport
 
         Select Case Alimony_.Frequency
             Case CDFEnum.PaymentFrequency.Weekly
-                AlimonyValue = CDbl(Format(Alimony_.Value * 52, "0"))
+                AlimonyValue = CDbl(Format(Alimony_.Value * CDFEnum.NumOfWeeksInYear, "0"))
             Case CDFEnum.PaymentFrequency.Monthly
-                AlimonyValue = CDbl(Format(Alimony_.Value * 12, "0"))
+                AlimonyValue = CDbl(Format(Alimony_.Value * CDFEnum.NumOfMonthsInYear, "0"))
             Case Else
                 AlimonyValue = Alimony_.Value
         End Select
@@ -310,9 +310,9 @@ Public Class AliCSTradeoffReport
 
         Select Case Alimony_.Frequency
             Case CDFEnum.PaymentFrequency.Weekly
-                AlimonyValue = CDbl(Format(Value * 52, "0"))
+                AlimonyValue = CDbl(Format(Value * CDFEnum.NumOfWeeksInYear, "0"))
             Case CDFEnum.PaymentFrequency.Monthly
-                AlimonyValue = CDbl(Format(Value * 12, "0"))
+                AlimonyValue = CDbl(Format(Value * CDFEnum.NumOfMonthsInYear, "0"))
             Case Else
                 AlimonyValue = Value
         End Select

@@ -72,8 +72,8 @@ Public Class ChildSupportCalculator
         Dim Receiver_DisposalIncome As Double = ParentBO_.Receiver.DisposalIncome
         ' Weekly incomes are rounded to whole dollars before being summed, so the limit test uses
         ' rounded values. Example: 78000 / 52 = 1500.
-        Dim ReceiverWeekly As Double = CDbl(Format(Receiver_DisposalIncome / 52, "0"))
-        Dim PayorWeekly As Double = CDbl(Format(Payor_DisposalIncome / 52, "0"))
+        Dim ReceiverWeekly As Double = CDbl(Format(Receiver_DisposalIncome / CDFEnum.NumOfWeeksInYear, "0"))
+        Dim PayorWeekly As Double = CDbl(Format(Payor_DisposalIncome / CDFEnum.NumOfWeeksInYear, "0"))
 
         Dim CombinedNetIncome As Double = Payor_DisposalIncome + Receiver_DisposalIncome
         Dim WeeklyIncome As Double = ReceiverWeekly + PayorWeekly
@@ -210,7 +210,7 @@ Public Class ChildSupportCalculator
             End If
 
             ' convert to yearly
-            PayorChildSupport = CDbl(Format(PayorChildSupport * 52, "0"))
+            PayorChildSupport = CDbl(Format(PayorChildSupport * CDFEnum.NumOfWeeksInYear, "0"))
         End If
 
         ' Returns 0 whenever income is over the table limit.
@@ -288,9 +288,9 @@ Public Class ChildSupportCalculator
             Case CDFEnum.PaymentFrequency.Weekly
                 ' Weekly is x52 and monthly is x12, each rounded to whole dollars. Any other
                 ' frequency is taken as already annual.
-                AlimonyValue = CDbl(Format(Value * 52, "0"))
+                AlimonyValue = CDbl(Format(Value * CDFEnum.NumOfWeeksInYear, "0"))
             Case CDFEnum.PaymentFrequency.Monthly
-                AlimonyValue = CDbl(Format(Value * 12, "0"))
+                AlimonyValue = CDbl(Format(Value * CDFEnum.NumOfMonthsInYear, "0"))
             Case Else
                 AlimonyValue = Value
         End Select
