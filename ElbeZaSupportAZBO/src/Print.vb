@@ -1009,7 +1009,6 @@ Public Class Print
     ''' same birth date can therefore print different ages on different statements.
     ''' </summary>
     Public Function CalCaluteAge(ByVal dob As Date) As Integer
-        Dim diff As TimeSpan
         Dim Age As Integer = 0
         Dim dtStatement As Date = Nothing
         If Manager_.FinancesGeneralInfo.StatementDateExists Then
@@ -1017,7 +1016,6 @@ Public Class Print
         Else
             dtStatement = Date.Today
         End If
-        diff = dtStatement - dob
         'count the whole years completed since the birth date
         Age = dtStatement.Year - dob.Year
         If dob.AddYears(Age) > dtStatement Then
