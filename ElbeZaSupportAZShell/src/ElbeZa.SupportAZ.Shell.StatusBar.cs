@@ -20,7 +20,7 @@ namespace ElbeZa.SupportAZ
             // Panels are built before the bar is handed to the shell, so it is complete when first
             // shown.
             InitStatusBar();
-            Registrar.Instance().Shell.SetBottomArea((Control)statusbar_);
+            Registrar.Instance().Shell.SetBottomArea(statusbar_);
             return 0;
         }
 
