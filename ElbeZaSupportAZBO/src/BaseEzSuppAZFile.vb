@@ -456,7 +456,7 @@ Public MustInherit Class BaseEzSuppAZFile
             .Prev_ResonForLeft = finance_employmentNode.Attributes.GetNamedItem("reson_for_left_job").Value
 
             ' The tax-return year is read from an attribute named tax_return_year1 on this
-            ' element. The amount at 353 is read from a child element with the same name. Both
+            ' element. The amount below is read from a child element with the same name. Both
             ' share the name, and the attribute is required, because CInt of a missing or
             ' empty value throws.
             .TaxReturnYear1 = CInt(finance_employmentNode.Attributes.GetNamedItem("tax_return_year1").Value)
@@ -1970,7 +1970,7 @@ Public MustInherit Class BaseEzSuppAZFile
             .BirthDate = PartyNode.Attributes.GetNamedItem("dob").Value
             .Locality = CInt(PartyNode.Attributes.GetNamedItem("Locality").Value)
             .County = PartyNode.Attributes.GetNamedItem("County").Value
-            ' The party's SSN is stored as read. Unlike the children's SSN at 1304, it is not
+            ' The party's SSN is stored as read. Unlike the children's SSN in LoadChildren, it is not
             ' reformatted.
             .SSN = PartyNode.Attributes.GetNamedItem("ssn").Value
         End With
@@ -2488,7 +2488,7 @@ Public MustInherit Class BaseEzSuppAZFile
         Dim i As Integer
         Dim strTmp As String = ""
 
-        ' Blank input returns "". Nothing is not accepted here; the caller at 1304 passes ""
+        ' Blank input returns "". Nothing is not accepted here; LoadChildren passes ""
         ' instead of Nothing for a missing attribute.
         If Value.Trim.Length = 0 Then Return strTmp
 
