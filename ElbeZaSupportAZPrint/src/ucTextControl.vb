@@ -685,15 +685,15 @@ Partial Public Class ucTextControl
   Private Sub FillWorksheetSummary(ByVal FldName As String, ByVal Table As Table, ByVal list As WorksheetsList)
     ' Populates the row info in the work sheet summary table.
 
-    Dim husbandCol As Integer = Table.Cells.GetItem.Column + 1,
-    wifeRow As Integer,
-    hubandRow As Integer,
+    Dim worksheetCol As Integer = Table.Cells.GetItem.Column + 1,
+    wifeCol As Integer,
+    husbandCol As Integer,
     hasMultipleChildRecord As Boolean = False,
     maximumReports As Integer = 5,
     worksheetCount As Integer = 1
     Dim tempWorksheet As Worksheet = Nothing
 
-    ' husbandCol starts one column right of the cell holding the field and moves one column per
+    ' worksheetCol starts one column right of the cell holding the field and moves one column per
     ' worksheet. Only the first maximumReports (5) worksheets are written; the rest are skipped.
     ' With the field in column 1, "WorksheetSummary.Items" fills columns 2 to 6.
     For Each Item As Worksheet In list
@@ -701,64 +701,64 @@ Partial Public Class ucTextControl
         If worksheetCount <= maximumReports Then
           Select Case FldName
             Case "WorksheetSummary.Items"
-              .GetItem(CSWkSSummaryRowNum.WkSName, husbandCol).Text = Item.WorksheetName
-              .GetItem(CSWkSSummaryRowNum.NumChidren, husbandCol).Text = Item.BasicInfo.ChildThisGuidelines.GetSaveAmount
+              .GetItem(CSWkSSummaryRowNum.WkSName, worksheetCol).Text = Item.WorksheetName
+              .GetItem(CSWkSSummaryRowNum.NumChidren, worksheetCol).Text = Item.BasicInfo.ChildThisGuidelines.GetSaveAmount
               ' IsEqual- Yes/No
               If Item.BasicInfo.ISEqualParenting Then
-                .GetItem(CSWkSSummaryRowNum.EqualParenting, husbandCol).Text = "Yes"
+                .GetItem(CSWkSSummaryRowNum.EqualParenting, worksheetCol).Text = "Yes"
               Else
-                .GetItem(CSWkSSummaryRowNum.EqualParenting, husbandCol).Text = "No"
+                .GetItem(CSWkSSummaryRowNum.EqualParenting, worksheetCol).Text = "No"
               End If
               ' CobineBasicCSAmount after order
-              .GetItem(CSWkSSummaryRowNum.CombBasicCS, husbandCol).Text = Format(Item.WSCommon.CombindBasicSupportAmt, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryRowNum.CombBasicCS, worksheetCol).Text = Format(Item.WSCommon.CombindBasicSupportAmt, "$#,##0;($-#,##0)")
 
               If Item.WSCommon.CourtOrderChange Then
-                .GetItem(CSWkSSummaryRowNum.SelfSuppResTestApplied, husbandCol).Text = "Yes"
+                .GetItem(CSWkSSummaryRowNum.SelfSuppResTestApplied, worksheetCol).Text = "Yes"
               Else
-                .GetItem(CSWkSSummaryRowNum.SelfSuppResTestApplied, husbandCol).Text = "No"
+                .GetItem(CSWkSSummaryRowNum.SelfSuppResTestApplied, worksheetCol).Text = "No"
               End If
 
             Case "PartyDetails.Items"
-              ' wifeRow and hubandRow are passed as column indexes, and each worksheet takes two
+              ' wifeCol and husbandCol are passed as column indexes, and each worksheet takes two
               ' adjacent columns. With the field in column 1, the first worksheet fills columns 2
               ' and 3 and the second fills 4 and 5.
-              wifeRow = (husbandCol - 1) * 2
-              hubandRow = ((husbandCol - 1) * 2 + 1)
+              wifeCol = (worksheetCol - 1) * 2
+              husbandCol = ((worksheetCol - 1) * 2 + 1)
 
               ' Status -  1. Custodial Parent / Non Custodial Parent
               '           2. Both Parents Equal has custody
               If Not Item.BasicInfo.ISEqualParenting Then
                 If Item.BasicInfo.CustodialParentIs = CustodialParent.Wife Then
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeRow).Text = "Yes"
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, hubandRow).Text = "No"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeCol).Text = "Yes"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, husbandCol).Text = "No"
                 ElseIf Item.BasicInfo.CustodialParentIs = CustodialParent.Husband Then
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeRow).Text = "No"
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, hubandRow).Text = "Yes"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeCol).Text = "No"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, husbandCol).Text = "Yes"
                 ElseIf Item.BasicInfo.CustodialParentIs = CustodialParent.EqualParenting Then
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeRow).Text = "Equal"
-                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, hubandRow).Text = "Equal"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeCol).Text = "Equal"
+                  .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, husbandCol).Text = "Equal"
                 End If
               Else
-                .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeRow).Text = "Equal"
-                .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, hubandRow).Text = "Equal"
+                .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, wifeCol).Text = "Equal"
+                .GetItem(CSWkSSummaryPartyRowNum.StatusCPNCP, husbandCol).Text = "Equal"
               End If
               ' "$#,##0;($-#,##0)" rounds to whole dollars with thousands separators. Negatives go
               ' in parentheses with a literal minus: 1234.6 gives "$1,235" and -1234 gives
               ' "($-1,234)".
-              .GetItem(CSWkSSummaryPartyRowNum.GI, wifeRow).Text = Format(Item.Wife.GrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.GI, hubandRow).Text = Format(Item.Husband.GrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.AGI, wifeRow).Text = Format(Item.Wife.AdjustedGrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.AGI, hubandRow).Text = Format(Item.Husband.AdjustedGrossIncome, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, wifeRow).Text = Item.Wife.PerShareOfIncome.ToString() + " %"
-              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, hubandRow).Text = Item.Husband.PerShareOfIncome.ToString() + " %"
+              .GetItem(CSWkSSummaryPartyRowNum.GI, wifeCol).Text = Format(Item.Wife.GrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.GI, husbandCol).Text = Format(Item.Husband.GrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.AGI, wifeCol).Text = Format(Item.Wife.AdjustedGrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.AGI, husbandCol).Text = Format(Item.Husband.AdjustedGrossIncome, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, wifeCol).Text = Item.Wife.PerShareOfIncome.ToString() + " %"
+              .GetItem(CSWkSSummaryPartyRowNum.PerShareOfIncome, husbandCol).Text = Item.Husband.PerShareOfIncome.ToString() + " %"
 
-              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, wifeRow).Text = Item.Wife.NumOfOverNights.ToString()
-              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, hubandRow).Text = Item.Husband.NumOfOverNights.ToString()
-              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, wifeRow).Text = Format(Item.Wife.SupportToBeOrder, "$#,##0;($-#,##0)")
-              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, hubandRow).Text = Format(Item.Husband.SupportToBeOrder, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, wifeCol).Text = Item.Wife.NumOfOverNights.ToString()
+              .GetItem(CSWkSSummaryPartyRowNum.ParentingDays, husbandCol).Text = Item.Husband.NumOfOverNights.ToString()
+              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, wifeCol).Text = Format(Item.Wife.SupportToBeOrder, "$#,##0;($-#,##0)")
+              .GetItem(CSWkSSummaryPartyRowNum.TotSupAmt, husbandCol).Text = Format(Item.Husband.SupportToBeOrder, "$#,##0;($-#,##0)")
           End Select
           worksheetCount += 1
-          husbandCol = husbandCol + 1
+          worksheetCol = worksheetCol + 1
         End If
       End With
     Next
