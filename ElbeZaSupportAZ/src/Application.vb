@@ -310,9 +310,9 @@ Partial Public Class Application
         Else
             Dim FileListToolItem As Infragistics.Win.UltraWinToolbars.ListToolItem = Nothing
             If FileListTool_.ListToolItems.IndexOf(CurrentFileName) = -1 Then
-                FileListToolItem = DirectCast(FileListTool_.ListToolItems(FileListTool_.ListToolItems.Count - 1), Infragistics.Win.UltraWinToolbars.ListToolItem)
+                FileListToolItem = FileListTool_.ListToolItems(FileListTool_.ListToolItems.Count - 1)
             Else
-                FileListToolItem = DirectCast(FileListTool_.ListToolItems.Item(FileListTool_.ListToolItems.IndexOf(CurrentFileName)), Infragistics.Win.UltraWinToolbars.ListToolItem)
+                FileListToolItem = FileListTool_.ListToolItems.Item(FileListTool_.ListToolItems.IndexOf(CurrentFileName))
             End If
             FileListTool_.ListToolItems.Remove(FileListToolItem)
             FileListTool_.ListToolItems.Insert(0, CurrentFileName, CurrentFileName)
@@ -713,7 +713,7 @@ Partial Public Class Application
                     MessageBox.Show(tempFN + " does not exists.")
                     Dim FileListToolItem As Infragistics.Win.UltraWinToolbars.ListToolItem = Nothing
                     If FileListTool_.ListToolItems.IndexOf(tempFN) > -1 Then
-                        FileListToolItem = DirectCast(FileListTool_.ListToolItems.Item(FileListTool_.ListToolItems.IndexOf(tempFN)), Infragistics.Win.UltraWinToolbars.ListToolItem)
+                        FileListToolItem = FileListTool_.ListToolItems.Item(FileListTool_.ListToolItems.IndexOf(tempFN))
                     End If
                     FileListTool_.ListToolItems.Remove(FileListToolItem)
                     SaveRecentFileList()
