@@ -84,7 +84,7 @@ Public MustInherit Class BaseEzSuppAZFile
             childNode = .ImportNode(node, True)
             ' The XmlNodeList indexer returns Nothing instead of throwing when the list is
             ' empty, which the check below relies on.
-            ECMainNode = CType(.GetElementsByTagName("valdalor")(0), XmlNode)
+            ECMainNode = .GetElementsByTagName("valdalor")(0)
             If ECMainNode Is Nothing Then
                 ECMainNode = .CreateElement("valdalor")
                 ' The valdalor element is created only when none exists anywhere in the
@@ -96,7 +96,7 @@ Public MustInherit Class BaseEzSuppAZFile
             ' order. ReplaceChild needs the match to be a direct child of valdalor, so
             ' strCompName must name an element directly under it; a first match found deeper
             ' throws ArgumentException.
-            compNode = CType(.GetElementsByTagName(strCompName)(0), XmlNode)
+            compNode = .GetElementsByTagName(strCompName)(0)
             If compNode Is Nothing Then
                 ECMainNode.AppendChild(childNode)
             Else
@@ -113,7 +113,7 @@ Public MustInherit Class BaseEzSuppAZFile
     Friend Sub DeleteNode(ByVal parentName As String, ByVal NodeToBeRemoved As String)
         Dim parentNode As XmlNode
         Dim childNode As XmlNode
-        parentNode = CType(Me.xmlDoc_.GetElementsByTagName(parentName)(0), XmlNode)
+        parentNode = Me.xmlDoc_.GetElementsByTagName(parentName)(0)
         If Not parentNode Is Nothing Then
             childNode = parentNode.SelectSingleNode(NodeToBeRemoved)
             If Not childNode Is Nothing Then

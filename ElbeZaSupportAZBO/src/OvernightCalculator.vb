@@ -275,7 +275,7 @@ Public Class OvernightCalculator
             Case Common.OvernightType.Weekly12to24hr
                 ' Each weekly 12 to 24 hour visit is one full overnight, for example 2 a week
                 ' gives 104.
-                intAnnualTotal = CType(((value * 1) * 52), Integer)
+                intAnnualTotal = (value * 1) * 52
                 retVal = IsComputedTotalValid(Weekly3to5hrAnnualTotal_ _
     , Weekly6to11hrAnnualTotal_ _
     , intAnnualTotal _
@@ -288,7 +288,7 @@ Public Class OvernightCalculator
             Case Common.OvernightType.BiWeeklyfulldays
                 ' There are 26 two-week periods in the year, for example 2 days each period
                 ' gives 52.
-                intAnnualTotal = CType(((value * 1) * 26), Integer)
+                intAnnualTotal = (value * 1) * 26
                 retVal = IsComputedTotalValid(Weekly3to5hrAnnualTotal_ _
     , Weekly6to11hrAnnualTotal_ _
     , Weekly12to24hrAnnualTotal_ _
@@ -300,7 +300,7 @@ Public Class OvernightCalculator
                 End If
             Case Common.OvernightType.MonthlyFullDays
                 ' For example, 2 days a month gives 24.
-                intAnnualTotal = CType(((value * 1) * 12), Integer) ' 12 Months in a year
+                intAnnualTotal = (value * 1) * 12 ' 12 Months in a year
                 retVal = IsComputedTotalValid(Weekly3to5hrAnnualTotal_ _
     , Weekly6to11hrAnnualTotal_ _
     , Weekly12to24hrAnnualTotal_ _

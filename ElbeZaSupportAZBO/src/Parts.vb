@@ -332,12 +332,12 @@ Public Class HouseholdIncome
 				' "FullName" reads the Name column. Column names not listed here return
 				' Nothing.
 				Case "FullName"
-					GetFieldData = CType(CType(RowView.Item("Name"), String), String)
+					GetFieldData = CType(RowView.Item("Name"), String)
 
 				Case "Date of Birth"
 					If RowView.Item(ColName) IsNot System.DBNull.Value Then
 						' The short date format follows the current culture.
-						GetFieldData = CType(CType(RowView.Item(ColName), Date), Date).ToShortDateString
+						GetFieldData = CType(RowView.Item(ColName), Date).ToShortDateString
 					Else
 						GetFieldData = ""
 					End If
@@ -677,7 +677,7 @@ Public Class SupportContributionToOther
 				Case "ResideWith", "Court Order to Support"
 					' For display, the stored number is shown as its YesNoBlankType member
 					' name.
-					GetFieldData = CType((CType(RowView.Item(ColName), YesNoBlankType)).ToString, String)
+					GetFieldData = CType(RowView.Item(ColName), YesNoBlankType).ToString
 
 			End Select
 		End Get

@@ -210,7 +210,7 @@ Public Class HealthInsInfo : Implements INotifyPropertyChanged
                     If Not IsBlankRow(dtr) Then
                         i = i + 1
                         .WriteStartElement("HEALTHINSMEMBERS_LIST")
-                        .WriteAttributeString("HEALTHINSMEMBERID", CStr(dtr("HealthInsMemberID").ToString()))
+                        .WriteAttributeString("HEALTHINSMEMBERID", dtr("HealthInsMemberID").ToString())
                         .WriteAttributeString("name", CStr(dtr("Name")))
                     End If
                     .WriteEndElement()  ' HEALTHINSMEMBERS_LIST

@@ -857,9 +857,9 @@ Public Class WSCommon
 
             Select Case SubObjName1
                 Case "m"
-                    FieldVal = CType(ParentBO_.Wife(FieldName), String)
+                    FieldVal = ParentBO_.Wife(FieldName)
                 Case "f"
-                    FieldVal = CType(ParentBO_.Husband(FieldName), String)
+                    FieldVal = ParentBO_.Husband(FieldName)
                 Case ""
                     Select Case FieldName
                         Case "comagi"
@@ -869,32 +869,32 @@ Public Class WSCommon
                             '' combined basic support amt  based on SupportAZ 2013 worksheet A
                             FieldVal = Format(CombindBasicSupportAmt, "$#,##0;($-#,##0)")
                         Case "4a"
-                            FieldVal = Format(CInt(ComMedicalSupport), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComMedicalSupport, "$#,##0;($-#,##0)")
                         Case "4b"
-                            FieldVal = Format(CInt(ComNetChildCareCosts), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComNetChildCareCosts, "$#,##0;($-#,##0)")
                         Case "4c"
-                            FieldVal = Format(CInt(ComEducationExpenses), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComEducationExpenses, "$#,##0;($-#,##0)")
                         Case "4d"
-                            FieldVal = Format(CInt(ComExtraordinaryChildExpenses), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComExtraordinaryChildExpenses, "$#,##0;($-#,##0)")
                         Case "4e"
-                            FieldVal = Format(CInt(ComTeenChildExpAdj), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComTeenChildExpAdj, "$#,##0;($-#,##0)")
                         Case "4eChildren"
                             FieldVal = CStr(ParentBO_.BasicInfo.ChildThisGuidelinesOver12.GetAmount)
                         Case "4"
-                            FieldVal = Format(CInt(ComTotalChildRelatedExpenses), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ComTotalChildRelatedExpenses, "$#,##0;($-#,##0)")
                         Case "5"
-                            FieldVal = Format(CInt(TotalChildSupportObli), "$#,##0;($-#,##0)")
+                            FieldVal = Format(TotalChildSupportObli, "$#,##0;($-#,##0)")
                         Case "12a"
                             FieldVal = Format(SelfSupportReserveAmt, "$#,##0;($-#,##0)")
                         Case "12b"
                             FieldVal = CurtOrderedArrearsActPaid.GetPrintAmount
                         Case "12c"
-                            FieldVal = Format(CInt(ObligorIncomeForResTest), "$#,##0;($-#,##0)")
+                            FieldVal = Format(ObligorIncomeForResTest, "$#,##0;($-#,##0)")
                         Case "wscomments"
                             FieldVal = Manager_.ChildSupportWorksheets.WorksheetsList.GetDefaultWorkSheet.Comments
                         Case "PrepDate"
                             If DatePreparedExists Then
-                                FieldVal = Format(CDate(DatePrepared), "MMMM dd, yyyy")
+                                FieldVal = Format(DatePrepared, "MMMM dd, yyyy")
                             Else
                                 FieldVal = ""
                             End If
