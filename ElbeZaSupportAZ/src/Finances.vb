@@ -165,7 +165,7 @@ Public Class Finances
             With oItem
                 ' The group key is stored in the Tag so RefreshDetail can tell which group an item
                 ' came from.
-                .Tag = CType(ExpBarMainGrp_, KeyedSubObjectBase).Key()
+                .Tag = ExpBarMainGrp_.Key()
                 Select Case row.Item("FinancesNavDTID")
                     Case FinancesSection.CaseId.ToString
                         .Settings.AppearancesSmall.Appearance.Image = Registrar.Instance().GetImage("imgCaseinfo")
@@ -230,9 +230,9 @@ Public Class Finances
     End Sub
     Private Sub RefreshDetail()
         ' Only items tagged with the Main group key open a tab. Any other Tag does nothing.
-        Select Case CType(SelectedExpBarItem_, SubObjectBase).Tag()
+        Select Case SelectedExpBarItem_.Tag()
             Case NavGrp.Main.ToString
-                LoadDetailPanel(CType(SelectedExpBarItem_, KeyedSubObjectBase).Key())
+                LoadDetailPanel(SelectedExpBarItem_.Key())
         End Select
     End Sub
     Private Sub informationMenu__OnMenuItemClicked(Sender As Object, Key As String)
