@@ -289,14 +289,10 @@ Public Class SupportAZCalcAmount
         If Not Manager_.LoadingData Then RaiseEvent TotalChanged(Nothing, Nothing)
     End Sub
     Private Function GetMonthlyTotal() As Int64
-        Dim total As Int64 = 0
-
         ' CLng rounds to the nearest whole number, with halves going to the even one. 12000
         ' annually gives 12000 * 0.0833333 = 999.9996, rounded to 1000. 500 weekly gives 2174.06,
         ' rounded to 2174.
-        total = CLng(Annually_.GetAmount * 0.0833333 + SemiAnnually_.GetAmount * 0.1666666 + Quarterly_.GetAmount * 0.3333332 + Monthly_.GetAmount * 1.0 + SemiMonthly_.GetAmount * 2.0 + BiWeekly_.GetAmount * 2.174061 + Weekly_.GetAmount * 4.348121 + Hourly.GetAmount * NumOfHours * 4.348121)
-
-        Return total
+        Return CLng(Annually_.GetAmount * 0.0833333 + SemiAnnually_.GetAmount * 0.1666666 + Quarterly_.GetAmount * 0.3333332 + Monthly_.GetAmount * 1.0 + SemiMonthly_.GetAmount * 2.0 + BiWeekly_.GetAmount * 2.174061 + Weekly_.GetAmount * 4.348121 + Hourly.GetAmount * NumOfHours * 4.348121)
     End Function
 
 End Class

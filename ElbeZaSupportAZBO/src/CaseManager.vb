@@ -487,11 +487,9 @@ Public Class CaseManager
 
     Public ReadOnly Property FinExpTotal() As Integer
         Get
-            Dim RetVal As Integer = 0
             ' The sum of both expense totals. For example, 300 in children's expenses plus
             ' 1200 in other expenses gives 1500.
-            RetVal = FinancesChildrensExpense.TotalChildExpenses + FinancesExpense.TotalExpenses
-            Return RetVal
+            Return FinancesChildrensExpense.TotalChildExpenses + FinancesExpense.TotalExpenses
         End Get
     End Property
 

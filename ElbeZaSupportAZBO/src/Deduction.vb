@@ -67,11 +67,9 @@ Public Class Deduction
 
     Public ReadOnly Property Total() As Integer
         Get
-            Dim Result As Integer = 0
             ' CInt rounds the sum half to even and throws OverflowException beyond the Integer
             ' range.
-            Result = CInt(Business_Selfemployment_expenses_.GetAmount + Rents_.GetAmount + Royalties_.GetAmount + FicaDeduction_)
-            Return Result
+            Return CInt(Business_Selfemployment_expenses_.GetAmount + Rents_.GetAmount + Royalties_.GetAmount + FicaDeduction_)
         End Get
 
 

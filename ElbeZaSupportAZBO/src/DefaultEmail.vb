@@ -116,9 +116,7 @@ Public Class DefaultEmail
     End Property
 
     Public Function IsSettingsValid() As Boolean
-        Dim bRet As Boolean = False
-        bRet = SMTPServer.Trim.Length > 0 And EmailFrom.Trim.Length > 0
-        Return bRet
+        Return SMTPServer.Trim.Length > 0 And EmailFrom.Trim.Length > 0
     End Function
 
     Private Sub LoadEmailInfo()

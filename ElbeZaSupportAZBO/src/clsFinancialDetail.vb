@@ -216,9 +216,7 @@ Public Class ChildCareCostMembers
     End Sub
 
     Public Function GetDataView() As DataView
-        Dim Dataview As DataView
-        Dataview = New DataView(DataTable)
-        Return Dataview
+        Return New DataView(DataTable)
     End Function
 
     Friend Sub ClearDataTable()
@@ -523,9 +521,7 @@ Public Class CortOrderSupportMembers
     End Sub
 
     Public Function GetDataView() As DataView
-        Dim Dataview As DataView
-        Dataview = New DataView(DataTable)
-        Return Dataview
+        Return New DataView(DataTable)
     End Function
 
     Friend Sub ClearDataTable()
@@ -788,9 +784,7 @@ Public Class DentalIns
     End Sub
 
     Public Function GetDataView() As DataView
-        Dim Dataview As DataView
-        Dataview = New DataView(DataTable)
-        Return Dataview
+        Return New DataView(DataTable)
     End Function
 
     Friend Sub ClearDataTable()
