@@ -136,7 +136,7 @@ namespace ElbeZa
 		}
 
 		/// <summary>
-		/// The first commit holds no art: every ID gets the same blank placeholder.
+		/// No art ships with the products: every ID gets the same blank placeholder.
 		/// </summary>
 		public Image GetImage(string imageId)
 		{
