@@ -309,9 +309,8 @@ Namespace Controls
                 grp100BO_.Line6.FromDate = dtp106From.Value.ToShortDateString
             Else
                 ' An unchecked picker stores the short date text of DateTime.MinValue. This is how
-                ' an empty date is kept. CDate on a value that is already a DateTime does not
-                ' change it.
-                grp100BO_.Line6.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                ' an empty date is kept.
+                grp100BO_.Line6.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         ''' <summary>
@@ -329,7 +328,7 @@ Namespace Controls
             If dtp106To.Checked Then
                 grp100BO_.Line6.ToDate = dtp106To.Value.ToShortDateString
             Else
-                grp100BO_.Line6.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp100BO_.Line6.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt107FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt107FromCheckBinder.Format
@@ -343,7 +342,7 @@ Namespace Controls
             If dtp107From.Checked Then
                 grp100BO_.Line7.FromDate = dtp107From.Value.ToShortDateString
             Else
-                grp100BO_.Line7.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp100BO_.Line7.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt107ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt107ToCheckBinder.Format
@@ -357,7 +356,7 @@ Namespace Controls
             If dtp107To.Checked Then
                 grp100BO_.Line7.ToDate = dtp107To.Value.ToShortDateString
             Else
-                grp100BO_.Line7.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp100BO_.Line7.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt108FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt108FromCheckBinder.Format
@@ -371,7 +370,7 @@ Namespace Controls
             If dtp108From.Checked Then
                 grp100BO_.Line8.FromDate = dtp108From.Value.ToShortDateString
             Else
-                grp100BO_.Line8.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp100BO_.Line8.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt108ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt108ToCheckBinder.Format
@@ -385,7 +384,7 @@ Namespace Controls
             If dtp108To.Checked Then
                 grp100BO_.Line8.ToDate = dtp108To.Value.ToShortDateString
             Else
-                grp100BO_.Line8.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp100BO_.Line8.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt210FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt210FromCheckBinder.Format
@@ -403,7 +402,7 @@ Namespace Controls
             If dtp210From.Checked Then
                 grp200BO_.Line10.FromDate = dtp210From.Value.ToShortDateString
             Else
-                grp200BO_.Line10.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line10.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt210ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt210ToCheckBinder.Format
@@ -417,7 +416,7 @@ Namespace Controls
             If dtp210To.Checked Then
                 grp200BO_.Line10.ToDate = dtp210To.Value.ToShortDateString
             Else
-                grp200BO_.Line10.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line10.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt211FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt211FromCheckBinder.Format
@@ -431,7 +430,7 @@ Namespace Controls
             If dtp211From.Checked Then
                 grp200BO_.Line11.FromDate = dtp211From.Value.ToShortDateString
             Else
-                grp200BO_.Line11.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line11.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt211ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt211ToCheckBinder.Format
@@ -445,7 +444,7 @@ Namespace Controls
             If dtp211To.Checked Then
                 grp200BO_.Line11.ToDate = dtp211To.Value.ToShortDateString
             Else
-                grp200BO_.Line11.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line11.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt212FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt212FromCheckBinder.Format
@@ -459,7 +458,7 @@ Namespace Controls
             If dtp212From.Checked Then
                 grp200BO_.Line12.FromDate = dtp212From.Value.ToShortDateString
             Else
-                grp200BO_.Line12.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line12.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt212ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt212ToCheckBinder.Format
@@ -473,7 +472,7 @@ Namespace Controls
             If dtp212To.Checked Then
                 grp200BO_.Line12.ToDate = dtp212To.Value.ToShortDateString
             Else
-                grp200BO_.Line12.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp200BO_.Line12.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         ''' <summary>
@@ -491,7 +490,7 @@ Namespace Controls
             If dtp406From.Checked Then
                 grp400BO_.Line6.FromDate = dtp406From.Value.ToShortDateString
             Else
-                grp400BO_.Line6.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line6.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt406ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt406ToCheckBinder.Format
@@ -505,7 +504,7 @@ Namespace Controls
             If dtp406To.Checked Then
                 grp400BO_.Line6.ToDate = dtp406To.Value.ToShortDateString
             Else
-                grp400BO_.Line6.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line6.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt407FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt407FromCheckBinder.Format
@@ -519,7 +518,7 @@ Namespace Controls
             If dtp407From.Checked Then
                 grp400BO_.Line7.FromDate = dtp407From.Value.ToShortDateString
             Else
-                grp400BO_.Line7.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line7.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt407ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt407ToCheckBinder.Format
@@ -533,7 +532,7 @@ Namespace Controls
             If dtp407To.Checked Then
                 grp400BO_.Line7.ToDate = dtp407To.Value.ToShortDateString
             Else
-                grp400BO_.Line7.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line7.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt408FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt408FromCheckBinder.Format
@@ -547,7 +546,7 @@ Namespace Controls
             If dtp408From.Checked Then
                 grp400BO_.Line8.FromDate = dtp408From.Value.ToShortDateString
             Else
-                grp400BO_.Line8.FromDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line8.FromDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt408ToCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt408ToCheckBinder.Format
@@ -561,7 +560,7 @@ Namespace Controls
             If dtp408To.Checked Then
                 grp400BO_.Line8.ToDate = dtp408To.Value.ToShortDateString
             Else
-                grp400BO_.Line8.ToDate = CDate(System.DateTime.MinValue).ToShortDateString
+                grp400BO_.Line8.ToDate = System.DateTime.MinValue.ToShortDateString
             End If
         End Sub
         Private Sub dt510FromCheckBinder_Format(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ConvertEventArgs) Handles dt510FromCheckBinder.Format
