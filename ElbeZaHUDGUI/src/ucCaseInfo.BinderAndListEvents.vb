@@ -747,9 +747,7 @@ Partial Public Class ucCaseInfo
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
-                ' CopyContactData is reached through an OtherParty cast. If Realtor1BO_ is not an
-                ' OtherParty, the cast throws and the catch below shows the message.
-                CType(Realtor1BO_, OtherParty).CopyContactData(frm.SelectedRow)
+                Realtor1BO_.CopyContactData(frm.SelectedRow)
                 MapRealtor1Controls()
             End If
             End Using
@@ -765,8 +763,7 @@ Partial Public Class ucCaseInfo
             frm.ShowDialog()
 
             If Not frm.SelectedRow Is Nothing Then
-                ' Same cast for the second realtor, with the same failure path.
-                CType(Realtor2BO_, OtherParty).CopyContactData(frm.SelectedRow)
+                Realtor2BO_.CopyContactData(frm.SelectedRow)
                 MapRealtor2Controls()
             End If
             End Using

@@ -47,28 +47,27 @@ Partial Public Class ucCaseInfo
             .DataBindings.Clear()
             ' The Address object is the data source here, so the binding keeps this Address
             ' instance. If the buyer later gets a new Address object, these boxes keep editing
-            ' the old one until this method runs again. Borrower must be a grpParty, or CType
-            ' throws an InvalidCastException.
-            .DataBindings.Add("Text", CType(grpBuyerBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            ' the old one until this method runs again.
+            .DataBindings.Add("Text", grpBuyerBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtBuyer1Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpBuyerBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpBuyerBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtBuyer1City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpBuyerBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpBuyerBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtBuyer1State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpBuyerBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpBuyerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtBuyer1Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpBuyerBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpBuyerBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         ' PHONE GROUP
@@ -304,24 +303,24 @@ Partial Public Class ucCaseInfo
 
         With txtSurveyAdd1
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(SurveyBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", SurveyBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtSurveyAdd2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(SurveyBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", SurveyBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtSurveyCity
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(SurveyBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", SurveyBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtSurveyState
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(SurveyBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", SurveyBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtSurveyZip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(SurveyBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", SurveyBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtSurveyPhone
@@ -390,26 +389,26 @@ Partial Public Class ucCaseInfo
         ' ADDRESS GROUP
         With TxtL1Add1
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpLenderBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpLenderBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With TxtL1Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpLenderBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpLenderBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With TxtL1City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpLenderBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpLenderBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With TxtL1State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpLenderBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpLenderBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With TxtL1Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpLenderBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpLenderBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         ' PHONE GROUP
@@ -471,27 +470,27 @@ Partial Public Class ucCaseInfo
 
         With txtMortBrokerAdd1
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpMortBrokerBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpMortBrokerBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtMortBrokerAdd2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpMortBrokerBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpMortBrokerBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtMortBrokerCity
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpMortBrokerBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpMortBrokerBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtMortBrokerState
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpMortBrokerBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpMortBrokerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With txtMortBrokerZip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(grpMortBrokerBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", grpMortBrokerBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
         With Me.txtMortBrokerPhone

@@ -41,26 +41,25 @@ Partial Public Class ucCaseInfo
         End With
         With TxtL2Add1
             .DataBindings.Clear()
-            ' The cast throws InvalidCastException if CaseLender2 is not a grpParty. Address
-            ' is read now, so the binding holds that Address object, and a replaced Address
-            ' needs a remap.
-            .DataBindings.Add("Text", CType(CaseLenderBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            ' Address is read now, so the binding holds that Address object, and a replaced
+            ' Address needs a remap.
+            .DataBindings.Add("Text", CaseLenderBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With TxtL2Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(CaseLenderBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", CaseLenderBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With TxtL2City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(CaseLenderBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", CaseLenderBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With TxtL2State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(CaseLenderBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", CaseLenderBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With TxtL2Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(CaseLenderBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", CaseLenderBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         ''Phone
         With txtL2Phone
@@ -204,25 +203,24 @@ Partial Public Class ucCaseInfo
         ''Address
         With txtMort1Add1
             .DataBindings.Clear()
-            ' The company must be a grpParty or the cast throws. The Address object read here
-            ' is the one the address fields keep editing.
-            .DataBindings.Add("Text", CType(PaymentMC1BO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            ' The Address object read here is the one the address fields keep editing.
+            .DataBindings.Add("Text", PaymentMC1BO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort1Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC1BO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC1BO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort1City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC1BO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC1BO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort1State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC1BO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC1BO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort1Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC1BO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC1BO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         '' Phone
         With txtMort1Phone
@@ -333,23 +331,23 @@ Partial Public Class ucCaseInfo
         ''Address
         With txtMort2Add1
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC2BO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC2BO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort2Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC2BO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC2BO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort2City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC2BO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC2BO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort2State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC2BO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC2BO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtMort2Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(PaymentMC2BO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", PaymentMC2BO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         '' Phone
         With txtMort2Phone
@@ -458,23 +456,23 @@ Partial Public Class ucCaseInfo
         ''Address
         With txtRecOffice_Add1
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(RecordingOfficeBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", RecordingOfficeBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtRecOffice_Add2
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(RecordingOfficeBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", RecordingOfficeBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtRecOffice_City
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(RecordingOfficeBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", RecordingOfficeBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtRecOffice_State
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(RecordingOfficeBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", RecordingOfficeBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
         With txtRecOffice_Zip
             .DataBindings.Clear()
-            .DataBindings.Add("Text", CType(RecordingOfficeBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+            .DataBindings.Add("Text", RecordingOfficeBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
 

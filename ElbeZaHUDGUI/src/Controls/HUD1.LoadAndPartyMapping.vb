@@ -719,27 +719,25 @@ Namespace Controls
             End With
             With Me.txtBorrowerAdd1
                 .DataBindings.Clear()
-                ' Address is reached through a cast to grpParty. The cast throws
-                ' InvalidCastException if the borrower object is not a grpParty. The binding holds
-                ' the Address object that exists now, so replacing it later leaves this box bound
-                ' to the old one.
-                .DataBindings.Add("Text", DirectCast(grpBorrowerBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+                ' The binding holds the Address object that exists now, so replacing it later
+                ' leaves this box bound to the old one.
+                .DataBindings.Add("Text", grpBorrowerBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtBorrowerAdd2
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpBorrowerBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpBorrowerBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtBorrowerCity
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpBorrowerBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpBorrowerBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtBorrowerState
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpBorrowerBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpBorrowerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtBorrowerZip
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpBorrowerBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpBorrowerBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
         End Sub
         Private Sub MapSellerGrpScreenControls()
@@ -755,25 +753,24 @@ Namespace Controls
             End With
             With Me.txtSellerAdd1
                 .DataBindings.Clear()
-                ' The same grpParty cast is used here as for the borrower. Seller address boxes
-                ' follow the same binding rules.
-                .DataBindings.Add("Text", DirectCast(grpSellerBO_, grpParty).Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
+                ' Seller address boxes follow the same binding rules as the borrower's.
+                .DataBindings.Add("Text", grpSellerBO_.Address, "Address1", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtSellerAdd2
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpSellerBO_, grpParty).Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpSellerBO_.Address, "Address2", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtSellerCity
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpSellerBO_, grpParty).Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpSellerBO_.Address, "City", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtSellerState
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpSellerBO_, grpParty).Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpSellerBO_.Address, "State", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtSellerZip
                 .DataBindings.Clear()
-                .DataBindings.Add("Text", DirectCast(grpSellerBO_, grpParty).Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
+                .DataBindings.Add("Text", grpSellerBO_.Address, "Zip", False, DataSourceUpdateMode.OnPropertyChanged)
             End With
             With Me.txtSellerTIN
                 .DataBindings.Clear()

@@ -338,7 +338,7 @@ Partial Public Class HUD1A
             Dim oAddress As ElbeZa.HUD.BO.Address = Nothing
             ' Copies the borrower's address into the property address. The property controls are
             ' remapped only after the copy, so the screen shows the copied values.
-            oAddress = CType(grpBorrowerBO_, grpParty).Address
+            oAddress = grpBorrowerBO_.Address
             PurchaseBO_.CopyAddress(oAddress, grpPropBO_.Address)
             MapPropertyGrpScreenControls()
         Catch ex As Exception
