@@ -254,7 +254,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
                 'Check if user's settings are saved: first time user logins First name = ""
 
                 Dim settings As DefaultSettings = moDataProvider_.CaseManager.DefaultSettingsBO
-                If DirectCast(settings.SettlementAgent, grpParty).Name1.Trim.Length = 0 Then
+                If settings.SettlementAgent.Name1.Trim.Length = 0 Then
                     ShowFirmSettings(True, Constants.DefSettingsTabs.tbSettlement)
                     Dim fType As Constants.FileType = Constants.FileType.Purchase
                     If moDataProvider_.CaseManager.DefaultSettingsBO.DefaultFileType = Constants.FileType.Refinance.ToString Then
@@ -382,13 +382,13 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
         End If
 
         If moDataProvider_.IsUserServerAvailable Then
-            caselog = moDataProvider_.GetCaseLogBO(CType(ActiveFilterOptions.Everything, ActiveFilterOptions))
+            caselog = moDataProvider_.GetCaseLogBO(ActiveFilterOptions.Everything)
 
             With Pur
                 If .Group1400.ClosingDateExists Then closingDate = .Group1400.ClosingDate
                 caselog.AddEdit(CurrentFileName, caseManager.LoadedFileType, _
-                    DirectCast(.Borrower, grpParty).Name1, DirectCast(.Borrower, grpParty).Name2, DirectCast(.Seller, grpParty).Name1, _
-                    DirectCast(.Seller, grpParty).Name2, .GroupB.CreatedBy, .GroupB.FileNum, closingDate, _
+                    .Borrower.Name1, .Borrower.Name2, .Seller.Name1, _
+                    .Seller.Name2, .GroupB.CreatedBy, .GroupB.FileNum, closingDate, _
                      .PropertyLocation.Address.Address1, .PropertyLocation.Address.Address2, .PropertyLocation.Address.City, .PropertyLocation.Address.State, .PropertyLocation.Address.Zip)
             End With
 
