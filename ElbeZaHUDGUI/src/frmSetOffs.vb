@@ -175,7 +175,6 @@ Public Partial Class frmSetOffs
         Dim strQuestion As String
         Dim drView As DataRow
         Dim gidLineID As Guid
-        Dim objExcpt As Exception
 
         Select Case e.Cell.Column.Key
             Case ColDelete
@@ -191,8 +190,7 @@ Public Partial Class frmSetOffs
                         mbDataChanged = True
                     End If
                 Catch ex As Exception
-                    objExcpt = ex
-                    MessageBox.Show(objExcpt.Message, "Invalid", MessageBoxButtons.OK)
+                    MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 Finally
                     ' Rebinds after Yes, No or a failure, so the grid always reflects the business
                     ' object.
@@ -273,8 +271,6 @@ Public Partial Class frmSetOffs
         End With
     End Sub
     Private Sub tsSetOffs__ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsSetOffs_.ItemClicked
-        Dim strConvert As String = ""
-        Dim objExcpt As Exception
 
         Select Case e.ClickedItem.Name
             Case MenuAdd
@@ -282,8 +278,7 @@ Public Partial Class frmSetOffs
                     mbDataChanged = True
                     SetOffsBO_.AddNew()
                 Catch ex As Exception
-                    objExcpt = ex
-                    MessageBox.Show(objExcpt.Message, "Invalid", MessageBoxButtons.OK)
+                    MessageBox.Show(ex.Message, "Invalid", MessageBoxButtons.OK)
                 End Try
         End Select
 

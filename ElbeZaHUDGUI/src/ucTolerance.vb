@@ -289,7 +289,6 @@ Public Class ucTolerance
         Dim drV As DataRowView
         Dim dr As DataRow
         Dim dStandardRoyaltyID As Guid
-        Dim AnExc As Exception
 
         Select Case e.Cell.Column.Key
             Case ColDelete
@@ -306,8 +305,7 @@ Public Class ucTolerance
                         ParentBO_.GroupGFE.Delete(dStandardRoyaltyID)
                     End If
                 Catch exc As Exception
-                    AnExc = exc
-                    MessageBox.Show(AnExc.Message, "Invalid", MessageBoxButtons.OK)
+                    MessageBox.Show(exc.Message, "Invalid", MessageBoxButtons.OK)
                 Finally
                 End Try
 
