@@ -288,7 +288,7 @@ Public Class ucTolerance
         Dim sMsg As String
         Dim drV As DataRowView
         Dim dr As DataRow
-        Dim dStandardRoyaltyID As Guid
+        Dim gidLineID As Guid
 
         Select Case e.Cell.Column.Key
             Case ColDelete
@@ -301,8 +301,8 @@ Public Class ucTolerance
                         ' being raised.
                         drV = Me.GFEDataBinder_.Current
                         dr = drV.Row
-                        dStandardRoyaltyID = dr("LineID")
-                        ParentBO_.GroupGFE.Delete(dStandardRoyaltyID)
+                        gidLineID = dr("LineID")
+                        ParentBO_.GroupGFE.Delete(gidLineID)
                     End If
                 Catch exc As Exception
                     MessageBox.Show(exc.Message, "Invalid", MessageBoxButtons.OK)
