@@ -163,9 +163,9 @@ Partial Public Class HUD1
             ' payor box never shows an error.
             With sender
                 Dim txt As String = .Text
-                Dim bRselct As Boolean = Common.IsOnlyFromToText(txt)
+                Dim bOnlyFromToText As Boolean = Common.IsOnlyFromToText(txt)
                 .Text = txt
-                If bRselct Then
+                If bOnlyFromToText Then
 
                     ' When the text is only from/to text, the caret goes after its last character,
                     ' so typing adds to it rather than replacing it.
