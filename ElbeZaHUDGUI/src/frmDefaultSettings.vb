@@ -13,7 +13,7 @@ Public Class frmDefaultSettings
     ''' <summary>
     ''' The constructor always replaces this value.
     ''' </summary>
-    Private DefaultTab_ As Constants.DefSettingsTabs = CType(2, Constants.DefSettingsTabs)
+    Private DefaultTab_ As Constants.DefSettingsTabs = Constants.DefSettingsTabs.tbSettlement
 
     Public Sub New(ByVal SaveOnly As Boolean, ByVal DefaultTab As Constants.DefSettingsTabs)
         InitializeComponent()

@@ -42,7 +42,7 @@ Public Class frmMiscItems
 
     ' The VA itemization button is shown only for group 801, the group whose template the VA print
     ' uses.
-    Me.btnVAItemization.Visible = (CInt(GrpNum_) = 801)
+    Me.btnVAItemization.Visible = (GrpNum_ = MiscItems.GroupID.L801)
 
     ItemsDataBinder_ = New BindingSource
 
