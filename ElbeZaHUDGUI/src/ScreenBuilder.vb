@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Creates and lays out the controls the HUD-1 and HUD-1A screens declare. The first commit has
-''' their declarations and bindings but not their designer code: each declared WinForms control is
+''' Creates and lays out the controls the HUD-1 and HUD-1A screens declare. The screens have
+''' their declarations and bindings but no designer code: each declared WinForms control is
 ''' created through its WithEvents property (so its Handles clauses join) and named after it; a
 ''' control whose name holds a HUD line number goes into that section's group box, one row a line
 ''' with the line number as its caption; a control named after a party goes into that party's group.
@@ -76,7 +76,7 @@ Friend Module ScreenBuilder
             Page.Name = CStr(PagesAndNames(I + 1))
             Page.AutoScroll = True
             ' Mono shows a scrolled page again at its top, its scroll range laid out from the scrolled
-            ' place (the vertical bar was lost): a page hidden keeps its place and goes to its top, and
+            ' place (losing the vertical bar): a page hidden keeps its place and goes to its top, and
             ' shown again lays out there and goes back to its place.
             Dim Kept As Point = Point.Empty
             AddHandler Page.VisibleChanged, Sub(sender, e)

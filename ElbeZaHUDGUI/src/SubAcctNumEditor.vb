@@ -1,5 +1,5 @@
 ''' <summary>
-''' The ledger's sub-account number dialog (the layout is 025's), on the HUD ledger (038 Ledger).
+''' The ledger's sub-account number dialog (the layout is ElbeZaHUD's), on the HUD ledger (BO Ledger).
 ''' Init shows it and returns when it closes; CallerNeedRefresh tells whether a new number was
 ''' saved.
 ''' </summary>

@@ -1,5 +1,5 @@
 #Region " Imports "
-' The transaction dialog of the ledger, on the HUD ledger (038 Transactions); modelled on 025's.
+' The transaction dialog of the ledger, on the HUD ledger (BO Transactions); modelled on ElbeZaHUD's.
 
 Imports System.Data
 Imports System.Math

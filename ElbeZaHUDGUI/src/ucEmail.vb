@@ -1,8 +1,8 @@
 Imports ElbeZa.HUD.BO
 
 ''' <summary>
-''' The e-mail settings page of Default Settings (the layout is 023's ucEmail), bound to the HUD
-''' default e-mail settings.
+''' The e-mail settings page of Default Settings (the layout is ElbeZaSupportNYGUI's ucEmail),
+''' bound to the HUD default e-mail settings.
 ''' </summary>
 Public Class ucEmail
 

@@ -1,8 +1,8 @@
 Namespace My.Resources
 
     ''' <summary>
-    ''' The ledger's toolbar images (ElbeZa.HUD.GUI.LedgerResource.resources). The first commit has
-    ''' no art for them: an image it lacks reads as Nothing.
+    ''' The ledger's toolbar images (ElbeZa.HUD.GUI.LedgerResource.resources). No art ships for
+    ''' them: an image the resources lack reads as Nothing.
     ''' </summary>
     Friend Class LedgerResource
 
