@@ -445,9 +445,8 @@ Public Class CaseLogGrid
     Private Sub ClearFilter(ByVal gridDataSource As BindingSource, ByVal grd As UltraGrid)
         ' The case-type and Show filter set by SetGridFilter is kept, and a Nothing filter
         ' removes the filter expression from the binding source.
-        Dim strFilter As String = GridBaseFilter_
         If gridDataSource Is Nothing = False Then
-            gridDataSource.Filter = strFilter
+            gridDataSource.Filter = GridBaseFilter_
             grd.DataSource = gridDataSource
         End If
         'select the first row
