@@ -159,7 +159,6 @@ Public Class PrintCheck
     End Function
 
     Private Function GetPayeeAddressInfo(ByVal CurrentRow As DataRow) As String
-        Dim tmpAdd1 As String = ""
         ' The payee is on the first line and the address follows on the next.
         Dim tmpAdd As String = CStr(CurrentRow.Item("payee") & ControlChars.CrLf)
         tmpAdd &= GetPayeeAddress(CurrentRow)
