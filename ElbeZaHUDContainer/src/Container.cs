@@ -44,7 +44,7 @@ namespace ElbeZa.HUD
 			{
 				for (int i = 0 ; i < Childs.Count ; ++i)
 				{
-					Plugin  child      = (Plugin)   Childs[i] ;
+					Plugin  child      = Childs[i] ;
 					if( child != null )
 					{
 						child.SendMessage( messageId, messageArgs ) ;
@@ -87,7 +87,7 @@ namespace ElbeZa.HUD
 			string verb = "file has";
 			for (int i = 0; i < Childs.Count ; ++i)
 			{
-				Plugin  child      = (Plugin)   Childs[i] ;
+				Plugin  child      = Childs[i] ;
 				
 				string start_Msg = "module.is_dirty";
 				Item item = new Item("module","is_dirty");
@@ -147,7 +147,7 @@ namespace ElbeZa.HUD
 				// later children keep running.
 				for (int i = 0 ; i < Childs.Count ; ++i)
 				{
-					Plugin  child      = (Plugin)   Childs[i] ;
+					Plugin  child      = Childs[i] ;
 
 					string start_Msg = "app.closing";
 					int ret		=	child.StopPlugin(start_Msg) ;
@@ -169,7 +169,7 @@ namespace ElbeZa.HUD
 			{
 				for (int i = 0 ; i < Childs.Count ; ++i)
 				{
-					Plugin  child      = (Plugin)   Childs[i] ;
+					Plugin  child      = Childs[i] ;
 					if( child != null )
 					{
 						UltraTab tab =  new UltraTab();
