@@ -270,7 +270,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
                 If p IsNot Nothing Then p.RefreshPlugin(True)
             End If
         Catch ex As Exception
-            result = -2
+            result = Constants.ImmediateClose
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -426,7 +426,7 @@ Partial Public Class Application : Inherits ElbeZa.Plugin
 
     Private Sub UpdateRecentFileList(ByVal CurrentFileName As String)
         If CurrentFileName.Trim.Length > 0 Then
-            If FileListTool_.ListToolItems.Count < 4 Then
+            If FileListTool_.ListToolItems.Count < Constants.MaxRecentFileAllowed Then
                 If FileListTool_.ListToolItems.IndexOf(CurrentFileName) > -1 Then
                     FileListTool_.ListToolItems.Remove(FileListTool_.ListToolItems(FileListTool_.ListToolItems.IndexOf(CurrentFileName)))
                 End If
