@@ -35,8 +35,8 @@ namespace System.Data.SqlServerCe
             catch (SqliteException ex) { throw SqlCeException.From(ex, connection_, Inner.SelectCommand); }
         }
 
-        /// <summary>SQLite types a computed column by its first row's value, so a whole first sum made the
-        /// column Int64 and cut the fractions of the rows after it (SQL Server Compact gives such a column as
+        /// <summary>SQLite types a computed column by its first row's value, so a whole first sum makes the
+        /// column Int64 and would cut the fractions of the rows after it (SQL Server Compact gives such a column as
         /// numeric): a column that holds a fraction in any row is made Double before the fill.</summary>
         private void KeepFractions(DataSet dataSet, string srcTable)
         {
