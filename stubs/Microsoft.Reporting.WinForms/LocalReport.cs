@@ -101,13 +101,13 @@ namespace Microsoft.Reporting.WinForms
             count++;
 
             var header = new BinaryWriter(stream);
-            int width = (int)page.Size.Width, height2 = (int)page.Size.Height;
+            int width = (int)page.Size.Width, pageHeight = (int)page.Size.Height;
             header.Write(1); header.Write(88);                                                 // EMR_HEADER
-            header.Write(0); header.Write(0); header.Write(width); header.Write(height2);
-            header.Write(0); header.Write(0); header.Write((int)(width * 25.4)); header.Write((int)(height2 * 25.4));
+            header.Write(0); header.Write(0); header.Write(width); header.Write(pageHeight);
+            header.Write(0); header.Write(0); header.Write((int)(width * 25.4)); header.Write((int)(pageHeight * 25.4));
             header.Write(0x464D4520); header.Write(0x10000); header.Write((int)(88 + records.Length)); header.Write(count + 1);
             header.Write((short)(handles + 1)); header.Write((short)0); header.Write(0); header.Write(0); header.Write(0);
-            header.Write(width); header.Write(height2); header.Write((int)(width * 0.254)); header.Write((int)(height2 * 0.254));
+            header.Write(width); header.Write(pageHeight); header.Write((int)(width * 0.254)); header.Write((int)(pageHeight * 0.254));
             records.WriteTo(stream);
             header.Flush();
         }
