@@ -90,9 +90,8 @@ namespace Microsoft.Reporting.WinForms
                 if (pages.Count == 0) pages.Add(new ReportPage());
                 else if (forced >= 0) { pages.Add(new ReportPage()); start = forced; }
                 else if (item.Bounds.Bottom > start + contentHeight && item.Bounds.Top > start) { pages.Add(new ReportPage()); start = item.Bounds.Top; }
-                var placed = item;
-                placed.Bounds.Offset(left, top + headerHeight - start);
-                pages[pages.Count - 1].Items.Add(placed);
+                item.Bounds.Offset(left, top + headerHeight - start);
+                pages[pages.Count - 1].Items.Add(item);
             }
             if (pages.Count == 0) pages.Add(new ReportPage());
             for (int p = 0; p < pages.Count; p++)
