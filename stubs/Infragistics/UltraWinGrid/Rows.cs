@@ -67,7 +67,7 @@ namespace Infragistics.Win.UltraWinGrid
                      || e.ListChangedType == ListChangedType.PropertyDescriptorChanged)
             {
                 stale_ = true;
-                if (Grid != null) Grid.BeginInvokeRebind();
+                if (Grid != null) Grid.RebindAtOnce();
                 return;
             }
             else Sync(e.ListChangedType == ListChangedType.Reset);
