@@ -90,8 +90,7 @@ namespace TXTextControl
         protected bool AddField(TextField field)
         {
             if (field.Owner != null) return false;
-            string t = field.InitialText;
-            Owner.InsertSpan(Owner.SelectionStart, t, field);
+            Owner.InsertSpan(Owner.SelectionStart, field.InitialText, field);
             return true;
         }
 

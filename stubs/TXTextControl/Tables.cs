@@ -215,8 +215,7 @@ namespace TXTextControl
         {
             if (rows < 1 || columns < 1) return false;
             int at = owner_.SelectionStart;
-            string text = owner_.Text;
-            if (at > 0 && text[at - 1] != '\n') { owner_.ReplaceRange(at, 0, "\n", null); at++; }
+            if (at > 0 && owner_.Text[at - 1] != '\n') { owner_.ReplaceRange(at, 0, "\n", null); at++; }
             var t = new Table { ID = id };
             owner_.InsertSpan(at, string.Concat(Enumerable.Repeat(new string('\t', columns - 1) + "\n", rows)), t);
             owner_.Select(at, 0);

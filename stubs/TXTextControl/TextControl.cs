@@ -294,8 +294,7 @@ namespace TXTextControl
             });
             Adjust(pos, 0, TextLength - before, null);
             // Markers in the text give the new spans' places; they are taken out again.
-            string t = base.Text;
-            var marks = RtfFormat.Marks(t);
+            var marks = RtfFormat.Marks(base.Text);
             var open = new Dictionary<string, int>();
             int removed = 0;
             var found = new List<Span>();
