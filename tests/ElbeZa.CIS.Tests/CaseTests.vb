@@ -59,11 +59,11 @@ Public Class CaseTests
         cm.CommissionSummary.CommissionAndBonus = "Yearly bonus"
         cm.SaveFile(file)
         cm.CreateNew()
-        Assert.Equal(0L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.Equal(0L, cm.PartE.TotalAssetsValue)
 
         cm.LoadFile(file)
         Assert.Equal(1100L, CLng(cm.PartC.PartC2.Income.Yours.Amount))
-        Assert.Equal(300000L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.Equal(300000L, cm.PartE.TotalAssetsValue)
         Assert.Equal("Yearly bonus", cm.CommissionSummary.CommissionAndBonus)
     End Sub
 
@@ -247,7 +247,7 @@ Public Class CaseTests
         cm.GroupAttorney.AttorneyFor = AttForType.Plaintiff
         cm.LoadCISLite(LiteForm("4"))
         Assert.Equal("John", cm.PlaintiffInfoBO.Name1)
-        Assert.Equal(250000L, CLng(cm.PartE.TotalAssetsValue))
+        Assert.Equal(250000L, cm.PartE.TotalAssetsValue)
         Assert.ThrowsAny(Of Exception)(Sub() cm.LoadCISLite(LiteForm("9")))
     End Sub
 
