@@ -64,7 +64,7 @@ Public Class AssetsLiabilitiesTests
         Dim Manager As CaseManager = NewCase()
         SetItem(Manager, CDFEnum.DataItem.SalariesWagesTips, 52000, 26000)
         AddAsset(Manager, "House", 300000)
-        Dim Account As String = CType(LifeStyleAnalyzer.AccountTypeID.BankAccount, LifeStyleAnalyzer.AccountTypeID).ToString
+        Dim Account As String = LifeStyleAnalyzer.AccountTypeID.BankAccount.ToString
         Manager.IncomeExportToCIS = True
         Manager.ALExportToCIS = True
         Manager.ExpenseExportToCIS = True

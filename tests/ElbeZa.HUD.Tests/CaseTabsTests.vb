@@ -104,7 +104,7 @@ Public Class CaseTabsTests
             gfe.RefreshControl()
             Using f As Form = Shown(gfe)
                 Dim grid As DataGridView = gfe.Controls.OfType(Of Control).SelectMany(Function(c) c.Controls.OfType(Of DataGridView)()).Concat(gfe.Controls.OfType(Of DataGridView)()).FirstOrDefault()
-                If grid Is Nothing Then grid = CType(Find(Of Control)(gfe, "PnlGrid_").Controls.OfType(Of DataGridView)().First(), DataGridView)
+                If grid Is Nothing Then grid = Find(Of Control)(gfe, "PnlGrid_").Controls.OfType(Of DataGridView)().First()
                 Dim shown801 As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) "#801".Equals(c.FormattedValue)))
                 Assert.Contains("0% Tolerance", shown801.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.FormattedValue)))
                 Assert.Equal({"Description", "Tolerance", "GFE Ref", "HUD Ref", "POC Amount", "HUD Amount", "GFE Amount", "POC+HUD Total"}, grid.Columns.Cast(Of DataGridViewColumn)().Skip(1).Select(Function(c) c.HeaderText))
