@@ -351,7 +351,7 @@ Public Class CaseManagementTests
     Public Sub CaseLogFindOfAClosingDateThatIsNoDateSaysSo()
         Using t As New HudTestCase, answers As New Dialogs
             RegisterProvider()
-            Dim grid As CaseLogGrid = SearchCaseLog(t, 0, 4, "=", "soon")
+            Dim grid As CaseLogGrid = SearchCaseLog(t, Constants.CaseType.All, 4, "=", "soon")
             Dialogs.ClickItem(All(grid).OfType(Of ToolStrip)().First(Function(s) s.Items.ContainsKey("Find")).Items("Find"))
             Assert.StartsWith("Invalid: ", answers.Text)
             Assert.Equal(3, CaseRows(grid))
