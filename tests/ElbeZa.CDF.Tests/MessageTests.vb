@@ -83,7 +83,7 @@ Public Class MessageTests
             Assert.Equal({"Invalid: Transaction amount can not be blank."}, Run(Sub() Click(Dlg, "btnSaveNew"), DialogResult.OK))
             Dim Amount As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor = CType(Dlg.Controls.Find("uceAmount", True)(0), Infragistics.Win.UltraWinEditors.UltraCurrencyEditor)
             Amount.Value = 125.5D
-            ' Disabled behind the message it showed its amount white on white; enabled again, it shows it.
+            ' Enabled again after the message, it shows its amount, not white on white.
             Assert.NotEqual(Amount.BackColor.ToArgb, Amount.ForeColor.ToArgb)
             Assert.Empty(Run(Sub() Click(Dlg, "btnSaveNew")))
         End Using

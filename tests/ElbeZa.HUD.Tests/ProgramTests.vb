@@ -54,7 +54,7 @@ Public Class ProgramTests
     ''' <summary>
     ''' HUD-1 page 2 scrolled to its end keeps its place and its vertical scroll bar after a tab switch;
     ''' the captions of the pages' rows and sections are line numbers or the code's texts, never a
-    ''' control's name (the party rows showed "SellerNAme1", "GroupBox2", "hj").
+    ''' control's name (such as "SellerNAme1", "GroupBox2" or "hj").
     ''' </summary>
     <Fact>
     Public Sub Page2KeepsItsScrollPlaceAfterATabSwitchAndNoCaptionIsAControlName()

@@ -3,7 +3,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Re-Import on the 1099-S and Release Track tabs while the user is in a box of the seller or
-''' lien page: the rebuilt page shows (on Mono it stayed hidden, blank until the tab was re-entered).
+''' lien page: the rebuilt page shows at once, not blank until the tab is re-entered.
 ''' </summary>
 Public Class ReImportDisplayTests
 
