@@ -47,7 +47,7 @@ Public Class HudCaseDatabaseTests
         Assert.Equal(51, states.Rows.Count)
         Assert.Equal("Alabama", states.Rows(0)("Description"))
         Dim caseTypes As CaseTypeView = provider.GetCaseTypeView()
-        Assert.Equal("Refinance", caseTypes.GetCaseTypeDescription(2))
+        Assert.Equal("Refinance", caseTypes.GetCaseTypeDescription(CaseLog.CaseType.REF))
         Assert.Equal(1, provider.GetCaseTypeView(CaseLog.CaseType.HUD).DataTable.Rows.Count)
     End Sub
 
