@@ -178,9 +178,9 @@ Public Class Attoney
     Public Overrides Sub CopyContactData(ByVal Data As System.Data.DataRow)
         ' CopyData runs first, so the company name set next is the value left in Name2.
         CopyData(Data)
-        ' Appending "" turns a DBNull company name into an empty string before the 33 limit is
-        ' applied.
-        Me.Name2 = GetMaxValue(CType(Data("CompanyName") & "", String), 33)
+        ' Appending "" turns a DBNull company name into an empty string before the Name_Max_Len
+        ' limit is applied.
+        Me.Name2 = GetMaxValue(CType(Data("CompanyName") & "", String), Name_Max_Len)
     End Sub
 
 #End Region

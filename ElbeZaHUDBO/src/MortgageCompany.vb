@@ -386,8 +386,8 @@ Public Class MortgageCompany
 		CopyData(Data)
 
 		' Appending "" turns a DBNull column into an empty string before it is used.
-		Name1 = GetMaxValue(Data("ContactName") & "", 33)
-		Name2 = GetMaxValue(Data("CompanyName") & "", 33)
+		Name1 = GetMaxValue(Data("ContactName") & "", Name_Max_Len)
+		Name2 = GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
 	End Sub
 
 	Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType

@@ -424,7 +424,7 @@ Public Class grpBroker
         CopyData(Data)
         ' Concatenating with "" turns a DBNull CompanyName into an empty string before CStr,
         ' which would otherwise throw.
-        Name2 = GetMaxValue(CStr(Data("CompanyName") & ""), 33)
+        Name2 = GetMaxValue(CStr(Data("CompanyName") & ""), Name_Max_Len)
     End Sub
 
     Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType
@@ -683,8 +683,8 @@ Public Class grpLender
         CopyData(Data)
         ' Concatenating with "" turns DBNull into an empty string before CStr. ContactName
         ' becomes the case name and CompanyName becomes the lender's name.
-        CaseDataName = GetMaxValue(CStr(Data("ContactName") & ""), 33)
-        Name1 = GetMaxValue(CStr(Data("CompanyName") & ""), 33)
+        CaseDataName = GetMaxValue(CStr(Data("ContactName") & ""), Name_Max_Len)
+        Name1 = GetMaxValue(CStr(Data("CompanyName") & ""), Name_Max_Len)
     End Sub
 
     Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType

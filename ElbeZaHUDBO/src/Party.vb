@@ -151,7 +151,7 @@ Public Class OtherParty
     ''' </summary>
     Public Overrides Sub CopyContactData(ByVal Data As System.Data.DataRow)
         Me.CopyData(Data)
-        Me.Name2 = Me.GetMaxValue(Data("CompanyName") & "", 33)
+        Me.Name2 = Me.GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
     End Sub
 #End Region
 
@@ -380,7 +380,7 @@ Public Class Survey
 
     Public Overrides Sub CopyContactData(ByVal Data As System.Data.DataRow)
         Me.CopyData(Data)
-        Me.Name2 = Me.GetMaxValue(Data("CompanyName") & "", 33)
+        Me.Name2 = Me.GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
     End Sub
 #End Region
 
@@ -828,7 +828,7 @@ Public Class Title
 
     Public Overrides Sub CopyContactData(ByVal Data As System.Data.DataRow)
         Me.CopyData(Data)
-        ParentBO_.Group1100.Line1.Payor = Me.GetMaxValue(Data("CompanyName") & "", 33)
+        ParentBO_.Group1100.Line1.Payor = Me.GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
     End Sub
 #End Region
 

@@ -152,7 +152,7 @@ Public Class grpFirm
         CopyData(Data)
         ' Concatenating with "" turns a DBNull column into an empty string. It runs after
         ' CopyData, so this value is what Name2 holds afterwards.
-        Name2 = GetMaxValue(Data("CompanyName") & "", 33)
+        Name2 = GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
     End Sub
 
     Protected Overrides ReadOnly Property GetLoadedFileType() As Constants.FileType

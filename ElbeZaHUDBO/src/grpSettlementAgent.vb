@@ -308,7 +308,7 @@ Partial Public Class grpSettlementAgent
 
         ' Name2 is set after CopyData, so this value is the one kept. The & "" turns a DBNull
         ' company name into an empty string first.
-        Name2 = GetMaxValue(Data("CompanyName") & "", 33)
+        Name2 = GetMaxValue(Data("CompanyName") & "", Name_Max_Len)
     End Sub
 #End Region
 
