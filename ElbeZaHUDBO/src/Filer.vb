@@ -273,48 +273,48 @@ Public Class Filer
             Throw New Exception("Filer Name1 is required.")
         End If
 
-        FieldLength = 40
+        FieldLength = Constants.NAME_MAX_LEN
         If Name1.Trim.Length > FieldLength Then
             Throw New Exception("Filer Name1 can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 40
+        FieldLength = Constants.NAME_MAX_LEN
         If Name2.Trim.Length > FieldLength Then
             Throw New Exception("Filer Name2 can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 30
+        FieldLength = Constants.CONTACT_NAME_MAX_LEN
         If ContactName.Trim.Length > FieldLength Then
             Throw New Exception("Filer Contact Name can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 30
+        FieldLength = Constants.TITLE_MAX_LEN
         If Title.Trim.Length > FieldLength Then
             Throw New Exception("Filer Title can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 40
+        FieldLength = Constants.STREET_MAX_LEN
         If Address.StreetAddress.Trim.Length > FieldLength Then
             Throw New Exception("Filer Address can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 2
+        FieldLength = Constants.STATE_MAX_LEN
         If Address.State.Trim.Length > FieldLength Then
             Throw New Exception("Filer State can not be more than " & FieldLength & " characters.")
         End If
 
-        FieldLength = 40
+        FieldLength = Constants.CITY_MAX_LEN
         If Address.City.Trim.Length > FieldLength Then
             Throw New Exception("Filer City can not be more than " & FieldLength & " characters.")
         End If
 
         ' Empty is allowed, otherwise the zip must be exactly 5 or 9 characters. "123456789"
         ' passes, but "12345-6789" is 10 characters and fails.
-        If Address.Zip.Trim.Length > 0 AndAlso Address.Zip.Trim.Length <> 5 AndAlso Address.Zip.Trim.Length <> 9 Then
-            Throw New Exception("Filer Zip must be " & 5 & " or " & 9 & " characters.")
+        If Address.Zip.Trim.Length > 0 AndAlso Address.Zip.Trim.Length <> Constants.ZIP_MIN_LEN AndAlso Address.Zip.Trim.Length <> Constants.ZIP_MAX_LEN Then
+            Throw New Exception("Filer Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
 
-        FieldLength = 30
+        FieldLength = Constants.EMAIL_MAX_LEN
         If Email.Trim.Length > FieldLength Then
             Throw New Exception("Filer Email can not be more than " & FieldLength & " characters.")
         End If

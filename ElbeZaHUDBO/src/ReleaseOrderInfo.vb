@@ -567,8 +567,8 @@ Public Class ReleaseOrderInfo
             Throw New Exception("Property state is required.")
         End If
 
-        If pAdd.State.Trim.Length > 2 Then
-            Throw New Exception("Property state can not be more than " & 2 & " characters.")
+        If pAdd.State.Trim.Length > Constants.STATE_MAX_LEN Then
+            Throw New Exception("Property state can not be more than " & Constants.STATE_MAX_LEN & " characters.")
         End If
 
         If pAdd.City.Trim.Length = 0 Then
@@ -590,9 +590,9 @@ Public Class ReleaseOrderInfo
         ' An empty zip is accepted. Otherwise only 5 or 9 characters pass, so "12345" and
         ' "123456789" are valid and "12345-6789" (10) is not.
         If (pAdd.Zip.Trim.Length > 0 AndAlso _
-           pAdd.Zip.Trim.Length <> 5 AndAlso _
-           pAdd.Zip.Trim.Length <> 9) Then
-            Throw New Exception("Property zip must be " & 5 & " or " & 9 & " characters.")
+           pAdd.Zip.Trim.Length <> Constants.ZIP_MIN_LEN AndAlso _
+           pAdd.Zip.Trim.Length <> Constants.ZIP_MAX_LEN) Then
+            Throw New Exception("Property zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
         End If
 
         pAdd = Nothing

@@ -251,8 +251,8 @@ Public Class Seller
 
         ' The formatted value holds at most 9 digits and 2 dashes, so it never has more than
         ' 11 characters.
-        If ValueStr.Trim.Length > 11 Then
-            ValueStr = ValueStr.Substring(0, 11)
+        If ValueStr.Trim.Length > Constants.TAXID_MAX_LEN Then
+            ValueStr = ValueStr.Substring(0, Constants.TAXID_MAX_LEN)
         End If
         TaxID = ValueStr
     End Sub
@@ -313,9 +313,9 @@ Public Class Seller
                                 Constants.AddressCombinedType.OnlyAdd)
                 ' A street or city longer than the 40-character save limit leaves the whole
                 ' address unchanged rather than truncating it.
-                If AddString.Trim.Length > 40 Then Exit Sub
+                If AddString.Trim.Length > Constants.STREET_MAX_LEN Then Exit Sub
 
-                If .ForwardingAddress.City.Trim.Length > 40 Then Exit Sub
+                If .ForwardingAddress.City.Trim.Length > Constants.CITY_MAX_LEN Then Exit Sub
 
                 If .ForwardingAddress.Zip.Trim.Length > 0 Then
                     ZipStr = .ForwardingAddress.Zip
