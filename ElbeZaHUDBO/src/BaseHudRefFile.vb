@@ -1142,33 +1142,33 @@ Public MustInherit Class BaseHudRefFile
             TransRow("amount") = Math.Abs(CDbl(TransNode.Attributes.GetNamedItem("amount").Value))
 
             'wire Flag
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("wireFlag").Value)) Then
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("wireFlag").Value) Then
                 ' The wireFlag attribute must exist, because a missing one throws before
                 ' IsNullOrEmpty is reached. Only an empty value maps to False. Any other text
                 ' goes into the row unchanged, and the column converts it.
                 TransRow("wireFlag") = False
             Else
-                TransRow("wireFlag") = CStr(TransNode.Attributes.GetNamedItem("wireFlag").Value)
+                TransRow("wireFlag") = TransNode.Attributes.GetNamedItem("wireFlag").Value
             End If
 
 
             'trasDate
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("transDate").Value)) = False Then
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("transDate").Value) = False Then
                 ' transDate is copied as text and not parsed here. An empty value leaves the
                 ' column at its default instead of storing an empty string.
-                TransRow("transDate") = CStr(TransNode.Attributes.GetNamedItem("transDate").Value)
+                TransRow("transDate") = TransNode.Attributes.GetNamedItem("transDate").Value
             End If
 
 
             'refNum
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("refNum").Value)) = False Then
-                TransRow("refNum") = CStr(TransNode.Attributes.GetNamedItem("refNum").Value)
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("refNum").Value) = False Then
+                TransRow("refNum") = TransNode.Attributes.GetNamedItem("refNum").Value
             End If
 
             'Payee
-            Dim value = CStr(TransNode.Attributes.GetNamedItem("payee").Value).Trim
+            Dim value = TransNode.Attributes.GetNamedItem("payee").Value.Trim
 
-            If String.IsNullOrEmpty(CStr(value)) = False Then
+            If String.IsNullOrEmpty(value) = False Then
 
                 ' Payee is trimmed first and then capped at 40 characters. A 52-character
                 ' payee keeps characters 0 to 39. An empty or all-blank payee leaves the
@@ -1183,9 +1183,9 @@ Public MustInherit Class BaseHudRefFile
             End If
 
             'Memo
-            value = CStr(TransNode.Attributes.GetNamedItem("memo").Value).Trim
+            value = TransNode.Attributes.GetNamedItem("memo").Value.Trim
 
-            If String.IsNullOrEmpty(CStr(value)) = False Then
+            If String.IsNullOrEmpty(value) = False Then
 
                 ' The memo follows the same rule as payee: it is trimmed and then cut to its
                 ' first 40 characters.
@@ -1199,29 +1199,29 @@ Public MustInherit Class BaseHudRefFile
             End If
 
             'address1
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("address1").Value)) = False Then
-                TransRow("address1") = CStr(TransNode.Attributes.GetNamedItem("address1").Value)
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("address1").Value) = False Then
+                TransRow("address1") = TransNode.Attributes.GetNamedItem("address1").Value
             End If
 
             'address2
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("address2").Value)) = False Then
-                TransRow("address2") = CStr(TransNode.Attributes.GetNamedItem("address2").Value)
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("address2").Value) = False Then
+                TransRow("address2") = TransNode.Attributes.GetNamedItem("address2").Value
             End If
 
             'City
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("city").Value)) = False Then
-                TransRow("city") = CStr(TransNode.Attributes.GetNamedItem("city").Value)
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("city").Value) = False Then
+                TransRow("city") = TransNode.Attributes.GetNamedItem("city").Value
             End If
 
             'State
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("state").Value)) = False Then
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("state").Value) = False Then
                 ' The state attribute feeds the column named stateID, not state.
-                TransRow("stateID") = CStr(TransNode.Attributes.GetNamedItem("state").Value)
+                TransRow("stateID") = TransNode.Attributes.GetNamedItem("state").Value
             End If
 
             'Zip
-            If String.IsNullOrEmpty(CStr(TransNode.Attributes.GetNamedItem("zip").Value)) = False Then
-                TransRow("zip") = CStr(TransNode.Attributes.GetNamedItem("zip").Value)
+            If String.IsNullOrEmpty(TransNode.Attributes.GetNamedItem("zip").Value) = False Then
+                TransRow("zip") = TransNode.Attributes.GetNamedItem("zip").Value
             End If
 
             CaseManager_.PurchaseBO.LedgerBO.Transactions.DataTable.Rows.Add(TransRow)

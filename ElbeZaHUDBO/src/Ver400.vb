@@ -408,7 +408,7 @@ Public Class Ver400
 
     Friend Overloads Overrides Function GetDocumentRTFString(ByVal DocNode As System.Xml.XmlNode) As String
         ' This returns the DocRTF attribute text unchanged. A missing attribute throws.
-        Return CStr(DocNode.Attributes.GetNamedItem("DocRTF").Value).ToString()
+        Return DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString()
     End Function
 
 End Class
