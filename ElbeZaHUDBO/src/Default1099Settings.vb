@@ -664,10 +664,8 @@ Public Class Default1099Settings
     End Function
 
     Private Function GetRegKey(ByVal SubKeyName As String, ByVal Writable As Boolean) As Microsoft.Win32.RegistryKey
-        Dim regKey As Microsoft.Win32.RegistryKey = Nothing
         MakeSureKeyExist(SubKeyName)
-        regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(SubKeyName, Writable)
-        Return regKey
+        Return Microsoft.Win32.Registry.CurrentUser.OpenSubKey(SubKeyName, Writable)
     End Function
 
     Private Function MakeSureKeyExist(ByVal SubKeyName As String, Optional ByVal CreateIfNot As Boolean = True) As Boolean

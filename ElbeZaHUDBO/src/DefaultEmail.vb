@@ -111,9 +111,7 @@ Public Class DefaultEmail
         End Set
     End Property
     Public Function IsSettingsValid() As Boolean
-        Dim ret As Boolean = False
-        ret = SMTPServer.Trim.Length > 0 And EmailFrom.Trim.Length > 0
-        Return ret
+        Return SMTPServer.Trim.Length > 0 And EmailFrom.Trim.Length > 0
     End Function
     Private Sub LoadEmailInfo()
 

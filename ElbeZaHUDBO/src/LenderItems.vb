@@ -103,11 +103,7 @@ Public Class LenderItems
     End Sub
 
     Public Function GetDataView() As System.Data.DataView
-        Dim dv As System.Data.DataView
-        Dim rowFilter As String = ""
-
-        dv = New System.Data.DataView(DataTable)
-        Return dv
+        Return New System.Data.DataView(DataTable)
     End Function
 
     Public Sub SaveToCache()

@@ -206,12 +206,10 @@ Public Class TaxProGrp
 
     Public ReadOnly Property GetActualBalAmt() As Double
         Get
-            Dim lfReturenAmt As Double = 0
             ' The seller's payment minus the seller's share, rounded to cents. For example,
             ' 1200 - 3.28767 * 31 = 1098.08, which is positive and so over-paid. The sign
             ' decides which statement line receives the amount.
-            lfReturenAmt = CDbl(Format(SellerAmt - (PerDiemAmount * SellerResponsibleDays), "0.00"))
-            Return lfReturenAmt
+            Return CDbl(Format(SellerAmt - (PerDiemAmount * SellerResponsibleDays), "0.00"))
         End Get
     End Property
 

@@ -27,10 +27,8 @@ Public Class Track
     Friend ReadOnly Property CanModifyMe() As Boolean
         Get
             'a lien can be modified if the lien has not been confirmed
-            Dim Bool As Boolean = False
             If ParentBO_.Manager.LoadingData = True Then Return True
-            Bool = (ConfirmationID.Trim = "")
-            Return Bool
+            Return ConfirmationID.Trim = ""
         End Get
     End Property
 

@@ -536,11 +536,9 @@ Public Class Ver500
     End Sub
 
     Friend Overrides Function GetDocumentRTFString(ByVal DocNode As System.Xml.XmlNode) As String
-        Dim returnValue As String
         ' DocRTF holds compressed document text, which is expanded here before it is returned.
         ' A missing DocRTF attribute throws.
-        returnValue = Me.GetDecompressdString(DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString)
-        Return returnValue
+        Return Me.GetDecompressdString(DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString)
     End Function
 
     Protected Overrides Sub LoadOffice(ByVal NodeName As String, ByVal OfficeBO As Office)

@@ -49,11 +49,9 @@ Public Class grp1600
     End Property
     Public ReadOnly Property AmountToBorrower() As Double
         Get
-            Dim Amount As Double = 0
             ' The result can go negative when charges and payouts exceed the funds. For example,
             ' 200,000 + 5,000 - 8,000 - 150,000 = 47,000.
-            Amount = LoanAmount + BorrowerPaidAmount - ParentBO_.Group1400.BorrowerAmt - ParentBO_.Group1500.TotalDisbursedAmount
-            Return Amount
+            Return LoanAmount + BorrowerPaidAmount - ParentBO_.Group1400.BorrowerAmt - ParentBO_.Group1500.TotalDisbursedAmount
         End Get
     End Property
     ''' <summary>

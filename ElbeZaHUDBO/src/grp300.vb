@@ -30,12 +30,10 @@ Public Class grp300
     'Line 303 Amount
     Private ReadOnly Property L303Amount() As Double
         Get
-            Dim amt As Double = 0
             ' Positive means the borrower owes money: Group 100 total minus Group 200 total. For
             ' example 250,000 - 240,000 = 10,000 gives "Cash From Borrower", and 240,000 - 250,000
             ' = -10,000 gives "Cash To Borrower", printed as 10,000.00.
-            amt = ParentBO_.Group100.Line20Amount - ParentBO_.Group200.Line20Amount
-            Return amt
+            Return ParentBO_.Group100.Line20Amount - ParentBO_.Group200.Line20Amount
         End Get
     End Property
     'Line 303 Amount

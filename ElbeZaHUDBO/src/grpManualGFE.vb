@@ -240,14 +240,12 @@ Public Class grpManualGFE
         Get
             Dim Total As Double
             Dim HUDTotal As Double
-            Dim TotalAmt As String = ""
 
             Total = TenToleranceTotal(colGFEAmount)
             HUDTotal = TenToleranceTotal(colHUDAmount)
             ' A negative difference comes out in parentheses. GFE 1,000 and HUD 1,150 give
             ' "150.00", while HUD 900 gives "(100.00)".
-            TotalAmt = Format(HUDTotal - Total, "#,##0.00;(#,##0.00)")
-            Return TotalAmt
+            Return Format(HUDTotal - Total, "#,##0.00;(#,##0.00)")
         End Get
     End Property
     Public ReadOnly Property TenToleranceDifferencePercent() As String
