@@ -408,8 +408,8 @@ Public MustInherit Class PrintBase
         Dim retv As Boolean = False
         Dim fname As String = FieldName.Replace(FLD_SEPERATOR, "")
         Dim cbk As CheckBoxField = CheckBoxField.gLTgAmtPrinIncluded
-        ' The loop checks the first member before testing the bound, so all members from
-        ' gLTgAmtPrinIncluded through LastOne are compared.
+        ' The field is a checkbox when its name is a CheckBoxField member other than LastOne.
+        ' The test does not use cbk, so the first pass decides.
         Do
             If fname <> "LastOne" AndAlso [Enum].IsDefined(GetType(CheckBoxField), fname) Then
                 Return True
