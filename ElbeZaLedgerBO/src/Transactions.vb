@@ -263,8 +263,8 @@ Public Class Transactions
                     ' IDs not found in the table are skipped.
                     Row = TransDT_.Rows.Find(TransID(I))
                     If Not Row Is Nothing Then
-                        ' Runs in cache mode too; only writeHUD below is skipped when
-                        ' SaveDataToFile is False.
+                        ' Runs in cache mode too; writeHUD and AcceptChanges below are skipped
+                        ' when SaveDataToFile is False.
                         If Row.RowState = DataRowState.Added Then
                             ' A row still pending from the cache has no node to remove yet.
                             Ret = 0
