@@ -96,7 +96,7 @@ Public Class DataView
         While reader.Read
             row = tbl.NewRow
             For colindex = 0 To reader.FieldCount - 1
-                row(colindex) = DirectCast(reader, IDataRecord).Item(colindex)
+                row(colindex) = reader.Item(colindex)
             Next
 
             tbl.Rows.Add(row)
