@@ -9,7 +9,6 @@ Public Class DataManager
     Public Shared Function Instance() As DataManager
         If mInstance Is Nothing Then
             ' Cached only after the server starts, so a failed start is retried on the next call.
-            Dim manager As New DataManager
             Dim dataProvider As IDataProvider = ElbeZa.Registrar.Instance().GetPlugin("ElbeZa.HUD.Data.DataProvider")
             Dim scDS As IDataServer = GetDataServer()
             ' Only a return of 0 hands the server to the provider; any other result is raised
@@ -19,7 +18,7 @@ Public Class DataManager
             Else
                 Throw New System.InvalidOperationException("The data server could not be started.")
             End If
-            mInstance = manager
+            mInstance = New DataManager
         End If
         Return mInstance
 
