@@ -3,6 +3,7 @@ using System.Data;
 using System.IO;
 
 using ElbeZa.HUD.BO;
+using ElbeZa.QB.ExportToQB;
 using Infragistics.Win.UltraWinGrid;
 
 namespace ElbeZa.HUD.ExportToQB
@@ -417,21 +418,21 @@ namespace ElbeZa.HUD.ExportToQB
 				
 				strMemoText_ = "";
 
-				// Options 0 to 3 are the only handled values, and any other value leaves the memo
-				// empty. Option 2 joins the row memo and the file name with " & ", or uses the
-				// file name alone when the memo is empty. Option 3 writes a single space.
+				// The four MemoOption values are the only handled ones, and any other value leaves
+				// the memo empty. options_both joins the row memo and the file name with " & ", or
+				// uses the file name alone when the memo is empty. options_none writes a single space.
 				switch(memoOption_)
 				{
-					case 0: strMemoText_ = row["memo"].ToString();
+					case (int)QBExportFormatLedger.MemoOption.options_ledger: strMemoText_ = row["memo"].ToString();
 						break;
-					case 1: strMemoText_ = file_;
+					case (int)QBExportFormatLedger.MemoOption.options_filename: strMemoText_ = file_;
 						break;
-					case 2: strMemoText_ = row["memo"].ToString();
+					case (int)QBExportFormatLedger.MemoOption.options_both: strMemoText_ = row["memo"].ToString();
 						if(strMemoText_ != "")
 							strMemoText_ = strMemoText_ + " & ";
 						strMemoText_ += file_;
 						break;
-					case 3: strMemoText_ = " ";
+					case (int)QBExportFormatLedger.MemoOption.options_none: strMemoText_ = " ";
 						break;
 				}
 
