@@ -144,11 +144,11 @@ Public Class Common
 
         If Value.Trim.Length > 0 Then
             ' 9 digits with up to two dashes fits in 9 to 11 characters.
-            If Value.Trim.Length < 9 Or Value.Trim.Length > 11 Then
+            If Value.Trim.Length < Constants.TAXID_MAX_UNFORMATTED_LENGTH Or Value.Trim.Length > Constants.TAXID_MAX_LEN Then
                 ReturnVal = False
             End If
 
-            If GetNumberString(Value.Trim).Trim.Length <> 9 Then
+            If GetNumberString(Value.Trim).Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
                 ReturnVal = False
             End If
 
@@ -187,8 +187,8 @@ Public Class Common
                 ' GetLetterHeadInfo call this, so they throw too on a bad zip.
                 Throw New Exception("Invalid Zip Code.")
             Else
-                If Zip.Length <> 5 AndAlso Zip.Length <> 9 Then
-                    Throw New Exception("Property Zip must be " & 5 & " or " & 9 & " characters.")
+                If Zip.Length <> Constants.ZIP_MIN_LEN AndAlso Zip.Length <> Constants.ZIP_MAX_LEN Then
+                    Throw New Exception("Property Zip must be " & Constants.ZIP_MIN_LEN & " or " & Constants.ZIP_MAX_LEN & " characters.")
                 Else
                     If Zip.Length = 5 Then
                         GetFormattedZip = Zip
@@ -237,12 +237,12 @@ Public Class Common
         Dim DashCount As Integer = 0
 
         For index As Integer = 0 To Chars.Length - 1
-            If IsNumeric(Chars(index)) And NumberCount < 9 Then
+            If IsNumeric(Chars(index)) And NumberCount < Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
                 GetTaxFormatString += Chars(index)
                 NumberCount += 1
             End If
 
-            If Chars(index) = "-" And DashCount < 2 Then
+            If Chars(index) = "-" And DashCount < Constants.TAXID_MAX_DASH_ALLOWED Then
                 GetTaxFormatString += Chars(index)
                 DashCount += 1
             End If
