@@ -94,8 +94,8 @@ Public Class Common
     Public Shared Function GetFormatCurrencyString(ByVal Value As Double, _
                                                        ByVal MaxDecimalPlace As Integer, _
                                                        ByVal MinDecimalPlace As Integer) As String
-        Dim TempDouble As String = ""
-        Dim TempDouble1 As String = ""
+        Dim KeptText As String = ""
+        Dim ShorterText As String = ""
         Dim FormatString As String = "0."
 
         Dim DecimalPlaceCounter As Integer = MaxDecimalPlace
@@ -110,18 +110,18 @@ Public Class Common
                 FormatString = FormatString.PadRight(DecimalPlaceCounter + 2, "0"c)
             End If
 
-            If TempDouble.Trim.Length = 0 Then
-                TempDouble = Format(Value, FormatString)
+            If KeptText.Trim.Length = 0 Then
+                KeptText = Format(Value, FormatString)
             End If
 
-            TempDouble1 = Format(Value, FormatString)
+            ShorterText = Format(Value, FormatString)
 
             ' Each shorter form is kept only while it still parses to the value of the previous
             ' form. The first rounding that changes the number ends the loop.
-            If Val(TempDouble) <> CDbl(TempDouble1) Then
+            If Val(KeptText) <> CDbl(ShorterText) Then
                 Exit While
             Else
-                TempDouble = TempDouble1
+                KeptText = ShorterText
             End If
 
             If DecimalPlaceCounter <= 0 Then
@@ -132,7 +132,7 @@ Public Class Common
 
         End While
 
-        Return TempDouble
+        Return KeptText
     End Function
 
     ''' <summary>
