@@ -304,13 +304,13 @@ Public Class TransactionInfo
             ' check, no dirty mark, no allocation recalculation and no event. Formatting to
             ' "0.00" rounds, so 1234.567 is stored as 1234.57.
             GrossProceed_ = CType(Format(.Group100.Line1Amount, "0.00"), Double)
-            Dim temp1, temp2 As Double
-            temp1 = .Group400.Line6.Amount
-            temp2 = .Group400.Line7.Amount
+            Dim Line406Amount, Line407Amount As Double
+            Line406Amount = .Group400.Line6.Amount
+            Line407Amount = .Group400.Line7.Amount
             ' The credit is Line6 plus Line7 of group 400, rounded to cents: 100.25 + 50.10
             ' gives 150.35. A zero or negative sum, such as -20 + 5, is stored as 0.
-            If (temp1 + temp2) > 0 Then
-                SellerPrePaidTaxCredit = CType(Format(temp1 + temp2, "0.00"), Double)
+            If (Line406Amount + Line407Amount) > 0 Then
+                SellerPrePaidTaxCredit = CType(Format(Line406Amount + Line407Amount, "0.00"), Double)
             Else
                 SellerPrePaidTaxCredit = 0
             End If
