@@ -214,8 +214,8 @@ Public Class Documents
 
 #Region "Document Data"
     ''' <summary>
-    ''' Errors are swallowed. If PrintBO.Item throws, the result is empty. If ApplyFormat throws
-    ''' (say, a bad date for Date1), the unformatted or default value is returned.
+    ''' Errors are swallowed. If PrintBO(FieldName) throws, the result is empty. If ApplyFormat
+    ''' throws (say, a bad date for Date1), the unformatted or default value is returned.
     ''' </summary>
     Default Public ReadOnly Property GetFieldData(ByVal FieldName As String, ByVal FldFormat As String, ByVal DefaultValueIfEmpty As String) As String
         Get
