@@ -482,10 +482,10 @@ Public Class DefaultSettings
         End Try
     End Sub
     Private Function GetProration901DefaultValue() As String
-        Return 1.ToString
+        Return CInt(Constants.Proration901.FirstDayAfterSettlementMonth).ToString
     End Function
     Private Function GetTaxProExpDefaultValue() As String
-        Return 1.ToString
+        Return CInt(Constants.TaxProExp.IncludeClosingDate).ToString
     End Function
 #End Region
 #Region "Database Create"

@@ -598,7 +598,7 @@ Public Class TaxProration
 
         ' The closing day is charged to the seller only when the setting is 1. CDbl throws if
         ' the setting is not numeric.
-        If CDbl(lObjSetting.DefaultTaxProExpense) = 1 Then
+        If CDbl(lObjSetting.DefaultTaxProExpense) = Constants.TaxProExp.IncludeClosingDate Then
             lvDefaultVar = True
         End If
         CityTax_.Include = lvDefaultVar

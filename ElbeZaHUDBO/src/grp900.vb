@@ -192,13 +192,13 @@ Public Class grp900
         _SettlementDate = New Date(_SettlementDate.Year, _SettlementDate.Month, 1)
 
         objDefaultSettings = New DefaultSettings
-        If objDefaultSettings.Proration901 = 2 Then
+        If objDefaultSettings.Proration901 = Constants.Proration901.LastDayOfSettlementMonth Then
             _SettlementDate = CDate(_SettlementDate.AddDays(-1).ToShortDateString)
         End If
         'set the new end date
         Me.L1Dates_.ToDate = _SettlementDate.ToShortDateString
         'override the include fund date value with the default setting
-        Me.IncludeBothDates = (objDefaultSettings.Proration901 = 2)
+        Me.IncludeBothDates = (objDefaultSettings.Proration901 = Constants.Proration901.LastDayOfSettlementMonth)
     End Sub
 
     ''' <summary>
