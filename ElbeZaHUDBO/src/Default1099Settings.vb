@@ -8,7 +8,7 @@ Public Class Default1099Settings
     Private Name2_ As String = ""
     Private WithEvents Address_ As New S1099Address
     Private FedID_ As String = ""
-    Private FedIDType_ As TaxIdType = 0
+    Private FedIDType_ As TaxIdType = TaxIdType.None
     Private ContactName_ As String = ""
     Private Title_ As String = ""
     Private Phone_ As String = ""
@@ -621,7 +621,7 @@ Public Class Default1099Settings
         If FedID.Trim.Length <> Constants.TAXID_MAX_UNFORMATTED_LENGTH Then
             Throw New Exception("Filer Fed ID # must be " & Constants.TAXID_MAX_UNFORMATTED_LENGTH & " characters.")
         End If
-        If FedIDType = 0 Then
+        If FedIDType = TaxIdType.None Then
             Throw New Exception("Filer Fed ID Type is required.")
         End If
 

@@ -23,7 +23,7 @@ Public Class ReleaseFiler
 
     Private WithEvents Address_ As RTAddress
     Private FedID_ As String = ""
-    Private FedIDType_ As Constants.TaxIdType = 0
+    Private FedIDType_ As Constants.TaxIdType = Constants.TaxIdType.None
 
     Private ReleaseTrackBO_ As ReleaseTrack = Nothing
     Private ParentBO_ As Purchase = Nothing
@@ -216,11 +216,11 @@ Public Class ReleaseFiler
 
         FilerData = GetFilledWebSrvcFilerData(NewPwd)
 
-        If FedIDType = 0 Then Throw New Exception("Filer Fed ID Type is required.")
+        If FedIDType = Constants.TaxIdType.None Then Throw New Exception("Filer Fed ID Type is required.")
         ' Any other nonzero type leaves TaxIdTypeID as GetFilledWebSrvcFilerData left it.
-        If FedIDType = 2 Then
+        If FedIDType = Constants.TaxIdType.EIN Then
             FilerData.TaxIdTypeID = TaxIdType.EIN
-        ElseIf FedIDType = 1 Then
+        ElseIf FedIDType = Constants.TaxIdType.SSN Then
             FilerData.TaxIdTypeID = TaxIdType.SSN
         End If
 
@@ -376,7 +376,7 @@ Public Class ReleaseFiler
         End If
 
 
-        If FedIDType = 0 Then Throw New Exception("Filer Fed ID Type is required.")
+        If FedIDType = Constants.TaxIdType.None Then Throw New Exception("Filer Fed ID Type is required.")
     End Sub
 
     ''' <summary>

@@ -9,7 +9,7 @@ Public Class Seller
     ''' A seller can be edited only while the manager is loading data or while it has no
     ''' confirmation ID, so loading can restore a seller that was already submitted.
     ''' </summary>
-    Private _1099sSubmitionType_ As Constants.Seller1099SubmitionType = 0
+    Private _1099sSubmitionType_ As Constants.Seller1099SubmitionType = Constants.Seller1099SubmitionType.Orignal
     Private TaxID_ As String = ""
     Private Name1_ As String = ""
     Private Name2_ As String = ""
