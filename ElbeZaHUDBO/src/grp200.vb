@@ -765,9 +765,9 @@ Public Class grp200
         Get
             Dim FieldData As String = Nothing
 
-            ' When LoadType is 3 every field comes back empty, and LineName and FieldName are
-            ' not checked.
-            If LoadType = 3 Then
+            ' When LoadType is SellerOnly every field comes back empty, and LineName and FieldName
+            ' are not checked.
+            If LoadType = Constants.DataType.SellerOnly Then
                 FieldData = ""
             Else
 
