@@ -161,7 +161,7 @@ Public Class grpGFE
 
     Private ManualCompare_ As Boolean = False
     Private AutoGFEPrint_ As Boolean = True
-    Private GfeHudNegPrintOption_ As Integer = 2
+    Private GfeHudNegPrintOption_ As Integer = Constants.GfeHudNegativeDiffPrintOption.DonotPrint
 
 #End Region
 
@@ -1468,16 +1468,16 @@ Public Class grpGFE
 
                                     FldData = Format(Amt10, "#,##0.00")
                                 Else
-                                    ' Print option for a negative difference: 1 prints it, 2
-                                    ' (the default) leaves it blank, 3 prints 0.00. Any other
-                                    ' value keeps the parenthesised text from
-                                    ' TenToleranceDifferenceAmt.
+                                    ' Print option for a negative difference: PrintAsIs prints
+                                    ' it, DonotPrint (the default) leaves it blank, PrintZero
+                                    ' prints 0.00. Any other value keeps the parenthesised text
+                                    ' from TenToleranceDifferenceAmt.
                                     Select Case GfeHudNegPrintOption_
-                                        Case 2
+                                        Case Constants.GfeHudNegativeDiffPrintOption.DonotPrint
                                             FldData = ""
-                                        Case 3
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintZero
                                             FldData = "0.00"
-                                        Case 1
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsIs
                                             FldData = Format(Amt10, "#,##0.00")
                                     End Select
                                 End If
@@ -1494,11 +1494,11 @@ Public Class grpGFE
                                     FldData = "or " & FldData
                                 Else
                                     Select Case GfeHudNegPrintOption_
-                                        Case 2
+                                        Case Constants.GfeHudNegativeDiffPrintOption.DonotPrint
                                             FldData = ""
-                                        Case 3
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintZero
                                             FldData = "or 0.00%"
-                                        Case 1
+                                        Case Constants.GfeHudNegativeDiffPrintOption.PrintAsIs
                                             FldData = "or " & FldData
                                     End Select
                                 End If
