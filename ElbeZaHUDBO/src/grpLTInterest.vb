@@ -84,9 +84,9 @@ Public Class grpLTInterest
 
 #Region " Period Type "
 	''' <summary>
-	''' 2 is PeriodType.Year, the default.
+	''' PeriodType.Year is the default.
 	''' </summary>
-	Private PeriodType_ As Integer = 2
+	Private PeriodType_ As Integer = PeriodType.Year
 	Public Property InterestPeriodType() As Integer
 		Get
 			Return PeriodType_
