@@ -5,7 +5,6 @@ Public Class SellersList
 
     Private Const TransferorsNodeName As String = "transferors"
     Private resetEvent As New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.Reset, -1)
-    Private onListChanged1 As ComponentModel.ListChangedEventHandler
 
     Private s1099BO_ As _1099s
     Private ParentBO_ As Purchase

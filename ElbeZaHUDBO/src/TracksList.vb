@@ -168,8 +168,6 @@ Public Class TracksList
         End Get
     End Property
 
-    Private onListChanged1 As System.ComponentModel.ListChangedEventHandler
-
     Public Event ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Implements System.ComponentModel.IBindingList.ListChanged
 
     Public Sub RemoveIndex(ByVal [property] As System.ComponentModel.PropertyDescriptor) Implements System.ComponentModel.IBindingList.RemoveIndex
