@@ -104,7 +104,7 @@ Public Class Asset
             drAsset = AddNewRow()
             ' The group is set only when the row is created. An existing row keeps its group
             ' whatever DataLine.GroupID holds.
-            drAsset("GroupID") = CInt(DataLine.GroupID)
+            drAsset("GroupID") = DataLine.GroupID
             DataLine.AssetID = CType(drAsset("AssetLiabilityID"), Guid)
 
         End If

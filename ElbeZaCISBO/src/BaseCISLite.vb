@@ -1281,7 +1281,7 @@ Public MustInherit Class BaseCISLite
 
 
             Dim PartyType As Common.ALPartyType = ConverHWPartyTypeToPD(CaseManager_.GroupAttorney.PlaintiffIs, StatusVal)
-            NewRow("TitleID") = CType(PartyType, Object)
+            NewRow("TitleID") = PartyType
             ' Blank rows are deleted with False as the second argument. Filled rows are
             ' committed with AcceptChanges on the data table, whereas the child and insurance
             ' rows use Update.
@@ -1414,7 +1414,7 @@ Public MustInherit Class BaseCISLite
 
 
             Dim PartyType As Common.ALPartyType = ConverHWPartyTypeToPD(CaseManager_.GroupAttorney.PlaintiffIs, StatusVal)
-            NewRow("TitleID") = CType(PartyType, Object)
+            NewRow("TitleID") = PartyType
             If .IsBlankRow(NewRow) Then
                 Dim _AssetLiabilityID As Guid = CType(NewRow("AssetLiabilityID"), Guid)
                 .Delete(_AssetLiabilityID, False)

@@ -143,7 +143,7 @@ Public Class ChildCare
 #Region " Public Methods "
 
     Public Sub ImportData(ByVal ChildCareBO As ChildCare)
-        With CType(ChildCareBO, ChildCare)
+        With ChildCareBO
             ' The child count copies its raw Amount, while the other amounts go through their own
             ' ImportData.
             NumOfChildrenInChildCare.Amount = .NumOfChildrenInChildCare.Amount

@@ -245,7 +245,7 @@ Public Class CommentsAndRebuttal
 #Region " Public Methods "
 
     Public Sub ImportData(ByVal BO As BO.CommentsAndRebuttal)
-        With CType(BO, BO.CommentsAndRebuttal)
+        With BO
             ChildSupportOrderFlag = .ChildSupportOrderFlag
             ' Reading the source's reason runs its getter, which can rewrite the source's text
             ' using the source's own worksheet amounts.

@@ -60,7 +60,7 @@ Public Class HealthCare
 #Region " Public Methods "
 
     Public Sub ImportData(ByVal HealthCareBO As BO.HealthCare)
-        With CType(HealthCareBO, BO.HealthCare)
+        With HealthCareBO
             ChildsShareInsPremium.ImportData(.ChildsShareInsPremium)
             UnreimbursedHealthCareExp.ImportData(.UnreimbursedHealthCareExp)
             CourtApprovedExp.ImportData(.CourtApprovedExp)

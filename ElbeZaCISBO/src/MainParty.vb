@@ -759,14 +759,14 @@ Inherits Party
                     CompareValue = NumOfOverNights.GetSaveAmount
 
                 Case OverNightsPercent
-                    CompareValue = (Common.ZeroAmountToBlank(CDbl(OverNightsPercentage), "0.00"))
+                    CompareValue = (Common.ZeroAmountToBlank(OverNightsPercentage, "0.00"))
 
                 Case AdjustedTimeExp
                     CompareValue = Common.ZeroAmountToBlank(CDbl(ParentingTimeExp), "$#,##0;($-#,##0)")
 
                 Case ParentTimePer
                     ' ParentTimePer and OverNightsPercent return the same value.
-                    CompareValue = Common.ZeroAmountToBlank(CDbl(OverNightsPercentage), "0.00")
+                    CompareValue = Common.ZeroAmountToBlank(OverNightsPercentage, "0.00")
 
                 Case OrgParentFullName
                     CompareValue = GetOrignalParentName()
@@ -778,7 +778,7 @@ Inherits Party
                     CompareValue = Common.ZeroAmountToBlank(CDbl(NetIncomeWithODD), "$#,##0;($-#,##0)")
 
                 Case PercentIncome_WithODD
-                    CompareValue = Common.ZeroAmountToBlank(CDbl(IncomePercentageWithODD), "0.00")
+                    CompareValue = Common.ZeroAmountToBlank(IncomePercentageWithODD, "0.00")
 
                 Case SupportObligation_WithOdd
                     CompareValue = Common.ZeroAmountToBlank(CDbl(ChildSupportObligationAmountWithODD), "$#,##0;($-#,##0)")

@@ -874,7 +874,7 @@ Public MustInherit Class Party
 				Case combNetIncome
 					RetStr = ZeroAmountToBlank(CDbl(NetCombinedIncome))
 				Case PercentIncome
-					RetStr = ZeroAmountToBlank(CDbl(IncomePercentageWithMain), "0.00")
+					RetStr = ZeroAmountToBlank(IncomePercentageWithMain, "0.00")
 				Case CS_Amt
 					RetStr = ZeroAmountToBlank(CDbl(BasicChildSupportAmount))        ' Combined Basic Child Support
 				Case Child_Care
