@@ -776,10 +776,8 @@ Public MustInherit Class BaseCISLite
     Private Function GetUnEarnedIncomeValue(ByVal ChildName As String, ByVal FieldName As String) As Object
         Dim ChildField As String = "C4_"
         ChildField = ChildField + ChildName + "_" + FieldName
-        Dim ret As Object
         Try
-            ret = docWord_.FormFields(ChildField).Result
-            Return ret
+            Return docWord_.FormFields(ChildField).Result
         Catch ex As Exception
             Return ""
         End Try
@@ -1329,13 +1327,11 @@ Public MustInherit Class BaseCISLite
     Private Function GetAssetValue(ByVal AssetName As String, ByVal FieldName As String) As Object
         Dim AssetField As String = "EA_A_"
         AssetField = AssetField + AssetName + "_" + FieldName
-        Dim ret As Object
         Try
             If docWord_.FormFields(AssetField) Is Nothing Then
                 Throw New Exception(AssetField & " Not a valid field tag.")
             End If
-            ret = docWord_.FormFields(AssetField).Result
-            Return ret
+            Return docWord_.FormFields(AssetField).Result
         Catch ex As Exception
             Return ""
         End Try
@@ -1429,13 +1425,11 @@ Public MustInherit Class BaseCISLite
     Private Function GetLiabilityValue(ByVal LiabilityName As String, ByVal FieldName As String) As Object
         Dim LiabilityField As String = "EA_A_"
         LiabilityField = LiabilityField + LiabilityName + "_" + FieldName
-        Dim ret As Object
         Try
             If docWord_.FormFields(LiabilityField) Is Nothing Then
                 Throw New Exception(LiabilityField & " Not a valid field tag.")
             End If
-            ret = docWord_.FormFields(LiabilityField).Result
-            Return ret
+            Return docWord_.FormFields(LiabilityField).Result
         Catch ex As Exception
             Return ""
         End Try
@@ -1505,9 +1499,7 @@ Public MustInherit Class BaseCISLite
         Dim InsField As String = "I_"
         InsField = InsField + InsName + "_" + FieldName
         Try
-            Dim ret As Object
-            ret = docWord_.FormFields(InsField).Result
-            Return ret
+            Return docWord_.FormFields(InsField).Result
 
         Catch ex As Exception
             Return ""

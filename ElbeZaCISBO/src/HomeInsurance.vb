@@ -227,9 +227,7 @@ Public Class HomeInsurance
 			Dim row As DataRow
 			' The writer belongs to the manager. This method only appends elements and leaves
 			' it open.
-			Dim xmlW As XmlTextWriter = Manager_.TextWriter
-
-			Dim xmlSlip As XmlWriter = xmlW
+			Dim xmlSlip As XmlWriter = Manager_.TextWriter
 			xmlSlip.WriteStartElement("homeInsuranceInfo")
 			'Loop thru' the rows, 
 			'for each non-blank row (IsBlankRow function)write the tags & values.

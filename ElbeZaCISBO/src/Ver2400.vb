@@ -481,9 +481,7 @@ Public Class Ver2400 : Inherits BaseCISFile
     ''' attribute throws.
     ''' </summary>
     Friend Overrides Function GetDocumentRTFString(ByVal DocNode As XmlNode) As String
-        Dim result As String
-        result = DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString()
-        Return result
+        Return DocNode.Attributes.GetNamedItem("DocRTF").Value.ToString()
     End Function
 
     ''' <summary>
