@@ -572,12 +572,12 @@ Public MustInherit Class AssetLiabilityBase
                 L = GetAmount(row("SubToDisAmt"))
 
                 Select Case M
-                    Case 1
+                    Case Common.DistributionType.Amount
                         D = GetAmount(row("DistribAmt_D"))
                         ' Double division does not throw when L is 0. F becomes NaN or
                         ' infinity.
                         F = CDbl(D) / CDbl(L) * 100
-                    Case 2
+                    Case Common.DistributionType.Percent
                         F = GetAmount(row("DistribAmt_D"))
                         D = CLng(L * F / 100)
                 End Select

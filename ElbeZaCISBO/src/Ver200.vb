@@ -194,14 +194,14 @@ Public Class Ver200
         ' AttorneyFor 1 or 3, the defendant for 2 or 4. Any other value loads no addresses or
         ' birth dates.
         Select Case CaseManager_.GroupAttorney.AttorneyFor
-            Case 1, 3
+            Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                 PlaintiffAddressNode = YourAddressNode
                 DefendantAddressNode = OtherPartyAddressNode
                 If Not DatesNode Is Nothing Then
                     CaseManager_.PlaintiffInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("birthDate").Value
                     CaseManager_.DefendantInfoBO.BirthDate = DatesNode.Attributes.GetNamedItem("otherBirthDate").Value
                 End If
-            Case 2, 4
+            Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                 PlaintiffAddressNode = OtherPartyAddressNode
                 DefendantAddressNode = YourAddressNode
                 If Not DatesNode Is Nothing Then
@@ -262,10 +262,10 @@ Public Class Ver200
             Employer1Node = B1Node.SelectSingleNode("employer1")
             Employer2Node = B1Node.SelectSingleNode("employer2")
             Select Case CaseManager_.GroupAttorney.AttorneyFor
-                Case 1, 3
+                Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                     LoadPartyEmpInfo(CaseManager_.PlaintiffInfoBO.Employer1, Employer1Node)
                     LoadPartyEmpInfo(CaseManager_.PlaintiffInfoBO.Employer2, Employer2Node)
-                Case 2, 4
+                Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                     LoadPartyEmpInfo(CaseManager_.DefendantInfoBO.Employer1, Employer1Node)
                     LoadPartyEmpInfo(CaseManager_.DefendantInfoBO.Employer2, Employer2Node)
             End Select
@@ -316,12 +316,12 @@ Public Class Ver200
             If Not litigantInfoNode Is Nothing Then
 
                 Select Case CaseManager_.GroupAttorney.AttorneyFor
-                    Case 1, 3
+                    Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                         CaseManager_.PlaintiffInfoBO.SSN = GetFormattedSSNString(GetAttributeValue(litigantInfoNode, "ssn"))
                         CaseManager_.PlaintiffInfoBO.Phone = GetFormattedPhoneString(GetAttributeValue(litigantInfoNode, "phone"))
                         CaseManager_.PlaintiffInfoBO.MaidenName = mothersInfoNode.Attributes.GetNamedItem("name").Value
 
-                    Case 2, 4
+                    Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                         CaseManager_.DefendantInfoBO.SSN = GetFormattedSSNString(GetAttributeValue(litigantInfoNode, "ssn"))
                         CaseManager_.DefendantInfoBO.Phone = GetFormattedPhoneString(GetAttributeValue(litigantInfoNode, "phone"))
                         CaseManager_.DefendantInfoBO.MaidenName = mothersInfoNode.Attributes.GetNamedItem("name").Value
@@ -371,10 +371,10 @@ Public Class Ver200
                 .EmploymentInfo.License4 = employmentInfoNode.Attributes.GetNamedItem("license4").Value
 
                 Select Case CaseManager_.GroupAttorney.AttorneyFor
-                    Case 1, 3
+                    Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                         CaseManager_.PlaintiffInfoBO.Employer1.Phone = _
                              GetFormattedPhoneString(GetAttributeValue(employmentInfoNode, "phone"))
-                    Case 2, 4
+                    Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                         CaseManager_.DefendantInfoBO.Employer1.Phone = _
                              GetFormattedPhoneString(GetAttributeValue(employmentInfoNode, "phone"))
                 End Select

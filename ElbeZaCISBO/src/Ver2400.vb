@@ -270,7 +270,7 @@ Public Class Ver2400 : Inherits BaseCISFile
             ' AttorneyFor = 2, yourAddress fills the defendant and otherPartyAddress fills the
             ' plaintiff. With an unmatched AttorneyFor, both nodes stay Nothing and no address
             ' is loaded.
-            Case 1, 3
+            Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                 yourNode = yourAddressNode
                 otherNode = otherPartyAddressNode
 
@@ -279,7 +279,7 @@ Public Class Ver2400 : Inherits BaseCISFile
                     CaseManager_.PlaintiffInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("birthDate").Value
                     CaseManager_.DefendantInfoBO.BirthDate = datesNode.Attributes.GetNamedItem("otherBirthDate").Value
                 End If
-            Case 2, 4
+            Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                 yourNode = otherPartyAddressNode
                 otherNode = yourAddressNode
 
@@ -347,10 +347,10 @@ Public Class Ver2400 : Inherits BaseCISFile
             ' The b1 employers belong to the represented party only. Employer1 and Employer2
             ' of the other party are not read here.
             Select Case CaseManager_.GroupAttorney.AttorneyFor
-                Case 1, 3
+                Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                     LoadPartyEmpInfo(CaseManager_.PlaintiffInfoBO.Employer1, employer1Node)
                     LoadPartyEmpInfo(CaseManager_.PlaintiffInfoBO.Employer2, employer2Node)
-                Case 2, 4
+                Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                     LoadPartyEmpInfo(CaseManager_.DefendantInfoBO.Employer1, employer1Node)
                     LoadPartyEmpInfo(CaseManager_.DefendantInfoBO.Employer2, employer2Node)
             End Select
@@ -398,11 +398,11 @@ Public Class Ver2400 : Inherits BaseCISFile
                 ' SSN, phone and maiden name go to whichever party is represented. The maiden
                 ' name comes from the litigant_mothersInfo child node.
                 Select Case CaseManager_.GroupAttorney.AttorneyFor
-                    Case 1, 3
+                    Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                         CaseManager_.PlaintiffInfoBO.SSN = GetFormattedSSNString(CStr(GetAttributeValue(litigantInfoNode, "ssn")))
                         CaseManager_.PlaintiffInfoBO.Phone = GetFormattedPhoneString(CStr(GetAttributeValue(litigantInfoNode, "phone")))
                         CaseManager_.PlaintiffInfoBO.MaidenName = litigantMothersInfoNode.Attributes.GetNamedItem("name").Value
-                    Case 2, 4
+                    Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                         CaseManager_.DefendantInfoBO.SSN = GetFormattedSSNString(CStr(GetAttributeValue(litigantInfoNode, "ssn")))
                         CaseManager_.DefendantInfoBO.Phone = GetFormattedPhoneString(CStr(GetAttributeValue(litigantInfoNode, "phone")))
                         CaseManager_.DefendantInfoBO.MaidenName = litigantMothersInfoNode.Attributes.GetNamedItem("name").Value
@@ -447,9 +447,9 @@ Public Class Ver2400 : Inherits BaseCISFile
                 ' Only Employer1's phone comes from employmentinfo. Employer2 is not touched
                 ' here.
                 Select Case CaseManager_.GroupAttorney.AttorneyFor
-                    Case 1, 3
+                    Case GroupAttorneyParty.Plaintiff, GroupAttorneyParty.Petitioner
                         CaseManager_.PlaintiffInfoBO.Employer1.Phone = GetFormattedPhoneString(CStr(GetAttributeValue(employmentInfoNode, "phone")))
-                    Case 2, 4
+                    Case GroupAttorneyParty.Defendant, GroupAttorneyParty.Respondent
                         CaseManager_.DefendantInfoBO.Employer1.Phone = GetFormattedPhoneString(CStr(GetAttributeValue(employmentInfoNode, "phone")))
                 End Select
 

@@ -328,7 +328,7 @@ Public Class grpAttorney
                     Select Case Manager_.GroupAttorney.AttorneyFor
                         ' Values 2 and 4 print the defendant's name; every other value,
                         ' including none, prints the plaintiff's.
-                        Case 2, 4
+                        Case Common.GroupAttorneyParty.Defendant, Common.GroupAttorneyParty.Respondent
 
                             With Manager_.DefendantInfoBO
                                 sAns = Common.GetFullName(.Name1, .MiddleInitial, .Name2)
@@ -355,11 +355,11 @@ Public Class grpAttorney
                     ' The maiden name takes the middle position here. Values other than 1 and
                     ' 2 leave the answer Nothing and raise the invalid-tag exception.
                     Select Case Manager_.GroupAttorney.PlaintiffIs
-                        Case 1
+                        Case Common.Plaintiff_Is_Type.Husband
                             With Manager_.DefendantInfoBO
                                 sAns = Common.GetFullName(.Name1, .MaidenName, .Name2)
                             End With
-                        Case 2
+                        Case Common.Plaintiff_Is_Type.Wife
                             With Manager_.PlaintiffInfoBO
                                 sAns = Common.GetFullName(.Name1, .MaidenName, .Name2)
                             End With
@@ -368,11 +368,11 @@ Public Class grpAttorney
                 Case "HusbName"
 
                     Select Case Manager_.GroupAttorney.PlaintiffIs
-                        Case 1
+                        Case Common.Plaintiff_Is_Type.Husband
                             With Manager_.PlaintiffInfoBO
                                 sAns = Common.GetFullName(.Name1, .MiddleInitial, .Name2)
                             End With
-                        Case 2
+                        Case Common.Plaintiff_Is_Type.Wife
                             With Manager_.DefendantInfoBO
                                 sAns = Common.GetFullName(.Name1, .MiddleInitial, .Name2)
                             End With
