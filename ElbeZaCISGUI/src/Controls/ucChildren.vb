@@ -370,11 +370,9 @@ Public Class ucChildren
     ''' </summary>
     Private Function GetCurrentChildID() As Guid
         Dim row As DataRow
-        Dim id As Guid
         If ChildrenDataBinder_.Current IsNot Nothing Then
             row = CType(ChildrenDataBinder_.Current, DataRowView).Row
-            id = CType(row("ChildID"), Guid)
-            Return id
+            Return CType(row("ChildID"), Guid)
         End If
 
         Return System.Guid.Empty
