@@ -599,7 +599,7 @@ Partial Public Class PartA
     ''' </summary>
     Private Sub OnButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartA_Summary_EN.Click
         Dim btn As Button = CType(sender, Button)
-        AddEditEndNote(btn.Name.ToString, btn)
+        AddEditEndNote(btn.Name, btn)
     End Sub
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)

@@ -258,7 +258,7 @@ Public Class PartB
 
         Dim btn As Button = CType(sender, Button)
 
-        AddEditEndNote(btn.Name.ToString, btn)
+        AddEditEndNote(btn.Name, btn)
     End Sub
 
     Private Sub AddEditEndNote(Name As String, btn As Button)

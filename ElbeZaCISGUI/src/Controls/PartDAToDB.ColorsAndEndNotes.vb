@@ -296,7 +296,7 @@ Namespace Controls
             ' any other control type here would make this cast throw.
             Dim btn As Button = CType(sender, Button)
 
-            AddEditEndNote(btn.Name.ToString(), btn)
+            AddEditEndNote(btn.Name, btn)
 
         End Sub
 

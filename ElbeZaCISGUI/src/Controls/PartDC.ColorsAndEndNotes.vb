@@ -268,7 +268,7 @@ Partial Public Class PartDC
         ' DirectCast throws if the sender is not a Button, so only Button controls may be added to
         ' the Handles list above.
         Dim oButton As Button = DirectCast(sender, Button)
-        AddEditEndNote(oButton.Name.ToString(), oButton)
+        AddEditEndNote(oButton.Name, oButton)
     End Sub
 
 

@@ -338,7 +338,7 @@ Public Class PartF
 
     Private Sub OnButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles G_FedStTaxReturn_EN.Click, G_RecentPayStubs_EN.Click, G_W2_EN.Click, G_Bonus_EN.Click, G_CorpBenefit_EN.Click, G_Agreement_EN.Click, G_FamilyActions_EN.Click, G_InsCov_EN.Click, G_PaymentSchedule_EN.Click, G_WageExecution_EN.Click, G_App9H_EN.Click
         Dim btn As Button = DirectCast(sender, Button)
-        Me.AddEditEndNote(btn.Name.ToString(), btn)
+        Me.AddEditEndNote(btn.Name, btn)
     End Sub
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)

@@ -584,7 +584,7 @@ Public Class ucAssets
     End Sub
     Private Sub OnButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles E_TotalAssets_EN.Click, E_TotalToDistribute_EN.Click, E_TotalNotToDistribute_EN.Click
         Dim btn As Button = CType(sender, Button)
-        AddEditEndNote(btn.Name.ToString, btn)
+        AddEditEndNote(btn.Name, btn)
     End Sub
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)
         Dim frmEN As frmEndNote

@@ -686,7 +686,7 @@ Public Class ucLiabilities
     Private Sub OnButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles E_TotalLiabilities_EN.Click, E_NetWorth_EN.Click
         Dim btn As Button = CType(sender, Button)
 
-        AddEditEndNote(btn.Name.ToString(), btn)
+        AddEditEndNote(btn.Name, btn)
 
     End Sub
 
