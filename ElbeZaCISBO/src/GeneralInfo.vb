@@ -287,9 +287,9 @@ Public Class GeneralInfo
                             ' AttorneyFor 1 gives Plaintiff and 2 gives Defendant; any other
                             ' value returns an empty string.
                             If Manager_.GroupAttorney.AttorneyFor = 2 Then
-                                FieldData = DirectCast(Common.AttForType.Defendant, Common.AttForType).ToString
+                                FieldData = Common.AttForType.Defendant.ToString
                             ElseIf Manager_.GroupAttorney.AttorneyFor = 1 Then
-                                FieldData = DirectCast(Common.AttForType.Plaintiff, Common.AttForType).ToString
+                                FieldData = Common.AttForType.Plaintiff.ToString
                             End If
                         Case "chkPlaintiff"
                             FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 1)
@@ -333,9 +333,9 @@ Public Class GeneralInfo
                         Case "PorD"
                             FieldData = ""
                             If Manager_.GroupAttorney.AttorneyFor = 1 Then
-                                FieldData = DirectCast(Common.AttForType.Defendant, Common.AttForType).ToString
+                                FieldData = Common.AttForType.Defendant.ToString
                             ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
-                                FieldData = DirectCast(Common.AttForType.Plaintiff, Common.AttForType).ToString
+                                FieldData = Common.AttForType.Plaintiff.ToString
                             End If
                         Case "chkPlaintiff"
                             FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 2)

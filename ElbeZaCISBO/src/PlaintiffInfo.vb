@@ -64,7 +64,7 @@ Public Class PlaintiffInfo
                 ' This object always answers Plaintiff and a checked plaintiff box, whatever
                 ' GroupAttorney holds; other tags go to the base.
                 Case "PorD"
-                    FieldData = CType(Common.AttForType.Plaintiff, Common.AttForType).ToString
+                    FieldData = Common.AttForType.Plaintiff.ToString
                 Case "chkPlaintiff"
                     FieldData = CStr(True)
                 Case Else : FieldData = MyBase.GetFieldData(SubObjName1, FieldName)
