@@ -286,40 +286,40 @@ Public Class GeneralInfo
                             FieldData = ""
                             ' AttorneyFor 1 gives Plaintiff and 2 gives Defendant; any other
                             ' value returns an empty string.
-                            If Manager_.GroupAttorney.AttorneyFor = 2 Then
+                            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
                                 FieldData = Common.AttForType.Defendant.ToString
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 1 Then
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Then
                                 FieldData = Common.AttForType.Plaintiff.ToString
                             End If
                         Case "chkPlaintiff"
-                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 1)
+                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff)
                         Case "chkDefendant"
-                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 2)
+                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant)
                         Case "chkHusband"
                             FieldData = CStr(False)
                             ' PlaintiffIs 1 reads as husband and 2 as wife, and the test is
                             ' mirrored when AttorneyFor is 2. Any other AttorneyFor value
                             ' gives False.
-                            If (Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3) Then
-                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = 1)
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
-                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = 2)
+                            If (Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner) Then
+                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband)
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
+                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife)
                             End If
                         Case "HorW"
                             FieldData = ""
                             ' AttorneyFor 1 or 3 takes the plaintiff's side and 2 or 4 the
                             ' other side. An unset PlaintiffIs gives an empty string.
-                            If Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3 Then
-                                If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner Then
+                                If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                     FieldData = "Wife"
-                                ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                                ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                     FieldData = "Husband"
                                 End If
 
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Or Manager_.GroupAttorney.AttorneyFor = 4 Then
-                                If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Respondent Then
+                                If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                     FieldData = "Husband"
-                                ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                                ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                     FieldData = "Wife"
                                 End If
                             End If
@@ -332,36 +332,36 @@ Public Class GeneralInfo
                     Select Case FieldName
                         Case "PorD"
                             FieldData = ""
-                            If Manager_.GroupAttorney.AttorneyFor = 1 Then
+                            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Then
                                 FieldData = Common.AttForType.Defendant.ToString
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
                                 FieldData = Common.AttForType.Plaintiff.ToString
                             End If
                         Case "chkPlaintiff"
-                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 2)
+                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant)
                         Case "chkDefendant"
-                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = 1)
+                            FieldData = CStr(Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff)
                         Case "chkHusband"
                             FieldData = CStr(False)
-                            If (Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3) Then
-                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = 2)
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
-                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = 1)
+                            If (Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner) Then
+                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife)
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
+                                FieldData = CStr(Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband)
                             End If
 
                         Case "HorW"
                             FieldData = ""
-                            If Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3 Then
-                                If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner Then
+                                If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                     FieldData = "Husband"
-                                ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                                ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                     FieldData = "Wife"
                                 End If
 
-                            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Or Manager_.GroupAttorney.AttorneyFor = 4 Then
-                                If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Respondent Then
+                                If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                     FieldData = "Wife"
-                                ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                                ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                     FieldData = "Husband"
                                 End If
                             End If
@@ -385,13 +385,13 @@ Public Class GeneralInfo
                         Case "chkPE_H"
                             ' Any PlaintiffIs other than 1, including an unset one, checks the
                             ' respondent box instead.
-                            If Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                            If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                 FieldData = CStr(True)
                             Else
                                 FieldData = CStr(False)
                             End If
                         Case "chkRE_H"
-                            If Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                            If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                 FieldData = CStr(False)
                             Else
                                 FieldData = CStr(True)
@@ -402,36 +402,36 @@ Public Class GeneralInfo
                             ' CustodialParentIs 1 makes the plaintiff custodial. Any other
                             ' value, including an unset one, makes the respondent custodial in
                             ' these tags.
-                            FieldData = CStr(Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = 1)
+                            FieldData = CStr(Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = Common.CustodialParentIs.Plaintiff)
                         Case "chkRE_C"
-                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = 1 Then
+                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = Common.CustodialParentIs.Plaintiff Then
                                 FieldData = CStr(False)
                             Else
                                 FieldData = CStr(True)
                             End If
                         Case "pe_c_nc"
-                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = 1 Then
+                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = Common.CustodialParentIs.Plaintiff Then
                                 FieldData = "Custodial"
                             Else : FieldData = "Non-Custodial"
                             End If
                         Case "da_c_nc"
-                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = 1 Then
+                            If Manager_.DefaultWorkSheet.CaseInfo.CustodialParentIs = Common.CustodialParentIs.Plaintiff Then
                                 FieldData = "Non-Custodial"
                             Else : FieldData = "Custodial"
                             End If
 
                         Case "PL_HorW"
                             FieldData = ""
-                            If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                 FieldData = "Wife"
-                            ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                            ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                 FieldData = "Husband"
                             End If
                         Case "DE_HorW"
                             FieldData = ""
-                            If Manager_.GroupAttorney.PlaintiffIs = 2 Then
+                            If Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Wife Then
                                 FieldData = "Husband"
-                            ElseIf Manager_.GroupAttorney.PlaintiffIs = 1 Then
+                            ElseIf Manager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
                                 FieldData = "Wife"
                             End If
                         Case "County"
@@ -517,9 +517,9 @@ Public Class GeneralInfo
     Private ReadOnly Property GetPetitonerAttorney() As AttorneyInfo
         Get
             Dim AttorneyInfoBO As AttorneyInfo = Nothing
-            If Manager_.GroupAttorney.AttorneyFor = 1 Then
+            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Then
                 AttorneyInfoBO = Manager_.AttorneyInfoBO
-            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
+            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
                 AttorneyInfoBO = Manager_.OtherAttorneyBO
             End If
             Return AttorneyInfoBO
@@ -528,9 +528,9 @@ Public Class GeneralInfo
     Private ReadOnly Property GetRespondentAttorney() As AttorneyInfo
         Get
             Dim AttorneyInfoBO As AttorneyInfo = Nothing
-            If Manager_.GroupAttorney.AttorneyFor = 1 Then
+            If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Then
                 AttorneyInfoBO = Manager_.OtherAttorneyBO
-            ElseIf Manager_.GroupAttorney.AttorneyFor = 2 Then
+            ElseIf Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Defendant Then
                 AttorneyInfoBO = Manager_.AttorneyInfoBO
             End If
             Return AttorneyInfoBO

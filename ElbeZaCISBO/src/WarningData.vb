@@ -91,13 +91,13 @@ Public Class WarningData
     With WorksheetBO_
       With .Custodial
         ' Custodial and NonCustodial are checked separately, so both can produce an error.
-        If .TaxMethod = 0 And .MaritalFilingStatus = 2 Then
+        If .TaxMethod = Common.TaxMethodType.IXH And .MaritalFilingStatus = Common.MaritalFilingType.Married Then
           AddRowToTable(ElbeZa.CIS.Common.WarningType.Error, "CP (PPR) Wrong tax method used. IX-H should not be used as CP (PPR) filing status is Married. Instead use Cir-E.")
         End If
       End With
 
       With .NonCustodial
-        If .TaxMethod = 0 And .MaritalFilingStatus = 2 Then
+        If .TaxMethod = Common.TaxMethodType.IXH And .MaritalFilingStatus = Common.MaritalFilingType.Married Then
           AddRowToTable(ElbeZa.CIS.Common.WarningType.Error, "NCP (PAR) Wrong tax method used. IX-H should not be used as NCP (PAR) filing status is Married. Instead use Cir-E.")
         End If
       End With
