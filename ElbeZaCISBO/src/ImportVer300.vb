@@ -42,7 +42,7 @@ Public Class ImportVer300
         End If
         ' The exported percent goes to the plaintiff when PlaintiffIs is 1, otherwise to the
         ' defendant. The other party gets the rest, for example 25 and 75.
-        If CaseManager_.GroupAttorney.PlaintiffIs = 1 Then
+        If CaseManager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
             row("DistribPer_P") = PerOfDist
             row("DistribPer_D") = 100 - PerOfDist
         Else
@@ -67,7 +67,7 @@ Public Class ImportVer300
         ' With PlaintiffIs 1, the defendant's amount is a remainder. For PadOwingToSpouse it
         ' is 100 minus the exported amount. Otherwise it is OriginalValue minus that amount,
         ' for example 10000 - 4000 = 6000.
-        If CaseManager_.GroupAttorney.PlaintiffIs = 1 Then
+        If CaseManager_.GroupAttorney.PlaintiffIs = Common.Plaintiff_Is_Type.Husband Then
             If DistributionOption = CDF.Enum.CDFEnum.DistributionType.PadOwingToSpouse Then
                 distrubAmt_0 = 100 - distrubAmt_1
             Else

@@ -224,13 +224,13 @@ Public Class PartC1
 
                 ' 1 maps the custodial party to "yours" and 2 swaps them. Any other value leaves
                 ' earned income unchanged, though totals are still recalculated.
-                If Manager_.GroupAttorney.Preparer_C_Is = 1 Then
+                If Manager_.GroupAttorney.Preparer_C_Is = Common.Preparer_C_Type.Custodial Then
                     ' The worksheet salary is multiplied by 52. For example, 1,000 becomes 52,000.
                     EarnedIncome.Yours.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
                     EarnedIncome.Spouse.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
                 End If
 
-                If Manager_.GroupAttorney.Preparer_C_Is = 2 Then
+                If Manager_.GroupAttorney.Preparer_C_Is = Common.Preparer_C_Type.NonCustodial Then
                     EarnedIncome.Yours.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
                     EarnedIncome.Spouse.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
                 End If

@@ -864,10 +864,10 @@ Public Class Personal
                     ' Example: joint 1,000, defendant 300 and plaintiff 500 give 1,800 in all.
                     ' Current is then 900 by default, 800 when the setting is 2, and 1,000
                     ' when it is 1.
-                    If Manager_.GroupAttorney.Preparer_A_Is = 2 Then
+                    If Manager_.GroupAttorney.Preparer_A_Is = Common.Preparer_A_Type.Defendant Then
                         DebtService_C = .TotalJointLiabilities / 2 + .TotalDefendantLiabilities
                     End If
-                    If Manager_.GroupAttorney.Preparer_A_Is = 1 Then
+                    If Manager_.GroupAttorney.Preparer_A_Is = Common.Preparer_A_Type.Plaintiff Then
                         DebtService_C = .TotalJointLiabilities / 2 + .TotalPlaintiffLiabilities
                     End If
                 End With

@@ -481,14 +481,14 @@ Public Class Worksheet
         Select Case PartyType
             Case PartyAs.tp
                 'plaintiff/ deftenadt / mom and dad
-                If Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3 Then
+                If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner Then
                     PartyBO = Manager_.PlaintiffInfoBO
                 Else
                     PartyBO = Manager_.DefendantInfoBO
                 End If
             Case PartyAs.op
                 'plaintiff/ deftenadt / mom and dad
-                If Manager_.GroupAttorney.AttorneyFor = 1 Or Manager_.GroupAttorney.AttorneyFor = 3 Then
+                If Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Plaintiff Or Manager_.GroupAttorney.AttorneyFor = Common.GroupAttorneyParty.Petitioner Then
                     PartyBO = Manager_.DefendantInfoBO
                 Else
                     PartyBO = Manager_.PlaintiffInfoBO
@@ -496,13 +496,13 @@ Public Class Worksheet
             Case PartyAs.cp
                 ' CustodialParentIs = 1 maps the custodial parent to the plaintiff; any other
                 ' value maps it to the defendant.
-                If CaseInfo.CustodialParentIs = 1 Then
+                If CaseInfo.CustodialParentIs = CustodialParentIs.Plaintiff Then
                     PartyBO = Manager_.PlaintiffInfoBO
                 Else
                     PartyBO = Manager_.DefendantInfoBO
                 End If
             Case PartyAs.ncp
-                If CaseInfo.CustodialParentIs = 1 Then
+                If CaseInfo.CustodialParentIs = CustodialParentIs.Plaintiff Then
                     PartyBO = Manager_.DefendantInfoBO
                 Else
                     PartyBO = Manager_.PlaintiffInfoBO
