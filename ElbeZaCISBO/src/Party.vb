@@ -909,13 +909,13 @@ Public MustInherit Class Party
 					RetStr = Manager_.PrintBO.GetMaritalFilingDesc(CType(MaritalFilingStatus, Common.MaritalFilingType))
 				Case Tax_IXH
 					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = Common.TaxMethodType.IXH)
+					RetStr = (TaxMethod = Common.TaxMethodType.IXH)
 				Case Tax_CirE
 					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = Common.TaxMethodType.CirE)
+					RetStr = (TaxMethod = Common.TaxMethodType.CirE)
 				Case Tax_Other
 					TaxMethod = CType(Me.TaxMethod, Common.TaxMethodType)
-					RetStr = CBool(TaxMethod = Common.TaxMethodType.Other)
+					RetStr = (TaxMethod = Common.TaxMethodType.Other)
 				Case "TaxMethod"
 					RetStr = Manager_.PrintBO.GetTaxMethodDesc(CType(Me.TaxMethod, Common.TaxMethodType))
 				Case SelfEmpTaxHalf_Year
