@@ -309,7 +309,7 @@ Namespace Controls
             uneNumWitholdingAllowances_C.ReadOnly = CustodialBO_.AutoCalcAllowence
             ' Withheld income tax can be edited only under the Other tax method. It is set before
             ' mapping, and like ReadOnly it is not updated when the radios change later.
-            uccIncometaxWithheld_C.Enabled = CType(CustodialBO_.TaxMethod = Common.TaxMethod.Other, Boolean)
+            uccIncometaxWithheld_C.Enabled = (CustodialBO_.TaxMethod = Common.TaxMethod.Other)
             MapNumericControl(uneNumWitholdingAllowances_C, CustodialBO_.NumOfWitholdingAllowances)
 
             With chkCalc_C
@@ -406,7 +406,7 @@ Namespace Controls
             ' Same rules as for the custodial parent: ReadOnly and Enabled come from the object's
             ' state at mapping time only.
             uneNumWitholdingAllowances_NC.ReadOnly = NonCustodialBO_.AutoCalcAllowence
-            uccIncometaxWithheld_NC.Enabled = CType(NonCustodialBO_.TaxMethod = Common.TaxMethod.Other, Boolean)
+            uccIncometaxWithheld_NC.Enabled = (NonCustodialBO_.TaxMethod = Common.TaxMethod.Other)
             MapNumericControl(uneNumWitholdingAllowances_NC, NonCustodialBO_.NumOfWitholdingAllowances)
 
             With chkCalc_NC
