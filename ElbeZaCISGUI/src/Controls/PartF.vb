@@ -342,15 +342,15 @@ Public Class PartF
     End Sub
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As Button)
-        Dim strTf As String
+        Dim LinkID As String
         Dim frm As frmEndNote
         Try
             ' Button names double as end note keys, for example "G_W2_EN" becomes "G.W2.EN".
             ' Renaming a button therefore detaches it from its stored note.
-            strTf = Name.Replace("_", ".")
+            LinkID = Name.Replace("_", ".")
             frm = New frmEndNote
             With frm
-                .init(strTf)
+                .init(LinkID)
                 ' The icon is refreshed only on OK, because a cancelled dialog leaves the note
                 ' unchanged.
                 If .ShowDialog() = DialogResult.OK Then
@@ -366,13 +366,13 @@ Public Class PartF
 
     Private Sub RefreshButtonImage(ByVal btn As Button)
 
-        Dim strTf As String
+        Dim LinkID As String
 
         ' This must build the same key as AddEditEndNote, or the icon tracks a different note than
         ' the one the dialog edits.
-        strTf = btn.Name.Replace("_", ".")
+        LinkID = btn.Name.Replace("_", ".")
         ' A note holding only whitespace counts as empty and shows the "new" image.
-        If CaseManager_.EndNotes.GetNote(strTf).Trim.Length > 0 Then
+        If CaseManager_.EndNotes.GetNote(LinkID).Trim.Length > 0 Then
             btn.Image = Registrar.Instance().GetImage("imgEndNoteEdit")
         Else
             btn.Image = Registrar.Instance().GetImage("imgEndNoteNew")

@@ -692,14 +692,14 @@ Public Class ucLiabilities
 
     Private Sub AddEditEndNote(ByVal Name As String, ByVal btn As System.Windows.Forms.Button)
         Try
-            Dim RecNum As String
+            Dim LinkID As String
             ' The button name becomes the end-note key, with underscores turned into dots:
             ' "E_TotalLiabilities_EN" becomes "E.TotalLiabilities.EN". Renaming the button changes
             ' the key, and notes saved under the old name no longer appear.
-            RecNum = Name.Replace("_", ".")
+            LinkID = Name.Replace("_", ".")
             Using frm As New frmEndNote
             With frm
-                .init(RecNum)
+                .init(LinkID)
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                     RefreshButtonImage(btn)
@@ -751,12 +751,12 @@ Public Class ucLiabilities
     End Sub
 
     Private Sub RefreshButtonImage(ByVal btn As Button)
-        Dim RecNum As String
+        Dim LinkID As String
         ' This must build the key the same way AddEditEndNote does, or the image will not match
         ' the saved note.
-        RecNum = btn.Name.Replace("_", ".")
+        LinkID = btn.Name.Replace("_", ".")
 
-        If CaseManager_.EndNotes.GetNote(RecNum).Trim.Length > 0 Then
+        If CaseManager_.EndNotes.GetNote(LinkID).Trim.Length > 0 Then
             btn.Image = Registrar.Instance.GetImage("imgEndNoteEdit")
         Else
             btn.Image = Registrar.Instance.GetImage("imgEndNoteNew")
