@@ -600,7 +600,7 @@ Public Class CISCalcAmount
             ' This projects the year-to-date amount to a year. For example, 26000 over 26
             ' weeks gives 52000. With NumOfWeeks_ at 0 the division gives infinity or NaN, and
             ' CInt then throws.
-            Value = CInt(YearToDateAmt.GetAmount / NumOfWeeks_ * 52)
+            Value = CInt(YearToDateAmt.GetAmount / NumOfWeeks_ * VersionDataProvider.WEEKS_PER_YEAR)
 
             With ParentBO_
                 .Annually.Amount = Value

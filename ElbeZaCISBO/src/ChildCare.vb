@@ -134,7 +134,7 @@ Public Class ChildCare
         Get
             ' Annual amount spread over 52 weeks and rounded to whole dollars by Format "0".
             ' Example: 5000 / 52 = 96.15, giving 96.
-            Return CInt(Format((NetAnnualCareCost / 52), "0"))
+            Return CInt(Format((NetAnnualCareCost / VersionDataProvider.WEEKS_PER_YEAR), "0"))
         End Get
     End Property
 

@@ -297,7 +297,7 @@ Inherits Party
         Get
             ' The annual cost is spread over 52 weeks and rounded to whole dollars, e.g. 5,000 /
             ' 52 = 96.15, which becomes 96.
-            Return CInt(Format(NetAnnualCareCostWithODD / 52, "0"))
+            Return CInt(Format(NetAnnualCareCostWithODD / VersionDataProvider.WEEKS_PER_YEAR, "0"))
         End Get
     End Property
     '**********************************************************************
@@ -421,7 +421,7 @@ Inherits Party
 
             ' The rounded overnight percentage from OverNightsPercentage is used. For example,
             ' basic amount 1,000 at 30% gives 1,000 * 0.30 * 0.37 = 111.
-            ParentTimeExp = CInt(Format((BasicChildSupportAmount * (OverNightsPerc / 100) * 0.37), "0"))
+            ParentTimeExp = CInt(Format((BasicChildSupportAmount * (OverNightsPerc / 100) * VersionDataProvider.Parenting_Time_Factor), "0"))
             Return ParentTimeExp
         End Get
     End Property

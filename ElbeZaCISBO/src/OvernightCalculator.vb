@@ -183,7 +183,7 @@ Public Class OvernightCalculator
                 ' Counts are converted with 52 weeks, 26 fortnights or 12 months a year, and extra
                 ' overnights are taken as they are. Negative counts are not rejected and lower the
                 ' sum. A very large count overflows Integer and throws OverflowException.
-                AnnualValue = value * 52
+                AnnualValue = value * VersionDataProvider.WEEKS_PER_YEAR
                 ' Only the changed type's annual value is new. The other three come from their
                 ' current totals.
                 IsValid = IsComputedTotalValid(AnnualValue, BiWeeklyOvernightsAnnualTotal_, MonthlyOvernightsAnnualTotal_, AddAnnualOvernightsAnnualTotal_)

@@ -226,13 +226,13 @@ Public Class PartC1
                 ' earned income unchanged, though totals are still recalculated.
                 If Manager_.GroupAttorney.Preparer_C_Is = Common.Preparer_C_Type.Custodial Then
                     ' The worksheet salary is multiplied by 52. For example, 1,000 becomes 52,000.
-                    EarnedIncome.Yours.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
-                    EarnedIncome.Spouse.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
+                    EarnedIncome.Yours.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * VersionDataProvider.WEEKS_PER_YEAR
+                    EarnedIncome.Spouse.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * VersionDataProvider.WEEKS_PER_YEAR
                 End If
 
                 If Manager_.GroupAttorney.Preparer_C_Is = Common.Preparer_C_Type.NonCustodial Then
-                    EarnedIncome.Yours.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
-                    EarnedIncome.Spouse.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * 52
+                    EarnedIncome.Yours.Amount = .NonCustodial.TaxableIncome.FicaIncome.Salaries.GetAmount * VersionDataProvider.WEEKS_PER_YEAR
+                    EarnedIncome.Spouse.Amount = .Custodial.TaxableIncome.FicaIncome.Salaries.GetAmount * VersionDataProvider.WEEKS_PER_YEAR
                 End If
 
                 CalculateTotal(Nothing, Nothing)

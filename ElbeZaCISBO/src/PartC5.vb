@@ -207,7 +207,7 @@ Public Class PartC5
     ''' gives 26000.
     ''' </summary>
     Public Sub CopyAnnualSalaryFromC2()
-        N2Amt_.Amount = Manager_.PartC.PartC2.Income.Yours.GetAmount * 52
+        N2Amt_.Amount = Manager_.PartC.PartC2.Income.Yours.GetAmount * VersionDataProvider.WEEKS_PER_YEAR
         ' Sender and arguments are both Nothing. Handlers must not rely on either.
         RaiseEvent UserNeedRefresh(Nothing, Nothing)
     End Sub

@@ -149,7 +149,7 @@ Public MustInherit Class Party
 			' Weekly amounts are annualised over 52 weeks. For example, 500 weekly gives
 			' 26000.
 			Total = (TaxableIncome_.GrossIncome + AlimonyRecd_.GetAmount _
-								- GrossTaxableAdjustment_.Total) * 52
+								- GrossTaxableAdjustment_.Total) * VersionDataProvider.WEEKS_PER_YEAR
 			Return Total
 		End Get
 	End Property
@@ -295,7 +295,7 @@ Public MustInherit Class Party
 			Dim halfSelfEmpTaxYr As Integer = 0
 			' Half of the weekly self-employment tax is annualised over 52 weeks. For example,
 			' 300 weekly gives 150 * 52 = 7800.
-			halfSelfEmpTaxYr = SelfEmploymentTax / 2 * 52
+			halfSelfEmpTaxYr = SelfEmploymentTax / 2 * VersionDataProvider.WEEKS_PER_YEAR
 			Return Format(halfSelfEmpTaxYr, "0")
 		End Get
 	End Property
@@ -339,7 +339,7 @@ Public MustInherit Class Party
 			NetBusinessIncome = FicaIncome - businessIncome
 			' Business income is scaled to 92.35% before self-employment tax and rounded. For
 			' example, 2000 becomes 1847.
-			NBI_25 = Format(businessIncome * 0.9235, "0")
+			NBI_25 = Format(businessIncome * VersionDataProvider.DOUBLE_FICA_INCOME_FACTOR, "0")
 
 			SE_Tax = Manager_.DataProvider.calcSelfEmpTax(NBI_25, NetBusinessIncome)
 			Return CInt(SE_Tax)
@@ -496,7 +496,7 @@ Public MustInherit Class Party
 		FICAEarning = Me.TaxableIncome.FicaIncome.Total
 		NBI_25 = CInt(Me.TaxableIncome.FicaIncome.Business.GetAmount())
 		NetBusinessIncome = FICAEarning - NBI_25
-		Total = Format(NBI_25 * 0.9235, "0")
+		Total = Format(NBI_25 * VersionDataProvider.DOUBLE_FICA_INCOME_FACTOR, "0")
 
 		FICA = 0
 		SEIXHTax = 0

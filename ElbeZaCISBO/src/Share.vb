@@ -71,7 +71,7 @@ Public Class Share
                 PARoveRNightsPrcnt = .OverNightsPercentage
                 ' Rounded to whole dollars. For example, a basic amount of 200 with 40 percent
                 ' overnights gives 200 * 0.4 * 0.38 * 2 = 60.8, stored as 61.
-                PARSharedParentingFixedExp = Format(CDbl(.BasicChildSupportAmount * (PARoveRNightsPrcnt / 100) * 0.38 * 2), "0")
+                PARSharedParentingFixedExp = Format(CDbl(.BasicChildSupportAmount * (PARoveRNightsPrcnt / 100) * VersionDataProvider.Shared_Parenting_Fixed_Exp_Factor * 2), "0")
             End With
 
             Return PARSharedParentingFixedExp
