@@ -723,7 +723,7 @@ Public MustInherit Class AssetLiabilityBase
                                     ' With option 1, DistribAmt_D is an amount. 4,000 of
                                     ' 10,000 prints as "40 %", and the plaintiff gets "60 %".
                                     ' Both print "" when SubToDisAmt is 0.
-                                    If DistType = 1 Then
+                                    If DistType = Common.DistributionType.Amount Then
                                         Select Case ColName
 
                                             Case "ALDistribAmt_D"
