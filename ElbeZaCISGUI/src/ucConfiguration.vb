@@ -50,13 +50,11 @@ Public Class ucConfiguration
 
     Private Sub btnDataFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDataFolder.Click
         Dim oForder As New FolderBrowserDialog()
-        Dim resTemp As DialogResult
         With oForder
             .ShowNewFolderButton = True
-            resTemp = .ShowDialog()
             ' Cancel leaves the path unchanged. On OK, the binding writes DefaultDocumentFolder
             ' immediately.
-            If resTemp = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.txtFileLocation.Text = oForder.SelectedPath
             End If
         End With
