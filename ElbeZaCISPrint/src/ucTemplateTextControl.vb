@@ -450,7 +450,6 @@ Public Class ucTemplateTextControl
     End Sub
 
     Public Sub Print()
-        Dim Result As DialogResult
         Dim MyPrintDlg As New PrintDialog
 
         PrintDoc_ = New System.Drawing.Printing.PrintDocument
@@ -462,9 +461,7 @@ Public Class ucTemplateTextControl
             .PrinterSettings.ToPage = txTextControl_.Pages
         End With
 
-        Result = MyPrintDlg.ShowDialog()
-
-        If Result = System.Windows.Forms.DialogResult.OK Then
+        If MyPrintDlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' Shading is dropped for output and put back afterwards; only when the dialog returns
             ' OK.
             SetFieldsBackColor(txTextControl_, SystemColors.Window)

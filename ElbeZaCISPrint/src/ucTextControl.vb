@@ -2216,7 +2216,6 @@ Partial Public Class ucTextControl
 
     Public Sub Print()
 
-        Dim dialogRes As DialogResult
         Dim dlPrint As New PrintDialog
 
         ' The new document is assigned to the WithEvents field so that PrintDoc__PrintPage handles
@@ -2231,8 +2230,7 @@ Partial Public Class ucTextControl
 
         End With
 
-        dialogRes = dlPrint.ShowDialog
-        If dialogRes = DialogResult.OK Then
+        If dlPrint.ShowDialog = DialogResult.OK Then
             Call txTextControl_.Print(PrintDoc_)
         End If
 
