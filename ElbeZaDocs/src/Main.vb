@@ -225,8 +225,8 @@ Module Main
         'checkboxes can be based on strings and not necessarily have format mentioned.
         'if that is the case they default to check/unchk..since their format is no format
         'but this is only for user those who default to check/unchk by default
-        If FieldFormat.Trim.Length = 0 Or FieldFormat = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString Then
-            FieldFormat = CType(CIS.Common.FieldFormat.Check_Uncheck, CIS.Common.FieldFormat).ToString
+        If FieldFormat.Trim.Length = 0 Or FieldFormat = CIS.Common.FieldFormat.NoFormat.ToString Then
+            FieldFormat = CIS.Common.FieldFormat.Check_Uncheck.ToString
         End If
 
         'it should have two values..e.g Check/uncheck
@@ -248,11 +248,11 @@ Module Main
         End If
 
         'now either display checkmark, cross .. or the actual value
-        If FieldFormat = CType(CIS.Common.FieldFormat.Check_Uncheck, CIS.Common.FieldFormat).ToString Then
+        If FieldFormat = CIS.Common.FieldFormat.Check_Uncheck.ToString Then
             CheckVal = Boolean.FalseString
             If FldValue.ToLower = "check" Then CheckVal = Boolean.TrueString
             FldValue = Common.GetCheckBoxCharacter(CheckVal)
-        ElseIf FieldFormat = CType(CIS.Common.FieldFormat.UnCheck_Check, CIS.Common.FieldFormat).ToString Then
+        ElseIf FieldFormat = CIS.Common.FieldFormat.UnCheck_Check.ToString Then
             UnCheckVal = Boolean.TrueString
             If FldValue.ToLower = "uncheck" Then UnCheckVal = Boolean.FalseString
             FldValue = Common.GetCheckBoxCharacter(UnCheckVal)
@@ -276,9 +276,9 @@ Module Main
         'if that is the case they default to check/unchk..since their format is no format
         'but this is only for user those who default to check/unchk by default
         ClickableField = (FieldFormat.Trim.Length = 0 Or _
-        FieldFormat = CType(CIS.Common.FieldFormat.Check_Uncheck, CIS.Common.FieldFormat).ToString Or _
-         FieldFormat = CType(CIS.Common.FieldFormat.UnCheck_Check, CIS.Common.FieldFormat).ToString Or _
-         FieldFormat = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString)
+        FieldFormat = CIS.Common.FieldFormat.Check_Uncheck.ToString Or _
+         FieldFormat = CIS.Common.FieldFormat.UnCheck_Check.ToString Or _
+         FieldFormat = CIS.Common.FieldFormat.NoFormat.ToString)
 
 
         Return ClickableField
@@ -299,27 +299,27 @@ Module Main
         End With
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.NoFormat.ToString
         dRow.Item(fldDescription) = ""
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.UPPERCASE, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.UPPERCASE.ToString
         dRow.Item(fldDescription) = "LIKE THIS"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.lowercase, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.lowercase.ToString
         dRow.Item(fldDescription) = "like this"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.FirstCharUpper, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.FirstCharUpper.ToString
         dRow.Item(fldDescription) = "Like this"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.AllTitleCase, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.AllTitleCase.ToString
         dRow.Item(fldDescription) = "Like This"
         dtFormats.Rows.Add(dRow)
 
@@ -337,19 +337,19 @@ Module Main
         End With
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.NoFormat.ToString
         dRow.Item(fldDescription) = ""
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.date_dd_mmmm_yyyy, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.date_dd_mmmm_yyyy.ToString
         ' These descriptions are built from today's date and the current culture at the time
         ' of the call, so the same list shows different text on different days or machines.
         dRow.Item(fldDescription) = "Short Date (" & DateTime.Today.ToShortDateString & ")"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.date_month_dd_yyyy, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.date_month_dd_yyyy.ToString
         dRow.Item(fldDescription) = "Long Date (" & Format(DateTime.Today, "MMMM dd, yyyy") & ")"
         dtFormats.Rows.Add(dRow)
 
@@ -367,27 +367,27 @@ Module Main
         End With
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.NoFormat.ToString
         dRow.Item(fldDescription) = ""
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Currency_USD, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Currency_USD.ToString
         dRow.Item(fldDescription) = "Currency ($27.00)"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Currency_NoCurrency, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Currency_NoCurrency.ToString
         dRow.Item(fldDescription) = "Currency Number (27.00)"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Numercic, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Numercic.ToString
         dRow.Item(fldDescription) = "Number (27)"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Percent, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Percent.ToString
         dRow.Item(fldDescription) = "Percent (27.00%)"
         dtFormats.Rows.Add(dRow)
 
@@ -405,42 +405,42 @@ Module Main
         End With
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.NoFormat, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.NoFormat.ToString
         dRow.Item(fldDescription) = ""
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Check_Uncheck, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Check_Uncheck.ToString
         dRow.Item(fldDescription) = "Check/Uncheck"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.UnCheck_Check, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.UnCheck_Check.ToString
         dRow.Item(fldDescription) = "Uncheck/Check "
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Yes_No, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Yes_No.ToString
         dRow.Item(fldDescription) = "Yes/No"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.True_False, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.True_False.ToString
         dRow.Item(fldDescription) = "True/False"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.Male_Female, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.Male_Female.ToString
         dRow.Item(fldDescription) = "Male/Female"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.He_She, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.He_She.ToString
         dRow.Item(fldDescription) = "He/She"
         dtFormats.Rows.Add(dRow)
 
         dRow = dtFormats.NewRow
-        dRow.Item(FormatListID) = CType(CIS.Common.FieldFormat.him_her, CIS.Common.FieldFormat).ToString
+        dRow.Item(FormatListID) = CIS.Common.FieldFormat.him_her.ToString
         dRow.Item(fldDescription) = "him/her"
         dtFormats.Rows.Add(dRow)
 
