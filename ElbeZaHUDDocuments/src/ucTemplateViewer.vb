@@ -344,7 +344,7 @@ Partial Public Class ucTemplateViewer
                             If Main.IsChkFieldClickable(FldName) Then
                                 SignedID_ = SignedID_ + 1
                                 'Mark this field for later printing as text field check box
-                                CType(AppFld, TextField).ID = SignedID_
+                                AppFld.ID = SignedID_
                                 CheckFieldList_.Add(AppFld)
                             End If
 
