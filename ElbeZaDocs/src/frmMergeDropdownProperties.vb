@@ -221,7 +221,7 @@ Public Class frmMergeDropdownProperties
     ''' SaveChanges puts the marks back.
     ''' </summary>
     Private Sub SetFieldText()
-        Dim TempStr As String = DirectCast(AppFld_, TextField).Text
+        Dim TempStr As String = AppFld_.Text
 
         If TempStr.StartsWith(Global.Microsoft.VisualBasic.ChrW(171)) Then
             TempStr = TempStr.Substring(TempStr.IndexOf("«") + 1)
@@ -263,7 +263,7 @@ Public Class frmMergeDropdownProperties
                 TempStr = TempStr & Global.Microsoft.VisualBasic.ChrW(187)
             End If
 
-            DirectCast(AppFld_, TextField).Text = TempStr
+            AppFld_.Text = TempStr
 
             'Update parameters
             TempParm = CType(AppFld_.Parameters.Clone, String())

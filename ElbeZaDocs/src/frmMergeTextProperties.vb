@@ -14,7 +14,7 @@ Public Class frmMergeTextProperties
         AppFld_ = AppFld
         ' The "t:" entry of the first parameter is compared against FieldNode.FieldType names
         ' throughout.
-        fldType_ = ElbeZa.TxTextField.TxCommon.GetMergeFieldValue(CStr(AppFld_.Parameters(0)), "t:")
+        fldType_ = ElbeZa.TxTextField.TxCommon.GetMergeFieldValue(AppFld_.Parameters(0), "t:")
         ' Add any initialization after the InitializeComponent() call.
 
     End Sub
@@ -39,7 +39,7 @@ Public Class frmMergeTextProperties
 
     Private ReadOnly Property IsSystemField() As Boolean
         Get
-            Dim sFld As String = CStr(AppFld_.Parameters(0))
+            Dim sFld As String = AppFld_.Parameters(0)
             Dim bReturn As Boolean = False
             ' A system field is one whose first parameter starts with "es|", with or without a
             ' leading quote.
@@ -79,7 +79,7 @@ Public Class frmMergeTextProperties
                 txtFalseVal.Visible = False
             End If
             LoadFormatCombo(fldType_)
-            Dim sFmt As String = GetMergeFieldValue(CStr(AppFld_.Parameters(0)), "f:")
+            Dim sFmt As String = GetMergeFieldValue(AppFld_.Parameters(0), "f:")
             cboFormat.SelectedValue = sFmt
             SetChkFormatTextControls(sFmt)
         End If
@@ -105,7 +105,7 @@ Public Class frmMergeTextProperties
     End Sub
 
     Private Sub SetFieldText()
-        Dim sTxt As String = CType(AppFld_, TXTextControl.TextField).Text
+        Dim sTxt As String = AppFld_.Text
         ' Guillemets are stripped for editing, and SaveChanges adds them back when they are
         ' missing.
         If sTxt.StartsWith("«") Then
@@ -142,12 +142,12 @@ Public Class frmMergeTextProperties
             If IsSystemField AndAlso fldType_ = FieldNode.FieldType.Chk.ToString Then GetChkSelectedFormat()
             If Not sMrgFld.StartsWith("«") Then sMrgFld = "«" & sMrgFld
             If Not sMrgFld.EndsWith("»") Then sMrgFld = sMrgFld & "»"
-            CType(AppFld_, TXTextControl.TextField).Text = sMrgFld
+            AppFld_.Text = sMrgFld
             If IsSystemField Then
                 ' Only the first parameter changes. The edited array is assigned back to
                 ' Parameters as a whole.
                 Dim sFldParams() As String = CType(AppFld_.Parameters.Clone, String())
-                Dim sFldParam As String = CStr(sFldParams(0))
+                Dim sFldParam As String = sFldParams(0)
                 If fldType_ = FieldNode.FieldType.Chk.ToString Then
                     sFldParam = AddEditParameter("f:", GetChkSelectedFormat(), sFldParam)
                 Else
