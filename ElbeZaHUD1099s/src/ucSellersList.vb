@@ -139,7 +139,7 @@ Public Class ucSellersList
         Dim SellerBO As Seller
 
         For Each SellerBO In Me.SellersListBO_
-            iCounter = CInt(iCounter + 1)
+            iCounter = iCounter + 1
             AddNewTab(SellerBO, iCounter, False)
         Next
         SetSellerMenu()
@@ -165,7 +165,7 @@ Public Class ucSellersList
         Dim NewSellerBO As Seller
         ' Taken before the seller is added, so the new tab gets the next number after the existing
         ' tabs.
-        Dim iTabNum As Integer = CInt(Me.tabMain_.TabPages.Count + 1)
+        Dim iTabNum As Integer = Me.tabMain_.TabPages.Count + 1
 
         NewSellerBO = Me.SellersListBO_.Add
         AddNewTab(NewSellerBO, iTabNum, True)
