@@ -598,7 +598,7 @@ Public Class ucCombMiscItems
         ' Boolean.ToString gives "True", which RowFilter reads as a Boolean literal. PrintGrpDT_
         ' must have both the LineID and the Select columns, or setting the filter throws.
         CriteriaStr = colLineID & " = " & CType(GrpNum, Integer).ToString & " AND " & _
-                        colSelect & " = " & CType(True, Boolean).ToString
+                        colSelect & " = " & True.ToString
 
         PrintGrpDV.RowFilter = CriteriaStr
 
