@@ -139,11 +139,11 @@ Public Class ucSetOffs
 
                     Select Case strFld
                         Case "so.BS"
-                            CombGrpID = 1
+                            CombGrpID = BO.SetOffs.CombGrpID.BuyerSeller
                         Case "so.SL"
-                            CombGrpID = 3
+                            CombGrpID = BO.SetOffs.CombGrpID.SellerLender
                         Case "so.LB"
-                            CombGrpID = 2
+                            CombGrpID = BO.SetOffs.CombGrpID.LenderBuyer
                     End Select
                     dv = GetTransDataView(CombGrpID)
                     ' A pair with no non-blank rows has its whole table taken out rather than
@@ -201,7 +201,7 @@ Public Class ucSetOffs
         Dim TransDataRow As DataRow = Nothing
         Dim I As Integer
         Dim CurrentRowNumber As Integer = 0
-        Dim ResponsiblePartyID As BO.SetOffs.PartyID = 0
+        Dim ResponsiblePartyID As BO.SetOffs.PartyID = BO.SetOffs.PartyID.None
 
         With TransDataTable
             .Columns.Add("RowNum", System.Type.GetType("System.String"))
