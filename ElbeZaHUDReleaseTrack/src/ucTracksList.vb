@@ -117,7 +117,7 @@ Public Class ucTracksList
             .Items(MenuDelete).Visible = TracksListBO_.Count > 1 And Not Submitted
             .Items(MenuSubmit).Enabled = Not Submitted
             ' Add is enabled only below four liens, which caps an order at four tabs.
-            .Items(MenuAdd).Enabled = TracksListBO_.Count < 4 And Not Submitted
+            .Items(MenuAdd).Enabled = TracksListBO_.Count < Constants.MaxLienPerOrderCnt And Not Submitted
             ' Edit and Print appear only after submission, the reverse of Delete and Submit.
             .Items(MenuEdit).Visible = Submitted
             .Items(MenuPrint).Visible = Submitted
