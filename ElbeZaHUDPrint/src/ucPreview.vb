@@ -442,9 +442,7 @@ Partial Public Class ucPreview
                     MergeMoreSignatures(AppFld)
 
                 Case G1400PCS
-                    Dim pcs As String = ""
-                    pcs = PurchaseBO_.PrintBO.GetFieldData(AppFld.Parameters(0))
-                    AppFld.Text = pcs
+                    AppFld.Text = PurchaseBO_.PrintBO.GetFieldData(AppFld.Parameters(0))
 
                 Case Else
                     ' Do Nothing
@@ -488,9 +486,7 @@ Partial Public Class ucPreview
                     MergeMoreREFSignatures(AppFld)
 
                 Case G1400PCS
-                    Dim pcs As String = ""
-                    pcs = PurchaseBO_.PrintBO.GetFieldData(AppFld.Parameters(0))
-                    AppFld.Text = pcs
+                    AppFld.Text = PurchaseBO_.PrintBO.GetFieldData(AppFld.Parameters(0))
 
                 Case Else
                     ' Do Nothing
