@@ -230,8 +230,8 @@ MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button
 
                     ' The key is read from the binder's current row, not from e.Cell, so the
                     ' clicked row must already be the current one.
-                    Dim DBView As DataRow = DirectCast(ItemsDataBinder_.Current, DataRowView).Row
-                    Dim LineID As Guid = CType(DBView("LineID"), Guid)
+                    Dim CurrentRow As DataRow = DirectCast(ItemsDataBinder_.Current, DataRowView).Row
+                    Dim LineID As Guid = CType(CurrentRow("LineID"), Guid)
 
                     ItemsBO_.Delete(LineID)
                     mbDataChanged = True
