@@ -122,8 +122,8 @@ Public Class TextExtentController
 
         'otherwise, check to see if the keycode is a backspace;
         'if so then allow it
-        If (currKeyCode = 8) Then
-            ' Key code 8 is Backspace, which can only shorten the text, so it needs no check.
+        If (currKeyCode = Keys.Back) Then
+            ' Backspace can only shorten the text, so it needs no check.
             Exit Sub
         End If
 
