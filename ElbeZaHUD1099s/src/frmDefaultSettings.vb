@@ -71,31 +71,31 @@ Public Class frmDefaultSettings
     Private Sub SetControlProperties()
 
         With txtName1
-            .MaxLength = 40
+            .MaxLength = Constants.NAME_MAX_LEN
         End With
 
         With txtName2
-            .MaxLength = 40
+            .MaxLength = Constants.NAME_MAX_LEN
         End With
 
         With txtFilerAddress
-            .MaxLength = 40
+            .MaxLength = Constants.STREET_MAX_LEN
         End With
 
         With txtFilerCity
-            .MaxLength = 40
+            .MaxLength = Constants.CITY_MAX_LEN
         End With
 
         With txtContactName
-            .MaxLength = 30
+            .MaxLength = Constants.CONTACT_NAME_MAX_LEN
         End With
 
         With txtTitle
-            .MaxLength = 30
+            .MaxLength = Constants.TITLE_MAX_LEN
         End With
 
         With txtEmail
-            .MaxLength = 30
+            .MaxLength = Constants.EMAIL_MAX_LEN
         End With
     End Sub
 

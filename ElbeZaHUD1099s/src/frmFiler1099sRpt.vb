@@ -26,7 +26,7 @@ Public Class frmFiler1099sRpt
         dtFrom.Format = DateTimePickerFormat.Short : dtTo.Format = DateTimePickerFormat.Short
         dtFrom.Value = New Date(Today.Year, 1, 1)
         txtTaxID.Text = _1099sBO.FilerBO.FedID
-        txtPwd.UseSystemPasswordChar = True : txtPwd.MaxLength = 15
+        txtPwd.UseSystemPasswordChar = True : txtPwd.MaxLength = Constants.PWD_MAX_LEN
         Dim y As Integer = 12
         For Each pair As Object() In New Object()() {New Object() {"Tax ID:", txtTaxID}, New Object() {"Password:", txtPwd}, New Object() {"From:", dtFrom}, New Object() {"To:", dtTo}}
             Me.Controls.Add(New Label With {.Text = CStr(pair(0)), .Location = New Point(12, y + 3), .AutoSize = True})

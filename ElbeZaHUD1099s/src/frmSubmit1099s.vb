@@ -52,7 +52,7 @@ Public Class frmSubmit1099s
             mskTaxID.InputMask = maskTIN
             mskTaxID.Text = .FedID
 
-            txtPwd.MaxLength = 15
+            txtPwd.MaxLength = Constants.PWD_MAX_LEN
         End With
 
         ' Load pwd, ....

@@ -62,13 +62,13 @@ Public Class ucFiler
         Me.ToolStripFiler_.SendToBack()
     End Sub
     Private Sub SetControlProperties()
-        Me.txtName1.MaxLength = 40
-        Me.txtName2.MaxLength = 40
-        Me.txtFilerAddress.MaxLength = 40
-        Me.txtFilerCity.MaxLength = 40
-        Me.txtContactName.MaxLength = 30
-        Me.txtTitle.MaxLength = 30
-        Me.txtEmail.MaxLength = 30
+        Me.txtName1.MaxLength = Constants.NAME_MAX_LEN
+        Me.txtName2.MaxLength = Constants.NAME_MAX_LEN
+        Me.txtFilerAddress.MaxLength = Constants.STREET_MAX_LEN
+        Me.txtFilerCity.MaxLength = Constants.CITY_MAX_LEN
+        Me.txtContactName.MaxLength = Constants.CONTACT_NAME_MAX_LEN
+        Me.txtTitle.MaxLength = Constants.TITLE_MAX_LEN
+        Me.txtEmail.MaxLength = Constants.EMAIL_MAX_LEN
     End Sub
 
     Private Sub LoadStateCombo()

@@ -38,13 +38,13 @@ Public Class ucSeller
     Private Sub SetControlProperties()
         'disable confirmation num
         txtConfirmationNum.TabStop = False
-        txtName1.MaxLength = 40
-        txtName2.MaxLength = 40
-        txtSellerAddress.MaxLength = 40
-        txtSellerCity.MaxLength = 40
+        txtName1.MaxLength = Constants.NAME_MAX_LEN
+        txtName2.MaxLength = Constants.NAME_MAX_LEN
+        txtSellerAddress.MaxLength = Constants.STREET_MAX_LEN
+        txtSellerCity.MaxLength = Constants.CITY_MAX_LEN
         ' 11 leaves room for nine digits and two hyphens, e.g. 123-45-6789.
-        txtTaxID.MaxLength = 11
-        txtAccountNum.MaxLength = 20
+        txtTaxID.MaxLength = Constants.TAXID_MAX_LEN
+        txtAccountNum.MaxLength = Constants.ACCT_NUM_MAX_LEN
 
 
     End Sub

@@ -32,12 +32,12 @@ Public Class ucTransInfo
 
     Private Sub SetControlProperties()
 
-        txtFileNum.MaxLength = 26
-        txtPropDescription.MaxLength = 39
-        txtPropInfo1.MaxLength = 20
-        txtPropInfo2.MaxLength = 20
-        txtPropStreet.MaxLength = 40
-        txtPropCity.MaxLength = 40
+        txtFileNum.MaxLength = Constants.FILE_NUM_MAX_LEN
+        txtPropDescription.MaxLength = Constants.PROP_DESC_MAX_LENGTH
+        txtPropInfo1.MaxLength = Constants.PROP_LOT_BLOCK_MAX_LENGTH
+        txtPropInfo2.MaxLength = Constants.PROP_LOT_BLOCK_MAX_LENGTH
+        txtPropStreet.MaxLength = Constants.STREET_MAX_LEN
+        txtPropCity.MaxLength = Constants.CITY_MAX_LEN
 
     End Sub
 
