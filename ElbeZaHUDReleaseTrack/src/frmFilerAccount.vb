@@ -70,11 +70,11 @@ Public Class frmFilerAccount
 #End Region
 
     Private Sub SetControlProperties()
-        txtCompany.MaxLength = 40
-        txtContactName.MaxLength = 30
-        txtEmail.MaxLength = 30
-        txtFilerAddress.MaxLength = 40
-        txtFilerCity.MaxLength = 40
+        txtCompany.MaxLength = Constants.NAME_MAX_LEN
+        txtContactName.MaxLength = Constants.CONTACT_NAME_MAX_LEN
+        txtEmail.MaxLength = Constants.EMAIL_MAX_LEN
+        txtFilerAddress.MaxLength = Constants.STREET_MAX_LEN
+        txtFilerCity.MaxLength = Constants.CITY_MAX_LEN
     End Sub
 
     Private Sub MapScreenControls()

@@ -26,7 +26,7 @@ Friend Class frmPassword
         For Each pair As Object() In New Object()() {New Object() {"Old password:", txtOldPwd}, New Object() {"New password:", txtNewPwd}, New Object() {"Repeat new password:", txtReNewPwd}}
             Me.Controls.Add(New Label With {.Text = CStr(pair(0)), .Location = New Point(12, y + 3), .AutoSize = True})
             With CType(pair(1), TextBox)
-                .Location = New Point(150, y) : .Width = 165 : .UseSystemPasswordChar = True : .MaxLength = 15
+                .Location = New Point(150, y) : .Width = 165 : .UseSystemPasswordChar = True : .MaxLength = Constants.PWD_MAX_LEN
             End With
             Me.Controls.Add(CType(pair(1), TextBox))
             y += 30

@@ -82,7 +82,7 @@ Public Class frmStatusRptOptions
         mskTaxID.InputMask = sTaxIDmask
         mskTaxID.Text = sTaxID
 
-        txtPwd.MaxLength = 15
+        txtPwd.MaxLength = Constants.PWD_MAX_LEN
 
         dtpToDate.Value = DateTime.Today
         ' The default range is the six months up to today.

@@ -22,7 +22,7 @@ Public Class ucFilerPwd
             End Select
             Me.mskTaxID.InputMask = strTaxIDMask
             Me.mskTaxID.Text = .FedID
-            Me.txtPwd.MaxLength = 15
+            Me.txtPwd.MaxLength = Constants.PWD_MAX_LEN
         End With
 
         Me.LoadPasswordInfo()
