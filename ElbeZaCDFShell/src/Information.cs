@@ -105,7 +105,7 @@ namespace ElbeZa.CDF
                     {
                         UltraTab tab = new UltraTab();
                         // The tab key is the child's ID. Explorer selection messages find tabs by
-                        // this key, and the widget below reaches its page by it too.
+                        // this key, and the widget below is added to the page it reaches.
                         tab.Key = p.ID;
                         // "&" marks a mnemonic in a caption; doubled, it shows (Assets & Liabilities).
                         tab.Text = p.Name.Replace("&", "&&");

@@ -105,7 +105,7 @@ namespace ElbeZa.CIS
                     {
                         UltraTab tab = new UltraTab();
                         // The tab key is the child's ID. Explorer selection messages find tabs by
-                        // this key, and line 102 uses it to reach the page.
+                        // this key, and the widget below is added to the page it reaches.
                         tab.Key = p.ID;
                         tab.Text = p.Name;
                         tab.Tag = p;

@@ -108,7 +108,7 @@ namespace ElbeZa.SupportNY
                     {
                         UltraTab tab = new UltraTab();
                         // The tab key is the child's ID. Explorer selection messages find tabs by
-                        // this key, and the page is reached by it below.
+                        // this key, and the widget below is added to the page it reaches.
                         tab.Key = p.ID;
                         tab.Text = p.Name;
                         tab.Tag = p;
