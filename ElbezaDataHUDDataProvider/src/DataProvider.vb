@@ -76,7 +76,7 @@ Public Class DataProvider
 
     ''' <summary>
     ''' This is Nothing until IsServerAvailable has returned True, and again after a failed
-    ''' test; the Get methods and RepairDB pass it on unchecked.
+    ''' test; the Get methods pass it on unchecked.
     ''' </summary>
     Private ReadOnly Property Server() As ElbeZa.Data.IDataServer
 
@@ -166,6 +166,12 @@ Public Class DataProvider
     End Function
 
     Public Sub RepairDB()
-        Server.repairDB(ElbeZa.Data.RecoverOption.RecoverandRepair)
+        ' A failed test leaves Server Nothing: the database it tested is repaired through a server of its own.
+        Dim repairServer As ElbeZa.Data.IDataServer = Server
+        If repairServer Is Nothing Then
+            repairServer = New ElbeZa.Data.SqlCeServer()
+            repairServer.startServer(sDBPath, "EasyHUDData.ehd", "", False)
+        End If
+        repairServer.repairDB(ElbeZa.Data.RecoverOption.RecoverandRepair)
     End Sub
 End Class

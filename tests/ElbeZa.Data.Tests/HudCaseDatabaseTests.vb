@@ -159,4 +159,16 @@ Public Class HudCaseDatabaseTests
         Assert.Equal(51, provider.GetAllStatesView().DataTable.Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub RepairMendsADatabaseThatFailedItsCheck()
+        Dim server As New ElbeZa.Data.SqlCeServer()
+        Assert.Equal(0, server.createDatabase(Nothing, folder_, "EasyHUDData.ehd", ""))
+        server.ExecuteDMLQuery("CREATE INDEX IX_State ON State (StateID)")
+        server.ExecuteDMLQuery("PRAGMA writable_schema = ON; UPDATE sqlite_master SET sql = 'CREATE INDEX IX_State ON State (Description)' WHERE name = 'IX_State'")
+        Dim provider As New DataProvider
+        Assert.False(provider.IsServerAvailable)
+        provider.RepairDB()
+        Assert.True(provider.IsServerAvailable)
+    End Sub
+
 End Class
