@@ -526,7 +526,7 @@ Public Class ucLifeStyleAnalysis
                     Dim lMessage As String = "Delete selected record. Continue?"
                     If MessageBox.Show(lMessage, ColDelete, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                         Dim lRow As DataRow
-                        lRow = CType(GrdBinder_.Current, DataRowView).Row
+                        lRow = CType(grdDetails_.Selected.Rows(0).ListObject, DataRowView).Row
                         Dim lTransID As Guid = lRow("TransactionID")
                         LifeStyleAnalyzerBO_.DeleteTransaction(lTransID)
                         RefreshControl()

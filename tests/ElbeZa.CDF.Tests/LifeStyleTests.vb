@@ -77,4 +77,25 @@ Public Class LifeStyleTests
             Assert.True(Items("DeleteT").Enabled)
         End Using
     End Sub
+
+    ''' <summary>At Account level a transaction row under its account and statement, clicked and deleted.</summary>
+    <Fact>
+    Public Sub Transactions_DeleteAtAccountLevel_RemovesTheClickedTransaction()
+        Dim Lsa As LifeStyleAnalyzer = NewCase().LifeStyleAnalyzerBO
+        Lsa.AddTransaction(FirstBankStatement(Lsa), #1/5/2010#, "Grocer", 300, "1", CDFEnum.TransType.Expense, False, "")
+        Using Host As New Form, Screen As New ElbeZa.CDF.GUI.ucLifeStyleAnalysis(Lsa), Boxes As New MessageAnswers(DialogResult.Yes)
+            Host.Controls.Add(Screen)
+            Host.Show()
+            Screen.DataLoadType = CDFEnum.LifeStyleTreeLevel.Account
+            Screen.RefreshControl()
+            Screen.grdDetails_.Rows.ExpandAll(True)
+            System.Windows.Forms.Application.DoEvents()
+            Dim Grid As DataGridView = Screen.grdDetails_
+            Grid.CurrentCell = Grid.Rows(2).Cells(3) ' the click on the transaction's payee
+            ' Mono's PerformClick raises no ItemClicked: the tool strip is told of the click.
+            Dim Strip As ToolStrip = Screen.Controls.OfType(Of ToolStrip)().First(Function(t) t.Items.ContainsKey("DeleteT"))
+            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Strip, {New ToolStripItemClickedEventArgs(Strip.Items("DeleteT"))})
+            Assert.Equal(0, Lsa.Transaction.Rows.Count)
+        End Using
+    End Sub
 End Class
