@@ -1273,6 +1273,8 @@ Public MustInherit Class BaseCISFile
                 .LitigantInfo.Weight = LitigantInfoNode.Attributes.GetNamedItem("weight").Value
                 .LitigantInfo.EyeColor = LitigantInfoNode.Attributes.GetNamedItem("eyecolor").Value
                 .LitigantInfo.HairColor = LitigantInfoNode.Attributes.GetNamedItem("haircolor").Value
+                ' Older files have no birthDate attribute.
+                If Not LitigantInfoNode.Attributes.GetNamedItem("birthDate") Is Nothing Then .LitigantInfo.BirthDate = LitigantInfoNode.Attributes.GetNamedItem("birthDate").Value
 
             End If
         End With

@@ -165,6 +165,7 @@ Public Class LitigantInfo
     Public Sub Save()
         With Me.Manager_.TextWriter
             .WriteStartElement("litigantInfo")
+            .WriteAttributeString("birthDate", BirthDate)
             .WriteAttributeString("placeOfBirth", PlaceOfBirth)
             .WriteAttributeString("race", Race)
             .WriteAttributeString("height", Height)

@@ -67,6 +67,20 @@ Public Class CaseTests
         Assert.Equal("Yearly bonus", cm.CommissionSummary.CommissionAndBonus)
     End Sub
 
+    <Fact>
+    Public Sub LitigantBirthDateKeepsThroughSaveAndOpen()
+        Dim cm As CaseManager = NewCase()
+        Dim file As String = TempCaseFile()
+        Dim litigant As LitigantInfo = cm.ConfidentialLitigantSheet.LitigantProfile.LitigantInfo
+        litigant.BirthDate = New Date(1980, 3, 4).ToShortDateString
+        cm.SaveFile(file)
+        cm.CreateNew()
+
+        cm.LoadFile(file)
+        litigant = cm.ConfidentialLitigantSheet.LitigantProfile.LitigantInfo
+        Assert.Equal(New Date(1980, 3, 4).ToShortDateString, litigant.BirthDate)
+    End Sub
+
     <Theory>
     <InlineData(2700)>
     Public Sub OlderFileVersionsOpen(ByVal version As Integer)
