@@ -47,9 +47,9 @@ Public Class OtherTemplates
             If Not node Is Nothing Then
                 ' Saves write only CompressedTemplateRTF, and TemplateRTF is read as a fallback. A
                 ' stored node must carry one of the two attributes.
-                Dim xNode As Xml.XmlNode = node.Attributes.Item("CompressedTemplateRTF")
+                Dim xNode As Xml.XmlNode = node.Attributes.GetNamedItem("CompressedTemplateRTF")
                 If xNode Is Nothing Then
-                    sRet = node.Attributes.Item("TemplateRTF").Value
+                    sRet = node.Attributes.GetNamedItem("TemplateRTF").Value
                 Else
                     ' This key must stay identical to the one in GetTemplateNode, or stored
                     ' templates cannot be decompressed.
