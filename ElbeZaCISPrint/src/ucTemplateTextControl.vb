@@ -650,8 +650,13 @@ Public Class ucTemplateTextControl
 
     Private Sub AddApplicationField(ByVal AppFld As ApplicationField, ByVal DefaultValue As String)
         Dim AppParams() As String = AppFld.Parameters
-        ' The new field gets the original type name and parameters, with empty text, at the caret
-        ' set by the caller.
+        ' DefaultValue becomes the field's result, which the next load shows: 1 or 0 for a ticked
+        ' ("True") or clear check box, the index of the picked entry for a drop-down.
+        Dim Entries As List(Of String) = AppParams.Where(Function(p) p.StartsWith("w:listEntry=")).ToList()
+        Dim Result As String = If(AppFld.TypeName = "FORMCHECKBOX", If(CBool(DefaultValue), "1", "0"), CStr(Entries.IndexOf("w:listEntry=" & DefaultValue)))
+        If Result <> "-1" Then AppParams = AppParams.Where(Function(p) Not p.StartsWith("w:result=")).Concat(New String() {"w:result=" & Result}).ToArray()
+        ' The new field gets the original type name and these parameters, with empty text, at the
+        ' caret set by the caller.
         Dim appfied As New ApplicationField(ApplicationFieldFormat.MSWord, AppFld.TypeName, "", AppParams)
         Dim Flag As Boolean = txTextControl_.ApplicationFields.Add(appfied)
     End Sub

@@ -344,4 +344,22 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>A form's check box ticked and drop-down set to its second entry, then saved with the case: both keep the choice.</summary>
+    <Fact>
+    Public Sub FormCheckBoxAndDropDownKeepTheirChoiceWhenSaved()
+        Dim cm As CaseManager = NewCase()
+        cm.OtherTemplates.SaveTemplateDataToCache("None", "{\rtf1 A {\field{\*\fldinst FORMCHECKBOX {\*\ffdata\ffres0\ffdefres0{\*\ffname Check1}}}{\fldrslt }} B {\field{\*\fldinst FORMDROPDOWN {\*\ffdata\ffres0{\*\ffname Drop1}{\*\ffl One}{\*\ffl Two}}}{\fldrslt One}}\par}")
+        CISProgram.Provider()
+        Using Shown As New ElbeZa.CIS.Print.frmTemplateTextControl("Case", OtherTemplateID.None, cm), Answers As New Dialogs("Yes")
+            Shown.Show()
+            Dim Fields As TXTextControl.TextFieldCollection = Dialogs.AllControls(Shown).OfType(Of TXTextControl.TextControl)().Single().TextFields
+            Fields.GetItem(1).Text = ChrW(&H2612)
+            Fields.GetItem(2).Text = "Two"
+            Dialogs.AllControls(Shown).OfType(Of ToolStrip)().SelectMany(Function(Strip) Strip.Items.OfType(Of ToolStripItem)()).First(Function(Item) Item.Name = "tsSaveToCache").PerformClick()
+        End Using
+        Dim Saved As String = cm.OtherTemplates.GetTemplateData("None")
+        Assert.Contains("FORMCHECKBOX{\*\ffdata\ffres1", Saved)
+        Assert.Contains("FORMDROPDOWN{\*\ffdata\ffres1", Saved)
+    End Sub
+
 End Class
