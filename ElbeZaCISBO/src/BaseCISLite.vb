@@ -1817,16 +1817,16 @@ Public MustInherit Class BaseCISLite
         CISAmountBO.Amount = ParseAmountValue(Amt)
     End Sub
     ''' <summary>
-    ''' Turns form amount text into an Int32, or DBNull when nothing is left. Periods, commas
-    ''' and dollar signs are removed before conversion, so "$1,250" becomes 1250 and "" gives
-    ''' DBNull. Text that Convert.ToInt32 cannot parse throws FormatException. A number outside
-    ''' the Int32 range throws OverflowException.
+    ''' Turns form amount text into an Int32, or DBNull when nothing is left. Cents are dropped
+    ''' and commas and dollar signs removed before conversion, so "$1,250.75" becomes 1250 and
+    ''' "" gives DBNull. Text that Convert.ToInt32 cannot parse throws FormatException. A number
+    ''' outside the Int32 range throws OverflowException.
     ''' </summary>
     Friend Function ParseAmountValue(ByVal Number As String) As Object
 
 
         Dim Num As Object = DBNull.Value
-        Number = Number.Replace(".", "")
+        Number = Number.Split("."c)(0)
         Number = Number.Replace(",", "")
         Number = Number.Replace("$", "")
         If Number.Length > 0 Then

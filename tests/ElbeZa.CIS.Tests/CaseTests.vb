@@ -244,10 +244,10 @@ Public Class CaseTests
     End Sub
 
     ''' <summary>The CIS-Lite form shipped in Forms\, as a client returns it with a few fields filled in.</summary>
-    Private Shared Function LiteForm(ByVal Version As String) As String
+    Private Shared Function LiteForm(ByVal Version As String, Optional ByVal AssetValue As String = "250000") As String
         Dim Rtf As String = System.IO.File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(CaseManager).Assembly.Location), "Forms", "CISlite-Form.rtf"))
         For Each Pair As String() In New String()() {New String() {"CISliteverno", Version}, New String() {"A_YP_FName", "John"},
-                                                      New String() {"EA_A_RP1_Desc", "Marital home"}, New String() {"EA_A_RP1_Value", "250000"}}
+                                                      New String() {"EA_A_RP1_Desc", "Marital home"}, New String() {"EA_A_RP1_Value", AssetValue}}
             Rtf = System.Text.RegularExpressions.Regex.Replace(Rtf, "(\\ffname " & Pair(0) & "\}\}\}\}\{\\fldrslt\{)[^}]*", "${1}" & Pair(1))
         Next
         Dim FileName As String = Path.Combine(Path.GetTempPath(), "cislite-" & Guid.NewGuid().ToString("N") & ".rtf")
@@ -263,6 +263,13 @@ Public Class CaseTests
         Assert.Equal("John", cm.PlaintiffInfoBO.Name1)
         Assert.Equal(250000L, cm.PartE.TotalAssetsValue)
         Assert.ThrowsAny(Of Exception)(Sub() cm.LoadCISLite(LiteForm("9")))
+    End Sub
+
+    <Fact>
+    Public Sub CISLiteAmountWithCentsKeepsItsDollars()
+        Dim cm As CaseManager = NewCase()
+        cm.LoadCISLite(LiteForm("4", "250,000.50"))
+        Assert.Equal(250000L, cm.PartE.TotalAssetsValue)
     End Sub
 
     <Fact>
