@@ -369,14 +369,14 @@ Public Class TaxAllocation
     Public ReadOnly Property TotalIncome_Y() As Int32
         Get
             Dim Total As Int32 = 0
-            ' Total income uses the gross forms instead: tax-exempt interest, qualified dividends,
-            ' and gross IRA distributions, pensions and Social Security. The taxable forms are
-            ' left out so the same money is not counted twice.
+            ' Total income uses the gross forms instead: tax-exempt interest, and gross IRA
+            ' distributions, pensions and Social Security. The taxable forms, and the qualified
+            ' dividends already in ordinary dividends, are left out so the same money is not
+            ' counted twice.
             Total = CType(GrossEarnedIncome_Y + _
                           TaxableInt_.Yours.GetAmount + _
                           TaxExemptInt_.Yours.GetAmount + _
                           OrdinaryDiv_.Yours.GetAmount + _
-                          QualifiedDiv_.Yours.GetAmount + _
                           TaxableRefunds_.Yours.GetAmount + _
                           AlimonyRecd_.Yours.GetAmount + _
                           CapGainOrLoss_.Yours.GetAmount + _
@@ -400,7 +400,6 @@ Public Class TaxAllocation
                           TaxableInt_.Spouse.GetAmount + _
                           TaxExemptInt_.Spouse.GetAmount + _
                           OrdinaryDiv_.Spouse.GetAmount + _
-                          QualifiedDiv_.Spouse.GetAmount + _
                           TaxableRefunds_.Spouse.GetAmount + _
                           AlimonyRecd_.Spouse.GetAmount + _
                           CapGainOrLoss_.Spouse.GetAmount + _
@@ -423,7 +422,6 @@ Public Class TaxAllocation
                           TaxableInt_.Joint.GetAmount + _
                           TaxExemptInt_.Joint.GetAmount + _
                           OrdinaryDiv_.Joint.GetAmount + _
-                          QualifiedDiv_.Joint.GetAmount + _
                           TaxableRefunds_.Joint.GetAmount + _
                           AlimonyRecd_.Joint.GetAmount + _
                           CapGainOrLoss_.Joint.GetAmount + _

@@ -232,6 +232,15 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub TaxAllocationCountsQualifiedDividendsOnce()
+        Dim cm As CaseManager = NewCase()
+        Dim tax As TaxAllocation = cm.PartC.PartC1.TaxAllocation
+        tax.OrdinaryDiv.Yours.Amount = 1000
+        tax.QualifiedDiv.Yours.Amount = 400
+        Assert.Equal(1000, tax.TotalIncome_Y)
+    End Sub
+
+    <Fact>
     Public Sub PartyAndAddressRules()
         Assert.Equal(ALPartyType.Plaintiff, Common.ConverHWPartyTypeToPD(PlaintiffIs.Husband, ALOldPartyType.Husband))
         Assert.Equal(ALPartyType.Defendant, Common.ConverHWPartyTypeToPD(PlaintiffIs.Wife, ALOldPartyType.Husband))
