@@ -261,7 +261,7 @@ Public Class DefaultEmail
                     oRegKey.SetValue("Pwd", Me.Password, RegistryValueKind.String)
                 Else
                     If (Not String.IsNullOrEmpty(obj)) Then
-                        obj = Decrypt(obj.ToString, "", False)
+                        obj = Decrypt(obj.ToString, "<ENCRYPTION_KEY>", False)
                         Me.Password = obj.ToString
                     End If
 

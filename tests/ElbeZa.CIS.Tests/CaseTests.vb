@@ -297,6 +297,14 @@ Public Class CaseTests
     End Sub
 
     <Fact>
+    Public Sub EmailPasswordIsReadBackAfterSave()
+        Dim settings As New DefaultSettings
+        settings.EmailSettings.Password = "mail-secret"
+        settings.Save()
+        Assert.Equal("mail-secret", New DefaultSettings().EmailSettings.Password)
+    End Sub
+
+    <Fact>
     Public Sub DemoInstallRefusesSavesWithoutACounter()
         Dim cm As CaseManager = NewCase()
         Dim key As Microsoft.Win32.RegistryKey = Common.GetRegKey("Software\ValdaLor\CIS\Preference", True)
