@@ -460,7 +460,7 @@ Public Class AssetDetail
         Set(ByVal Value As Object)
 
             'Check for Blank values
-            If Value Is DBNull.Value Or (TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString.Trim)) Then
+            If Value Is DBNull.Value Or (TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString.Trim)) Then
                 If CurrentValue_ IsNot DBNull.Value Then
                     CurrentValue_ = Value
                     If Not mbLoadingData Then
@@ -506,7 +506,7 @@ Public Class AssetDetail
         Set(ByVal Value As Object)
 
             'Check for blank Values
-            If Value Is DBNull.Value Or (TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString.Trim)) Then
+            If Value Is DBNull.Value Or (TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString.Trim)) Then
                 If SubToDistAmt_ IsNot DBNull.Value Then
                     SubToDistAmt_ = Value
                     mbDataChanged = True
@@ -616,7 +616,7 @@ Public Class AssetDetail
         Set(ByVal Value As Object)
 
             'Check for blank Values
-            If Value Is DBNull.Value Or (TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString.Trim)) Then
+            If Value Is DBNull.Value Or (TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString.Trim)) Then
                 If DistribAmt_D_ IsNot DBNull.Value Then
                     DistribAmt_D_ = Value
                     mbDataChanged = True

@@ -501,10 +501,9 @@ Public Class LiabilityDetail
         End Get
         Set(ByVal value As Object)
 
-            ' And and Or evaluate both sides, so value.ToString runs for any value and passing
-            ' Nothing throws NullReferenceException. A blank string is stored as that string,
-            ' not as DBNull.
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            ' Nothing is not numeric and is refused below. A blank string is stored as that
+            ' string, not as DBNull.
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If MonthlyPmt_ IsNot DBNull.Value Then
                     MonthlyPmt_ = value
                     Me.mbDataChanged = True
@@ -530,7 +529,7 @@ Public Class LiabilityDetail
             Return TotalOwed_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If TotalOwed_ IsNot DBNull.Value Then
                     TotalOwed_ = value
                     ' Outside loading, every new total is copied into SubToDistAmt. This
@@ -568,7 +567,7 @@ Public Class LiabilityDetail
         End Get
         Set(ByVal value As Object)
 
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If SubToDistAmt_ IsNot DBNull.Value Then
                     SubToDistAmt_ = value
 
@@ -647,7 +646,7 @@ Public Class LiabilityDetail
             Return DistribDebtMthlyPayment_D_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If DistribDebtMthlyPayment_D_ IsNot DBNull.Value Then
                     DistribDebtMthlyPayment_D_ = value
                     mbDataChanged = True
@@ -677,7 +676,7 @@ Public Class LiabilityDetail
         End Get
         Set(ByVal value As Object)
 
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If DistribDebtMthlyPayment_P_ IsNot DBNull.Value Then
                     DistribDebtMthlyPayment_P_ = value
                     mbDataChanged = True
@@ -723,7 +722,7 @@ Public Class LiabilityDetail
         End Get
         Set(ByVal value As Object)
 
-            If value Is DBNull.Value Or (TypeOf (value) Is String And String.IsNullOrEmpty(value.ToString.Trim)) Then
+            If value Is DBNull.Value Or (TypeOf (value) Is String AndAlso String.IsNullOrEmpty(value.ToString.Trim)) Then
                 If DistribAmt_D_ IsNot DBNull.Value Then
                     DistribAmt_D_ = value
                     mbDataChanged = True

@@ -241,7 +241,7 @@ Public Class AssetDetail
             ' DBNull or a blank string is stored as given. Anything else must pass IsNumeric
             ' or the setter throws, leaving the old value in place.
             If Value Is DBNull.Value Or _
-            TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString().Trim()) Then
+            TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString().Trim()) Then
                 ' set to DBNull.Value
                 If GrossValue_ Is DBNull.Value Then
                     ' no change required
@@ -275,7 +275,7 @@ Public Class AssetDetail
             ' Same rules as GrossValue, but every stored change also raises NetValue and
             ' recomputes DistribAmt_W.
             If Value Is DBNull.Value Or _
-            TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString().Trim()) Then
+            TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString().Trim()) Then
                 ' set to DBNull.Value
                 If NetValue_ Is DBNull.Value Then
                     ' no change required
@@ -315,7 +315,7 @@ Public Class AssetDetail
             ' Same rules as GrossValue. A stored change recomputes DistribAmt_W, but no event
             ' is raised for DistribAmt_H itself.
             If Value Is DBNull.Value Or _
-            TypeOf Value Is String And String.IsNullOrEmpty(Value.ToString().Trim()) Then
+            TypeOf Value Is String AndAlso String.IsNullOrEmpty(Value.ToString().Trim()) Then
                 ' set to DBNull.Value
                 If DistribAmt_H_ Is DBNull.Value Then
                     ' no change required

@@ -257,7 +257,7 @@ Public Class DebtDetail
         Set(ByVal value As Object)
             ' DBNull, or a string that is empty or only whitespace, counts as no value. It is
             ' stored as given and not turned into DBNull.
-            If value Is DBNull.Value Or (TypeOf value Is String And String.IsNullOrEmpty(value.ToString().Trim())) Then
+            If value Is DBNull.Value Or (TypeOf value Is String AndAlso String.IsNullOrEmpty(value.ToString().Trim())) Then
                 If MonthlyValue_ IsNot DBNull.Value Then
                     MonthlyValue_ = value
                     mbDataChanged = True
@@ -289,7 +289,7 @@ Public Class DebtDetail
             Return TotalOwed_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf value Is String And String.IsNullOrEmpty(value.ToString().Trim())) Then
+            If value Is DBNull.Value Or (TypeOf value Is String AndAlso String.IsNullOrEmpty(value.ToString().Trim())) Then
                 If TotalOwed_ IsNot DBNull.Value Then
                     TotalOwed_ = value
                     mbDataChanged = True
@@ -325,7 +325,7 @@ Public Class DebtDetail
             Return NetValue_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf value Is String And String.IsNullOrEmpty(value.ToString().Trim())) Then
+            If value Is DBNull.Value Or (TypeOf value Is String AndAlso String.IsNullOrEmpty(value.ToString().Trim())) Then
                 If NetValue_ IsNot DBNull.Value Then
                     NetValue_ = value
                     mbDataChanged = True
@@ -403,7 +403,7 @@ Public Class DebtDetail
             Return MonthlyPayment_H_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf value Is String And String.IsNullOrEmpty(value.ToString().Trim())) Then
+            If value Is DBNull.Value Or (TypeOf value Is String AndAlso String.IsNullOrEmpty(value.ToString().Trim())) Then
                 If MonthlyPayment_H_ IsNot DBNull.Value Then
                     MonthlyPayment_H_ = value
                     mbDataChanged = True
@@ -432,7 +432,7 @@ Public Class DebtDetail
             Return MonthlyPayment_W_
         End Get
         Set(ByVal value As Object)
-            If value Is DBNull.Value Or (TypeOf value Is String And String.IsNullOrEmpty(value.ToString().Trim())) Then
+            If value Is DBNull.Value Or (TypeOf value Is String AndAlso String.IsNullOrEmpty(value.ToString().Trim())) Then
                 If MonthlyPayment_W_ IsNot DBNull.Value Then
                     MonthlyPayment_W_ = value
                     mbDataChanged = True

@@ -581,6 +581,13 @@ Public Class AppTests
         Assert.Equal(New Integer() {ALPartyType.Wife, ALStatusType.Estimated}, New Integer() {CInt(Bonds("TitleID")), CInt(Bonds("StatusID"))})
     End Sub
     <Fact>
+    Public Sub DebtDetail_AmountSetToNothing_IsRefusedAsNotNumeric_OldAmountKept()
+        Dim Debt As New DebtDetail With {.TotalOwed = 1000}
+        Assert.Equal("Value must be numeric.", Assert.Throws(Of Exception)(Sub() Debt.TotalOwed = Nothing).Message)
+        Assert.Equal(1000, Debt.TotalOwed)
+    End Sub
+
+    <Fact>
     Public Sub ParentingDaysButton_OvernightCalculator_OtherParentGetsTheRest()
         Dim ws As Worksheet = Worksheet(App.Manager, 2, 4000, 2000, 0)
         ws.Husband.Overnight.Weekly12to24hr = 1
