@@ -191,6 +191,8 @@ Public Class RecordFeeLine
             totalAmt = firstAmt + secondAmt
 
         End If
+        ' While the parent's Fixed Amount flag is on, the release line keeps the flat amount.
+        If ParentBO_.RecordFeeBO.FixedAmtFlag AndAlso Me Is ParentBO_.RecordFeeBO.RecFeeLineRelease Then totalAmt = ParentBO_.RecordFeeBO.FixedAmount
         ' Writes the field directly, so a recalculation neither marks the statement dirty nor
         ' raises UserNeedRefresh. Format rounds to two decimals before the string is converted
         ' back to Double.

@@ -59,6 +59,21 @@ Public Class CalculationTests
         End Using
     End Sub
 
+    ''' <summary>With Fixed Amount on, a page count typed on the release line keeps the flat release total.</summary>
+    <Fact>
+    Public Sub FixedReleaseAmountStaysWhenTheReleasePagesChange()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            With New StateCharges(t.Manager.PurchaseBO).RecordFeeBO
+                .RecFeeLineRelease.FirstAmtPerPage = 10
+                .FixedAmount = 25
+                .FixedAmtFlag = True
+                .RecFeeLineRelease.FirstNumOfPages = 3
+                Assert.Equal(25.0, .RecFeeLineRelease.TotalAmount)
+            End With
+        End Using
+    End Sub
+
     <Fact>
     Public Sub UnknownJurisdictionHasNoCharges()
         Using t As New HudTestCase
