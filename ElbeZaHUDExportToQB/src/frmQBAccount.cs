@@ -381,7 +381,7 @@ namespace ElbeZa.HUD.ExportToQB
 
         /// <summary>
         /// Reads the records that follow the first sBeginString header and returns the field after
-        /// each sMainString tag, up to the next tab. For example,
+        /// each sMainString tag, up to the next tab or the end of its line. For example,
         /// "!ACCNT\tNAME\n...ACCNT\tChecking\tBANK\n" yields "Checking". If the header is absent,
         /// the result is empty.
         /// </summary>
@@ -422,9 +422,9 @@ namespace ElbeZa.HUD.ExportToQB
                 sString = sString.Substring(indexofTab + 1);
                 sString.Trim();
                 int iTabAfterName;
-                // The name must be followed by a tab within the same record.
-                iTabAfterName = sString.IndexOf('\t');
-                sTemp = sString.Substring(0, iTabAfterName);
+                // The name ends at the next tab, or at the end of its line or of the file.
+                iTabAfterName = sString.IndexOfAny(new char[] { '\t', '\r', '\n' });
+                sTemp = iTabAfterName == -1 ? sString : sString.Substring(0, iTabAfterName);
                 bindingSource.Add(sTemp);
                 sTrustAccounts = sString;
                 iNextLine = sTrustAccounts.IndexOf('!');

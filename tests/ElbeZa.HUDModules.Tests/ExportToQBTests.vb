@@ -85,4 +85,16 @@ Public Class ExportToQBTests
         End Using
     End Sub
 
+    ''' <summary>A last account cut short after its name is listed, not a crash.</summary>
+    <Fact>
+    Public Sub AccountListWhoseLastRecordEndsAtTheNameIsRead()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim frm As New frmQBAccount(New ExportToQB(t.Manager.PurchaseBO))
+            Dim accounts As BindingSource = CType(Invoke(frm, "ParseFile", "!ACCNT" & vbTab & "NAME" & vbTab & "ACCNTTYPE" & vbCrLf &
+                "ACCNT" & vbTab & "Trust Checking" & vbTab & "BANK" & vbCrLf & "ACCNT" & vbTab & "Client Funds", "!ACCNT", "ACCNT"), BindingSource)
+            Assert.Equal({"Trust Checking", "Client Funds"}, accounts.Cast(Of String)())
+        End Using
+    End Sub
+
 End Class
