@@ -406,7 +406,7 @@ namespace ElbeZa.HUD.ExportToQB
                 int inewLine = sTrustAccounts.IndexOf('\n');
                 sString = sTrustAccounts.Substring(inewLine + 1);
                 sString.Trim();
-                if(sString.IndexOf('!') == 1)
+                if(sString.IndexOf('!') == 0)
                 {
                     break;
                 }

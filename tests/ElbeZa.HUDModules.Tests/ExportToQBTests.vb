@@ -97,4 +97,17 @@ Public Class ExportToQBTests
         End Using
     End Sub
 
+    ''' <summary>The account list ends at the next list's header, whose columns also name ACCNT.</summary>
+    <Fact>
+    Public Sub AccountListStopsAtTheNextListInTheFile()
+        Using t As New HudTestCase
+            t.Manager.CreateNew(Constants.FileType.Purchase)
+            Dim frm As New frmQBAccount(New ExportToQB(t.Manager.PurchaseBO))
+            Dim accounts As BindingSource = CType(Invoke(frm, "ParseFile", "!ACCNT" & vbTab & "NAME" & vbTab & "ACCNTTYPE" & vbCrLf &
+                "ACCNT" & vbTab & "Trust Checking" & vbTab & "BANK" & vbCrLf & "!INVITEM" & vbTab & "NAME" & vbTab & "INVITEMTYPE" & vbTab & "ACCNT" & vbCrLf &
+                "INVITEM" & vbTab & "Title Search" & vbTab & "SERV" & vbTab & "Fees" & vbCrLf, "!ACCNT", "ACCNT"), BindingSource)
+            Assert.Equal({"Trust Checking"}, accounts.Cast(Of String)())
+        End Using
+    End Sub
+
 End Class
