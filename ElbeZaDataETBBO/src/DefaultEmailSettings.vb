@@ -51,10 +51,11 @@ Public Class DefaultEmailSettings
     ''' Opens this firm's EmailSettings data and loads the registry settings. The dirty flag is
     ''' cleared at the end so that assignments made while loading do not count as user changes.
     ''' </summary>
-    Public Sub New(ByVal server As IDataServer, ByVal FirmID As Guid, ByVal user As DataTable)
+    Public Sub New(ByVal server As IDataServer, ByVal FirmID As Guid, ByVal user As DataTable, ByVal EncryptDecryptKey As String)
 
         Try
             LoadingData = True
+            EncryptDecryptKey_ = EncryptDecryptKey
             EmailDBBO_ = New EmailDB(server, FirmID, user)
             LoadEmailInfo()
         Catch ex As Exception

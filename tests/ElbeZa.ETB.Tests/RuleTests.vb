@@ -75,6 +75,19 @@ Public Class RuleTests
         Assert.Equal("secret", odd.Password)
     End Sub
 
+    ''' <summary>Settings opened for a firm read the saved password with the key, and Save keeps it.</summary>
+    <Fact>
+    Public Sub FirmEmailSettingsDecryptThePasswordWithTheKey()
+        Dim mail As New DefaultEmailSettings("k3y")
+        mail.Password = "secret"
+        mail.Save()
+        Dim server As IDataServer = EtbDb.Fresh()
+        Dim firm As New DefaultEmailSettings(server, EtbDb.Firm, Nothing, "k3y")
+        Assert.Equal("secret", firm.Password)
+        firm.Save()
+        Assert.Equal("secret", New DefaultEmailSettings("k3y").Password)
+    End Sub
+
     <Fact>
     Public Sub TableRebuildsKeepRowsAndRefuseBrokenConstraints()
         Dim server As IDataServer = EtbDb.WithData()
